@@ -1,0 +1,359 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class CLIENTES
+    Inherits System.Windows.Forms.Form
+
+    'Form reemplaza a Dispose para limpiar la lista de componentes.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+    'Requerido por el Diseñador de Windows Forms
+    Private components As System.ComponentModel.IContainer
+
+    'NOTA: el Diseñador de Windows Forms necesita el siguiente procedimiento
+    'Se puede modificar usando el Diseñador de Windows Forms.  
+    'No lo modifique con el editor de código.
+    <System.Diagnostics.DebuggerStepThrough()> _
+  Private Sub InitializeComponent()
+    Me.components = New System.ComponentModel.Container()
+    Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(CLIENTES))
+    Me.Button4 = New System.Windows.Forms.Button()
+    Me.DataGrid4 = New System.Windows.Forms.DataGridView()
+    Me.Opciones = New System.Windows.Forms.ContextMenuStrip(Me.components)
+    Me.Añadir = New System.Windows.Forms.ToolStripMenuItem()
+    Me.Modificar = New System.Windows.Forms.ToolStripMenuItem()
+    Me.Eliminar = New System.Windows.Forms.ToolStripMenuItem()
+    Me.ToolStripSeparator1 = New System.Windows.Forms.ToolStripSeparator()
+    Me.Button22 = New System.Windows.Forms.Button()
+    Me.que = New System.Windows.Forms.TextBox()
+    Me.ToolStripMenuItem1 = New System.Windows.Forms.ToolStripMenuItem()
+    Me.ToolStripMenuItem2 = New System.Windows.Forms.ToolStripMenuItem()
+    Me.EliminarToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+    Me.ExportarAExcelToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+    Me.EnviarEmailsToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+    Me.MenuStrip1 = New System.Windows.Forms.MenuStrip()
+    Me.ImportarDesdeExcelToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+    Me.Button7 = New System.Windows.Forms.Button()
+    Me.CheckBox1 = New System.Windows.Forms.CheckBox()
+    Me.Button5 = New System.Windows.Forms.Button()
+    Me.Button6 = New System.Windows.Forms.Button()
+    Me.Button3 = New System.Windows.Forms.Button()
+    Me.Button2 = New System.Windows.Forms.Button()
+    Me.Button1 = New System.Windows.Forms.Button()
+    Me.CheckBox2 = New System.Windows.Forms.CheckBox()
+    CType(Me.DataGrid4, System.ComponentModel.ISupportInitialize).BeginInit()
+    Me.Opciones.SuspendLayout()
+    Me.MenuStrip1.SuspendLayout()
+    Me.SuspendLayout()
+    '
+    'Button4
+    '
+    Me.Button4.BackColor = System.Drawing.Color.Gainsboro
+    Me.Button4.FlatAppearance.BorderColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer))
+    Me.Button4.FlatAppearance.MouseDownBackColor = System.Drawing.Color.DimGray
+    Me.Button4.FlatAppearance.MouseOverBackColor = System.Drawing.Color.DarkGray
+    Me.Button4.FlatStyle = System.Windows.Forms.FlatStyle.Flat
+    Me.Button4.Location = New System.Drawing.Point(737, 30)
+    Me.Button4.Name = "Button4"
+    Me.Button4.Size = New System.Drawing.Size(86, 29)
+    Me.Button4.TabIndex = 32
+    Me.Button4.Text = "Cerrar"
+    Me.Button4.UseVisualStyleBackColor = False
+    '
+    'DataGrid4
+    '
+    Me.DataGrid4.AllowUserToAddRows = False
+    Me.DataGrid4.AllowUserToDeleteRows = False
+    Me.DataGrid4.AllowUserToOrderColumns = True
+    Me.DataGrid4.BackgroundColor = System.Drawing.Color.White
+    Me.DataGrid4.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
+    Me.DataGrid4.ContextMenuStrip = Me.Opciones
+    Me.DataGrid4.Location = New System.Drawing.Point(6, 64)
+    Me.DataGrid4.Name = "DataGrid4"
+    Me.DataGrid4.ReadOnly = True
+    Me.DataGrid4.Size = New System.Drawing.Size(818, 496)
+    Me.DataGrid4.TabIndex = 27
+    '
+    'Opciones
+    '
+    Me.Opciones.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.Añadir, Me.Modificar, Me.Eliminar, Me.ToolStripSeparator1})
+    Me.Opciones.Name = "Opciones"
+    Me.Opciones.Size = New System.Drawing.Size(126, 76)
+    '
+    'Añadir
+    '
+    Me.Añadir.Name = "Añadir"
+    Me.Añadir.Size = New System.Drawing.Size(125, 22)
+    Me.Añadir.Text = "Añadir"
+    '
+    'Modificar
+    '
+    Me.Modificar.Name = "Modificar"
+    Me.Modificar.Size = New System.Drawing.Size(125, 22)
+    Me.Modificar.Text = "Modificar"
+    '
+    'Eliminar
+    '
+    Me.Eliminar.Name = "Eliminar"
+    Me.Eliminar.Size = New System.Drawing.Size(125, 22)
+    Me.Eliminar.Text = "Eliminar"
+    '
+    'ToolStripSeparator1
+    '
+    Me.ToolStripSeparator1.Name = "ToolStripSeparator1"
+    Me.ToolStripSeparator1.Size = New System.Drawing.Size(122, 6)
+    '
+    'Button22
+    '
+    Me.Button22.BackColor = System.Drawing.Color.Gainsboro
+    Me.Button22.FlatAppearance.BorderColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer))
+    Me.Button22.FlatAppearance.MouseDownBackColor = System.Drawing.Color.DimGray
+    Me.Button22.FlatAppearance.MouseOverBackColor = System.Drawing.Color.DarkGray
+    Me.Button22.FlatStyle = System.Windows.Forms.FlatStyle.Flat
+    Me.Button22.Image = CType(resources.GetObject("Button22.Image"), System.Drawing.Image)
+    Me.Button22.ImageAlign = System.Drawing.ContentAlignment.MiddleLeft
+    Me.Button22.Location = New System.Drawing.Point(646, 30)
+    Me.Button22.Name = "Button22"
+    Me.Button22.Size = New System.Drawing.Size(85, 29)
+    Me.Button22.TabIndex = 139
+    Me.Button22.Text = "Buscar"
+    Me.Button22.UseVisualStyleBackColor = False
+    '
+    'que
+    '
+    Me.que.Location = New System.Drawing.Point(517, 35)
+    Me.que.Name = "que"
+    Me.que.Size = New System.Drawing.Size(123, 20)
+    Me.que.TabIndex = 138
+    '
+    'ToolStripMenuItem1
+    '
+    Me.ToolStripMenuItem1.Name = "ToolStripMenuItem1"
+    Me.ToolStripMenuItem1.Size = New System.Drawing.Size(54, 20)
+    Me.ToolStripMenuItem1.Text = "Añadir"
+    '
+    'ToolStripMenuItem2
+    '
+    Me.ToolStripMenuItem2.Name = "ToolStripMenuItem2"
+    Me.ToolStripMenuItem2.Size = New System.Drawing.Size(70, 20)
+    Me.ToolStripMenuItem2.Text = "Modificar"
+    '
+    'EliminarToolStripMenuItem
+    '
+    Me.EliminarToolStripMenuItem.Name = "EliminarToolStripMenuItem"
+    Me.EliminarToolStripMenuItem.Size = New System.Drawing.Size(62, 20)
+    Me.EliminarToolStripMenuItem.Text = "Eliminar"
+    '
+    'ExportarAExcelToolStripMenuItem
+    '
+    Me.ExportarAExcelToolStripMenuItem.Name = "ExportarAExcelToolStripMenuItem"
+    Me.ExportarAExcelToolStripMenuItem.Size = New System.Drawing.Size(102, 20)
+    Me.ExportarAExcelToolStripMenuItem.Text = "Exportar a Excel"
+    '
+    'EnviarEmailsToolStripMenuItem
+    '
+    Me.EnviarEmailsToolStripMenuItem.Name = "EnviarEmailsToolStripMenuItem"
+    Me.EnviarEmailsToolStripMenuItem.Size = New System.Drawing.Size(88, 20)
+    Me.EnviarEmailsToolStripMenuItem.Text = "Enviar Emails"
+    '
+    'MenuStrip1
+    '
+    Me.MenuStrip1.BackColor = System.Drawing.Color.Gainsboro
+    Me.MenuStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripMenuItem1, Me.ToolStripMenuItem2, Me.EliminarToolStripMenuItem, Me.ExportarAExcelToolStripMenuItem, Me.EnviarEmailsToolStripMenuItem, Me.ImportarDesdeExcelToolStripMenuItem})
+    Me.MenuStrip1.Location = New System.Drawing.Point(0, 0)
+    Me.MenuStrip1.Name = "MenuStrip1"
+    Me.MenuStrip1.Size = New System.Drawing.Size(830, 24)
+    Me.MenuStrip1.TabIndex = 31
+    Me.MenuStrip1.Text = "Eliminar"
+    '
+    'ImportarDesdeExcelToolStripMenuItem
+    '
+    Me.ImportarDesdeExcelToolStripMenuItem.Name = "ImportarDesdeExcelToolStripMenuItem"
+    Me.ImportarDesdeExcelToolStripMenuItem.Size = New System.Drawing.Size(129, 20)
+    Me.ImportarDesdeExcelToolStripMenuItem.Text = "Importar desde Excel"
+    '
+    'Button7
+    '
+    Me.Button7.BackColor = System.Drawing.Color.Gainsboro
+    Me.Button7.FlatAppearance.BorderColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer))
+    Me.Button7.FlatAppearance.MouseDownBackColor = System.Drawing.Color.DimGray
+    Me.Button7.FlatAppearance.MouseOverBackColor = System.Drawing.Color.DarkGray
+    Me.Button7.FlatStyle = System.Windows.Forms.FlatStyle.Flat
+    Me.Button7.Image = CType(resources.GetObject("Button7.Image"), System.Drawing.Image)
+    Me.Button7.Location = New System.Drawing.Point(241, 30)
+    Me.Button7.Name = "Button7"
+    Me.Button7.Size = New System.Drawing.Size(30, 30)
+    Me.Button7.TabIndex = 170
+    Me.Button7.Tag = "Filtro"
+    Me.Button7.UseVisualStyleBackColor = False
+    '
+    'CheckBox1
+    '
+    Me.CheckBox1.BackColor = System.Drawing.Color.Transparent
+    Me.CheckBox1.FlatAppearance.BorderColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer))
+    Me.CheckBox1.FlatAppearance.MouseDownBackColor = System.Drawing.Color.DimGray
+    Me.CheckBox1.FlatAppearance.MouseOverBackColor = System.Drawing.Color.DarkGray
+    Me.CheckBox1.FlatStyle = System.Windows.Forms.FlatStyle.Flat
+    Me.CheckBox1.ImageAlign = System.Drawing.ContentAlignment.MiddleLeft
+    Me.CheckBox1.Location = New System.Drawing.Point(418, 29)
+    Me.CheckBox1.Name = "CheckBox1"
+    Me.CheckBox1.Size = New System.Drawing.Size(93, 30)
+    Me.CheckBox1.TabIndex = 169
+    Me.CheckBox1.Tag = "Ver solo Inactivos"
+    Me.CheckBox1.Text = " Mostrar " & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "solo Inactivos"
+    Me.CheckBox1.UseVisualStyleBackColor = False
+    '
+    'Button5
+    '
+    Me.Button5.BackColor = System.Drawing.Color.Gainsboro
+    Me.Button5.FlatAppearance.BorderColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer))
+    Me.Button5.FlatAppearance.MouseDownBackColor = System.Drawing.Color.DimGray
+    Me.Button5.FlatAppearance.MouseOverBackColor = System.Drawing.Color.DarkGray
+    Me.Button5.FlatStyle = System.Windows.Forms.FlatStyle.Flat
+    Me.Button5.Image = CType(resources.GetObject("Button5.Image"), System.Drawing.Image)
+    Me.Button5.Location = New System.Drawing.Point(175, 30)
+    Me.Button5.Name = "Button5"
+    Me.Button5.Size = New System.Drawing.Size(51, 30)
+    Me.Button5.TabIndex = 168
+    Me.Button5.Tag = "Filtro"
+    Me.Button5.UseVisualStyleBackColor = False
+    '
+    'Button6
+    '
+    Me.Button6.BackColor = System.Drawing.Color.Gainsboro
+    Me.Button6.FlatAppearance.BorderColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer))
+    Me.Button6.FlatAppearance.MouseDownBackColor = System.Drawing.Color.DimGray
+    Me.Button6.FlatAppearance.MouseOverBackColor = System.Drawing.Color.DarkGray
+    Me.Button6.FlatStyle = System.Windows.Forms.FlatStyle.Flat
+    Me.Button6.Image = CType(resources.GetObject("Button6.Image"), System.Drawing.Image)
+    Me.Button6.Location = New System.Drawing.Point(123, 30)
+    Me.Button6.Name = "Button6"
+    Me.Button6.Size = New System.Drawing.Size(46, 30)
+    Me.Button6.TabIndex = 167
+    Me.Button6.Tag = "Filtro"
+    Me.Button6.UseVisualStyleBackColor = False
+    '
+    'Button3
+    '
+    Me.Button3.BackColor = System.Drawing.Color.Gainsboro
+    Me.Button3.FlatAppearance.BorderColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer))
+    Me.Button3.FlatAppearance.MouseDownBackColor = System.Drawing.Color.DimGray
+    Me.Button3.FlatAppearance.MouseOverBackColor = System.Drawing.Color.DarkGray
+    Me.Button3.FlatStyle = System.Windows.Forms.FlatStyle.Flat
+    Me.Button3.Image = CType(resources.GetObject("Button3.Image"), System.Drawing.Image)
+    Me.Button3.Location = New System.Drawing.Point(78, 30)
+    Me.Button3.Name = "Button3"
+    Me.Button3.Size = New System.Drawing.Size(30, 30)
+    Me.Button3.TabIndex = 30
+    Me.Button3.UseVisualStyleBackColor = False
+    '
+    'Button2
+    '
+    Me.Button2.BackColor = System.Drawing.Color.Gainsboro
+    Me.Button2.FlatAppearance.BorderColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer))
+    Me.Button2.FlatAppearance.MouseDownBackColor = System.Drawing.Color.DimGray
+    Me.Button2.FlatAppearance.MouseOverBackColor = System.Drawing.Color.DarkGray
+    Me.Button2.FlatStyle = System.Windows.Forms.FlatStyle.Flat
+    Me.Button2.Image = CType(resources.GetObject("Button2.Image"), System.Drawing.Image)
+    Me.Button2.Location = New System.Drawing.Point(42, 30)
+    Me.Button2.Name = "Button2"
+    Me.Button2.Size = New System.Drawing.Size(30, 30)
+    Me.Button2.TabIndex = 29
+    Me.Button2.UseVisualStyleBackColor = False
+    '
+    'Button1
+    '
+    Me.Button1.BackColor = System.Drawing.Color.Gainsboro
+    Me.Button1.FlatAppearance.BorderColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer))
+    Me.Button1.FlatAppearance.MouseDownBackColor = System.Drawing.Color.DimGray
+    Me.Button1.FlatAppearance.MouseOverBackColor = System.Drawing.Color.DarkGray
+    Me.Button1.FlatStyle = System.Windows.Forms.FlatStyle.Flat
+    Me.Button1.Image = CType(resources.GetObject("Button1.Image"), System.Drawing.Image)
+    Me.Button1.Location = New System.Drawing.Point(6, 30)
+    Me.Button1.Name = "Button1"
+    Me.Button1.Size = New System.Drawing.Size(30, 30)
+    Me.Button1.TabIndex = 28
+    Me.Button1.UseVisualStyleBackColor = False
+    '
+    'CheckBox2
+    '
+    Me.CheckBox2.BackColor = System.Drawing.Color.Transparent
+    Me.CheckBox2.FlatAppearance.BorderColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer))
+    Me.CheckBox2.FlatAppearance.MouseDownBackColor = System.Drawing.Color.DimGray
+    Me.CheckBox2.FlatAppearance.MouseOverBackColor = System.Drawing.Color.DarkGray
+    Me.CheckBox2.FlatStyle = System.Windows.Forms.FlatStyle.Flat
+    Me.CheckBox2.ImageAlign = System.Drawing.ContentAlignment.MiddleLeft
+    Me.CheckBox2.Location = New System.Drawing.Point(306, 29)
+    Me.CheckBox2.Name = "CheckBox2"
+    Me.CheckBox2.Size = New System.Drawing.Size(93, 30)
+    Me.CheckBox2.TabIndex = 171
+    Me.CheckBox2.Tag = "Ver solo Inactivos"
+    Me.CheckBox2.Text = " Mostrar " & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "solo Invitados"
+    Me.CheckBox2.UseVisualStyleBackColor = False
+    Me.CheckBox2.Visible = False
+    '
+    'CLIENTES
+    '
+    Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
+    Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+    Me.BackColor = System.Drawing.Color.White
+    Me.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Stretch
+    Me.ClientSize = New System.Drawing.Size(830, 566)
+    Me.Controls.Add(Me.CheckBox2)
+    Me.Controls.Add(Me.Button7)
+    Me.Controls.Add(Me.CheckBox1)
+    Me.Controls.Add(Me.Button5)
+    Me.Controls.Add(Me.Button6)
+    Me.Controls.Add(Me.Button22)
+    Me.Controls.Add(Me.que)
+    Me.Controls.Add(Me.Button4)
+    Me.Controls.Add(Me.Button3)
+    Me.Controls.Add(Me.Button2)
+    Me.Controls.Add(Me.Button1)
+    Me.Controls.Add(Me.DataGrid4)
+    Me.Controls.Add(Me.MenuStrip1)
+    Me.DoubleBuffered = True
+    Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedToolWindow
+    Me.Name = "CLIENTES"
+    Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
+    Me.Text = "     Clientes"
+    CType(Me.DataGrid4, System.ComponentModel.ISupportInitialize).EndInit()
+    Me.Opciones.ResumeLayout(False)
+    Me.MenuStrip1.ResumeLayout(False)
+    Me.MenuStrip1.PerformLayout()
+    Me.ResumeLayout(False)
+    Me.PerformLayout()
+
+  End Sub
+    Friend WithEvents Button4 As System.Windows.Forms.Button
+    Friend WithEvents Button3 As System.Windows.Forms.Button
+    Friend WithEvents Button2 As System.Windows.Forms.Button
+    Friend WithEvents Button1 As System.Windows.Forms.Button
+    Friend WithEvents DataGrid4 As System.Windows.Forms.DataGridView
+    Friend WithEvents Button22 As System.Windows.Forms.Button
+    Friend WithEvents que As System.Windows.Forms.TextBox
+  Friend WithEvents Opciones As System.Windows.Forms.ContextMenuStrip
+  Friend WithEvents Añadir As System.Windows.Forms.ToolStripMenuItem
+  Friend WithEvents Modificar As System.Windows.Forms.ToolStripMenuItem
+  Friend WithEvents Eliminar As System.Windows.Forms.ToolStripMenuItem
+  Friend WithEvents ToolStripSeparator1 As System.Windows.Forms.ToolStripSeparator
+  Friend WithEvents Button6 As System.Windows.Forms.Button
+  Friend WithEvents Button5 As System.Windows.Forms.Button
+  Friend WithEvents CheckBox1 As System.Windows.Forms.CheckBox
+  Friend WithEvents ToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+  Friend WithEvents ToolStripMenuItem2 As System.Windows.Forms.ToolStripMenuItem
+  Friend WithEvents EliminarToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+  Friend WithEvents ExportarAExcelToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+  Friend WithEvents EnviarEmailsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+  Friend WithEvents MenuStrip1 As System.Windows.Forms.MenuStrip
+  Friend WithEvents ImportarDesdeExcelToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+  Friend WithEvents Button7 As System.Windows.Forms.Button
+  Friend WithEvents CheckBox2 As System.Windows.Forms.CheckBox
+End Class

@@ -1,0 +1,3 @@
+Public Class Class1
+
+End Class

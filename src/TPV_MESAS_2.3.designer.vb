@@ -1,0 +1,4 @@
+Partial Class TPV_MESAS_2
+    Inherits System.Windows.Forms.Form
+
+End Class

@@ -1,0 +1,4 @@
+Partial Class alta_articulo
+    Inherits System.Windows.Forms.Form
+
+End Class

@@ -1,0 +1,52 @@
+Partial Class alta_articulo
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Button4 As System.Windows.Forms.Button
+    Friend WithEvents pos As System.Windows.Forms.TextBox
+    Friend WithEvents pag As System.Windows.Forms.TextBox
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents referencia As System.Windows.Forms.TextBox
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents Button2 As System.Windows.Forms.Button
+    Friend WithEvents desc As System.Windows.Forms.TextBox
+    Friend WithEvents cod As System.Windows.Forms.TextBox
+    Friend WithEvents PictureBox1 As System.Windows.Forms.PictureBox
+    Friend WithEvents Button1 As System.Windows.Forms.Button
+    Friend WithEvents CheckBox1 As System.Windows.Forms.CheckBox
+    Friend WithEvents Precio As System.Windows.Forms.TabControl
+    Friend WithEvents TabPage1 As System.Windows.Forms.TabPage
+    Friend WithEvents TabPage2 As System.Windows.Forms.TabPage
+    Friend WithEvents Label10 As System.Windows.Forms.Label
+    Friend WithEvents Label9 As System.Windows.Forms.Label
+    Friend WithEvents Label8 As System.Windows.Forms.Label
+    Friend WithEvents Label20 As System.Windows.Forms.Label
+    Friend WithEvents Label19 As System.Windows.Forms.Label
+    Friend WithEvents Label18 As System.Windows.Forms.Label
+    Friend WithEvents Label17 As System.Windows.Forms.Label
+    Friend WithEvents Label16 As System.Windows.Forms.Label
+    Friend WithEvents Label15 As System.Windows.Forms.Label
+    Friend WithEvents Label14 As System.Windows.Forms.Label
+    Friend WithEvents Label13 As System.Windows.Forms.Label
+    Friend WithEvents Label12 As System.Windows.Forms.Label
+    Friend WithEvents pc9 As System.Windows.Forms.TextBox
+    Friend WithEvents ps9 As System.Windows.Forms.TextBox
+    Friend WithEvents pc8 As System.Windows.Forms.TextBox
+    Friend WithEvents ps8 As System.Windows.Forms.TextBox
+    Friend WithEvents pc7 As System.Windows.Forms.TextBox
+    Friend WithEvents ps7 As System.Windows.Forms.TextBox
+    Friend WithEvents pc6 As System.Windows.Forms.TextBox
+    Friend WithEvents ps6 As System.Windows.Forms.TextBox
+    Friend WithEvents pc5 As System.Windows.Forms.TextBox
+    Friend WithEvents ps5 As System.Windows.Forms.TextBox
+    Friend WithEvents pc4 As System.Windows.Forms.TextBox
+    Friend WithEvents ps4 As System.Windows.Forms.TextBox
+    Friend WithEvents pc3 As System.Windows.Forms.TextBox
+    Friend WithEvents ps3 As System.Windows.Forms.TextBox
+    Friend WithEvents pc2 As System.Windows.Forms.TextBox
+    Friend WithEvents ps2 As System.Windows.Forms.TextBox
+    Friend WithEvents CheckBox2 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox4 As System.Windows.Forms.CheckBox
+End Class

@@ -1,0 +1,4 @@
+Partial Class dat_Art_temp
+    Inherits System.Windows.Forms.Form
+
+End Class

@@ -1,0 +1,4 @@
+Partial Class importar_art_desde_excel
+    Inherits System.Windows.Forms.Form
+
+End Class
