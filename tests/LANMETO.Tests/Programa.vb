@@ -1,0 +1,104 @@
+Imports System.Threading
+
+''' <summary>
+''' Runs the program once for all tests, as its start does (ini → Form1.iniciar_todo), on one UI
+''' thread: the forms' default instances belong to the thread that made them, so every test step
+''' goes through Programa.Ui. Modal message boxes are closed by a timer and their texts kept.
+''' </summary>
+Public Module Programa
+    Private hilo As Thread
+    Private contexto As WindowsFormsSynchronizationContext
+    Private ReadOnly listo As New ManualResetEvent(False)
+    Public ReadOnly Mensajes As New List(Of String)
+
+    ''' <summary>The program's forms (default instances of the UI thread): use inside Ui.</summary>
+    Friend ReadOnly Property F As LANMETO.My.MyProject.MyForms
+        Get
+            Return LANMETO.My.MyProject.Forms
+        End Get
+    End Property
+
+    Private Sub Arrancar()
+        If hilo IsNot Nothing Then Exit Sub
+        Globalization.CultureInfo.DefaultThreadCurrentCulture = New Globalization.CultureInfo("es-ES")
+        hilo = New Thread(Sub()
+                              Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("es-ES")
+                              contexto = New WindowsFormsSynchronizationContext()
+                              SynchronizationContext.SetSynchronizationContext(contexto)
+                              Dim cierre As New Windows.Forms.Timer With {.Interval = 200}
+                              AddHandler cierre.Tick, AddressOf CerrarMensajes
+                              cierre.Start()
+                              ' The start form's Load runs Form1.iniciar_todo, as when the program starts.
+                              Dim inicial = LANMETO.My.MyProject.Forms.ini
+                              inicial.Show()
+                              listo.Set()
+                              Application.Run()
+                          End Sub)
+        hilo.SetApartmentState(ApartmentState.STA)
+        hilo.IsBackground = True
+        hilo.Start()
+        listo.WaitOne()
+    End Sub
+
+    ''' <summary>Closes any message box that is open, keeping its text in Mensajes.</summary>
+    Private Sub CerrarMensajes(sender As Object, e As EventArgs)
+        For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
+            If f.GetType().Name.Contains("MessageBox") Then
+                SyncLock Mensajes
+                    Mensajes.Add(String.Join(" ", f.Controls.Cast(Of Control).Select(Function(c) c.Text)) & " " & f.Text)
+                End SyncLock
+                f.Close()
+            End If
+        Next
+    End Sub
+
+    ''' <summary>Runs a step on the program's UI thread and waits for it.</summary>
+    Public Sub Ui(paso As Action)
+        Arrancar()
+        Dim fallo As Exception = Nothing
+        contexto.Send(Sub()
+                          Try
+                              paso()
+                          Catch ex As Exception
+                              fallo = ex
+                          End Try
+                      End Sub, Nothing)
+        If fallo IsNot Nothing Then Throw New Exception(fallo.Message, fallo)
+    End Sub
+
+    Public Function Ui(Of T)(paso As Func(Of T)) As T
+        Dim r As T
+        Ui(Sub() r = paso())
+        Return r
+    End Function
+
+    ''' <summary>Lets the UI thread handle pending events (timers, message boxes) for a while.</summary>
+    Public Sub Esperar(milisegundos As Integer)
+        Dim fin = Now.AddMilliseconds(milisegundos)
+        While Now < fin
+            Ui(Sub() Application.DoEvents())
+            Thread.Sleep(20)
+        End While
+    End Sub
+
+    ''' <summary>The first value of a query on the program's database.</summary>
+    Public Function Valor(sql As String, ParamArray parametros() As Object) As Object
+        Using con As New MySqlConnection(Ui(Function() LANMETO.My.MyProject.Forms.Form1.constr)), cmd As New MySqlCommand(sql, con)
+            For i = 0 To parametros.Length - 1
+                cmd.Parameters.AddWithValue("@p" & i, parametros(i))
+            Next
+            con.Open()
+            Return cmd.ExecuteScalar()
+        End Using
+    End Function
+
+    Public Sub Ejecutar(sql As String, ParamArray parametros() As Object)
+        Using con As New MySqlConnection(Ui(Function() LANMETO.My.MyProject.Forms.Form1.constr)), cmd As New MySqlCommand(sql, con)
+            For i = 0 To parametros.Length - 1
+                cmd.Parameters.AddWithValue("@p" & i, parametros(i))
+            Next
+            con.Open()
+            cmd.ExecuteNonQuery()
+        End Using
+    End Sub
+End Module
