@@ -1,3 +1,4 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()>
 Partial Class CrearBD
     Inherits System.Windows.Forms.Form
 
