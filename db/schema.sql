@@ -1,0 +1,1254 @@
+-- LANMETO database (MariaDB / MySQL), loaded by db/start-mariadb.sh into an empty database.
+-- Every table and column that the SQL in src/ names. Tables the code makes at run time
+-- (temp_linea_*, temp_scan_*, T_TARIFAS_<tpv>) are left to the code.
+-- The server runs with lower_case_table_names=1: the code spells table names in several cases.
+-- Amounts, quantities, flags and codes are text, as the code writes them (CStr of a number,
+-- e.g. "12,5"; '0'/'1'; 'Si'/'No') and reads them (CDbl, Val, compared with "" or "0").
+-- Dates are DATE (filtered with BETWEEN, read with Format(.., "yyyy-MM-dd")); times are
+-- "HH:mm:ss" text. Ids the code never supplies are AUTO_INCREMENT.
+
+CREATE TABLE ALBARANES_A_PROVEEDORES (
+  id INT NOT NULL AUTO_INCREMENT PRIMARY KEY,
+  ccondiciones TEXT DEFAULT '',
+  codigo_divisa VARCHAR(25) DEFAULT '0',
+  codigo_forma_de_pago VARCHAR(25) DEFAULT '0',
+  codigo_local VARCHAR(25) DEFAULT '0',
+  codigo_proveedor VARCHAR(25) DEFAULT '0',
+  detalles_envio TEXT DEFAULT '',
+  expedicion VARCHAR(50) DEFAULT '',
+  factura VARCHAR(50) DEFAULT '',
+  fecha DATE,
+  importe VARCHAR(25) DEFAULT '0',
+  observaciones TEXT DEFAULT '',
+  portes VARCHAR(50) DEFAULT '',
+  proveedor VARCHAR(150) DEFAULT '',
+  recibido VARCHAR(50) DEFAULT '',
+  referencia_pedido VARCHAR(50) DEFAULT ''
+);
+
+CREATE TABLE ALBARANES_DE_CLIENTES (
+  pedido VARCHAR(25) DEFAULT '0',
+  numero_albaran VARCHAR(25) DEFAULT '0',
+  serie_albaran VARCHAR(50) DEFAULT '',
+  codigo_cliente VARCHAR(25) DEFAULT '0',
+  cliente VARCHAR(150) DEFAULT '',
+  codigo_divisa VARCHAR(25) DEFAULT '0',
+  codigo_forma_de_pago VARCHAR(25) DEFAULT '0',
+  codigo_local VARCHAR(25) DEFAULT '0',
+  referencia_pedido VARCHAR(50) DEFAULT '',
+  expedicion VARCHAR(50) DEFAULT '',
+  observaciones TEXT DEFAULT '',
+  Ccondiciones TEXT DEFAULT '',
+  detalles_envio TEXT DEFAULT '',
+  portes VARCHAR(50) DEFAULT '',
+  albara_valorado VARCHAR(25) DEFAULT '0',
+  Fecha DATE,
+  fecha_Envio DATE,
+  Enviado VARCHAR(50) DEFAULT '',
+  Factura VARCHAR(50) DEFAULT '',
+  Importe VARCHAR(25) DEFAULT '0',
+  Albaran VARCHAR(50) DEFAULT ''
+);
+
+CREATE TABLE ANOTACIONES_DE_CAJA (
+  tipo_movimiento VARCHAR(50) DEFAULT '',
+  descripcion VARCHAR(150) DEFAULT '',
+  importe VARCHAR(25) DEFAULT '0',
+  fecha DATE,
+  hora VARCHAR(8) DEFAULT '',
+  local VARCHAR(25) DEFAULT '0',
+  TPV VARCHAR(25) DEFAULT '0',
+  sesion VARCHAR(25) DEFAULT '0',
+  saldo_caja VARCHAR(25) DEFAULT '0'
+);
+
+CREATE TABLE APAR_SCAN (
+  TPV VARCHAR(25) DEFAULT '0',
+  sesion VARCHAR(25) DEFAULT '0',
+  ticket VARCHAR(25) DEFAULT '0',
+  cod VARCHAR(25) DEFAULT '0',
+  cant VARCHAR(25) DEFAULT '0'
+);
+
+CREATE TABLE APERTURA_DE_CAJON (
+  local VARCHAR(25) DEFAULT '0',
+  TPV VARCHAR(25) DEFAULT '0',
+  id_vendedor VARCHAR(25) DEFAULT '0',
+  vendedor VARCHAR(25) DEFAULT '0',
+  fecha DATE,
+  hora VARCHAR(8) DEFAULT ''
+);
+
+CREATE TABLE ARQUEOS (
+  id INT NOT NULL AUTO_INCREMENT PRIMARY KEY,
+  empleado VARCHAR(25) DEFAULT '0',
+  fecha_arqueo DATE,
+  id_arq_manual VARCHAR(25) DEFAULT '0',
+  local VARCHAR(25) DEFAULT '0',
+  Numero_de_TICKETS VARCHAR(25) DEFAULT '0',
+  sesion VARCHAR(25) DEFAULT '0',
+  total_invitaciones VARCHAR(25) DEFAULT '0',
+  total_Ventas VARCHAR(25) DEFAULT '0',
+  total_ventas_contado VARCHAR(25) DEFAULT '0',
+  total_ventas_huella VARCHAR(25) DEFAULT '0',
+  total_ventas_recargas VARCHAR(25) DEFAULT '0',
+  total_ventas_tarjeta VARCHAR(25) DEFAULT '0',
+  Total_Ventas_Tarjeta_Credito VARCHAR(25) DEFAULT '0',
+  TPV VARCHAR(25) DEFAULT '0'
+);
+
+-- latin1 (cp1252): keeps this wide row within InnoDB's 8 KB row limit.
+CREATE TABLE ARTICULOS (
+  ID INT NOT NULL AUTO_INCREMENT PRIMARY KEY,
+  filename VARCHAR(255) DEFAULT '',
+  imprimir_cocina VARCHAR(25) DEFAULT '0',
+  proveedor VARCHAR(150) DEFAULT '',
+  ps_Compra VARCHAR(25) DEFAULT '0',
+  pc_compra VARCHAR(25) DEFAULT '0',
+  ref_compra VARCHAR(50) DEFAULT '',
+  beneficio_t1 VARCHAR(25) DEFAULT '0',
+  descripcion_alta VARCHAR(150) DEFAULT '',
+  mostrar_en_carta_virtual VARCHAR(25) DEFAULT '0',
+  fabricante VARCHAR(150) DEFAULT '',
+  unidad_medida VARCHAR(50) DEFAULT '',
+  unidades_o_medida VARCHAR(25) DEFAULT '0',
+  codigo_de_barras VARCHAR(50) DEFAULT '',
+  codigo VARCHAR(50) DEFAULT '',
+  descripcion VARCHAR(150) DEFAULT '',
+  pagina VARCHAR(25) DEFAULT '0',
+  posicion VARCHAR(25) DEFAULT '0',
+  familia VARCHAR(25) DEFAULT '0',
+  pagina2 VARCHAR(25) DEFAULT '0',
+  posicion2 VARCHAR(25) DEFAULT '0',
+  familia2 VARCHAR(25) DEFAULT '0',
+  pagina3 VARCHAR(25) DEFAULT '0',
+  posicion3 VARCHAR(25) DEFAULT '0',
+  familia3 VARCHAR(25) DEFAULT '0',
+  pagina4 VARCHAR(25) DEFAULT '0',
+  posicion4 VARCHAR(25) DEFAULT '0',
+  familia4 VARCHAR(25) DEFAULT '0',
+  pagina5 VARCHAR(25) DEFAULT '0',
+  posicion5 VARCHAR(25) DEFAULT '0',
+  familia5 VARCHAR(25) DEFAULT '0',
+  pagina6 VARCHAR(25) DEFAULT '0',
+  posicion6 VARCHAR(25) DEFAULT '0',
+  familia6 VARCHAR(25) DEFAULT '0',
+  pagina7 VARCHAR(25) DEFAULT '0',
+  posicion7 VARCHAR(25) DEFAULT '0',
+  familia7 VARCHAR(25) DEFAULT '0',
+  pagina8 VARCHAR(25) DEFAULT '0',
+  posicion8 VARCHAR(25) DEFAULT '0',
+  familia8 VARCHAR(25) DEFAULT '0',
+  pagina9 VARCHAR(25) DEFAULT '0',
+  posicion9 VARCHAR(25) DEFAULT '0',
+  familia9 VARCHAR(25) DEFAULT '0',
+  pagina10 VARCHAR(25) DEFAULT '0',
+  posicion10 VARCHAR(25) DEFAULT '0',
+  familia10 VARCHAR(25) DEFAULT '0',
+  ps1 VARCHAR(25) DEFAULT '0',
+  ps2 VARCHAR(25) DEFAULT '0',
+  ps3 VARCHAR(25) DEFAULT '0',
+  ps4 VARCHAR(25) DEFAULT '0',
+  ps5 VARCHAR(25) DEFAULT '0',
+  ps6 VARCHAR(25) DEFAULT '0',
+  ps7 VARCHAR(25) DEFAULT '0',
+  ps8 VARCHAR(25) DEFAULT '0',
+  ps9 VARCHAR(25) DEFAULT '0',
+  pc1 VARCHAR(25) DEFAULT '0',
+  pc2 VARCHAR(25) DEFAULT '0',
+  pc3 VARCHAR(25) DEFAULT '0',
+  pc4 VARCHAR(25) DEFAULT '0',
+  pc5 VARCHAR(25) DEFAULT '0',
+  pc6 VARCHAR(25) DEFAULT '0',
+  pc7 VARCHAR(25) DEFAULT '0',
+  pc8 VARCHAR(25) DEFAULT '0',
+  pc9 VARCHAR(25) DEFAULT '0',
+  ingpos1 VARCHAR(25) DEFAULT '0',
+  ingpos2 VARCHAR(25) DEFAULT '0',
+  ingpos3 VARCHAR(25) DEFAULT '0',
+  ingpos4 VARCHAR(25) DEFAULT '0',
+  ingpos5 VARCHAR(25) DEFAULT '0',
+  ingpos6 VARCHAR(25) DEFAULT '0',
+  ingpos7 VARCHAR(25) DEFAULT '0',
+  ingpos8 VARCHAR(25) DEFAULT '0',
+  ingpos9 VARCHAR(25) DEFAULT '0',
+  ingpos10 VARCHAR(25) DEFAULT '0',
+  ingpos11 VARCHAR(25) DEFAULT '0',
+  ingpos12 VARCHAR(25) DEFAULT '0',
+  ingpos13 VARCHAR(25) DEFAULT '0',
+  ingpos14 VARCHAR(25) DEFAULT '0',
+  ingpos15 VARCHAR(25) DEFAULT '0',
+  ingpos16 VARCHAR(25) DEFAULT '0',
+  ingpos17 VARCHAR(25) DEFAULT '0',
+  ingcant1 VARCHAR(25) DEFAULT '0',
+  ingcant2 VARCHAR(25) DEFAULT '0',
+  ingcant3 VARCHAR(25) DEFAULT '0',
+  ingcant4 VARCHAR(25) DEFAULT '0',
+  ingcant5 VARCHAR(25) DEFAULT '0',
+  ingcant6 VARCHAR(25) DEFAULT '0',
+  ingcant7 VARCHAR(25) DEFAULT '0',
+  ingcant8 VARCHAR(25) DEFAULT '0',
+  ingcant9 VARCHAR(25) DEFAULT '0',
+  ingcant10 VARCHAR(25) DEFAULT '0',
+  ingcant11 VARCHAR(25) DEFAULT '0',
+  ingcant12 VARCHAR(25) DEFAULT '0',
+  ingcant13 VARCHAR(25) DEFAULT '0',
+  ingcant14 VARCHAR(25) DEFAULT '0',
+  ingcant15 VARCHAR(25) DEFAULT '0',
+  ingcant16 VARCHAR(25) DEFAULT '0',
+  ingcant17 VARCHAR(25) DEFAULT '0',
+  combinable VARCHAR(25) DEFAULT '0',
+  tps1 VARCHAR(25) DEFAULT '0',
+  tps2 VARCHAR(25) DEFAULT '0',
+  tps3 VARCHAR(25) DEFAULT '0',
+  tps4 VARCHAR(25) DEFAULT '0',
+  tps5 VARCHAR(25) DEFAULT '0',
+  tps6 VARCHAR(25) DEFAULT '0',
+  tps7 VARCHAR(25) DEFAULT '0',
+  tps8 VARCHAR(25) DEFAULT '0',
+  tps9 VARCHAR(25) DEFAULT '0',
+  tpc1 VARCHAR(25) DEFAULT '0',
+  tpc2 VARCHAR(25) DEFAULT '0',
+  tpc3 VARCHAR(25) DEFAULT '0',
+  tpc4 VARCHAR(25) DEFAULT '0',
+  tpc5 VARCHAR(25) DEFAULT '0',
+  tpc6 VARCHAR(25) DEFAULT '0',
+  tpc7 VARCHAR(25) DEFAULT '0',
+  tpc8 VARCHAR(25) DEFAULT '0',
+  tpc9 VARCHAR(25) DEFAULT '0',
+  chupito VARCHAR(25) DEFAULT '0',
+  cps1 VARCHAR(25) DEFAULT '0',
+  cps2 VARCHAR(25) DEFAULT '0',
+  cps3 VARCHAR(25) DEFAULT '0',
+  cps4 VARCHAR(25) DEFAULT '0',
+  cps5 VARCHAR(25) DEFAULT '0',
+  cps6 VARCHAR(25) DEFAULT '0',
+  cps7 VARCHAR(25) DEFAULT '0',
+  cps8 VARCHAR(25) DEFAULT '0',
+  cps9 VARCHAR(25) DEFAULT '0',
+  cpc1 VARCHAR(25) DEFAULT '0',
+  cpc2 VARCHAR(25) DEFAULT '0',
+  cpc3 VARCHAR(25) DEFAULT '0',
+  cpc4 VARCHAR(25) DEFAULT '0',
+  cpc5 VARCHAR(25) DEFAULT '0',
+  cpc6 VARCHAR(25) DEFAULT '0',
+  cpc7 VARCHAR(25) DEFAULT '0',
+  cpc8 VARCHAR(25) DEFAULT '0',
+  cpc9 VARCHAR(25) DEFAULT '0',
+  copa VARCHAR(25) DEFAULT '0',
+  ingrediente VARCHAR(25) DEFAULT '0',
+  cant_ingrediente VARCHAR(25) DEFAULT '0',
+  ingrediente_2 VARCHAR(25) DEFAULT '0',
+  cant_ingrediente_2 VARCHAR(25) DEFAULT '0',
+  ingrediente_3 VARCHAR(25) DEFAULT '0',
+  cant_ingrediente_3 VARCHAR(25) DEFAULT '0',
+  ingrediente_4 VARCHAR(25) DEFAULT '0',
+  cant_ingrediente_4 VARCHAR(25) DEFAULT '0',
+  ingrediente_5 VARCHAR(25) DEFAULT '0',
+  cant_ingrediente_5 VARCHAR(25) DEFAULT '0',
+  ingrediente_6 VARCHAR(25) DEFAULT '0',
+  cant_ingrediente_6 VARCHAR(25) DEFAULT '0',
+  ingrediente_7 VARCHAR(25) DEFAULT '0',
+  cant_ingrediente_7 VARCHAR(25) DEFAULT '0',
+  ingrediente_8 VARCHAR(25) DEFAULT '0',
+  cant_ingrediente_8 VARCHAR(25) DEFAULT '0',
+  ingrediente_9 VARCHAR(25) DEFAULT '0',
+  cant_ingrediente_9 VARCHAR(25) DEFAULT '0',
+  iva VARCHAR(25) DEFAULT '0',
+  activo VARCHAR(25) DEFAULT '0',
+  art_empenado_pasado_venta VARCHAR(25) DEFAULT '0',
+  art_vendido VARCHAR(25) DEFAULT '0',
+  cant_promo3x2 VARCHAR(25) DEFAULT '0',
+  Crack_GRUPO VARCHAR(25) DEFAULT '0',
+  DR VARCHAR(25) DEFAULT '0',
+  especie VARCHAR(50) DEFAULT '',
+  filename_alta VARCHAR(255) DEFAULT '',
+  imagen LONGBLOB,
+  imagen_alta LONGBLOB,
+  imprimir_cocina_2 VARCHAR(25) DEFAULT '0',
+  ingcant18 VARCHAR(25) DEFAULT '0',
+  ingcant19 VARCHAR(25) DEFAULT '0',
+  ingcant20 VARCHAR(25) DEFAULT '0',
+  ingcant21 VARCHAR(25) DEFAULT '0',
+  ingcant22 VARCHAR(25) DEFAULT '0',
+  ingcant23 VARCHAR(25) DEFAULT '0',
+  ingcant24 VARCHAR(25) DEFAULT '0',
+  ingcant25 VARCHAR(25) DEFAULT '0',
+  ingcant26 VARCHAR(25) DEFAULT '0',
+  ingcant27 VARCHAR(25) DEFAULT '0',
+  ingcant28 VARCHAR(25) DEFAULT '0',
+  ingcant29 VARCHAR(25) DEFAULT '0',
+  ingcant30 VARCHAR(25) DEFAULT '0',
+  ingpos18 VARCHAR(25) DEFAULT '0',
+  ingpos19 VARCHAR(25) DEFAULT '0',
+  ingpos20 VARCHAR(25) DEFAULT '0',
+  ingpos21 VARCHAR(25) DEFAULT '0',
+  ingpos22 VARCHAR(25) DEFAULT '0',
+  ingpos23 VARCHAR(25) DEFAULT '0',
+  ingpos24 VARCHAR(25) DEFAULT '0',
+  ingpos25 VARCHAR(25) DEFAULT '0',
+  ingpos26 VARCHAR(25) DEFAULT '0',
+  ingpos27 VARCHAR(25) DEFAULT '0',
+  ingpos28 VARCHAR(25) DEFAULT '0',
+  ingpos29 VARCHAR(25) DEFAULT '0',
+  ingpos30 VARCHAR(25) DEFAULT '0',
+  lote VARCHAR(50) DEFAULT '',
+  minutos_gratis VARCHAR(25) DEFAULT '0',
+  minutos_minimos VARCHAR(25) DEFAULT '0',
+  mr VARCHAR(25) DEFAULT '0',
+  p_tratamiento VARCHAR(50) DEFAULT '',
+  pb_es_bolsa VARCHAR(25) DEFAULT '0',
+  pb_imp_vari VARCHAR(25) DEFAULT '0',
+  pb_imp_vari_s_b VARCHAR(25) DEFAULT '0',
+  pbt1cr VARCHAR(25) DEFAULT '0',
+  pbt2cr VARCHAR(25) DEFAULT '0',
+  pbt3cr VARCHAR(25) DEFAULT '0',
+  pbt4cr VARCHAR(25) DEFAULT '0',
+  pbt5cr VARCHAR(25) DEFAULT '0',
+  pbt6cr VARCHAR(25) DEFAULT '0',
+  pbt7cr VARCHAR(25) DEFAULT '0',
+  pbt8cr VARCHAR(25) DEFAULT '0',
+  pbt9cr VARCHAR(25) DEFAULT '0',
+  pirotecnia VARCHAR(25) DEFAULT '0',
+  promo3x2 VARCHAR(25) DEFAULT '0',
+  t_e_c_h VARCHAR(25) DEFAULT '0',
+  t_e_l VARCHAR(25) DEFAULT '0',
+  talla_color VARCHAR(25) DEFAULT '0',
+  tarificacion_minutos VARCHAR(25) DEFAULT '0',
+  veterinaria VARCHAR(25) DEFAULT '0'
+) DEFAULT CHARSET=latin1;
+
+CREATE TABLE ARTICULOS_PUNTOS (
+  ID INT NOT NULL AUTO_INCREMENT PRIMARY KEY,
+  CATEGORIA VARCHAR(25) DEFAULT '0',
+  COSTE_PUNTOS VARCHAR(25) DEFAULT '0',
+  DESCRIPCION VARCHAR(150) DEFAULT '',
+  DESCRIPCION_EXTENDIDA TEXT DEFAULT '',
+  filename VARCHAR(255) DEFAULT '',
+  imagen LONGBLOB,
+  REFERENCIA VARCHAR(50) DEFAULT ''
+);
+
+CREATE TABLE CAMAREROS (
+  id INT NOT NULL AUTO_INCREMENT PRIMARY KEY,
+  nombre VARCHAR(150) DEFAULT '',
+  apellidos VARCHAR(150) DEFAULT '',
+  telefono VARCHAR(50) DEFAULT '',
+  email VARCHAR(150) DEFAULT '',
+  fechaalta DATE,
+  usuario VARCHAR(50) DEFAULT '',
+  password VARCHAR(50) DEFAULT '',
+  n_tarjeta VARCHAR(50) DEFAULT '',
+  filename VARCHAR(255) DEFAULT '',
+  activo VARCHAR(25) DEFAULT '0',
+  encargado VARCHAR(25) DEFAULT '0',
+  gestion VARCHAR(25) DEFAULT '0',
+  codigo VARCHAR(50) DEFAULT '',
+  direccion VARCHAR(150) DEFAULT '',
+  dtpva_m_mesas VARCHAR(25) DEFAULT '0',
+  dtpva_m_mod_lin VARCHAR(25) DEFAULT '0',
+  dtpva_m_recargar VARCHAR(25) DEFAULT '0',
+  dtpva_m_varios VARCHAR(25) DEFAULT '0',
+  imagen LONGBLOB,
+  poblacion VARCHAR(50) DEFAULT ''
+);
+
+CREATE TABLE CATEGORIAS_PUNTOS (
+  ID INT NOT NULL AUTO_INCREMENT PRIMARY KEY,
+  DESCRIPCION VARCHAR(150) DEFAULT ''
+);
+
+-- latin1 (cp1252): keeps this wide row within InnoDB's 8 KB row limit.
+CREATE TABLE CLIENTES (
+  id INT NOT NULL AUTO_INCREMENT PRIMARY KEY,
+  APELLIDOS_2 VARCHAR(150) DEFAULT '',
+  F_VALIDEZ_RESIDENCIA DATE,
+  CODIGO_MUNICIPIO VARCHAR(50) DEFAULT '',
+  ORIGEN VARCHAR(50) DEFAULT '',
+  tarifa_defecto VARCHAR(20) DEFAULT '',
+  ultima_modificacion DATE,
+  FECHA_NACIMIENTO DATE,
+  pais VARCHAR(50) DEFAULT '0',
+  provincia VARCHAR(50) DEFAULT '0',
+  dni VARCHAR(50) DEFAULT '',
+  nombre VARCHAR(150) DEFAULT '',
+  apellidos VARCHAR(150) DEFAULT '',
+  telefono VARCHAR(50) DEFAULT '',
+  EMAIL VARCHAR(150) DEFAULT '',
+  fechaalta DATE,
+  TIPO_CLIENTE VARCHAR(25) DEFAULT '0',
+  password VARCHAR(50) DEFAULT '',
+  n_tarjeta VARCHAR(50) DEFAULT '',
+  filename VARCHAR(255) DEFAULT '',
+  activo VARCHAR(25) DEFAULT '0',
+  saldo VARCHAR(25) DEFAULT '0',
+  puntos VARCHAR(25) DEFAULT '0',
+  N_CUENTA VARCHAR(50) DEFAULT '',
+  direccion VARCHAR(150) DEFAULT '',
+  forma_de_pago VARCHAR(20) DEFAULT '',
+  saldo_regalo VARCHAR(25) DEFAULT '0',
+  ACEPTA_GESTION_CERTIFICADOS VARCHAR(25) DEFAULT '0',
+  ACEPTA_PUBLICIDAD VARCHAR(25) DEFAULT '0',
+  cod_Explotacion VARCHAR(50) DEFAULT '',
+  cod_identificacion VARCHAR(50) DEFAULT '',
+  COD_POSTAL VARCHAR(25) DEFAULT '0',
+  datos_adicionales TEXT DEFAULT '',
+  desc_banco VARCHAR(150) DEFAULT '',
+  DESC_INVITADO VARCHAR(150) DEFAULT '',
+  DESCUENTO_SUBVENCIONADO VARCHAR(25) DEFAULT '0',
+  F_CADUCIDAD DATE,
+  F_EXPEDICION DATE,
+  F_VALIDEZ_DTO_SUBVENCIONADO DATE,
+  iban VARCHAR(50) DEFAULT '',
+  ID_ASOCIADO VARCHAR(25) DEFAULT '0',
+  imagen LONGBLOB,
+  municipio VARCHAR(50) DEFAULT '',
+  MUNICIPIO_NACIMIENTO VARCHAR(50) DEFAULT '',
+  n_provincia VARCHAR(50) DEFAULT '',
+  NACIONALIDAD VARCHAR(50) DEFAULT '',
+  nom_hoja_alta VARCHAR(50) DEFAULT '',
+  num_DC VARCHAR(25) DEFAULT '0',
+  num_entidad VARCHAR(25) DEFAULT '0',
+  num_oficina VARCHAR(25) DEFAULT '0',
+  NUM_TARJETA_SUBVENCION VARCHAR(50) DEFAULT '',
+  PAIS_EXPEDICION VARCHAR(50) DEFAULT '',
+  PROVINCIA_NACIMIENTO VARCHAR(50) DEFAULT '',
+  PUEDE_USAR_DNI VARCHAR(25) DEFAULT '0',
+  PUEDE_USAR_HUELLA VARCHAR(25) DEFAULT '0',
+  PUEDE_USAR_TARJETA VARCHAR(25) DEFAULT '0',
+  SEXO VARCHAR(50) DEFAULT '',
+  TARJETA_CREDITO_ANO_CADUCIDAD VARCHAR(25) DEFAULT '0',
+  TARJETA_CREDITO_CSC VARCHAR(25) DEFAULT '0',
+  TARJETA_CREDITO_MES_CADUCIDAD VARCHAR(25) DEFAULT '0',
+  TARJETA_CREDITO_NUMERO VARCHAR(50) DEFAULT '',
+  TARJETA_CREDITO_TITULAR VARCHAR(50) DEFAULT '',
+  TARJETA_REGALO_CC VARCHAR(25) DEFAULT '0',
+  telefono_2 VARCHAR(50) DEFAULT '',
+  TIPO_ACREDITACION VARCHAR(50) DEFAULT '',
+  TIPO_DOC VARCHAR(50) DEFAULT '',
+  TIPO_INVITADO VARCHAR(50) DEFAULT '',
+  TIPO_RESIDENTE VARCHAR(50) DEFAULT '',
+  UserFIR VARCHAR(50) DEFAULT ''
+) DEFAULT CHARSET=latin1;
+
+CREATE TABLE COLORES (
+  id INT NOT NULL AUTO_INCREMENT PRIMARY KEY,
+  descripcion VARCHAR(150) DEFAULT ''
+);
+
+CREATE TABLE COMEDORES (
+  id INT NOT NULL AUTO_INCREMENT PRIMARY KEY,
+  descripcion VARCHAR(150) DEFAULT ''
+);
+
+-- id is a key the callers pass ("29", "c_st.dp", "ID.IO" ...).
+CREATE TABLE CONFIGURACION (
+  id VARCHAR(50) NOT NULL PRIMARY KEY,
+  VALOR TEXT DEFAULT ''
+);
+
+CREATE TABLE CONF_REC_GRAT (
+  ID INT NOT NULL AUTO_INCREMENT PRIMARY KEY,
+  cada_x_euros VARCHAR(25) DEFAULT '0',
+  en_uso VARCHAR(25) DEFAULT '0',
+  h_desde VARCHAR(8) DEFAULT '',
+  h_hasta VARCHAR(8) DEFAULT '',
+  imp_rec_grat VARCHAR(25) DEFAULT '0'
+);
+
+CREATE TABLE DEPENDIENTES (
+  ID_DEPENDIENTE VARCHAR(50) DEFAULT '',
+  ID_USUARIO_TITULAR VARCHAR(50) DEFAULT '',
+  USO_PUNTOS VARCHAR(25) DEFAULT '0'
+);
+
+CREATE TABLE DEPENDIENTES_TEMP (
+  id INT NOT NULL AUTO_INCREMENT PRIMARY KEY
+);
+
+CREATE TABLE DIVISAS (
+  id INT NOT NULL AUTO_INCREMENT PRIMARY KEY,
+  descripcion VARCHAR(150) DEFAULT '',
+  simbolo VARCHAR(50) DEFAULT ''
+);
+
+CREATE TABLE DOCUMENTOS_ESCANEADOS (
+  COD_TIPO VARCHAR(25) DEFAULT '0',
+  ID_CLIENTE VARCHAR(50) DEFAULT '',
+  LINK TEXT DEFAULT ''
+);
+
+CREATE TABLE D_TAR (
+  ID INT NOT NULL AUTO_INCREMENT PRIMARY KEY,
+  cif_cli_X VARCHAR(25) DEFAULT '0',
+  cif_cli_Y VARCHAR(25) DEFAULT '0',
+  cif_empre_X VARCHAR(25) DEFAULT '0',
+  cif_empre_Y VARCHAR(25) DEFAULT '0',
+  direcc_CLI_X VARCHAR(25) DEFAULT '0',
+  direcc_CLI_Y VARCHAR(25) DEFAULT '0',
+  direcc_empre_X VARCHAR(25) DEFAULT '0',
+  direcc_empre_Y VARCHAR(25) DEFAULT '0',
+  empre_X VARCHAR(25) DEFAULT '0',
+  empre_Y VARCHAR(25) DEFAULT '0',
+  fecha_X VARCHAR(25) DEFAULT '0',
+  fecha_Y VARCHAR(25) DEFAULT '0',
+  loc_X VARCHAR(25) DEFAULT '0',
+  loc_Y VARCHAR(25) DEFAULT '0',
+  mesa_X VARCHAR(25) DEFAULT '0',
+  mesa_Y VARCHAR(25) DEFAULT '0',
+  n_comen_X VARCHAR(25) DEFAULT '0',
+  n_comen_Y VARCHAR(25) DEFAULT '0',
+  n_fact_X VARCHAR(25) DEFAULT '0',
+  n_fact_Y VARCHAR(25) DEFAULT '0',
+  nom_cli_X VARCHAR(25) DEFAULT '0',
+  nom_cli_Y VARCHAR(25) DEFAULT '0',
+  NOMBRE VARCHAR(150) DEFAULT '',
+  T_FUEN_cif_cli VARCHAR(50) DEFAULT '',
+  T_FUEN_cif_empre VARCHAR(50) DEFAULT '',
+  T_FUEN_direcc_CLI VARCHAR(150) DEFAULT '',
+  T_FUEN_direcc_empre VARCHAR(150) DEFAULT '',
+  T_FUEN_empre VARCHAR(50) DEFAULT '',
+  T_FUEN_fecha VARCHAR(50) DEFAULT '',
+  T_FUEN_loc VARCHAR(50) DEFAULT '',
+  T_FUEN_mesa VARCHAR(50) DEFAULT '',
+  T_FUEN_n_comen VARCHAR(50) DEFAULT '',
+  T_FUEN_n_fact VARCHAR(50) DEFAULT '',
+  T_FUEN_nom_cli VARCHAR(50) DEFAULT '',
+  T_FUEN_TELE_cli VARCHAR(50) DEFAULT '',
+  T_FUEN_tele_empre VARCHAR(50) DEFAULT '',
+  TAMA_FUEN_cif_cli VARCHAR(25) DEFAULT '0',
+  TAMA_FUEN_cif_empre VARCHAR(25) DEFAULT '0',
+  TAMA_FUEN_direcc_CLI VARCHAR(25) DEFAULT '0',
+  TAMA_FUEN_direcc_empre VARCHAR(25) DEFAULT '0',
+  TAMA_FUEN_empre VARCHAR(25) DEFAULT '0',
+  TAMA_FUEN_fecha VARCHAR(25) DEFAULT '0',
+  TAMA_FUEN_loc VARCHAR(25) DEFAULT '0',
+  TAMA_FUEN_mesa VARCHAR(25) DEFAULT '0',
+  TAMA_FUEN_n_comen VARCHAR(25) DEFAULT '0',
+  TAMA_FUEN_n_fact VARCHAR(25) DEFAULT '0',
+  TAMA_FUEN_nom_cli VARCHAR(25) DEFAULT '0',
+  TAMA_FUEN_TELE_cli VARCHAR(25) DEFAULT '0',
+  TAMA_FUEN_tele_empre VARCHAR(25) DEFAULT '0',
+  TELE_cli_X VARCHAR(25) DEFAULT '0',
+  TELE_cli_Y VARCHAR(25) DEFAULT '0',
+  tele_Empre_X VARCHAR(25) DEFAULT '0',
+  tele_Empre_Y VARCHAR(25) DEFAULT '0',
+  VISI_cif_cli VARCHAR(25) DEFAULT '0',
+  VISI_cif_empre VARCHAR(25) DEFAULT '0',
+  VISI_direcc_CLI VARCHAR(25) DEFAULT '0',
+  VISI_direcc_Empre VARCHAR(25) DEFAULT '0',
+  VISI_empre VARCHAR(25) DEFAULT '0',
+  VISI_fecha VARCHAR(25) DEFAULT '0',
+  VISI_loc VARCHAR(25) DEFAULT '0',
+  VISI_mesa VARCHAR(25) DEFAULT '0',
+  VISI_n_comen VARCHAR(25) DEFAULT '0',
+  VISI_n_fact VARCHAR(25) DEFAULT '0',
+  VISI_nom_cli VARCHAR(25) DEFAULT '0',
+  VISI_TELE_cli VARCHAR(25) DEFAULT '0',
+  VISI_tele_empre VARCHAR(25) DEFAULT '0'
+);
+
+CREATE TABLE D_TAR2 (
+  ID INT NOT NULL AUTO_INCREMENT PRIMARY KEY,
+  APELL_X VARCHAR(25) DEFAULT '0',
+  APELL_Y VARCHAR(25) DEFAULT '0',
+  C_B_NS_X VARCHAR(25) DEFAULT '0',
+  C_B_NS_Y VARCHAR(25) DEFAULT '0',
+  EMAIL_X VARCHAR(25) DEFAULT '0',
+  EMAIL_Y VARCHAR(25) DEFAULT '0',
+  EMPRE_X VARCHAR(25) DEFAULT '0',
+  EMPRE_Y VARCHAR(25) DEFAULT '0',
+  ESTA_X VARCHAR(25) DEFAULT '0',
+  ESTA_Y VARCHAR(25) DEFAULT '0',
+  F_ALTA_X VARCHAR(25) DEFAULT '0',
+  F_ALTA_Y VARCHAR(25) DEFAULT '0',
+  filename VARCHAR(255) DEFAULT '',
+  foto_X VARCHAR(25) DEFAULT '0',
+  foto_Y VARCHAR(25) DEFAULT '0',
+  ID_CLI_X VARCHAR(25) DEFAULT '0',
+  ID_CLI_Y VARCHAR(25) DEFAULT '0',
+  imagen LONGBLOB,
+  N_SOC_X VARCHAR(25) DEFAULT '0',
+  N_SOC_Y VARCHAR(25) DEFAULT '0',
+  NOM_X VARCHAR(25) DEFAULT '0',
+  NOM_Y VARCHAR(25) DEFAULT '0',
+  NOMBRE VARCHAR(150) DEFAULT '',
+  T_CLI_X VARCHAR(25) DEFAULT '0',
+  T_CLI_Y VARCHAR(25) DEFAULT '0',
+  T_FUEN_APELL VARCHAR(50) DEFAULT '',
+  T_FUEN_EMAIL VARCHAR(150) DEFAULT '',
+  T_FUEN_EMPRE VARCHAR(50) DEFAULT '',
+  T_FUEN_ESTA VARCHAR(50) DEFAULT '',
+  T_FUEN_F_ALTA VARCHAR(50) DEFAULT '',
+  T_FUEN_ID_CLI VARCHAR(50) DEFAULT '',
+  T_FUEN_N_SOC VARCHAR(50) DEFAULT '',
+  T_FUEN_NOM VARCHAR(50) DEFAULT '',
+  T_FUEN_T_CLI VARCHAR(50) DEFAULT '',
+  T_FUEN_TELE VARCHAR(50) DEFAULT '',
+  TAMA_FUEN_APELL VARCHAR(25) DEFAULT '0',
+  TAMA_FUEN_EMAIL VARCHAR(25) DEFAULT '0',
+  TAMA_FUEN_EMPRE VARCHAR(25) DEFAULT '0',
+  TAMA_FUEN_ESTA VARCHAR(25) DEFAULT '0',
+  TAMA_FUEN_F_ALTA VARCHAR(25) DEFAULT '0',
+  TAMA_FUEN_ID_CLI VARCHAR(25) DEFAULT '0',
+  TAMA_FUEN_N_SOC VARCHAR(25) DEFAULT '0',
+  TAMA_FUEN_NOM VARCHAR(25) DEFAULT '0',
+  TAMA_FUEN_T_CLI VARCHAR(25) DEFAULT '0',
+  TAMA_FUEN_TELE VARCHAR(25) DEFAULT '0',
+  TELE_X VARCHAR(25) DEFAULT '0',
+  TELE_Y VARCHAR(25) DEFAULT '0',
+  VISI_APELL VARCHAR(25) DEFAULT '0',
+  VISI_C_B_NS VARCHAR(25) DEFAULT '0',
+  VISI_EMAIL VARCHAR(25) DEFAULT '0',
+  VISI_EMPRE VARCHAR(25) DEFAULT '0',
+  VISI_ESTA VARCHAR(25) DEFAULT '0',
+  VISI_F_ALTA VARCHAR(25) DEFAULT '0',
+  VISI_foto VARCHAR(25) DEFAULT '0',
+  VISI_ID_CLI VARCHAR(25) DEFAULT '0',
+  VISI_N_SOC VARCHAR(25) DEFAULT '0',
+  VISI_NOM VARCHAR(25) DEFAULT '0',
+  VISI_T_CLI VARCHAR(25) DEFAULT '0',
+  VISI_TELE VARCHAR(25) DEFAULT '0'
+);
+
+CREATE TABLE EMPRESA (
+  id INT NOT NULL AUTO_INCREMENT PRIMARY KEY,
+  EMPRESA VARCHAR(150) DEFAULT '',
+  nif VARCHAR(50) DEFAULT '',
+  direccion VARCHAR(150) DEFAULT '',
+  telefono VARCHAR(50) DEFAULT '',
+  file_name VARCHAR(255) DEFAULT '',
+  file LONGBLOB,
+  email VARCHAR(150) DEFAULT ''
+);
+
+CREATE TABLE EXCEPCIONES (
+  id INT NOT NULL AUTO_INCREMENT PRIMARY KEY,
+  fecha DATE,
+  TPV VARCHAR(25) DEFAULT '0',
+  tramo_horario VARCHAR(25) DEFAULT '0',
+  Tarifa VARCHAR(25) DEFAULT '0',
+  familia VARCHAR(25) DEFAULT '0',
+  dto VARCHAR(25) DEFAULT '0',
+  dia_semana VARCHAR(25) DEFAULT '0'
+);
+
+CREATE TABLE FACTURAS (
+  estado VARCHAR(50) DEFAULT '',
+  comedor VARCHAR(25) DEFAULT '0',
+  mesa VARCHAR(25) DEFAULT '0',
+  ticket VARCHAR(25) DEFAULT '0',
+  local VARCHAR(25) DEFAULT '0',
+  TPV VARCHAR(25) DEFAULT '0',
+  sesion VARCHAR(25) DEFAULT '0',
+  vendedor VARCHAR(25) DEFAULT '0',
+  cliente VARCHAR(150) DEFAULT '',
+  fecha DATE,
+  hora VARCHAR(8) DEFAULT '',
+  base_imponible VARCHAR(25) DEFAULT '0',
+  importe_iva VARCHAR(25) DEFAULT '0',
+  importe VARCHAR(25) DEFAULT '0',
+  serie VARCHAR(50) DEFAULT '',
+  n_factura VARCHAR(25) DEFAULT '0',
+  n_cliente VARCHAR(25) DEFAULT '0',
+  n_vendedor VARCHAR(25) DEFAULT '0'
+);
+
+CREATE TABLE FACTURAS_DE_CLIENTES (
+  pedido VARCHAR(25) DEFAULT '0',
+  albaran VARCHAR(50) DEFAULT '',
+  numero_factura VARCHAR(25) DEFAULT '0',
+  serie_factura VARCHAR(50) DEFAULT '',
+  codigo_cliente VARCHAR(25) DEFAULT '0',
+  cliente VARCHAR(150) DEFAULT '',
+  codigo_divisa VARCHAR(25) DEFAULT '0',
+  codigo_forma_de_pago VARCHAR(25) DEFAULT '0',
+  codigo_local VARCHAR(25) DEFAULT '0',
+  referencia_pedido VARCHAR(50) DEFAULT '',
+  expedicion VARCHAR(50) DEFAULT '',
+  observaciones TEXT DEFAULT '',
+  Ccondiciones TEXT DEFAULT '',
+  detalles_envio TEXT DEFAULT '',
+  portes VARCHAR(50) DEFAULT '',
+  Fecha DATE,
+  fecha_Envio DATE,
+  Enviado VARCHAR(50) DEFAULT '',
+  Importe VARCHAR(25) DEFAULT '0'
+);
+
+CREATE TABLE FAMILIAS (
+  id INT NOT NULL AUTO_INCREMENT PRIMARY KEY,
+  iva VARCHAR(25) DEFAULT '0',
+  mostrar_en_carta_virtual VARCHAR(25) DEFAULT '0',
+  Cod_Barr_especial VARCHAR(50) DEFAULT '',
+  GRUPO VARCHAR(25) DEFAULT '0',
+  cobro_unico VARCHAR(25) DEFAULT '0',
+  precio_c_iva VARCHAR(25) DEFAULT '0',
+  precio_s_iva VARCHAR(25) DEFAULT '0',
+  codigo VARCHAR(50) DEFAULT '',
+  descripcion VARCHAR(150) DEFAULT '',
+  pagina VARCHAR(25) DEFAULT '0',
+  posicion VARCHAR(25) DEFAULT '0',
+  filename VARCHAR(255) DEFAULT '',
+  imagen LONGBLOB,
+  usa_sub_fam VARCHAR(25) DEFAULT '0'
+);
+
+CREATE TABLE FORMAS_DE_PAGO (
+  id INT NOT NULL AUTO_INCREMENT PRIMARY KEY,
+  descripcion VARCHAR(150) DEFAULT '',
+  dias_aplazados VARCHAR(25) DEFAULT '0',
+  importe_Aplazado VARCHAR(25) DEFAULT '0',
+  pagado_al_vencimiento VARCHAR(25) DEFAULT '0',
+  pago_metalico VARCHAR(25) DEFAULT '0',
+  plazos VARCHAR(25) DEFAULT '0',
+  recibos_por_defecto VARCHAR(25) DEFAULT '0',
+  tipo_de_aplazamiento VARCHAR(25) DEFAULT '0'
+);
+
+CREATE TABLE GRUPO (
+  id INT NOT NULL AUTO_INCREMENT PRIMARY KEY,
+  descripcion VARCHAR(150) DEFAULT ''
+);
+
+-- fecha_caducidad is text: the expiry date is optional and arrives as "" when unset.
+CREATE TABLE INCREMENTOS_DE_STOCK (
+  ID INT NOT NULL AUTO_INCREMENT PRIMARY KEY,
+  id_proveedor VARCHAR(25) DEFAULT '0',
+  albaran VARCHAR(50) DEFAULT '',
+  lote VARCHAR(50) DEFAULT '',
+  fecha_caducidad VARCHAR(10) DEFAULT '',
+  id_ingrediente VARCHAR(25) DEFAULT '0',
+  nombre_ingrediente VARCHAR(150) DEFAULT '',
+  cantidad_incrementada_ingrediente VARCHAR(25) DEFAULT '0',
+  local VARCHAR(25) DEFAULT '0',
+  fecha DATE,
+  veterinaria VARCHAR(25) DEFAULT '0',
+  cantidad_vendida VARCHAR(25) DEFAULT '0'
+);
+
+CREATE TABLE INGREDIENTES (
+  id INT NOT NULL AUTO_INCREMENT PRIMARY KEY,
+  STOCK_minimo VARCHAR(25) DEFAULT '0',
+  avisar VARCHAR(25) DEFAULT '0',
+  codigo VARCHAR(50) DEFAULT '',
+  descripcion VARCHAR(150) DEFAULT '',
+  ps1 VARCHAR(25) DEFAULT '0',
+  ps2 VARCHAR(25) DEFAULT '0',
+  ps3 VARCHAR(25) DEFAULT '0',
+  ps4 VARCHAR(25) DEFAULT '0',
+  ps5 VARCHAR(25) DEFAULT '0',
+  ps6 VARCHAR(25) DEFAULT '0',
+  ps7 VARCHAR(25) DEFAULT '0',
+  ps8 VARCHAR(25) DEFAULT '0',
+  ps9 VARCHAR(25) DEFAULT '0',
+  pc1 VARCHAR(25) DEFAULT '0',
+  pc2 VARCHAR(25) DEFAULT '0',
+  pc3 VARCHAR(25) DEFAULT '0',
+  pc4 VARCHAR(25) DEFAULT '0',
+  pc5 VARCHAR(25) DEFAULT '0',
+  pc6 VARCHAR(25) DEFAULT '0',
+  pc7 VARCHAR(25) DEFAULT '0',
+  pc8 VARCHAR(25) DEFAULT '0',
+  pc9 VARCHAR(25) DEFAULT '0',
+  STOCK VARCHAR(25) DEFAULT '0',
+  filename VARCHAR(255) DEFAULT '',
+  imagen LONGBLOB,
+  iva VARCHAR(25) DEFAULT '0',
+  STOCK2 VARCHAR(25) DEFAULT '0',
+  STOCK3 VARCHAR(25) DEFAULT '0',
+  STOCK4 VARCHAR(25) DEFAULT '0',
+  STOCK5 VARCHAR(25) DEFAULT '0',
+  STOCK6 VARCHAR(25) DEFAULT '0',
+  STOCK7 VARCHAR(25) DEFAULT '0',
+  STOCK8 VARCHAR(25) DEFAULT '0',
+  STOCK9 VARCHAR(25) DEFAULT '0'
+);
+
+CREATE TABLE LINEAS_ALBARANES_A_PROVEEDORES (
+  ID INT NOT NULL AUTO_INCREMENT PRIMARY KEY,
+  codigo_albaran VARCHAR(25) DEFAULT '0',
+  codigo_Articulo VARCHAR(50) DEFAULT '',
+  referencia VARCHAR(50) DEFAULT '',
+  referencia_proveedor VARCHAR(50) DEFAULT '',
+  descripcion_articulo VARCHAR(150) DEFAULT '',
+  tipo_iva VARCHAR(25) DEFAULT '0',
+  cantidad VARCHAR(25) DEFAULT '0',
+  precio_compra_unidad VARCHAR(25) DEFAULT '0',
+  descuento_linea VARCHAR(25) DEFAULT '0',
+  total_linea VARCHAR(25) DEFAULT '0',
+  Articulo_recibido VARCHAR(50) DEFAULT '',
+  comentarios_Articulo TEXT DEFAULT ''
+);
+
+CREATE TABLE LINEAS_ALBARANES_DE_CLIENTES (
+  ID INT NOT NULL AUTO_INCREMENT PRIMARY KEY,
+  pedido VARCHAR(25) DEFAULT '0',
+  serie_albaran VARCHAR(50) DEFAULT '',
+  codigo_albaran VARCHAR(25) DEFAULT '0',
+  codigo_Articulo VARCHAR(50) DEFAULT '',
+  referencia VARCHAR(50) DEFAULT '',
+  descripcion_articulo VARCHAR(150) DEFAULT '',
+  tipo_iva VARCHAR(25) DEFAULT '0',
+  cantidad VARCHAR(25) DEFAULT '0',
+  precio_compra_unidad VARCHAR(25) DEFAULT '0',
+  descuento_linea VARCHAR(25) DEFAULT '0',
+  total_linea VARCHAR(25) DEFAULT '0',
+  Articulo_Enviado VARCHAR(50) DEFAULT '',
+  comentarios_Articulo TEXT DEFAULT ''
+);
+
+CREATE TABLE LINEAS_FACTURAS_DE_CLIENTES (
+  pedido VARCHAR(25) DEFAULT '0',
+  serie VARCHAR(50) DEFAULT '',
+  albaran VARCHAR(50) DEFAULT '',
+  codigo_factura VARCHAR(25) DEFAULT '0',
+  codigo_Articulo VARCHAR(50) DEFAULT '',
+  referencia VARCHAR(50) DEFAULT '',
+  descripcion_articulo VARCHAR(150) DEFAULT '',
+  tipo_iva VARCHAR(25) DEFAULT '0',
+  cantidad VARCHAR(25) DEFAULT '0',
+  precio_compra_unidad VARCHAR(25) DEFAULT '0',
+  descuento_linea VARCHAR(25) DEFAULT '0',
+  total_linea VARCHAR(25) DEFAULT '0',
+  Articulo_Enviado VARCHAR(50) DEFAULT '',
+  comentarios_Articulo TEXT DEFAULT ''
+);
+
+CREATE TABLE LINEAS_PEDIDOS_A_PROVEEDORES (
+  id INT NOT NULL AUTO_INCREMENT PRIMARY KEY,
+  codigo_pedido VARCHAR(25) DEFAULT '0',
+  codigo_Articulo VARCHAR(50) DEFAULT '',
+  referencia VARCHAR(50) DEFAULT '',
+  referencia_proveedor VARCHAR(50) DEFAULT '',
+  descripcion_articulo VARCHAR(150) DEFAULT '',
+  tipo_iva VARCHAR(25) DEFAULT '0',
+  cantidad VARCHAR(25) DEFAULT '0',
+  precio_compra_unidad VARCHAR(25) DEFAULT '0',
+  descuento_linea VARCHAR(25) DEFAULT '0',
+  total_linea VARCHAR(25) DEFAULT '0',
+  Articulo_recibido VARCHAR(50) DEFAULT '',
+  comentarios_Articulo TEXT DEFAULT ''
+);
+
+CREATE TABLE LINEAS_PEDIDOS_DE_CLIENTES (
+  id INT NOT NULL AUTO_INCREMENT PRIMARY KEY,
+  codigo_pedido VARCHAR(25) DEFAULT '0',
+  serie_pedido VARCHAR(50) DEFAULT '',
+  codigo_articulo VARCHAR(50) DEFAULT '',
+  referencia VARCHAR(50) DEFAULT '',
+  descripcion_articulo VARCHAR(150) DEFAULT '',
+  tipo_iva VARCHAR(25) DEFAULT '0',
+  cantidad VARCHAR(25) DEFAULT '0',
+  precio_compra_unidad VARCHAR(25) DEFAULT '0',
+  descuento_linea VARCHAR(25) DEFAULT '0',
+  total_linea VARCHAR(25) DEFAULT '0',
+  articulo_enviado VARCHAR(50) DEFAULT '',
+  comentarios_articulo TEXT DEFAULT ''
+);
+
+CREATE TABLE LOCALES (
+  id INT NOT NULL AUTO_INCREMENT PRIMARY KEY,
+  descripcion VARCHAR(150) DEFAULT '',
+  PASSWORD VARCHAR(50) DEFAULT '',
+  REFERENCIA VARCHAR(50) DEFAULT ''
+);
+
+CREATE TABLE LOTES (
+  id INT NOT NULL AUTO_INCREMENT PRIMARY KEY,
+  cant_articulo_lote VARCHAR(25) DEFAULT '0'
+);
+
+-- Column order: Modtick shows SELECT * and reads Cells(0) as ID and sums Cells(17) (TOTAL_IMPORTE).
+CREATE TABLE L_TICKETS (
+  ID INT NOT NULL AUTO_INCREMENT PRIMARY KEY,
+  n_ticket VARCHAR(25) DEFAULT '0',
+  local VARCHAR(25) DEFAULT '0',
+  TPV VARCHAR(25) DEFAULT '0',
+  cod_art VARCHAR(25) DEFAULT '0',
+  Desc_art VARCHAR(150) DEFAULT '',
+  num_art VARCHAR(25) DEFAULT '0',
+  Cod_cliente VARCHAR(25) DEFAULT '0',
+  Nombre_cliente VARCHAR(150) DEFAULT '',
+  fecha DATE,
+  hora VARCHAR(8) DEFAULT '',
+  Cod_Camarero VARCHAR(25) DEFAULT '0',
+  Nombre_camarero VARCHAR(150) DEFAULT '',
+  tarifa VARCHAR(25) DEFAULT '0',
+  precio_SIVA VARCHAR(25) DEFAULT '0',
+  Precio_CIVA VARCHAR(25) DEFAULT '0',
+  dto VARCHAR(25) DEFAULT '0',
+  total_importe VARCHAR(25) DEFAULT '0',
+  TOTAL_IMPORTE_SDTO VARCHAR(25) DEFAULT '0',
+  GRUPO VARCHAR(25) DEFAULT '0',
+  iva_Art VARCHAR(25) DEFAULT '0',
+  id_tag_serie VARCHAR(25) DEFAULT '0',
+  tag_serie VARCHAR(25) DEFAULT '0',
+  mr VARCHAR(25) DEFAULT '0',
+  dr VARCHAR(25) DEFAULT '0',
+  lote VARCHAR(50) DEFAULT '',
+  tipo_iva VARCHAR(25) DEFAULT '0',
+  Articulo VARCHAR(150) DEFAULT '',
+  cant VARCHAR(25) DEFAULT '0',
+  dto_linea VARCHAR(25) DEFAULT '0',
+  importe VARCHAR(25) DEFAULT '0',
+  importe_siva VARCHAR(25) DEFAULT '0',
+  iva VARCHAR(25) DEFAULT '0'
+);
+
+CREATE TABLE L_TICKETS_APAR (
+  comedor VARCHAR(25) DEFAULT '0',
+  mesa VARCHAR(25) DEFAULT '0',
+  N_ticket VARCHAR(25) DEFAULT '0',
+  cod_art VARCHAR(25) DEFAULT '0',
+  desc_Art VARCHAR(150) DEFAULT '',
+  num_Art VARCHAR(25) DEFAULT '0',
+  Cod_cliente VARCHAR(25) DEFAULT '0',
+  Nombre_cliente VARCHAR(150) DEFAULT '',
+  fecha DATE,
+  hora VARCHAR(8) DEFAULT '',
+  Cod_Camarero VARCHAR(25) DEFAULT '0',
+  Nombre_camarero VARCHAR(150) DEFAULT '',
+  tarifa VARCHAR(25) DEFAULT '0',
+  precio_SIVA VARCHAR(25) DEFAULT '0',
+  precio_CIVA VARCHAR(25) DEFAULT '0',
+  dto VARCHAR(25) DEFAULT '0',
+  TOTAL_IMPORTE_SDTO VARCHAR(25) DEFAULT '0',
+  TOTAL_IMPORTE VARCHAR(25) DEFAULT '0',
+  GRUPO VARCHAR(25) DEFAULT '0',
+  iva_art VARCHAR(25) DEFAULT '0',
+  id_tag_serie VARCHAR(25) DEFAULT '0',
+  tag_serie VARCHAR(25) DEFAULT '0',
+  local VARCHAR(25) DEFAULT '0',
+  mr VARCHAR(25) DEFAULT '0',
+  dr VARCHAR(25) DEFAULT '0',
+  tp VARCHAR(25) DEFAULT '0',
+  lote VARCHAR(50) DEFAULT '',
+  tipo_iva VARCHAR(25) DEFAULT '0'
+);
+
+CREATE TABLE L_TICKETS_TEMP (
+  N_ticket VARCHAR(25) DEFAULT '0',
+  cod_art VARCHAR(25) DEFAULT '0',
+  desc_Art VARCHAR(150) DEFAULT '',
+  num_Art VARCHAR(25) DEFAULT '0',
+  Cod_cliente VARCHAR(25) DEFAULT '0',
+  Nombre_cliente VARCHAR(150) DEFAULT '',
+  fecha DATE,
+  hora VARCHAR(8) DEFAULT '',
+  Cod_Camarero VARCHAR(25) DEFAULT '0',
+  Nombre_camarero VARCHAR(150) DEFAULT '',
+  tarifa VARCHAR(25) DEFAULT '0',
+  precio_SIVA VARCHAR(25) DEFAULT '0',
+  precio_CIVA VARCHAR(25) DEFAULT '0',
+  dto VARCHAR(25) DEFAULT '0',
+  TOTAL_IMPORTE_SDTO VARCHAR(25) DEFAULT '0',
+  TOTAL_IMPORTE VARCHAR(25) DEFAULT '0',
+  GRUPO VARCHAR(25) DEFAULT '0',
+  iva_art VARCHAR(25) DEFAULT '0',
+  id_tag_serie VARCHAR(25) DEFAULT '0',
+  tag_serie VARCHAR(25) DEFAULT '0',
+  local VARCHAR(25) DEFAULT '0',
+  mr VARCHAR(25) DEFAULT '0',
+  dr VARCHAR(25) DEFAULT '0',
+  TPV VARCHAR(25) DEFAULT '0',
+  lote VARCHAR(50) DEFAULT '',
+  tipo_iva VARCHAR(25) DEFAULT '0'
+);
+
+CREATE TABLE L_TICKETS_TEMP_FACT (
+  ID INT NOT NULL AUTO_INCREMENT PRIMARY KEY,
+  cod_art VARCHAR(25) DEFAULT '0',
+  desc_Art VARCHAR(150) DEFAULT '',
+  num_art VARCHAR(25) DEFAULT '0',
+  precio_siva VARCHAR(25) DEFAULT '0',
+  precio_civa VARCHAR(25) DEFAULT '0',
+  dto VARCHAR(25) DEFAULT '0',
+  total_importe VARCHAR(25) DEFAULT '0',
+  GRUPO VARCHAR(25) DEFAULT '0',
+  iva_Art VARCHAR(25) DEFAULT '0',
+  fecha DATE,
+  n_ticket VARCHAR(25) DEFAULT '0',
+  tipo_iva VARCHAR(25) DEFAULT '0'
+);
+
+CREATE TABLE MESAS (
+  id INT NOT NULL AUTO_INCREMENT PRIMARY KEY,
+  N_comedor VARCHAR(25) DEFAULT '0',
+  n_mesa VARCHAR(25) DEFAULT '0',
+  descripcion VARCHAR(150) DEFAULT '',
+  n_comensales VARCHAR(25) DEFAULT '0',
+  n_comensales_temp VARCHAR(25) DEFAULT '0'
+);
+
+CREATE TABLE OFERTAS (
+  id INT NOT NULL AUTO_INCREMENT PRIMARY KEY,
+  art VARCHAR(50) DEFAULT '',
+  id_Art VARCHAR(25) DEFAULT '0',
+  fecha_desde DATE,
+  fecha_hasta DATE,
+  precio_oferta VARCHAR(25) DEFAULT '0',
+  precio_oferta_c VARCHAR(25) DEFAULT '0'
+);
+
+CREATE TABLE OPERACIONES_PAGO (
+  local VARCHAR(25) DEFAULT '0',
+  TPV VARCHAR(25) DEFAULT '0',
+  n_ticket VARCHAR(25) DEFAULT '0',
+  tipo_operacion VARCHAR(50) DEFAULT '',
+  n_comercio VARCHAR(25) DEFAULT '0',
+  tcod VARCHAR(25) DEFAULT '0',
+  fecha DATE,
+  hora VARCHAR(8) DEFAULT '',
+  resultado VARCHAR(50) DEFAULT '',
+  codigo_resultado VARCHAR(50) DEFAULT '',
+  n_autorizacion VARCHAR(50) DEFAULT '',
+  noppaytef VARCHAR(25) DEFAULT '0',
+  importe VARCHAR(25) DEFAULT '0',
+  n_tarjeta VARCHAR(50) DEFAULT '',
+  firma VARCHAR(25) DEFAULT '0',
+  texto_resultado TEXT DEFAULT '',
+  modo_autorizacion VARCHAR(50) DEFAULT '',
+  respuesta_autorizacion TEXT DEFAULT '',
+  modo_entrada_datos VARCHAR(50) DEFAULT '',
+  modo_verificacion_usuario VARCHAR(50) DEFAULT '',
+  hcp VARCHAR(25) DEFAULT '0',
+  id_aplicacion VARCHAR(25) DEFAULT '0',
+  etiq_aplicacion VARCHAR(50) DEFAULT '',
+  tipo_tarjeta VARCHAR(50) DEFAULT ''
+);
+
+CREATE TABLE PAISES (
+  id INT NOT NULL AUTO_INCREMENT PRIMARY KEY,
+  descripcion VARCHAR(150) DEFAULT ''
+);
+
+-- id comes from Form1.ultpedido_prove (alta_pedido_a_proveedores).
+CREATE TABLE PEDIDOS_A_PROVEEDORES (
+  id INT NOT NULL PRIMARY KEY,
+  codigo_proveedor VARCHAR(25) DEFAULT '0',
+  proveedor VARCHAR(150) DEFAULT '',
+  codigo_divisa VARCHAR(25) DEFAULT '0',
+  codigo_forma_de_pago VARCHAR(25) DEFAULT '0',
+  codigo_local VARCHAR(25) DEFAULT '0',
+  referencia_pedido VARCHAR(50) DEFAULT '',
+  expedicion VARCHAR(50) DEFAULT '',
+  observaciones TEXT DEFAULT '',
+  Ccondiciones TEXT DEFAULT '',
+  detalles_envio TEXT DEFAULT '',
+  portes VARCHAR(50) DEFAULT '',
+  albara_valorado VARCHAR(25) DEFAULT '0',
+  Fecha DATE,
+  Fecha_recepcion DATE,
+  Recibido VARCHAR(50) DEFAULT '',
+  Albaran VARCHAR(50) DEFAULT '',
+  Factura VARCHAR(50) DEFAULT '',
+  Importe VARCHAR(25) DEFAULT '0'
+);
+
+CREATE TABLE PEDIDOS_DE_CLIENTES (
+  numero_pedido VARCHAR(25) DEFAULT '0',
+  serie_pedido VARCHAR(50) DEFAULT '',
+  codigo_cliente VARCHAR(25) DEFAULT '0',
+  cliente VARCHAR(150) DEFAULT '',
+  codigo_divisa VARCHAR(25) DEFAULT '0',
+  codigo_forma_de_pago VARCHAR(25) DEFAULT '0',
+  codigo_local VARCHAR(25) DEFAULT '0',
+  referencia_pedido VARCHAR(50) DEFAULT '',
+  expedicion VARCHAR(50) DEFAULT '',
+  observaciones TEXT DEFAULT '',
+  ccondiciones TEXT DEFAULT '',
+  detalles_envio TEXT DEFAULT '',
+  portes VARCHAR(50) DEFAULT '',
+  albara_valorado VARCHAR(25) DEFAULT '0',
+  fecha DATE,
+  fecha_Envio DATE,
+  enviado VARCHAR(50) DEFAULT '',
+  Albaran VARCHAR(50) DEFAULT '',
+  Factura VARCHAR(50) DEFAULT '',
+  importe VARCHAR(25) DEFAULT '0'
+);
+
+CREATE TABLE PROMO_IMPORTE (
+  ID INT NOT NULL AUTO_INCREMENT PRIMARY KEY,
+  DESCRIPCION VARCHAR(150) DEFAULT '',
+  DIAS_VALIDO VARCHAR(25) DEFAULT '0',
+  IMPORTE_DESDE VARCHAR(25) DEFAULT '0',
+  IMPORTE_HASTA VARCHAR(25) DEFAULT '0',
+  IMPORTE_VALE VARCHAR(25) DEFAULT '0'
+);
+
+CREATE TABLE PROVINCIAS (
+  id INT NOT NULL AUTO_INCREMENT PRIMARY KEY,
+  descripcion VARCHAR(150) DEFAULT '',
+  cod_pais VARCHAR(25) DEFAULT '0'
+);
+
+CREATE TABLE RELACIONES (
+  id INT NOT NULL AUTO_INCREMENT PRIMARY KEY,
+  descripcion VARCHAR(150) DEFAULT ''
+);
+
+CREATE TABLE RESERVAS (
+  id INT NOT NULL AUTO_INCREMENT PRIMARY KEY,
+  local VARCHAR(25) DEFAULT '0',
+  cod_cliente VARCHAR(25) DEFAULT '0',
+  nombre_cliente VARCHAR(150) DEFAULT '',
+  apellidos_cliente VARCHAR(150) DEFAULT '',
+  telefono_cliente VARCHAR(50) DEFAULT '',
+  comedor VARCHAR(25) DEFAULT '0',
+  mesa VARCHAR(25) DEFAULT '0',
+  comensales VARCHAR(25) DEFAULT '0',
+  fecha DATE,
+  hora VARCHAR(8) DEFAULT '',
+  comentarios TEXT DEFAULT ''
+);
+
+CREATE TABLE SUBFAMILIAS (
+  id INT NOT NULL AUTO_INCREMENT PRIMARY KEY,
+  descripcion VARCHAR(150) DEFAULT '',
+  id_familia VARCHAR(25) DEFAULT '0',
+  imagen LONGBLOB,
+  pagina VARCHAR(25) DEFAULT '0',
+  posicion VARCHAR(25) DEFAULT '0'
+);
+
+CREATE TABLE TAGS_NUMEROS (
+  ID INT NOT NULL AUTO_INCREMENT PRIMARY KEY,
+  N_TAG_Serie VARCHAR(25) DEFAULT '0',
+  Vendido VARCHAR(25) DEFAULT '0'
+);
+
+CREATE TABLE TALLAS (
+  id INT NOT NULL AUTO_INCREMENT PRIMARY KEY,
+  descripcion VARCHAR(150) DEFAULT ''
+);
+
+CREATE TABLE TICKETS (
+  ID INT NOT NULL AUTO_INCREMENT PRIMARY KEY,
+  serie VARCHAR(50) DEFAULT '',
+  nombre_cliente VARCHAR(150) DEFAULT '',
+  comedor VARCHAR(25) DEFAULT '0',
+  mesa VARCHAR(25) DEFAULT '0',
+  n_ticket VARCHAR(25) DEFAULT '0',
+  local VARCHAR(25) DEFAULT '0',
+  TPV VARCHAR(25) DEFAULT '0',
+  sesion VARCHAR(25) DEFAULT '0',
+  vendedor VARCHAR(25) DEFAULT '0',
+  cliente VARCHAR(150) DEFAULT '',
+  f_pago VARCHAR(150) DEFAULT '',
+  f_pago_2 VARCHAR(150) DEFAULT '',
+  fecha DATE,
+  hora VARCHAR(8) DEFAULT '',
+  importe_entregado_fp1 VARCHAR(25) DEFAULT '0',
+  importe_entregado_fp2 VARCHAR(25) DEFAULT '0',
+  importe_devuelto VARCHAR(25) DEFAULT '0',
+  importe_total VARCHAR(25) DEFAULT '0',
+  tipo VARCHAR(50) DEFAULT '',
+  saldo_regalo VARCHAR(25) DEFAULT '0',
+  mr VARCHAR(25) DEFAULT '0',
+  n_pedido VARCHAR(25) DEFAULT '0',
+  Importe_base_Total VARCHAR(25) DEFAULT '0',
+  anulado VARCHAR(25) DEFAULT '0',
+  articulo VARCHAR(150) DEFAULT '',
+  cant VARCHAR(25) DEFAULT '0',
+  facturado VARCHAR(25) DEFAULT '0',
+  firma VARCHAR(100) DEFAULT '0',
+  importe VARCHAR(25) DEFAULT '0',
+  iva VARCHAR(25) DEFAULT '0',
+  numero_factura VARCHAR(25) DEFAULT '0',
+  PDA VARCHAR(25) DEFAULT '0',
+  serie_factura VARCHAR(50) DEFAULT ''
+);
+
+CREATE TABLE TICKETS_APAR (
+  serie VARCHAR(50) DEFAULT '',
+  cliente VARCHAR(150) DEFAULT '',
+  n_cliente VARCHAR(25) DEFAULT '0',
+  comedor VARCHAR(25) DEFAULT '0',
+  mesa VARCHAR(25) DEFAULT '0',
+  ticket VARCHAR(25) DEFAULT '0',
+  TPV VARCHAR(25) DEFAULT '0',
+  sesion VARCHAR(25) DEFAULT '0',
+  vendedor VARCHAR(25) DEFAULT '0',
+  hora VARCHAR(8) DEFAULT '',
+  importe VARCHAR(25) DEFAULT '0',
+  n_pedido VARCHAR(25) DEFAULT '0',
+  anulado VARCHAR(25) DEFAULT '0',
+  PDA VARCHAR(25) DEFAULT '0'
+);
+
+CREATE TABLE TICKETS_TEMP (
+  serie VARCHAR(50) DEFAULT '',
+  nombre_cliente VARCHAR(150) DEFAULT '',
+  comedor VARCHAR(25) DEFAULT '0',
+  mesa VARCHAR(25) DEFAULT '0',
+  N_ticket VARCHAR(25) DEFAULT '0',
+  local VARCHAR(25) DEFAULT '0',
+  TPV VARCHAR(25) DEFAULT '0',
+  sesion VARCHAR(25) DEFAULT '0',
+  vendedor VARCHAR(25) DEFAULT '0',
+  cliente VARCHAR(150) DEFAULT '',
+  f_pago VARCHAR(150) DEFAULT '',
+  f_pago_2 VARCHAR(150) DEFAULT '',
+  fecha DATE,
+  hora VARCHAR(8) DEFAULT '',
+  importe_entregado_fp1 VARCHAR(25) DEFAULT '0',
+  importe_entregado_fp2 VARCHAR(25) DEFAULT '0',
+  importe_devuelto VARCHAR(25) DEFAULT '0',
+  importe_total VARCHAR(25) DEFAULT '0',
+  tipo VARCHAR(50) DEFAULT '',
+  saldo_regalo VARCHAR(25) DEFAULT '0',
+  mr VARCHAR(25) DEFAULT '0',
+  n_pedido VARCHAR(25) DEFAULT '0',
+  Importe_base_Total VARCHAR(25) DEFAULT '0',
+  PDA VARCHAR(25) DEFAULT '0'
+);
+
+CREATE TABLE TIPOS_DE_IVA (
+  ID INT NOT NULL AUTO_INCREMENT PRIMARY KEY,
+  tipo VARCHAR(20) DEFAULT '0'
+);
+
+CREATE TABLE TIPO_CLIENTE (
+  ID INT NOT NULL AUTO_INCREMENT PRIMARY KEY,
+  codigo VARCHAR(50) DEFAULT '',
+  descripcion VARCHAR(150) DEFAULT '',
+  descuento VARCHAR(25) DEFAULT '0'
+);
+
+CREATE TABLE TPV (
+  id INT NOT NULL AUTO_INCREMENT PRIMARY KEY,
+  n_local VARCHAR(25) DEFAULT '0',
+  descripcion VARCHAR(150) DEFAULT '',
+  es_Servidor_bolsa VARCHAR(25) DEFAULT '0',
+  euros_punto VARCHAR(25) DEFAULT '0',
+  usa_bolsa VARCHAR(25) DEFAULT '0'
+);
+
+CREATE TABLE TRATAMIENTOS (
+  id INT NOT NULL AUTO_INCREMENT PRIMARY KEY,
+  id_articulo VARCHAR(25) DEFAULT '0',
+  carne_huevos VARCHAR(50) DEFAULT '',
+  leche VARCHAR(50) DEFAULT '',
+  tratamiento VARCHAR(50) DEFAULT '',
+  especie VARCHAR(50) DEFAULT ''
+);
+
+CREATE TABLE VALES (
+  n_vale VARCHAR(25) DEFAULT '0',
+  local VARCHAR(25) DEFAULT '0',
+  TPV VARCHAR(25) DEFAULT '0',
+  sesion VARCHAR(25) DEFAULT '0',
+  vendedor VARCHAR(25) DEFAULT '0',
+  cliente VARCHAR(150) DEFAULT '',
+  fecha DATE,
+  importe_total VARCHAR(25) DEFAULT '0',
+  usado VARCHAR(25) DEFAULT '0',
+  anulado VARCHAR(25) DEFAULT '0',
+  ilimitado VARCHAR(25) DEFAULT '0'
+);
+
+-- recargas_gratuitas only UPDATEs CONF_REC_GRAT, one row per weekday (ID 1 to 7),
+-- so the seven rows must exist.
+INSERT INTO CONF_REC_GRAT (ID) VALUES (1), (2), (3), (4), (5), (6), (7);
