@@ -537,7 +537,7 @@ Public Class Modificar_Albaran_a_Proveedores
                 Form1.dbCon.Close()
             End If
             Form1.dbCon.Open()
-            Query = "DELETE FROM lineas_albaran_a_PROVEEDORES WHERE id = @id;"
+            Query = "DELETE FROM LINEAS_ALBARANES_A_PROVEEDORES WHERE id = @id;"
             Dim comm As New MySqlCommand()
             comm.CommandText = Query
             ' The row is deleted by the trimmed id in a_modificar. The padded id_Linea is not what

@@ -306,7 +306,7 @@ Public Class PAISES
                         MsgBox(ex.Message.ToString)
                     End Try
 
-                    Dim InsertString = "DELETE FROM countries WHERE id = @id;"
+                    Dim InsertString = "DELETE FROM PAISES WHERE id = @id;"
 
                     Dim instruc As New MySqlCommand
                     instruc.CommandText = InsertString
@@ -447,7 +447,7 @@ Public Class PAISES
                         MsgBox(ex.Message.ToString)
                     End Try
 
-                    Dim InsertString = "DELETE FROM countries WHERE id = @id;"
+                    Dim InsertString = "DELETE FROM PAISES WHERE id = @id;"
 
                     Dim instruc As New MySqlCommand
                     instruc.CommandText = InsertString

@@ -357,7 +357,7 @@ Public Class PEDIDOS_DE_CLIENTES
 
               ' Factura is fixed to 'No' because a newly created delivery note has not been
               ' invoiced yet.
-              comando3.CommandText = "INSERT INTO ALBARANES_DE_CLIENTES (pedido,numero_albaran,serie_albaran,codigo_cliente,cliente,codigo_divisa,codigo_forma_de_pago,codigo_local,referencia_pedido,expedicion,observaciones,Ccondiciones,detalles_envio,portes,albaran_valorado,Fecha,fecha_Envio,Enviado,Factura,Importe) values(@pedido,@numero_albaran,@serie_albaran,@codigo_cliente,@cliente,@codigo_divisa,@codigo_forma_de_pago,@codigo_local,@referencia_pedido,@expedicion,@observaciones,@ccondiciones,@detalles_envio,@portes,@albaran_valorado,@fecha,@fecha_envio,@enviado,'No',@importe)"
+              comando3.CommandText = "INSERT INTO ALBARANES_DE_CLIENTES (pedido,numero_albaran,serie_albaran,codigo_cliente,cliente,codigo_divisa,codigo_forma_de_pago,codigo_local,referencia_pedido,expedicion,observaciones,Ccondiciones,detalles_envio,portes,albara_valorado,Fecha,fecha_Envio,Enviado,Factura,Importe) values(@pedido,@numero_albaran,@serie_albaran,@codigo_cliente,@cliente,@codigo_divisa,@codigo_forma_de_pago,@codigo_local,@referencia_pedido,@expedicion,@observaciones,@ccondiciones,@detalles_envio,@portes,@albaran_valorado,@fecha,@fecha_envio,@enviado,'No',@importe)"
               comando3.Parameters.AddWithValue("@pedido", pedido_a_pasar)
               comando3.Parameters.AddWithValue("@numero_albaran", codigo_albaran)
               ' The new delivery note takes the order's own series from the header row. Delivery
@@ -374,8 +374,6 @@ Public Class PEDIDOS_DE_CLIENTES
               comando3.Parameters.AddWithValue("@ccondiciones", myreader2("ccondiciones").ToString())
               comando3.Parameters.AddWithValue("@detalles_envio", myreader2("detalles_envio").ToString())
               comando3.Parameters.AddWithValue("@portes", myreader2("portes").ToString())
-              ' The source column is read as albara_valorado and written to albaran_valorado. The
-              ' two spellings belong to different tables, so renaming either one breaks this copy.
               comando3.Parameters.AddWithValue("@albaran_valorado", myreader2("albara_valorado").ToString())
               comando3.Parameters.AddWithValue("@fecha", fecha_a_pasar)
               comando3.Parameters.AddWithValue("@fecha_envio", fecha_envio_a_pasar)
@@ -848,7 +846,7 @@ siguiente:
               Dim fecha_a_pasar = Format(myreader2("fecha"), "yyyy-MM-dd")
               Dim fecha_envio_a_pasar = Format(myreader2("fecha_envio"), "yyyy-MM-dd")
 
-              comando3.CommandText = "INSERT INTO ALBARANES_DE_CLIENTES (pedido,numero_albaran,serie_albaran,codigo_cliente,cliente,codigo_divisa,codigo_forma_de_pago,codigo_local,referencia_pedido,expedicion,observaciones,Ccondiciones,detalles_envio,portes,albaran_valorado,Fecha,fecha_Envio,Enviado,Factura,Importe) values(@pedido,@numero_albaran,@serie_albaran,@codigo_cliente,@cliente,@codigo_divisa,@codigo_forma_de_pago,@codigo_local,@referencia_pedido,@expedicion,@observaciones,@ccondiciones,@detalles_envio,@portes,@albaran_valorado,@fecha,@fecha_envio,@enviado,'No',@importe)"
+              comando3.CommandText = "INSERT INTO ALBARANES_DE_CLIENTES (pedido,numero_albaran,serie_albaran,codigo_cliente,cliente,codigo_divisa,codigo_forma_de_pago,codigo_local,referencia_pedido,expedicion,observaciones,Ccondiciones,detalles_envio,portes,albara_valorado,Fecha,fecha_Envio,Enviado,Factura,Importe) values(@pedido,@numero_albaran,@serie_albaran,@codigo_cliente,@cliente,@codigo_divisa,@codigo_forma_de_pago,@codigo_local,@referencia_pedido,@expedicion,@observaciones,@ccondiciones,@detalles_envio,@portes,@albaran_valorado,@fecha,@fecha_envio,@enviado,'No',@importe)"
               comando3.Parameters.AddWithValue("@pedido", pedido_a_pasar)
               comando3.Parameters.AddWithValue("@numero_albaran", codigo_albaran)
               comando3.Parameters.AddWithValue("@serie_albaran", myreader2("serie_pedido").ToString())

@@ -56,7 +56,7 @@ Partial Public Class TPV
                 Case "2"
                     des = " FAMILLE : " & dbreader2("descripcion")
                 Case "3"
-                    des = " FAMILY : " & dbreader2("description")
+                    des = " FAMILY : " & dbreader2("descripcion")
                 Case Else
                     des = " FAMILIA : " & dbreader2("descripcion")
             End Select

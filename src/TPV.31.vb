@@ -214,10 +214,7 @@ Partial Public Class TPV
                     Case "3"
 
                         pos_Y += altofont
-                        ' Under language 3 the group header reads the column description, while
-                        ' the subtotal line always reads descripcion. GRUPO therefore needs both
-                        ' columns for English output.
-                        e.Graphics.DrawString(sqldr("description"), drawFont, Brushes.Black, 10, pasador)
+                        e.Graphics.DrawString(sqldr("descripcion"), drawFont, Brushes.Black, 10, pasador)
                         e.Graphics.DrawString("Qty", drawFont, Brushes.Black, 320, pasador)
                         e.Graphics.DrawString("Unity", drawFont, Brushes.Black, 380, pasador)
                         e.Graphics.DrawString("Amount", drawFont, Brushes.Black, 440, pasador)

@@ -389,7 +389,7 @@ Partial Public Class TPV
                 Case "3"
 
                     anchura = anchura + interlineado
-                    e.Graphics.DrawString(CStr(Reader_pills_grupo("description")), fuente6, Brushes.Black, 10, pos2)
+                    e.Graphics.DrawString(CStr(Reader_pills_grupo("descripcion")), fuente6, Brushes.Black, 10, pos2)
                     e.Graphics.DrawString("Qty", fuente6, Brushes.Black, 320, pos2)
                     e.Graphics.DrawString("Unity", fuente6, Brushes.Black, 380, pos2)
                     e.Graphics.DrawString("Amount", fuente6, Brushes.Black, 440, pos2)

@@ -400,10 +400,7 @@ Partial Public Class TPV
 
                     Case "3"
                         posY += lenght
-                        ' In English the group header reads the column "description", while
-                        ' the subtotal below and the other languages read "descripcion". With
-                        ' idioma "3" the GRUPO table therefore needs both columns.
-                        e.Graphics.DrawString(reader("description"), miFuentecab, Brushes.Black, 10, rowcab)
+                        e.Graphics.DrawString(reader("descripcion"), miFuentecab, Brushes.Black, 10, rowcab)
                         e.Graphics.DrawString("Qty", miFuentecab, Brushes.Black, 540, rowcab)
                         e.Graphics.DrawString("Unity", miFuentecab, Brushes.Black, 600, rowcab)
                         e.Graphics.DrawString("Amount", miFuentecab, Brushes.Black, 660, rowcab)

@@ -199,9 +199,7 @@ Public Class mod_oferta
                     'Preparamos la query
                     Dim mimandoq As String
 
-                    ' The English setting deletes from the offers table, while every other
-                    ' language uses OFERTAS.
-                    mimandoq = "DELETE FROM offers WHERE id = @id;"
+                    mimandoq = "DELETE FROM OFERTAS WHERE id = @id;"
                     'Abrimos la conexion y a ejecutar la query
                     Dim mimando As MySqlCommand = New MySqlCommand
                     mimando.CommandText = mimandoq

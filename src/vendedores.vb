@@ -48,7 +48,7 @@ Public Class vendedores
             Form1.dbCon.Open()
             Dim cmd As New MySqlCommand
             cmd.Connection = Form1.dbCon
-            cmd.CommandText = "SELECT * FROM `vendedores` WHERE `ID`=@id;"
+            cmd.CommandText = "SELECT * FROM `CAMAREROS` WHERE `ID`=@id;"
             cmd.Parameters.AddWithValue("@id", id)
             cmd.CommandType = CommandType.Text
             Dim r As IDataReader
@@ -317,7 +317,7 @@ Public Class vendedores
                         Catch myerror As MySqlException
                             MsgBox(myerror.Message.ToString)
                         End Try
-                        Dim sql = "DELETE FROM servers WHERE id = @id;"
+                        Dim sql = "DELETE FROM CAMAREROS WHERE id = @id;"
                         Dim bostoncmd As New MySqlCommand
                         bostoncmd.CommandText = sql
                         bostoncmd.Parameters.AddWithValue("@id", a_modificar)
@@ -467,7 +467,7 @@ Public Class vendedores
                         Catch myerror As MySqlException
                             MsgBox(myerror.Message.ToString)
                         End Try
-                        Dim sql = "DELETE FROM servers WHERE id = @id;"
+                        Dim sql = "DELETE FROM CAMAREROS WHERE id = @id;"
                         Dim bostoncmd As New MySqlCommand
                         bostoncmd.CommandText = sql
                         bostoncmd.Parameters.AddWithValue("@id", a_modificar)
