@@ -6,6 +6,7 @@
 -- e.g. "12,5"; '0'/'1'; 'Si'/'No') and reads them (CDbl, Val, compared with "" or "0").
 -- Dates are DATE (filtered with BETWEEN, read with Format(.., "yyyy-MM-dd")); times are
 -- "HH:mm:ss" text. Ids the code never supplies are AUTO_INCREMENT.
+-- usuariosbdc946111b3 (web_login) lives in the vendor's account database (dbCon_ext), not here.
 
 CREATE TABLE ALBARANES_A_PROVEEDORES (
   id INT NOT NULL AUTO_INCREMENT PRIMARY KEY,
@@ -441,7 +442,7 @@ CREATE TABLE COMEDORES (
   descripcion VARCHAR(150) DEFAULT ''
 );
 
--- id is a key the callers pass ("29", "c_st.dp", "ID.IO" ...).
+-- id is text: callers of insertar_/UPDATE_CONFIGURACION pass keys such as "c_st.dp" and 29.
 CREATE TABLE CONFIGURACION (
   id VARCHAR(50) NOT NULL PRIMARY KEY,
   VALOR TEXT DEFAULT ''
