@@ -7,7 +7,8 @@
 #   the Debian package's data dir and config are not used.
 # - A server that Debian's package started (it may start one on install) holds port 3306: it is
 #   stopped through its init script (or mariadb-admin with debian.cnf) before ours starts.
-# - Our server listens on 127.0.0.1:3306; a second call finds it running and reuses it.
+# - Our server listens on 127.0.0.1:3307 behind db/mysql-proxy.py on 127.0.0.1:3306; a second call
+#   finds them running and reuses them.
 # - Each call drops and recreates database lanmeto, user lanmeto / password lanmeto (all
 #   privileges on it), and loads db/schema.sql. root gets the same password over TCP (it keeps
 #   socket login), since COPIA_SEGURIDAD and CrearBD log in as root with the configured password.
@@ -17,7 +18,7 @@ command -v mariadbd >/dev/null || { echo "mariadb-server is not installed"; exit
 
 HERE="$(cd "$(dirname "${BASH_SOURCE[0]}")" && pwd)"
 ROOT="${LANMETO_DB_ROOT:-/var/lib/lanmeto-db}"
-DB=lanmeto DB_USER=lanmeto DB_PASS=lanmeto PORT=3306
+DB=lanmeto DB_USER=lanmeto DB_PASS=lanmeto PORT=3307 PROXY_PORT=3306
 CNF="$ROOT/my.cnf"
 mkdir -p "$ROOT"
 
@@ -33,6 +34,8 @@ log-error = $ROOT/mysqld.err
 port = $PORT
 bind-address = 127.0.0.1
 lower_case_table_names = 1
+# MySql.Data 6.9.12 asks for utf8 (utf8mb3), whose name it can't map: the session takes utf8mb4.
+skip-character-set-client-handshake
 character-set-server = utf8mb4
 collation-server = utf8mb4_general_ci
 skip-log-bin
@@ -82,4 +85,9 @@ ALTER USER 'root'@'localhost' IDENTIFIED VIA mysql_native_password USING PASSWOR
 FLUSH PRIVILEGES;
 EOF
 mariadb --defaults-file="$CNF" "$DB" <"$HERE/schema.sql"
-echo "MariaDB ready: 127.0.0.1:$PORT database $DB user $DB_USER (schema loaded)"
+# The program connects through db/mysql-proxy.py on 127.0.0.1:$PROXY_PORT (see its top).
+if ! (exec 3<>/dev/tcp/127.0.0.1/$PROXY_PORT) 2>/dev/null; then
+    nohup python3 "$HERE/mysql-proxy.py" "$PROXY_PORT" "$PORT" >"$ROOT/proxy.log" 2>&1 &
+    for _ in $(seq 1 20); do (exec 3<>/dev/tcp/127.0.0.1/$PROXY_PORT) 2>/dev/null && break; sleep 0.5; done
+fi
+echo "MariaDB ready: 127.0.0.1:$PROXY_PORT database $DB user $DB_USER (schema loaded)"
