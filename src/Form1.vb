@@ -50,6 +50,7 @@ Public Class Form1
             ' Without a database the user can still reach the connection settings from the menu.
             MsgBox("No se pudo conectar con la base de datos: " & ex.Message)
         End Try
+        menu_master_data()
         Show()
     End Sub
 
@@ -62,7 +63,7 @@ Public Class Form1
                     If r.GetInt32(0) >= 0 And r.GetInt32(0) <= 7 Then tipo_iva_indice(r.GetInt32(0)) = r("tipo").ToString
                 End While
             End Using
-            cmd = New MySqlCommand("SELECT nombre FROM LOCALES WHERE id=@id", con)
+            cmd = New MySqlCommand("SELECT descripcion FROM LOCALES WHERE id=@id", con)
             cmd.Parameters.AddWithValue("@id", Nlocal.Text)
             Local.Text = If(cmd.ExecuteScalar(), "").ToString
         End Using

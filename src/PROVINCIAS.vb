@@ -202,6 +202,15 @@ Public Class PROVINCIAS
     Private Sub PROVINCIAS_Load(sender As System.Object, e As System.EventArgs) Handles Me.Load
 
     End Sub
+
+    ''' <summary>The button beside the country list picks the country in PAISES, as ALTA_PROVINCIA does.</summary>
+    Private Sub Button5_Click(sender As System.Object, e As System.EventArgs) Handles Button5.Click
+        PAISES.reclamado_por = Me
+        Form1.llenar_PAISES_PAISES()
+        PAISES.respuesta = "0000"
+        PAISES.ShowDialog()
+        cod_pais.Text = PAISES.respuesta
+    End Sub
     ''' <summary>
     ''' Loads the selected province into modificar_provincia and opens it modally. This handler does
     ''' not return until that dialog is closed.
