@@ -75,12 +75,18 @@ Partial Public Class Form1
         Next
     End Sub
 
+    ''' <summary>Shows a country name in a country list, filling the list first when it lacks it.</summary>
+    Private Sub poner_pais(ByVal combo As ComboBox, ByVal nombre As String)
+        If combo.FindStringExact(nombre) < 0 Then llenar_paises_combo(combo)
+        combo.Text = nombre
+    End Sub
+
     ' ---- Provinces ----
 
     ''' <summary>PROVINCIAS: shows the country of that code (without leading zeros) and lists its provinces.</summary>
     Public Sub busqu_pais_provi(ByVal codigo As String)
         Dim nombre = nombre_pais(codigo)
-        If nombre IsNot Nothing Then PROVINCIAS.pais.Text = nombre
+        If nombre IsNot Nothing Then poner_pais(PROVINCIAS.pais, nombre)
         PROVINCIAS.DataGrid4.DataSource = tabla_maestra("SELECT id, descripcion FROM PROVINCIAS WHERE cod_pais=@p0 ORDER BY id", codigo)
     End Sub
 
@@ -104,7 +110,7 @@ Partial Public Class Form1
 
     ''' <summary>ALTA_PROVINCIA: shows the name of the typed country code; an unknown code puts back "choose a country".</summary>
     Public Sub busqu_pais_alta_provee(ByVal codigo As String)
-        ALTA_PROVINCIA.pais.Text = If(nombre_pais(codigo), texto_seleccione_pais())
+        poner_pais(ALTA_PROVINCIA.pais, If(nombre_pais(codigo), texto_seleccione_pais()))
     End Sub
 
     Public Sub busqu_pais_alta_provee_nombre(ByVal nombre As String)
@@ -113,7 +119,7 @@ Partial Public Class Form1
     End Sub
 
     Public Sub busqu_pais_mod_provee(ByVal codigo As String)
-        modificar_provincia.pais.Text = If(nombre_pais(codigo), texto_seleccione_pais())
+        poner_pais(modificar_provincia.pais, If(nombre_pais(codigo), texto_seleccione_pais()))
     End Sub
 
     Public Sub busqu_pais_MOD_provee_nombre(ByVal nombre As String)
