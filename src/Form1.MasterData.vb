@@ -67,17 +67,23 @@ Partial Public Class Form1
         Return cuatro_cifras(t.Rows(0)(0))
     End Function
 
-    Private Sub llenar_paises_combo(ByVal combo As ComboBox)
+    ''' <summary>
+    ''' Fills a country list: "choose a country" first, then the names. With seleccionar the first
+    ''' entry is left chosen, as the dialogs expect before they put a row's code in cod_pais (a
+    ''' code shorter than four digits shows that entry without choosing it again).
+    ''' </summary>
+    Private Sub llenar_paises_combo(ByVal combo As ComboBox, ByVal seleccionar As Boolean)
         combo.Items.Clear()
         combo.Items.Add(texto_seleccione_pais())
         For Each fila As DataRow In tabla_maestra("SELECT descripcion FROM PAISES ORDER BY id").Rows
             combo.Items.Add(Convert.ToString(fila(0)))
         Next
+        If seleccionar Then combo.SelectedIndex = 0
     End Sub
 
     ''' <summary>Shows a country name in a country list, filling the list first when it lacks it.</summary>
     Private Sub poner_pais(ByVal combo As ComboBox, ByVal nombre As String)
-        If combo.FindStringExact(nombre) < 0 Then llenar_paises_combo(combo)
+        If combo.FindStringExact(nombre) < 0 Then llenar_paises_combo(combo, False)
         combo.Text = nombre
     End Sub
 
@@ -101,11 +107,11 @@ Partial Public Class Form1
     End Function
 
     Public Sub llenar_PAISES_alta_prov()
-        llenar_paises_combo(ALTA_PROVINCIA.pais)
+        llenar_paises_combo(ALTA_PROVINCIA.pais, True)
     End Sub
 
     Public Sub llenar_PAISES_mod_prov()
-        llenar_paises_combo(modificar_provincia.pais)
+        llenar_paises_combo(modificar_provincia.pais, True)
     End Sub
 
     ''' <summary>ALTA_PROVINCIA: shows the name of the typed country code; an unknown code puts back "choose a country".</summary>

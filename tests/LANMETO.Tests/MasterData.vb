@@ -78,7 +78,7 @@ Public Class MasterData
                             For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
                                 If f.GetType().Name.Contains("MessageBox") Then
                                     For Each b In f.Controls.OfType(Of Button)()
-                                        If b.DialogResult = DialogResult.Yes Then Clic(b) : Exit For
+                                        If {"Yes", "Sí", "Si"}.Contains(b.Text.Replace("&", "")) Then Clic(b) : Exit For
                                     Next
                                 End If
                             Next
@@ -127,7 +127,7 @@ Public Class MasterData
         Assert.Equal("MD Pais de provincias", Ui(Function() F.PROVINCIAS.pais.Text))
         ' add: first with an empty name (rejected), then two provinces
         AbrirDialogo(Function() F.PROVINCIAS.Button1, Function() F.ALTA_PROVINCIA)
-        Assert.Equal("MD Pais de provincias", Ui(Function() F.ALTA_PROVINCIA.pais.Text))
+        Assert.Equal("alta MD Pais de provincias", "alta " & Ui(Function() F.ALTA_PROVINCIA.pais.Text))
         Ui(Sub()
                F.ALTA_PROVINCIA.prov.Text = ""
                Clic(F.ALTA_PROVINCIA.Button5)
@@ -154,7 +154,7 @@ Public Class MasterData
         Ui(Sub() Pulsar(F.PROVINCIAS.DataGrid4, "MD Provincia A"))
         AbrirDialogo(Function() F.PROVINCIAS.Button2, Function() F.modificar_provincia)
         Assert.Equal("MD Provincia A", Ui(Function() F.modificar_provincia.prov.Text))
-        Assert.Equal("MD Pais de provincias", Ui(Function() F.modificar_provincia.pais.Text))
+        Assert.Equal("mod MD Pais de provincias", "mod " & Ui(Function() F.modificar_provincia.pais.Text))
         Ui(Sub()
                F.modificar_provincia.prov.Text = "MD Provincia A2"
                Clic(F.modificar_provincia.Button5)
