@@ -65,7 +65,7 @@ Partial Public Class dise_tarj
                     My.Settings.telefono_empre_y = reader("tele_Empre_Y")
                     '////direccion empresa///
                     My.Settings.visi_direcc_empre = reader("VISI_direcc_Empre")
-                    My.Settings.tama_fuen_direcc_empre = reader("T_FUEN_direcc_empre")
+                    My.Settings.t_fuen_direcc_empre = reader("T_FUEN_direcc_empre")
                     My.Settings.tama_fuen_direcc_empre = Val(reader("TAMA_FUEN_direcc_empre"))
                     My.Settings.direcc_empre_x = reader("direcc_empre_X")
                     My.Settings.direcc_empre_y = reader("direcc_empre_Y")
