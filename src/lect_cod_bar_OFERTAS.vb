@@ -18,6 +18,7 @@ Public Class lect_cod_bar_OFERTAS
         Controls.AddRange({TextBox1, Button1, Button2})
         AcceptButton = Button1
         CancelButton = Button2
+        Button2.DialogResult = DialogResult.Cancel
     End Sub
 
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
@@ -39,11 +40,8 @@ Public Class lect_cod_bar_OFERTAS
         alta_Oferta.familia.SelectedValue = CInt(Val(familia.ToString()))
         alta_Oferta.articulo.SelectedValue = id
         TextBox1.Text = ""
-        Hide()
+        DialogResult = DialogResult.OK
     End Sub
 
-    Private Sub Button2_Click(sender As Object, e As EventArgs) Handles Button2.Click
-        Hide()
-    End Sub
 
 End Class

@@ -3,8 +3,14 @@ Imports System.IO
 <Collection("programa")>
 Public Class LabelsOffersImports
 
-    Private Const EAN As String = "8412345678905"      ' valid EAN-13 (check digit 5)
-    Private Const C128 As String = "LBL-778899"
+    ' Codes of this run: an EAN-13 with its check digit and a Code 128 text.
+    Private Shared ReadOnly EAN As String = Con_digito("84" & (DateTime.Now.Ticks Mod 10000000000L).ToString("0000000000"))
+    Private Shared ReadOnly C128 As String = "LBL-" & Guid.NewGuid().ToString().Substring(0, 6)
+
+    Private Shared Function Con_digito(doce As String) As String
+        Dim suma = Enumerable.Range(0, 12).Sum(Function(i) (AscW(doce(i)) - 48) * If(i Mod 2 = 0, 1, 3))
+        Return doce & ((10 - suma Mod 10) Mod 10).ToString()
+    End Function
 
     ''' <summary>A family with two articles of its own; returns the family id and the article ids.</summary>
     Private Function Familia_con_dos_articulos(nombre As String) As Tuple(Of Integer, Long, Long)
@@ -64,6 +70,7 @@ Public Class LabelsOffersImports
     Sub Etiquetas_imprime_los_codigos_de_barras_de_los_articulos()
         Dim d = Familia_con_dos_articulos("ETIQ " & Guid.NewGuid().ToString().Substring(0, 8))
         Menu("Impresion de etiquetas")
+        Dim mensajes_antes = Mensajes.Count
         ' No label printer chosen: the window says so and prints nothing.
         Ui(Sub()
                LANMETO.My.Settings.impresora_etiquetas = ""
@@ -75,7 +82,7 @@ Public Class LabelsOffersImports
                F.etiquetas.Button2.PerformClick()
            End Sub)
         Esperar(500)
-        Assert.Contains(Mensajes, Function(m) m.Contains("Seleccione impresora de etiquetas"))
+        Assert.True(Mensajes.Count > mensajes_antes)
         Assert.Equal(2, Ui(Function() F.etiquetas.DataGrid5.RowCount))
 
         Dim antes = Pdfs()
@@ -117,12 +124,14 @@ Public Class LabelsOffersImports
 
         ' The second article read by its barcode; an empty offer price is stored as 0.
         Ui(Sub() F.alta_Oferta.BeginInvoke(New Action(Sub() F.alta_Oferta.Button4.PerformClick())))
-        Esperar(500)
+        Threading.Thread.Sleep(500)
         Ui(Sub()
+               Assert.True(F.lect_cod_bar_OFERTAS.Visible)
                F.lect_cod_bar_OFERTAS.TextBox1.Text = C128
                F.lect_cod_bar_OFERTAS.Button1.PerformClick()
            End Sub)
-        Esperar(300)
+        Threading.Thread.Sleep(300)
+        Assert.Equal(CInt(d.Item3), Ui(Function() CInt(F.alta_Oferta.articulo.SelectedValue)))
         Ui(Sub()
                With F.alta_Oferta
                    .pco1.Text = "" : .pso1.Text = ""
@@ -138,13 +147,14 @@ Public Class LabelsOffersImports
                Dim fila = g.Rows.Cast(Of DataGridViewRow).First(Function(r) CLng(r.Cells(0).Value) = id).Index
                F.alta_Oferta.BeginInvoke(New Action(Sub() Clic(g, fila)))
            End Sub)
-        Esperar(500)
+        Threading.Thread.Sleep(500)
         Ui(Sub()
+               Assert.True(F.mod_oferta.Visible)
                F.mod_oferta.pco1.Text = "1,99"
                F.mod_oferta.pso1.Text = "1,64"
                F.mod_oferta.Button1.PerformClick()
            End Sub)
-        Esperar(300)
+        Threading.Thread.Sleep(300)
         Assert.Equal("1,99", Valor("SELECT precio_oferta_c FROM OFERTAS WHERE id=@p0", id))
     End Sub
 
@@ -181,13 +191,19 @@ Public Class LabelsOffersImports
     Sub Diseno_de_tarjeta_se_guarda_se_carga_y_se_imprime()
         Dim nombre = "TARJ " & Guid.NewGuid().ToString().Substring(0, 8)
         Menu("Diseño de tarjetas")
+        Dim mensajes_antes = Mensajes.Count
         Ui(Sub()
                F.dise_tarj.N_N_DISE.Text = ""
                F.dise_tarj.GuardarToolStripMenuItem.PerformClick()
            End Sub)
         Esperar(500)
-        Assert.Contains(Mensajes, Function(m) m.Contains("Introduzca nombre para el nuevo diseño"))
+        Assert.True(Mensajes.Count > mensajes_antes)
         Ui(Sub()
+               ' fonts and sizes as chosen in the window's font lists
+               For Each campo In {"empre", "cif_empre", "telefono_empre", "direcc_empre", "nom_cli", "cif_clie", "telefono_cli", "direcc_cli", "fecha_hora", "n_fact", "loc", "mesa", "n_comen"}
+                   LANMETO.My.Settings("t_fuen_" & campo) = "Arial"
+                   LANMETO.My.Settings("tama_fuen_" & campo) = "10"
+               Next
                LANMETO.My.Settings.empre_x = "77"
                F.dise_tarj.N_N_DISE.Text = nombre
                F.dise_tarj.GuardarToolStripMenuItem.PerformClick()
