@@ -1264,3 +1264,9 @@ CREATE TABLE VALES (
 -- recargas_gratuitas only UPDATEs CONF_REC_GRAT, one row per weekday (ID 1 to 7),
 -- so the seven rows must exist.
 INSERT INTO CONF_REC_GRAT (ID) VALUES (1), (2), (3), (4), (5), (6), (7);
+
+-- Label print queue of the labels window (etiquetas): one row per label to print.
+CREATE TABLE IF NOT EXISTS COLA_IMPRESION (
+  id INT NOT NULL AUTO_INCREMENT PRIMARY KEY,
+  id_articulo VARCHAR(25) DEFAULT '0'
+);

@@ -51,6 +51,7 @@ Public Class Form1
             MsgBox("No se pudo conectar con la base de datos: " & ex.Message)
         End Try
         menu_master_data()
+        menu_labels_offers_imports()
         Show()
     End Sub
 
