@@ -52,6 +52,7 @@ Public Class Form1
         End Try
         menu_master_data()
         menu_labels_offers_imports()
+        menu_tills_cash()
         Show()
     End Sub
 
