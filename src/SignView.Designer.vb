@@ -113,6 +113,7 @@ Partial Class SignView
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.ClientSize = New System.Drawing.Size(654, 459)
+        Me.Controls.Add(Me.AxSignDraw1)
         Me.Controls.Add(Me.GroupBoxExtraData)
         Me.Name = "SignView"
         Me.Text = "SignView"

@@ -20,7 +20,7 @@ Module UploadObject
     ''' </summary>
     Public Sub Main()
         Try
-            client = New AmazonS3Client(Amazon.RegionEndpoint.EUWest1)
+            client = New AmazonS3Client(ConfigS3(Amazon.RegionEndpoint.EUWest1))
             ProfileManager.RegisterProfile("default", "YOUR_ACCESS_KEY_ID", "YOUR_SECRET_ACCESS_KEY")
             WritingAnObject()
         Catch
@@ -30,7 +30,7 @@ Module UploadObject
 
     Public Sub Main2()
         Try
-            client = New AmazonS3Client(Amazon.RegionEndpoint.EUWest1)
+            client = New AmazonS3Client(ConfigS3(Amazon.RegionEndpoint.EUWest1))
             ProfileManager.RegisterProfile("default", "YOUR_ACCESS_KEY_ID", "YOUR_SECRET_ACCESS_KEY")
             deleteAnObject2()
         Catch

@@ -1,0 +1,14 @@
+''' <summary>
+''' The S3 client's settings: the region the code names, and the service address from the setting
+''' url_s3 when it is set (path-style, as a local S3 server needs).
+''' </summary>
+Module S3Destino
+    Public Function ConfigS3(region As Amazon.RegionEndpoint) As Amazon.S3.AmazonS3Config
+        Dim config As New Amazon.S3.AmazonS3Config With {.RegionEndpoint = region}
+        If My.Settings.url_s3 <> "" Then
+            config.ServiceURL = My.Settings.url_s3
+            config.ForcePathStyle = True
+        End If
+        Return config
+    End Function
+End Module
