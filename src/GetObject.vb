@@ -20,7 +20,7 @@ Module GetObject
             ' BAJAR and ReadObjectData use this module-level client, so Main must run before
             ' either.
             client = New AmazonS3Client(ConfigS3(Amazon.RegionEndpoint.EUWest1))
-            ProfileManager.RegisterProfile("default", "YOUR_ACCESS_KEY_ID", "YOUR_SECRET_ACCESS_KEY")
+            RegistrarPerfil("default", "YOUR_ACCESS_KEY_ID", "YOUR_SECRET_ACCESS_KEY")
             BAJAR()
         Catch amazonS3Exception As AmazonS3Exception
             Dim exc As AmazonS3Exception = amazonS3Exception

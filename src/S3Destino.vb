@@ -11,4 +11,14 @@ Module S3Destino
         End If
         Return config
     End Function
+
+    ''' <summary>
+    ''' Keeps the access keys under a profile name in the SDK's profile store (the encrypted store
+    ''' where Windows has it, else the shared credentials file), as ProfileManager.RegisterProfile
+    ''' did, which needs the Windows crypto library.
+    ''' </summary>
+    Public Sub RegistrarPerfil(nombre As String, clave As String, secreto As String)
+        Dim opciones As New Amazon.Runtime.CredentialManagement.CredentialProfileOptions With {.AccessKey = clave, .SecretKey = secreto}
+        Call New Amazon.Runtime.CredentialManagement.CredentialProfileStoreChain().RegisterProfile(New Amazon.Runtime.CredentialManagement.CredentialProfile(nombre, opciones))
+    End Sub
 End Module

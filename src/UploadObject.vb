@@ -21,7 +21,7 @@ Module UploadObject
     Public Sub Main()
         Try
             client = New AmazonS3Client(ConfigS3(Amazon.RegionEndpoint.EUWest1))
-            ProfileManager.RegisterProfile("default", "YOUR_ACCESS_KEY_ID", "YOUR_SECRET_ACCESS_KEY")
+            RegistrarPerfil("default", "YOUR_ACCESS_KEY_ID", "YOUR_SECRET_ACCESS_KEY")
             WritingAnObject()
         Catch
         End Try
@@ -31,7 +31,7 @@ Module UploadObject
     Public Sub Main2()
         Try
             client = New AmazonS3Client(ConfigS3(Amazon.RegionEndpoint.EUWest1))
-            ProfileManager.RegisterProfile("default", "YOUR_ACCESS_KEY_ID", "YOUR_SECRET_ACCESS_KEY")
+            RegistrarPerfil("default", "YOUR_ACCESS_KEY_ID", "YOUR_SECRET_ACCESS_KEY")
             deleteAnObject2()
         Catch
         End Try

@@ -1,0 +1,376 @@
+Imports NBioBSPCOMLib
+
+''' <summary>
+''' Dining rooms, tables, bookings, attendance list, establishment data, card reader, fingerprint,
+''' signature pad and S3 files, driven from Form1's menu "Mesas y reservas" as the program does.
+''' </summary>
+<Collection("programa")>
+Public Class TablesDevicesMisc
+
+    Private Shared Sub Menu(texto As String)
+        Dim raiz = F.Form1.MenuStrip1.Items.OfType(Of ToolStripMenuItem).First(Function(m) m.Text = "Mesas y reservas")
+        raiz.DropDownItems.OfType(Of ToolStripMenuItem).First(Function(m) m.Text = texto).PerformClick()
+    End Sub
+
+    Private Shared Function Avisos() As String
+        Esperar(500)
+        SyncLock Mensajes
+            Dim t = String.Join(" | ", Mensajes)
+            Mensajes.Clear()
+            Return t
+        End SyncLock
+    End Function
+
+    Private Shared Function Filas(grid As Func(Of DataGridView), columna As String) As List(Of String)
+        Return Ui(Function() grid().Rows.Cast(Of DataGridViewRow).Where(Function(r) Not r.IsNewRow).Select(Function(r) Convert.ToString(r.Cells(columna).Value)).ToList())
+    End Function
+
+    ''' <summary>Adds a dining room through its window and gives its number.</summary>
+    Private Shared Function NuevoComedor(nombre As String) As Integer
+        Ui(Sub()
+               Menu("Comedores")
+               F.configMESAS.descdepartamento.Text = nombre
+               F.configMESAS.Button1.PerformClick()
+           End Sub)
+        Return CInt(Valor("SELECT MAX(id) FROM COMEDORES WHERE descripcion=@p0", nombre))
+    End Function
+
+    <Fact>
+    Sub Comedores_y_mesas_se_dan_de_alta_y_se_listan()
+        Avisos()
+        Dim marca = "T" & Now.Ticks.ToString.Substring(10)
+        Dim c1 = NuevoComedor("Terraza " & marca)
+        Dim c2 = NuevoComedor("Salon " & marca)
+        Assert.Contains("Salon " & marca, Filas(Function() F.configMESAS.DataGrid2, "Descripcion"))
+        ' An empty description is refused.
+        Ui(Sub()
+               F.configMESAS.descdepartamento.Text = ""
+               F.configMESAS.Button1.PerformClick()
+           End Sub)
+        Assert.NotEqual("", Avisos())
+        ' A room renamed from the grid.
+        Ui(Sub()
+               F.configMESAS.coddepartamenton.Text = c2.ToString
+               F.configMESAS.descdepartamenton.Text = "Salon grande " & marca
+               F.configMESAS.guardep.PerformClick()
+           End Sub)
+        Assert.Equal("Salon grande " & marca, Valor("SELECT descripcion FROM COMEDORES WHERE id=@p0", c2))
+
+        ' Two tables in the first room, placed by its position in the list.
+        Ui(Sub() Menu("Mesas"))
+        Assert.Equal(c1, Ui(Function() F.MESAS.depsec.Items.IndexOf("Terraza " & marca)))
+        For Each n In {"1", "2"}
+            Ui(Sub()
+                   F.MESAS.depsec.SelectedIndex = c1
+                   F.MESAS.n_mesa.Text = n
+                   F.MESAS.comensales.Text = "4"
+                   F.MESAS.descseccion.Text = "Mesa " & n & " " & marca
+                   F.MESAS.Button1.PerformClick()
+               End Sub)
+        Next
+        Assert.Equal(2L, Valor("SELECT COUNT(*) FROM MESAS WHERE N_comedor=@p0 AND descripcion LIKE @p1", c1.ToString, "%" & marca))
+        Assert.Equal({"Mesa 1 " & marca, "Mesa 2 " & marca}, Filas(Function() F.MESAS.DataGrid3, "Descripcion"))
+        Assert.Equal(Valor("SELECT MAX(id)+1 FROM MESAS").ToString, Ui(Function() F.MESAS.codseccion.Text))
+        ' Without description the table is refused.
+        Ui(Sub()
+               F.MESAS.depsec.SelectedIndex = c1
+               F.MESAS.n_mesa.Text = "3"
+               F.MESAS.descseccion.Text = ""
+               F.MESAS.Button1.PerformClick()
+           End Sub)
+        Assert.NotEqual("", Avisos())
+        Assert.Equal(2L, Valor("SELECT COUNT(*) FROM MESAS WHERE N_comedor=@p0", c1.ToString))
+        ' A table is loaded from the grid and changed.
+        Dim idMesa = CInt(Valor("SELECT id FROM MESAS WHERE descripcion=@p0", "Mesa 2 " & marca))
+        Ui(Sub()
+               Dim fila = F.MESAS.DataGrid3.Rows.Cast(Of DataGridViewRow).First(Function(r) CInt(r.Cells(0).Value) = idMesa).Index
+               F.MESAS.DataGrid3.CurrentCell = F.MESAS.DataGrid3.Rows(fila).Cells(1)
+               Dim metodo = GetType(DataGridView).GetMethod("OnCellClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+               metodo.Invoke(F.MESAS.DataGrid3, {New DataGridViewCellEventArgs(1, fila)})
+               F.MESAS.comensalesn.Text = "6"
+               F.MESAS.guarsec.PerformClick()
+           End Sub)
+        Assert.Equal("6", Valor("SELECT n_comensales FROM MESAS WHERE id=@p0", idMesa))
+    End Sub
+
+    <Fact>
+    Sub Reservas_se_guardan_cambian_y_se_listan_por_dia()
+        Avisos()
+        Dim marca = "R" & Now.Ticks.ToString.Substring(10)
+        Dim c = NuevoComedor("Comedor " & marca)
+        Ejecutar("INSERT INTO MESAS (N_comedor, n_mesa, n_comensales, descripcion) VALUES (@p0,'7','4',@p1),(@p0,'8','2',@p1)", c.ToString, marca)
+        Dim dia = "2031-05-" & (10 + CInt(Now.Ticks Mod 18)).ToString
+        Ejecutar("DELETE FROM RESERVAS WHERE fecha=@p0", dia)
+        Ui(Sub() Menu("Reservas"))
+        Dim reservar = Sub(mesa As String, nombre As String)
+                           Ui(Sub()
+                                  With F.RESERVAS
+                                      .Button2.PerformClick()
+                                      .ComboBox2.SelectedIndex = c
+                                      .ComboBox3.Text = mesa
+                                      .fechareservas.Text = dia
+                                      .nombre.Text = nombre
+                                      .comensales.Text = "3"
+                                      .hora.Text = "2130"
+                                      .Button6.PerformClick()
+                                  End With
+                              End Sub)
+                       End Sub
+        reservar("7", "Ana " & marca)
+        reservar("8", "Luis " & marca)
+        Assert.Equal(2L, Valor("SELECT COUNT(*) FROM RESERVAS WHERE fecha=@p0 AND comedor=@p1", dia, c.ToString))
+        ' The same table on the same day is taken: not saved.
+        reservar("7", "Eva " & marca)
+        Assert.Equal("Mesa ocupada", Ui(Function() F.RESERVAS.Label14.Text))
+        Assert.Equal(0L, Valor("SELECT COUNT(*) FROM RESERVAS WHERE nombre_cliente=@p0", "Eva " & marca))
+        ' Without name nor surname the booking is refused.
+        Ui(Sub()
+               With F.RESERVAS
+                   .ComboBox2.SelectedIndex = c
+                   .ComboBox3.Text = "8"
+                   .fechareservas.Text = "2031-06-01"
+                   .nombre.Text = ""
+                   .apellidos.Text = ""
+                   .comensales.Text = "2"
+                   .Button6.PerformClick()
+               End With
+           End Sub)
+        Assert.NotEqual("", Avisos())
+
+        ' The day's list, all rooms and this room.
+        Ui(Sub()
+               F.RESERVAS.fechalistados1.Text = dia
+               F.RESERVAS.ComboBox1.SelectedIndex = 0
+               F.RESERVAS.Button8.PerformClick()
+           End Sub)
+        Assert.Equal({"Ana " & marca, "Luis " & marca}, Filas(Function() F.RESERVAS.datagrid2, "Nombre"))
+        Ui(Sub()
+               F.RESERVAS.ComboBox1.SelectedIndex = c
+               F.RESERVAS.Button8.PerformClick()
+           End Sub)
+        Assert.Equal(2, Filas(Function() F.RESERVAS.datagrid2, "Nombre").Count)
+        Assert.Equal("21:30", Filas(Function() F.RESERVAS.datagrid2, "Hora")(0))
+
+        ' Change Luis's booking to table 7: taken by Ana; then to another day: saved.
+        Dim id = CInt(Valor("SELECT id FROM RESERVAS WHERE nombre_cliente=@p0", "Luis " & marca))
+        Ui(Sub()
+               F.RESERVAS.id_t.Text = Str(id)
+               F.RESERVAS.Button9.PerformClick()
+           End Sub)
+        Assert.Equal("8", Ui(Function() F.RESERVAS.mesa2.Text))
+        Ui(Sub()
+               F.RESERVAS.mesa2.Text = "7"
+               F.RESERVAS.Button12.PerformClick()
+           End Sub)
+        Assert.Equal("Mesa ocupada", Ui(Function() F.RESERVAS.Label14.Text))
+        Ui(Sub()
+               F.RESERVAS.fechareserva2.Text = "2031-07-01"
+               F.RESERVAS.comensales2.Text = "5"
+               F.RESERVAS.Button12.PerformClick()
+           End Sub)
+        Assert.Equal("5", Valor("SELECT comensales FROM RESERVAS WHERE id=@p0", id))
+        Assert.Equal("7", Valor("SELECT mesa FROM RESERVAS WHERE id=@p0", id))
+        Assert.Equal(New Date(2031, 7, 1), Valor("SELECT fecha FROM RESERVAS WHERE id=@p0", id))
+        Assert.Equal({"Ana " & marca}, Filas(Function() F.RESERVAS.datagrid2, "Nombre"))
+    End Sub
+
+    <Fact>
+    Sub El_listado_de_asistencias_se_muestra_y_se_imprime()
+        Avisos()
+        Dim marca = "A" & Now.Ticks.ToString.Substring(10)
+        Ejecutar("INSERT INTO CLIENTES (nombre, apellidos) VALUES (@p0, 'Asiste')", marca)
+        Dim cli = Valor("SELECT MAX(id) FROM CLIENTES WHERE nombre=@p0", marca).ToString
+        Ejecutar("DELETE FROM ASISTENCIAS WHERE fecha BETWEEN '2030-03-01' AND '2030-03-31'")
+        Ejecutar("INSERT INTO ASISTENCIAS (id_cliente, fecha, hora) VALUES (@p0,'2030-03-02','10:00:00'),(@p0,'2030-03-05','18:30:00'),(@p0,'2030-04-01','09:00:00')", cli)
+        Ui(Sub()
+               Menu("Listado de asistencias")
+               F.Listado_asistencia.fechalistados1.Text = "2030-03-01"
+               F.Listado_asistencia.fechalistados2.Text = "2030-03-31"
+               F.Listado_asistencia.Button1.PerformClick()
+           End Sub)
+        Assert.Equal({"2030-03-02", "2030-03-05"}, Filas(Function() F.Listado_asistencia.DataGrid4, "Fecha"))
+        Assert.Equal(marca & " Asiste", Filas(Function() F.Listado_asistencia.DataGrid4, "Cliente")(0))
+        ' With no printer chosen it asks for one; with the PDF printer the list is printed.
+        Dim impresora = Ui(Function() LANMETO.My.Settings.impresora_facturas)
+        Try
+            Ui(Sub()
+                   LANMETO.My.Settings.impresora_facturas = ""
+                   F.Listado_asistencia.Button5.PerformClick()
+               End Sub)
+            Assert.NotEqual("", Avisos())
+            Dim antes = Now
+            Ui(Sub()
+                   LANMETO.My.Settings.impresora_facturas = "PDF"
+                   F.Listado_asistencia.Button5.PerformClick()
+               End Sub)
+            Dim pdf As IO.FileInfo = Nothing
+            For i = 1 To 60
+                pdf = New IO.DirectoryInfo("/var/spool/cups-pdf/ANONYMOUS").GetFiles("*.pdf").Where(Function(f) f.LastWriteTime >= antes.AddSeconds(-1)).FirstOrDefault()
+                If pdf IsNot Nothing Then Exit For
+                Threading.Thread.Sleep(500)
+            Next
+            Assert.NotNull(pdf)
+            Assert.Equal("", Avisos())
+        Finally
+            Ui(Sub() LANMETO.My.Settings.impresora_facturas = impresora)
+        End Try
+    End Sub
+
+    <Fact>
+    Sub Los_datos_del_establecimiento_se_guardan_si_el_servicio_los_acepta()
+        Avisos()
+        Dim servicio As New ServicioMelrotro("http://127.0.0.1:9201/", New Dictionary(Of String, String) From {{"comercio7", "clave7"}})
+        servicio.Iniciar()
+        Try
+            Ejecutar("DELETE FROM CONFIGURACION WHERE id IN ('id_v1c.dp','C_v1c.dp')")
+            ' A wrong password: refused, nothing kept, the window stays.
+            Ui(Sub()
+                   Menu("Datos del establecimiento")
+                   F.datos_establecimiento_melrotro.identificador.Text = "comercio7"
+                   F.datos_establecimiento_melrotro.contrasena.Text = "otra"
+                   F.datos_establecimiento_melrotro.Button1.PerformClick()
+               End Sub)
+            Assert.NotEqual("", Avisos())
+            Assert.Null(Valor("SELECT VALOR FROM CONFIGURACION WHERE id='id_v1c.dp'"))
+            Assert.True(Ui(Function() F.datos_establecimiento_melrotro.Visible))
+            ' The right one: kept encrypted in the settings and in CONFIGURACION.
+            Ui(Sub()
+                   F.datos_establecimiento_melrotro.contrasena.Text = "clave7"
+                   F.datos_establecimiento_melrotro.Button1.PerformClick()
+               End Sub)
+            Dim id = Valor("SELECT VALOR FROM CONFIGURACION WHERE id='id_v1c.dp'")
+            Assert.Equal(Ui(Function() LANMETO.My.Settings.identificador_melrotro), id)
+            Assert.Equal(New encriptador().EncriptarCadena("comercio7"), id)
+            Assert.NotEqual("clave7", Valor("SELECT VALOR FROM CONFIGURACION WHERE id='C_v1c.dp'"))
+            Assert.False(Ui(Function() F.datos_establecimiento_melrotro.Visible))
+        Finally
+            servicio.Parar()
+        End Try
+    End Sub
+
+    <Fact>
+    Sub La_tarjeta_de_cliente_se_lee_en_la_casilla_de_quien_la_pide()
+        Avisos()
+        Dim ventana As Form = Nothing, casilla As TextBox = Nothing
+        Ui(Sub()
+               ventana = New Form() : casilla = New TextBox() : ventana.Controls.Add(casilla)
+               F.LEE_T_C.entdatos(casilla, ventana)
+               F.LEE_T_C.textbox1.Text = "%b1234567890123456^" & "Garcia Lopez/Ana".PadRight(26) & "^2712101000000?"
+               F.LEE_T_C.Button31.PerformClick()
+           End Sub)
+        Assert.Equal("1234567890123456" & "2712" & "GARCIA LOPEZ/ANA".PadRight(26), Ui(Function() casilla.Text))
+        Assert.True(Ui(Function() ventana.Visible))
+        ' A swipe that is not a card track is refused.
+        Ui(Sub()
+               F.LEE_T_C.entdatos(casilla, ventana)
+               F.LEE_T_C.textbox1.Text = "12345"
+               F.LEE_T_C.Button31.PerformClick()
+           End Sub)
+        Assert.NotEqual("", Avisos())
+        Ui(Sub() ventana.Close())
+    End Sub
+
+    <Fact>
+    Sub Una_huella_se_registra_y_se_reconoce()
+        Avisos()
+        Ui(Sub() NSDK.NSDK_Ini())
+        Dim alta = Function(dedo As String, id As Integer) Ui(Function()
+                                                                  Lector.DedoPuesto = dedo
+                                                                  Return NSDK.NSDK_AddFIR(NSDK.NSDK_GetUserFIR(), id)
+                                                              End Function)
+        Assert.Equal(CByte(0), alta("indice-ana", 501))
+        Assert.Equal(CByte(0), alta("pulgar-luis", 502))
+        Assert.Equal(2, Ui(Function() NSDK.NSDK_GetNumDB()))
+        Dim quien = Function(dedo As String) Ui(Function()
+                                                    Lector.DedoPuesto = dedo
+                                                    Return NSDK.NDSK_IdentifyUser(NSDK.NDSK_GetHuella(), 5)
+                                                End Function)
+        Assert.Equal("502", quien("pulgar-luis"))
+        Assert.Equal("501", quien("indice-ana"))
+        Assert.Equal("", quien("desconocido"))
+        ' The same finger under another id is refused.
+        Assert.Equal(CByte(2), alta("indice-ana", 503))
+        Assert.NotEqual("", Avisos())
+        ' No finger on the reader.
+        Assert.Equal("", quien(Nothing))
+        Assert.NotEqual("", Avisos())
+        Ui(Sub() NSDK.NSDK_Fin())
+    End Sub
+
+    <Fact>
+    Sub La_firma_se_recoge_con_los_datos_del_pad()
+        Avisos()
+        Dim alto = 0, serie = "", trazos = -1
+        Ui(Sub()
+               F.SignView.m_strSerial = "PAD-42"
+               Dim cierre As New Timer With {.Interval = 300}
+               AddHandler cierre.Tick, Sub()
+                                           cierre.Stop()
+                                           alto = F.SignView.Height
+                                           serie = F.SignView.Controls.Find("LabelSerial", True)(0).Text
+                                           F.SignView.AxSignDraw1.Trazos.Clear()
+                                           F.SignView.AxSignDraw1.Trazos.Add(New List(Of Point) From {New Point(10, 10), New Point(80, 40)})
+                                           F.SignView.AxSignDraw1.Refresh()
+                                           trazos = F.SignView.AxSignDraw1.Trazos.Count
+                                           F.SignView.Close()
+                                       End Sub
+               cierre.Start()
+               Menu("Firma")
+           End Sub)
+        Assert.Equal(442, alto)
+        Assert.Equal("Pad Serial: PAD-42", serie)
+        Assert.Equal(1, trazos)
+    End Sub
+
+    <Fact>
+    Sub Un_archivo_se_sube_a_S3_y_se_descarga()
+        Avisos()
+        Dim carpeta = IO.Path.Combine(IO.Path.GetTempPath(), "s3-" & Guid.NewGuid().ToString("N"))
+        Dim s3 As New ServidorS3("http://127.0.0.1:9200/", carpeta)
+        s3.Iniciar()
+        Amazon.AWSConfigs.AWSProfilesLocation = IO.Path.Combine(carpeta, "credenciales")
+        Environment.SetEnvironmentVariable("AWS_ACCESS_KEY_ID", "local")
+        Environment.SetEnvironmentVariable("AWS_SECRET_ACCESS_KEY", "local")
+        Environment.SetEnvironmentVariable("AWS_EC2_METADATA_DISABLED", "true")
+        Try
+            Dim contenidos = {"%PDF-1.4 alta uno", "%PDF-1.4 alta dos"}
+            For j = 0 To 1
+                Dim i = j
+                Dim archivo = IO.Path.Combine(IO.Path.GetTempPath(), "alta" & i & ".pdf")
+                IO.File.WriteAllText(archivo, contenidos(i))
+                Ui(Sub()
+                       UploadObject.bucketName = "mp-altas"
+                       UploadObject.filePath = archivo
+                       UploadObject.keyName = "cliente" & i & ".pdf"
+                       UploadObject.Main()
+                   End Sub)
+            Next
+            Assert.Equal(contenidos(1), IO.File.ReadAllText(s3.Archivo("mp-altas", "cliente1.pdf")))
+            ' Fetched back under the name asked for.
+            Dim destino = IO.Path.Combine("c:\infoLANMETO\img_temp\", "bajado0.pdf")
+            If IO.File.Exists(destino) Then IO.File.Delete(destino)
+            Ui(Sub()
+                   GetObject.bucketName = "mp-altas"
+                   GetObject.keyName = "cliente0.pdf"
+                   GetObject.N_NAME = "bajado0.pdf"
+                   GetObject.Main()
+               End Sub)
+            Assert.Equal(contenidos(0), IO.File.ReadAllText(destino))
+            ' A key that is not there: nothing is written.
+            Ui(Sub()
+                   GetObject.keyName = "no-existe.pdf"
+                   GetObject.N_NAME = "bajado9.pdf"
+                   GetObject.Main()
+               End Sub)
+            Assert.False(IO.File.Exists(IO.Path.Combine("c:\infoLANMETO\img_temp\", "bajado9.pdf")))
+            ' Deleted.
+            Ui(Sub()
+                   UploadObject.keyName = "cliente1.pdf"
+                   UploadObject.Main2()
+               End Sub)
+            Assert.False(IO.File.Exists(s3.Archivo("mp-altas", "cliente1.pdf")))
+        Finally
+            s3.Parar()
+        End Try
+    End Sub
+End Class
