@@ -139,6 +139,7 @@ Public Class TablesDevicesMisc
 
         ' The day's list, all rooms and this room.
         Ui(Sub()
+               F.RESERVAS.Button1.PerformClick()
                F.RESERVAS.fechalistados1.Text = dia
                F.RESERVAS.ComboBox1.SelectedIndex = 0
                F.RESERVAS.Button8.PerformClick()
@@ -205,7 +206,7 @@ Public Class TablesDevicesMisc
                End Sub)
             Dim pdf As IO.FileInfo = Nothing
             For i = 1 To 60
-                pdf = New IO.DirectoryInfo("/var/spool/cups-pdf/ANONYMOUS").GetFiles("*.pdf").Where(Function(f) f.LastWriteTime >= antes.AddSeconds(-1)).FirstOrDefault()
+                pdf = New IO.DirectoryInfo("/var/spool/cups-pdf/out").GetFiles("*.pdf").Where(Function(f) f.LastWriteTime >= antes.AddSeconds(-1)).FirstOrDefault()
                 If pdf IsNot Nothing Then Exit For
                 Threading.Thread.Sleep(500)
             Next
@@ -221,6 +222,7 @@ Public Class TablesDevicesMisc
         Avisos()
         Dim servicio As New ServicioMelrotro("http://127.0.0.1:9201/", New Dictionary(Of String, String) From {{"comercio7", "clave7"}})
         servicio.Iniciar()
+        Ui(Sub() LANMETO.My.Settings.url_melrotro = "http://127.0.0.1:9201/ws")
         Try
             Ejecutar("DELETE FROM CONFIGURACION WHERE id IN ('id_v1c.dp','C_v1c.dp')")
             ' A wrong password: refused, nothing kept, the window stays.
@@ -328,6 +330,7 @@ Public Class TablesDevicesMisc
         Dim carpeta = IO.Path.Combine(IO.Path.GetTempPath(), "s3-" & Guid.NewGuid().ToString("N"))
         Dim s3 As New ServidorS3("http://127.0.0.1:9200/", carpeta)
         s3.Iniciar()
+        Ui(Sub() LANMETO.My.Settings.url_s3 = "http://127.0.0.1:9200/")
         Amazon.AWSConfigs.AWSProfilesLocation = IO.Path.Combine(carpeta, "credenciales")
         Environment.SetEnvironmentVariable("AWS_ACCESS_KEY_ID", "local")
         Environment.SetEnvironmentVariable("AWS_SECRET_ACCESS_KEY", "local")
