@@ -53,6 +53,7 @@ Public Class Form1
         menu_master_data()
         menu_labels_offers_imports()
         menu_tills_cash()
+        menu_tables_devices_misc()
         Show()
     End Sub
 
