@@ -50,6 +50,7 @@ Public Class Form1
             ' Without a database the user can still reach the connection settings from the menu.
             MsgBox("No se pudo conectar con la base de datos: " & ex.Message)
         End Try
+        menu_families_stock()
         Show()
     End Sub
 
