@@ -1,0 +1,354 @@
+Imports System.IO
+
+<Collection("programa")>
+Public Class FamiliesStock
+    Const PDFS As String = "/var/spool/cups-pdf/out"
+
+    ''' <summary>Runs a step inside the next modal window (ShowDialog blocks the click that opens it).</summary>
+    Private Shared Sub EnDialogo(paso As Action)
+        Dim t As New Windows.Forms.Timer With {.Interval = 300}
+        AddHandler t.Tick, Sub()
+                               t.Stop()
+                               paso()
+                           End Sub
+        t.Start()
+    End Sub
+
+    ''' <summary>Clicks a grid row as the user does (the CellClick handlers).</summary>
+    Private Shared Sub ClickFila(grid As DataGridView, fila As Integer)
+        GetType(DataGridView).GetMethod("OnCellClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).
+            Invoke(grid, {New DataGridViewCellEventArgs(0, fila)})
+    End Sub
+
+    ''' <summary>
+    ''' A click on a window that a dialog it opened has just left: under Mono that window stays
+    ''' disabled after the dialog hides, which makes PerformClick do nothing.
+    ''' </summary>
+    Private Shared Sub Clic(boton As Button)
+        GetType(Button).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(boton, {EventArgs.Empty})
+    End Sub
+
+    Private Shared Function Filas(grid As DataGridView, columna As String) As List(Of String)
+        Return grid.Rows.Cast(Of DataGridViewRow).Where(Function(r) Not r.IsNewRow).Select(Function(r) Convert.ToString(r.Cells(columna).Value)).ToList()
+    End Function
+
+    Private Shared Function Menu(texto As String) As ToolStripMenuItem
+        Return F.Form1.MenuStrip1.Items.Cast(Of ToolStripItem).OfType(Of ToolStripMenuItem).
+            SelectMany(Function(m) m.DropDownItems.OfType(Of ToolStripMenuItem)).First(Function(m) m.Text = texto)
+    End Function
+
+    ''' <summary>Prints with the PDF printer and returns the text of the new PDF.</summary>
+    Private Shared Function ImprimirPdf(boton As Button) As String
+        Directory.CreateDirectory(PDFS)
+        Dim antes = Directory.GetFiles(PDFS).ToList()
+        Ui(Sub()
+               LANMETO.My.Settings.impresora_facturas = "PDF"
+               boton.PerformClick()
+           End Sub)
+        Dim fin = Now.AddSeconds(40)
+        Do
+            Threading.Thread.Sleep(500)
+            Dim nuevo = Directory.GetFiles(PDFS, "*.pdf").Except(antes).FirstOrDefault()
+            If nuevo IsNot Nothing Then
+                Threading.Thread.Sleep(1000)
+                Dim p = Process.Start(New ProcessStartInfo("pdftotext", "-layout """ & nuevo & """ -") With {.UseShellExecute = False, .RedirectStandardOutput = True})
+                Dim texto = p.StandardOutput.ReadToEnd()
+                p.WaitForExit()
+                Return texto
+            End If
+        Loop While Now < fin
+        Throw New Exception("no PDF")
+    End Function
+
+    Private Shared Function SinImpresora(boton As Button) As Boolean
+        SyncLock Mensajes : Mensajes.Clear() : End SyncLock
+        Ui(Sub()
+               LANMETO.My.Settings.impresora_facturas = ""
+               boton.PerformClick()
+           End Sub)
+        Esperar(600)
+        SyncLock Mensajes
+            Return Mensajes.Count > 0
+        End SyncLock
+    End Function
+
+    <Fact>
+    Sub Familias_alta_y_posicion_en_la_pantalla_de_venta()
+        Ejecutar("DELETE FROM FAMILIAS WHERE descripcion LIKE 'FSTEST%'")
+        Dim codigos As New List(Of String)
+        For Each nombre In {"FSTEST Bebidas", "FSTEST Postres"}
+            Ui(Sub()
+                   F.altafamilia.Show()
+                   F.altafamilia.cod.Text = F.Form1.ultfam()
+                   codigos.Add(F.altafamilia.cod.Text)
+                   F.altafamilia.desc.Text = nombre
+                   F.altafamilia.iva.SelectedIndex = 1
+                   ' Page 8 of the family buttons (free of other data), slot 3 or 4.
+                   EnDialogo(Sub()
+                                 F.Posfam.pag.Text = "7"
+                                 F.Posfam.sig.PerformClick()
+                                 If nombre.EndsWith("Bebidas") Then F.Posfam.fam3.PerformClick() Else F.Posfam.fam4.PerformClick()
+                                 F.Posfam.Button1.PerformClick()
+                             End Sub)
+                   Clic(F.altafamilia.Button3)
+                   Clic(F.altafamilia.Button2)
+               End Sub)
+        Next
+        Assert.Equal("FSTEST Bebidas|8|3|1", Valor("SELECT CONCAT_WS('|',descripcion,pagina,posicion,iva) FROM FAMILIAS WHERE id=@p0", codigos(0)))
+        Assert.Equal("FSTEST Postres|8|4", Valor("SELECT CONCAT_WS('|',descripcion,pagina,posicion) FROM FAMILIAS WHERE id=@p0", codigos(1)))
+        ' The buttons of page 8 show both families where they were placed.
+        Assert.Equal({"FSTEST Bebidas", "FSTEST Postres"}, Ui(Function()
+                                                                  F.Posfam.pag.Text = "8"
+                                                                  F.Posfam.actualizar_FAMILIAS()
+                                                                  Return {F.Posfam.fam3.Text, F.Posfam.fam4.Text}
+                                                              End Function))
+    End Sub
+
+    <Fact>
+    Sub Subfamilias_alta_modificacion_y_posicion()
+        Ejecutar("DELETE FROM SUBFAMILIAS WHERE descripcion LIKE 'FSTEST%'")
+        Dim idfam = "9" & Now.ToString("HHmmss")
+        SyncLock Mensajes : Mensajes.Clear() : End SyncLock
+        ' No family chosen: the window asks for one and saves nothing.
+        Ui(Sub()
+               F.altasubfamilia.Show()
+               F.altasubfamilia.fam1.Items.Clear()
+               F.altasubfamilia.fam1.Items.AddRange({"Seleccione", idfam & " FSTEST FAM"})
+               F.altasubfamilia.fam1.SelectedIndex = 0
+               Clic(F.altasubfamilia.Button2)
+           End Sub)
+        Esperar(600)
+        Assert.Contains(Mensajes, Function(m) m.Contains("OK"))
+        Dim ids As New List(Of String)
+        For Each nombre In {"FSTEST Zumos", "FSTEST Refrescos"}
+            Dim id = Valor("SELECT IFNULL(MAX(id),0)+1 FROM SUBFAMILIAS").ToString
+            ids.Add(id)
+            Ui(Sub()
+                   F.altasubfamilia.Show()
+                   F.altasubfamilia.fam1.SelectedIndex = 1
+                   F.altasubfamilia.cod.Text = id
+                   F.altasubfamilia.desc.Text = nombre
+                   EnDialogo(Sub()
+                                 F.Possubfam.fam5.PerformClick()
+                                 F.Possubfam.Button1.PerformClick()
+                             End Sub)
+                   Clic(F.altasubfamilia.Button3)
+                   Clic(F.altasubfamilia.Button2)
+               End Sub)
+        Next
+        Assert.Equal("FSTEST Zumos|" & idfam & "|1|5", Valor("SELECT CONCAT_WS('|',descripcion,id_familia,pagina,posicion) FROM SUBFAMILIAS WHERE id=@p0", ids(0)))
+        Assert.Equal("FSTEST Refrescos", Valor("SELECT descripcion FROM SUBFAMILIAS WHERE id=@p0", ids(1)))
+        ' Change the second one: listsubfam loads it, a new name and slot 2 of page 1.
+        Ui(Sub()
+               F.listsubfam.Show()
+               F.listsubfam.fam1.Items.Clear()
+               F.listsubfam.fam1.Items.AddRange({"Seleccione", idfam & " FSTEST FAM"})
+               F.listsubfam.cargar_datos_fam(ids(1))
+               F.listsubfam.fam1.SelectedIndex = 1
+               F.listsubfam.desc.Text = "FSTEST Refrescos light"
+               EnDialogo(Sub()
+                             F.Possubfammod.fam2.PerformClick()
+                             F.Possubfammod.Button1.PerformClick()
+                         End Sub)
+               Clic(F.listsubfam.Button3)
+               Clic(F.listsubfam.Button2)
+           End Sub)
+        Assert.Equal("FSTEST Refrescos light|" & idfam & "|1|2", Valor("SELECT CONCAT_WS('|',descripcion,id_familia,pagina,posicion) FROM SUBFAMILIAS WHERE id=@p0", ids(1)))
+        Assert.Equal({"FSTEST Refrescos light", "FSTEST Zumos"}, Ui(Function()
+                                                                       F.Possubfammod.actualizar_FAMILIAS()
+                                                                       Return {F.Possubfammod.fam2.Text, F.Possubfammod.fam5.Text}
+                                                                   End Function))
+    End Sub
+
+    <Fact>
+    Sub Consulta_de_stock_y_su_listado_impreso()
+        Ejecutar("DELETE FROM INGREDIENTES WHERE descripcion LIKE 'FSTEST%'")
+        Ejecutar("DELETE FROM ARTICULOS WHERE descripcion LIKE 'FSTEST%'")
+        Dim id1 = CInt(Valor("SELECT GREATEST(IFNULL((SELECT MAX(id) FROM INGREDIENTES),0),IFNULL((SELECT MAX(ID) FROM ARTICULOS),0))+1"))
+        For Each fila In {(id1, "FSTEST tornillo", "12"), (id1 + 1, "FSTEST tuerca", "30")}
+            Ejecutar("INSERT INTO INGREDIENTES (id, codigo, descripcion, STOCK, STOCK_minimo) VALUES (@p0, '', @p1, @p2, '5')", fila.Item1, fila.Item2, fila.Item3)
+        Next
+        Ejecutar("INSERT INTO ARTICULOS (ID, descripcion, codigo, codigo_de_barras, mr) VALUES (@p0, 'FSTEST tuerca', 'FS1', '8400000999991', '1')", id1 + 1)
+        ' By description, then by the article's barcode.
+        Dim porDescripcion = Ui(Function()
+                                    F.cons_stock.Show()
+                                    F.cons_stock.que.Text = "FSTEST"
+                                    F.cons_stock.Button22.PerformClick()
+                                    Return Filas(F.cons_stock.DataGrid5, "Descripcion")
+                                End Function)
+        Assert.Equal({"FSTEST tornillo", "FSTEST tuerca"}, porDescripcion)
+        Dim porCodigo = Ui(Function()
+                               F.cons_stock.que.Text = "8400000999991"
+                               F.cons_stock.Button1.PerformClick()
+                               Return Filas(F.cons_stock.DataGrid5, "Stock")
+                           End Function)
+        Assert.Equal({"30"}, porCodigo)
+        Assert.Equal("", Ui(Function() F.cons_stock.que.Text))
+        ' No printer chosen: it says so and prints nothing; with the PDF printer the list is printed.
+        Assert.True(SinImpresora(Ui(Function() F.cons_stock.Button2)))
+        Dim pdf = ImprimirPdf(Ui(Function() F.cons_stock.Button2))
+        Assert.Contains("Listado de STOCK", pdf)
+        Assert.Contains("FSTEST tuerca", pdf)
+        ' M.R. stock from the menu, printed too.
+        Dim mr = Ui(Function()
+                        Menu("Consulta de stock M.R.").PerformClick()
+                        Return Filas(F.Con_STOCK_MR.DataGrid5, "Descripcion")
+                    End Function)
+        Assert.Contains("FSTEST tuerca", mr)
+        Assert.DoesNotContain("FSTEST tornillo", mr)
+        Dim pdfMr = ImprimirPdf(Ui(Function() F.Con_STOCK_MR.Button2))
+        Assert.Contains("STOCK de M.R.", pdfMr)
+        Assert.Contains("FSTEST tuerca", pdfMr)
+    End Sub
+
+    <Fact>
+    Sub Incrementos_de_stock_entre_fechas()
+        Ejecutar("DELETE FROM INCREMENTOS_DE_STOCK WHERE nombre_ingrediente LIKE 'FSTEST%'")
+        Ejecutar("INSERT INTO INCREMENTOS_DE_STOCK (id_proveedor, albaran, lote, fecha_caducidad, id_ingrediente, nombre_ingrediente, cantidad_incrementada_ingrediente, local, fecha, veterinaria) VALUES " &
+                 "('7','A1','L1','2031-01-01','1','FSTEST pienso','10','1','2030-03-02','1'), ('3','A2','L2','2031-01-01','2','FSTEST collar','4','1','2030-03-05','0'), ('5','A3','L3','2031-01-01','3','FSTEST fuera','1','1','2030-04-09','0')")
+        Dim lista = Ui(Function()
+                           Menu("Stock añadido entre fechas").PerformClick()
+                           F.Incrementos_de_stock.fechalistados1.Text = "2030-03-01"
+                           F.Incrementos_de_stock.fechalistados2.Text = "2030-03-31"
+                           F.Incrementos_de_stock.Button1.PerformClick()
+                           Return Filas(F.Incrementos_de_stock.DataGrid4, "Articulo")
+                       End Function)
+        Assert.Equal({"FSTEST pienso", "FSTEST collar"}, lista.Where(Function(a) a.StartsWith("FSTEST")))
+        Assert.True(Ui(Function() F.Incrementos_de_stock.Button4.Enabled))
+        ' By supplier, only veterinary articles: the grid is reloaded even without a printer.
+        Ui(Sub() F.Incrementos_de_stock.CheckBox1.Checked = True)
+        Assert.True(SinImpresora(Ui(Function() F.Incrementos_de_stock.Button4)))
+        Assert.Equal({"FSTEST pienso"}, Ui(Function() Filas(F.Incrementos_de_stock.DataGrid4, "Articulo").Where(Function(a) a.StartsWith("FSTEST")).ToList()))
+    End Sub
+
+    <Fact>
+    Sub Movimientos_de_caja_con_filtros()
+        Ejecutar("DELETE FROM ANOTACIONES_DE_CAJA WHERE descripcion LIKE 'FSTEST%'")
+        Ejecutar("INSERT INTO ANOTACIONES_DE_CAJA (tipo_movimiento, descripcion, importe, fecha, hora, local, TPV, sesion, saldo_caja) VALUES " &
+                 "('Entrada','FSTEST cambio','50,00','2030-05-02','10:00:00','97','1','1','50,00'), ('Salida','FSTEST proveedor','20,00','2030-05-03','11:00:00','97','2','1','30,00'), ('Salida','FSTEST otro local','5,00','2030-05-03','12:00:00','96','1','1','0')")
+        Dim todos = Ui(Function()
+                           Menu("Movimientos de caja").PerformClick()
+                           F.MOVIMIENTOS.fechalistados1.Text = "2030-05-01"
+                           F.MOVIMIENTOS.fechalistados2.Text = "2030-05-31"
+                           F.MOVIMIENTOS.Id_usu.Text = "FSTEST"
+                           F.MOVIMIENTOS.id_empre.Text = "97"
+                           F.MOVIMIENTOS.id_esta.Text = ""
+                           F.MOVIMIENTOS.Button1.PerformClick()
+                           Return Filas(F.MOVIMIENTOS.DataGrid4, "Descripcion")
+                       End Function)
+        Assert.Equal({"FSTEST cambio", "FSTEST proveedor"}, todos)
+        Assert.True(Ui(Function() F.MOVIMIENTOS.Button2.Enabled))
+        Dim tpv2 = Ui(Function()
+                          F.MOVIMIENTOS.id_esta.Text = "2"
+                          F.MOVIMIENTOS.Button1.PerformClick()
+                          Return Filas(F.MOVIMIENTOS.DataGrid4, "Importe")
+                      End Function)
+        Assert.Equal({"20,00"}, tpv2)
+    End Sub
+
+    <Fact>
+    Sub Catalogo_de_puntos_categorias_y_articulos()
+        Ejecutar("DELETE FROM ARTICULOS_PUNTOS WHERE DESCRIPCION LIKE 'FSTEST%'")
+        Ejecutar("DELETE FROM CATEGORIAS_PUNTOS WHERE DESCRIPCION LIKE 'FSTEST%'")
+        SyncLock Mensajes : Mensajes.Clear() : End SyncLock
+        Ui(Sub()
+               Menu("Categorías").PerformClick()
+               F.cat_catalogo.nempresa.Text = ""
+               F.cat_catalogo.Button1.PerformClick()
+           End Sub)
+        Esperar(600)
+        Assert.Contains(Mensajes, Function(m) m.Contains("OK"))
+        Dim cats = Ui(Function()
+                          For Each c In {"FSTEST Regalos", "FSTEST Viajes"}
+                              F.cat_catalogo.nempresa.Text = c
+                              F.cat_catalogo.Button1.PerformClick()
+                          Next
+                          ' Rename the second one from its row in the list.
+                          Dim fila = Filas(F.cat_catalogo.DataGrid2, "DESCRIPCION").IndexOf("FSTEST Viajes")
+                          ClickFila(F.cat_catalogo.DataGrid2, fila)
+                          F.cat_catalogo.nempresan.Text = "FSTEST Viajes y ocio"
+                          F.cat_catalogo.guardep.PerformClick()
+                          Return Filas(F.cat_catalogo.DataGrid2, "DESCRIPCION")
+                      End Function)
+        Assert.Contains("FSTEST Regalos", cats)
+        Assert.Contains("FSTEST Viajes y ocio", cats)
+        Assert.Equal(1L, Valor("SELECT COUNT(*) FROM CATEGORIAS_PUNTOS WHERE DESCRIPCION='FSTEST Viajes y ocio'"))
+        ' Articles of the first category.
+        Dim arts = Ui(Function()
+                          Menu("Artículos").PerformClick()
+                          F.art_catalogo.nempresa.SelectedIndex = F.art_catalogo.nempresa.Items.IndexOf("FSTEST Regalos")
+                          For Each a In {("FSTEST Taza", "150"), ("FSTEST Toalla", "300")}
+                              F.art_catalogo.nestablecimiento.Text = a.Item1
+                              F.art_catalogo.REF_aRT.Text = "R-" & a.Item2
+                              F.art_catalogo.eur_punt.Text = a.Item2
+                              F.art_catalogo.Button1.PerformClick()
+                          Next
+                          Return Filas(F.art_catalogo.DataGrid3, "DESCRIPCION")
+                      End Function)
+        Assert.Equal({"FSTEST Taza", "FSTEST Toalla"}, arts)
+        Dim indice = Ui(Function() F.art_catalogo.nempresa.SelectedIndex)
+        Assert.Equal(indice.ToString & "|300|R-300", Valor("SELECT CONCAT_WS('|',CATEGORIA,COSTE_PUNTOS,REFERENCIA) FROM ARTICULOS_PUNTOS WHERE DESCRIPCION='FSTEST Toalla'"))
+        ' Missing points: it asks for them and adds nothing.
+        SyncLock Mensajes : Mensajes.Clear() : End SyncLock
+        Ui(Sub()
+               F.art_catalogo.nestablecimiento.Text = "FSTEST Sin puntos"
+               F.art_catalogo.eur_punt.Text = ""
+               F.art_catalogo.Button1.PerformClick()
+           End Sub)
+        Esperar(600)
+        Assert.Contains(Mensajes, Function(m) m.Contains("OK"))
+        Assert.Equal(0L, Valor("SELECT COUNT(*) FROM ARTICULOS_PUNTOS WHERE DESCRIPCION='FSTEST Sin puntos'"))
+        ' Edit the towel from its row: new points.
+        Ui(Sub()
+               ClickFila(F.art_catalogo.DataGrid3, 1)
+               F.art_catalogo.euro_punton.Text = "350"
+               F.art_catalogo.guarsec.PerformClick()
+           End Sub)
+        Assert.Equal("350", Valor("SELECT COSTE_PUNTOS FROM ARTICULOS_PUNTOS WHERE DESCRIPCION='FSTEST Toalla'"))
+    End Sub
+
+    <Fact>
+    Sub Tratamientos_alta_lista_y_eleccion()
+        Ejecutar("DELETE FROM ARTICULOS WHERE descripcion = 'FSTEST antiparasitario'")
+        Dim id = Valor("SELECT IFNULL(MAX(ID),0)+1 FROM ARTICULOS").ToString
+        Ejecutar("INSERT INTO ARTICULOS (ID, descripcion, iva, veterinaria) VALUES (@p0, 'FSTEST antiparasitario', '2', '1')", id)
+        Ejecutar("DELETE FROM TRATAMIENTOS WHERE id_articulo=@p0", id)
+        Ui(Sub()
+               F.listart.cod.Text = id
+               F.listart.Timer1.Enabled = True
+               F.listart.Show()
+           End Sub)
+        Esperar(800)
+        Assert.Equal("FSTEST antiparasitario", Ui(Function() F.listart.desc.Text))
+        Assert.Equal("4", Ui(Function() F.listart.iva.Text))
+        For Each t In {("28", "0", "Perro", "1 ml/10 kg"), ("14", "7", "Vaca", "5 ml")}
+            Ui(Sub()
+                   EnDialogo(Sub()
+                                 F.alta_tratamiento_list.t_e_c_h.Text = t.Item1
+                                 F.alta_tratamiento_list.t_e_l.Text = t.Item2
+                                 F.alta_tratamiento_list.especie.Text = t.Item3
+                                 F.alta_tratamiento_list.p_tratamiento.Text = t.Item4
+                                 F.alta_tratamiento_list.Button1.PerformClick()
+                             End Sub)
+                   Clic(F.listart.Button1)
+               End Sub)
+        Next
+        Assert.Equal({"Perro", "Vaca"}, Ui(Function() Filas(F.listart.DataGrid1, "especie")))
+        Assert.Equal(2L, Valor("SELECT COUNT(*) FROM TRATAMIENTOS WHERE id_articulo=@p0", id))
+        ' Choosing one at the sale: the grid as the sales screen fills it, a row clicked.
+        Dim elegido = Ui(Function()
+                             Dim tabla As New DataTable
+                             Using con As New MySqlConnection(F.Form1.constr), cmd As New MySqlCommand("SELECT ID,carne_huevos,leche,Especie,tratamiento FROM TRATAMIENTOS where (id_articulo =@id_que);", con)
+                                 cmd.Parameters.AddWithValue("@id_que", id)
+                                 Call New MySqlDataAdapter(cmd).Fill(tabla)
+                             End Using
+                             F.Select_tratamiento.DataGrid4.DataSource = tabla
+                             F.Select_tratamiento.Show()
+                             ClickFila(F.Select_tratamiento.DataGrid4, 1)
+                             Return {F.Select_tratamiento.t_e_c_h.Text, F.Select_tratamiento.t_e_l.Text, F.Select_tratamiento.especie.Text, F.Select_tratamiento.p_tratamiento.Text, F.Select_tratamiento.Button1.Enabled.ToString}
+                         End Function)
+        Assert.Equal({"14", "7", "Vaca", "5 ml", "True"}, elegido)
+        Ui(Sub() F.Select_tratamiento.Button1.PerformClick())
+        Assert.False(Ui(Function() F.Select_tratamiento.Visible))
+    End Sub
+End Class
