@@ -54,6 +54,7 @@ Public Class Form1
         menu_labels_offers_imports()
         menu_tills_cash()
         menu_tables_devices_misc()
+        menu_families_stock()
         Show()
     End Sub
 
