@@ -213,6 +213,7 @@ Partial Public Class Form1
                                                                     Next
                                                                     MOVIMIENTOS.Show()
                                                                 End Sub)
+        stock.DropDownItems.Add("Adaptación de precios al tipo de IVA", Nothing, Sub() Adaptacion_IVA.Show())
         Dim catalogo As New ToolStripMenuItem("Catálogo de puntos")
         catalogo.DropDownItems.Add("Categorías", Nothing, Sub()
                                                               llenar_categorias_catalogo_fs()

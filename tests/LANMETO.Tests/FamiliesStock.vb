@@ -32,6 +32,27 @@ Public Class FamiliesStock
         Return grid.Rows.Cast(Of DataGridViewRow).Where(Function(r) Not r.IsNewRow).Select(Function(r) Convert.ToString(r.Cells(columna).Value)).ToList()
     End Function
 
+    ''' <summary>
+    ''' Opens a modal window with a posted action (its ShowDialog would block the Ui step) and waits
+    ''' until it shows; later Ui steps drive it.
+    ''' </summary>
+    Private Shared Sub AbrirModal(abrir As Action, ventana As Func(Of Form))
+        Dim fallo As Exception = Nothing
+        Ui(Sub() F.Form1.BeginInvoke(New Action(Sub()
+                                                    Try
+                                                        abrir()
+                                                    Catch ex As Exception
+                                                        fallo = ex
+                                                    End Try
+                                                End Sub)))
+        Dim fin = Now.AddSeconds(10)
+        While Not Ui(Function() ventana().Visible)
+            If fallo IsNot Nothing Then Throw New Exception("opening the window failed", fallo)
+            If Now > fin Then Throw New TimeoutException("the window did not open")
+            Threading.Thread.Sleep(50)
+        End While
+    End Sub
+
     Private Shared Function Menu(texto As String) As ToolStripMenuItem
         Return F.Form1.MenuStrip1.Items.Cast(Of ToolStripItem).OfType(Of ToolStripMenuItem).
             SelectMany(Function(m) m.DropDownItems.OfType(Of ToolStripMenuItem)).First(Function(m) m.Text = texto)
@@ -350,5 +371,79 @@ Public Class FamiliesStock
         Assert.Equal({"14", "7", "Vaca", "5 ml", "True"}, elegido)
         Ui(Sub() F.Select_tratamiento.Button1.PerformClick())
         Assert.False(Ui(Function() F.Select_tratamiento.Visible))
+    End Sub
+
+    <Fact>
+    Sub Familia_modificada_y_colocada_en_la_pantalla_de_venta()
+        Ejecutar("DELETE FROM FAMILIAS WHERE descripcion IN ('FSTEST Modificar','FSTEST Modificada','FSTEST Vecina')")
+        Dim id = CInt(Valor("SELECT IFNULL(MAX(id),0)+1 FROM FAMILIAS"))
+        Ejecutar("INSERT INTO FAMILIAS (id, codigo, descripcion, iva, pagina, posicion) VALUES (@p0,'M1','FSTEST Modificar','0','1','1'), (@p1,'V1','FSTEST Vecina','0','9','1')", id, id + 1)
+        ' Filled as FAMILIAS fills it before ShowDialog: VAT position, groups, code, the timer that loads the row.
+        AbrirModal(Sub()
+                       F.listfam.iva.SelectedIndex = 0
+                       F.listfam.grupo.Items.Clear()
+                       F.listfam.grupo.Items.AddRange({"0 ", "3 FSTEST Cafés"})
+                       F.listfam.cod.Text = id.ToString
+                       F.listfam.Timer1.Enabled = True
+                       F.listfam.ShowDialog()
+                   End Sub, Function() F.listfam)
+        Esperar(500)
+        Assert.Equal("FSTEST Modificar", Ui(Function() F.listfam.desc.Text))
+        Ui(Sub()
+               F.listfam.desc.Text = "FSTEST Modificada"
+               F.listfam.Ncod.Text = "M2"
+               F.listfam.cobro_unico.Checked = True
+               F.listfam.TextBox2.Text = "10"
+               F.listfam.iva.SelectedIndex = 1
+               F.listfam.grupo.Text = "3 FSTEST Cafés"
+               F.listfam.Cod_Barr_especial.Text = "42"
+           End Sub)
+        Assert.Equal("11", Ui(Function() F.listfam.TextBox1.Text))
+        ' Page 9 of the family buttons shows its family; slot 5 is chosen.
+        AbrirModal(Sub() Clic(F.listfam.Button3), Function() F.posfammod)
+        Ui(Sub()
+               F.posfammod.pag.Text = "8"
+               F.posfammod.sig.PerformClick()
+           End Sub)
+        Assert.Equal("FSTEST Vecina", Ui(Function() F.posfammod.fam(0).Text))
+        Ui(Sub()
+               F.posfammod.fam(4).PerformClick()
+               F.posfammod.Button1.PerformClick()
+           End Sub)
+        Assert.Equal({"9", "5"}, Ui(Function() {F.listfam.pag.Text, F.listfam.pos.Text}))
+        Ui(Sub() Clic(F.listfam.Button2))
+        Assert.False(Ui(Function() F.listfam.Visible))
+        Assert.Equal("M2|FSTEST Modificada|1|9|5|1|11|10|3|000042", Valor("SELECT CONCAT_WS('|',codigo,descripcion,iva,pagina,posicion,cobro_unico,precio_c_iva,precio_s_iva,GRUPO,Cod_Barr_especial) FROM FAMILIAS WHERE id=@p0", id))
+    End Sub
+
+    <Fact>
+    Sub Adaptacion_de_precios_al_tipo_de_IVA()
+        Ejecutar("DELETE FROM FAMILIAS WHERE descripcion = 'FSTEST Conservas'")
+        Ejecutar("DELETE FROM ARTICULOS WHERE descripcion LIKE 'FSTEST IVA%'")
+        Dim fam = Valor("SELECT IFNULL(MAX(id),0)+1 FROM FAMILIAS").ToString
+        Dim art = CInt(Valor("SELECT IFNULL(MAX(ID),0)+1 FROM ARTICULOS"))
+        ' VAT list positions: 1 is 10 %, 2 is 4 %. The tuna's second price is left empty.
+        Ejecutar("INSERT INTO FAMILIAS (id, descripcion, iva, precio_s_iva, precio_c_iva) VALUES (@p0,'FSTEST Conservas','1','10,00','0')", fam)
+        Ejecutar("INSERT INTO ARTICULOS (ID, descripcion, familia, iva, ps1, pc1, ps2, pc2) VALUES (@p0,'FSTEST IVA atún',@p2,'2','2,50','0','','9,99'), (@p1,'FSTEST IVA sardinas',@p2,'1','20','0','4,50','0')", art, art + 1, fam)
+        Ejecutar("REPLACE INTO CONFIGURACION (id, VALOR) VALUES ('29','0')")
+        SyncLock Mensajes : Mensajes.Clear() : End SyncLock
+        Ui(Sub()
+               Menu("Adaptación de precios al tipo de IVA").PerformClick()
+               F.Adaptacion_IVA.Button1.PerformClick()
+               ' Finish before the decimals are chosen: still disabled, nothing is recalculated.
+               F.Adaptacion_IVA.Button3.PerformClick()
+           End Sub)
+        Assert.Equal("0", Valor("SELECT precio_c_iva FROM FAMILIAS WHERE id=@p0", fam))
+        Ui(Sub()
+               F.Adaptacion_IVA.Button9.PerformClick()
+               F.Adaptacion_IVA.Button3.PerformClick()
+           End Sub)
+        ' The closing notice ("Proceso Finalizado."), closed as a message box.
+        Assert.Single(Mensajes)
+        Assert.Equal({"FAMILIAS Actualizadas", "ARTICULOS Actualizados", "INGREDIENTES Actualizados", "False"},
+                     Ui(Function() {F.Adaptacion_IVA.texto_fami.Text, F.Adaptacion_IVA.texto_arti.Text, F.Adaptacion_IVA.text_ingre.Text, F.Adaptacion_IVA.Visible.ToString}))
+        Assert.Equal("11,00", Valor("SELECT precio_c_iva FROM FAMILIAS WHERE id=@p0", fam))
+        Assert.Equal("2,60|9,99|22,00|4,95", Valor("SELECT GROUP_CONCAT(CONCAT_WS('|',pc1,pc2) ORDER BY ID SEPARATOR '|') FROM ARTICULOS WHERE familia=@p0", fam))
+        Assert.Equal("1", Valor("SELECT VALOR FROM CONFIGURACION WHERE id='29'"))
     End Sub
 End Class
