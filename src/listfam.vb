@@ -259,8 +259,9 @@ Public Class listfam
             TextBox1.Text = "0"
         End If
 
-        ' Uses Val, so text that cannot be read as a number counts as 0 here instead of throwing.
-        res = Val(TextBox2.Text) + ((Val(TextBox2.Text) / 100) * Val(iva.Text))
+        ' Uses Val, so text that cannot be read as a number counts as 0 here instead of throwing; the
+        ' decimal comma is read as Val's decimal point.
+        res = Val(Replace(TextBox2.Text, ",", ".")) + ((Val(Replace(TextBox2.Text, ",", ".")) / 100) * Val(iva.Text))
         TextBox1.Text = res
     End Sub
 

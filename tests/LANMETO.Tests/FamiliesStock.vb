@@ -393,12 +393,12 @@ Public Class FamiliesStock
                F.listfam.desc.Text = "FSTEST Modificada"
                F.listfam.Ncod.Text = "M2"
                F.listfam.cobro_unico.Checked = True
-               F.listfam.TextBox2.Text = "10"
+               F.listfam.TextBox2.Text = "10,50"
                F.listfam.iva.SelectedIndex = 1
                F.listfam.grupo.Text = "3 FSTEST Cafés"
                F.listfam.Cod_Barr_especial.Text = "42"
            End Sub)
-        Assert.Equal("11", Ui(Function() F.listfam.TextBox1.Text))
+        Assert.Equal("11,55", Ui(Function() F.listfam.TextBox1.Text))
         ' Page 9 of the family buttons shows its family; slot 5 is chosen.
         AbrirModal(Sub() Clic(F.listfam.Button3), Function() F.posfammod)
         Ui(Sub()
@@ -413,7 +413,7 @@ Public Class FamiliesStock
         Assert.Equal({"9", "5"}, Ui(Function() {F.listfam.pag.Text, F.listfam.pos.Text}))
         Ui(Sub() Clic(F.listfam.Button2))
         Assert.False(Ui(Function() F.listfam.Visible))
-        Assert.Equal("M2|FSTEST Modificada|1|9|5|1|11|10|3|000042", Valor("SELECT CONCAT_WS('|',codigo,descripcion,iva,pagina,posicion,cobro_unico,precio_c_iva,precio_s_iva,GRUPO,Cod_Barr_especial) FROM FAMILIAS WHERE id=@p0", id))
+        Assert.Equal("M2|FSTEST Modificada|1|9|5|1|11,55|10,50|3|000042", Valor("SELECT CONCAT_WS('|',codigo,descripcion,iva,pagina,posicion,cobro_unico,precio_c_iva,precio_s_iva,GRUPO,Cod_Barr_especial) FROM FAMILIAS WHERE id=@p0", id))
     End Sub
 
     <Fact>
