@@ -238,6 +238,42 @@ Partial Public Class Form1
         EjecutarSql("UPDATE D_TAR SET " & String.Join(", ", sets) & " WHERE ID = @p" & (valores.Count - 1), valores.ToArray())
     End Sub
 
+    '--------------------------------------------------------------- imports from Excel
+
+    ''' <summary>The open window of that name (windows of other parts are reached by name), or Nothing.</summary>
+    Private Function Ventana_abierta(nombre As String) As Object
+        Return Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) f.Name = nombre)
+    End Function
+
+    ''' <summary>
+    ''' Refills the article list (DataGrid4) of the ARTICULOS window when it is open: 0 ID, 1 and 5
+    ''' description, 3 sale price without VAT, 6 purchase price, 7 supplier reference, 8 VAT, as
+    ''' that window and the order/delivery line windows read its cells.
+    ''' </summary>
+    Public Sub llenarARTICULOS_nuevo()
+        Dim ventana As Object = Ventana_abierta("ARTICULOS")
+        If ventana Is Nothing Then Exit Sub
+        ventana.DataGrid4.DataSource = TablaDe("SELECT ID, descripcion, codigo, ps1, pc1, descripcion AS descripcion_2, ps_Compra, ref_compra, iva, familia, codigo_de_barras FROM ARTICULOS ORDER BY ID")
+    End Sub
+
+    ''' <summary>
+    ''' Refills the customer list (DataGrid4) of the CLIENTES window when it is open: 0 ID, 2-4 name
+    ''' and surnames, 11 DNI, as that window reads its cells.
+    ''' </summary>
+    Public Sub llenarCLIENTES_nuevo()
+        Dim ventana As Object = Ventana_abierta("CLIENTES")
+        If ventana Is Nothing Then Exit Sub
+        ventana.DataGrid4.DataSource = TablaDe("SELECT id, n_tarjeta, nombre, apellidos, APELLIDOS_2, telefono, EMAIL, direccion, fechaalta, saldo, puntos, dni, activo FROM CLIENTES ORDER BY id")
+    End Sub
+
+    ''' <summary>Customer types into the customer import's Tcli: a type's place in the list is what the import stores.</summary>
+    Public Sub llenarTIPO_CLIENTE_importacion()
+        Importar_desde_Excel.Tcli.Items.Clear()
+        For Each fila As DataRow In TablaDe("SELECT descripcion FROM TIPO_CLIENTE ORDER BY ID").Rows
+            Importar_desde_Excel.Tcli.Items.Add(fila("descripcion").ToString())
+        Next
+    End Sub
+
     '--------------------------------------------------------------- menu
 
     Public Sub menu_labels_offers_imports()
@@ -261,6 +297,13 @@ Partial Public Class Form1
                                                                   llenardiseños()
                                                                   dise_tarj.Show()
                                                               End Sub)
+        ' The article, customer and family windows that open the imports are not in the build.
+        menu.DropDownItems.Add("Importar articulos desde Excel", Nothing, Sub() importar_art_desde_excel.Show())
+        menu.DropDownItems.Add("Importar clientes desde Excel", Nothing, Sub()
+                                                                              llenarTIPO_CLIENTE_importacion()
+                                                                              Importar_desde_Excel.Show()
+                                                                          End Sub)
+        menu.DropDownItems.Add("Importar familias desde Excel", Nothing, Sub() Importar_Familias_desde_Excel.Show())
         MenuStrip1.Items.Add(menu)
     End Sub
 

@@ -316,8 +316,8 @@ Public Class Importar_Familias_desde_Excel
                         cmd.Parameters.AddWithValue("@id", serial & "")
 
                     End If
-                    cmd.Parameters.AddWithValue("@iva", mostrar_en_carta_virtual & "")
-                    cmd.Parameters.AddWithValue("@mostrar_en_carta_virtual", iva & "")
+                    cmd.Parameters.AddWithValue("@iva", iva & "")
+                    cmd.Parameters.AddWithValue("@mostrar_en_carta_virtual", mostrar_en_carta_virtual & "")
                     cmd.Parameters.AddWithValue("@cod_barr_especial", cod_barr_especial & "")
                     cmd.Parameters.AddWithValue("@grupo", grupo & "")
                     cmd.Parameters.AddWithValue("@cobro_unico", cobro_unico & "")

@@ -433,7 +433,7 @@ Partial Public Class importar_art_desde_excel
                     ps1 = "0,00"
                 End Try
                 Try
-                    columna = Int(LANMETO.Text)
+                    columna = Int(I_ID35.Text)
                     ps2 = DataGridView1.Rows(filar).Cells(columna).Value
                 Catch ex As Exception
                     ps2 = "0,00"
@@ -773,7 +773,7 @@ Partial Public Class importar_art_desde_excel
                     tps4 = ""
                 End Try
                 Try
-                    columna = Int(I_ID90.Text)
+                    columna = Int(I_ID91.Text)
                     tps5 = DataGridView1.Rows(filar).Cells(columna).Value
                 Catch ex As Exception
                     tps5 = ""
@@ -785,7 +785,7 @@ Partial Public Class importar_art_desde_excel
                     tps6 = ""
                 End Try
                 Try
-                    columna = Int(I_ID92.Text)
+                    columna = Int(I_ID93.Text)
                     tps7 = DataGridView1.Rows(filar).Cells(columna).Value
                 Catch ex As Exception
                     tps7 = ""
@@ -810,51 +810,51 @@ Partial Public Class importar_art_desde_excel
                 End Try
                 Try
                     columna = Int(I_ID97.Text)
-                    tps2 = DataGridView1.Rows(filar).Cells(columna).Value
+                    tpc2 = DataGridView1.Rows(filar).Cells(columna).Value
                 Catch ex As Exception
-                    tps2 = ""
+                    tpc2 = ""
                 End Try
                 Try
                     columna = Int(I_ID98.Text)
-                    tps3 = DataGridView1.Rows(filar).Cells(columna).Value
+                    tpc3 = DataGridView1.Rows(filar).Cells(columna).Value
                 Catch ex As Exception
-                    tps3 = ""
+                    tpc3 = ""
                 End Try
                 Try
                     columna = Int(I_ID99.Text)
-                    tps4 = DataGridView1.Rows(filar).Cells(columna).Value
+                    tpc4 = DataGridView1.Rows(filar).Cells(columna).Value
                 Catch ex As Exception
-                    tps4 = ""
+                    tpc4 = ""
                 End Try
                 Try
                     columna = Int(I_ID100.Text)
-                    tps5 = DataGridView1.Rows(filar).Cells(columna).Value
+                    tpc5 = DataGridView1.Rows(filar).Cells(columna).Value
                 Catch ex As Exception
-                    tps5 = ""
+                    tpc5 = ""
                 End Try
                 Try
                     columna = Int(I_ID101.Text)
-                    tps6 = DataGridView1.Rows(filar).Cells(columna).Value
+                    tpc6 = DataGridView1.Rows(filar).Cells(columna).Value
                 Catch ex As Exception
-                    tps6 = ""
+                    tpc6 = ""
                 End Try
                 Try
                     columna = Int(I_ID102.Text)
-                    tps7 = DataGridView1.Rows(filar).Cells(columna).Value
+                    tpc7 = DataGridView1.Rows(filar).Cells(columna).Value
                 Catch ex As Exception
-                    tps7 = ""
+                    tpc7 = ""
                 End Try
                 Try
                     columna = Int(I_ID103.Text)
-                    tps8 = DataGridView1.Rows(filar).Cells(columna).Value
+                    tpc8 = DataGridView1.Rows(filar).Cells(columna).Value
                 Catch ex As Exception
-                    tps8 = ""
+                    tpc8 = ""
                 End Try
                 Try
                     columna = Int(I_ID104.Text)
-                    tps9 = DataGridView1.Rows(filar).Cells(columna).Value
+                    tpc9 = DataGridView1.Rows(filar).Cells(columna).Value
                 Catch ex As Exception
-                    tps9 = ""
+                    tpc9 = ""
                 End Try
                 Try
                     columna = Int(I_ID105.Text)

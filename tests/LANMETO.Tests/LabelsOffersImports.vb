@@ -225,4 +225,144 @@ Public Class LabelsOffersImports
            End Sub)
         Assert.NotNull(Nuevo_pdf(antes))
     End Sub
+
+    '--------------------------------------------------------------- imports from Excel
+
+    ''' <summary>A click as the button's own OnClick (Mono leaves a window disabled after a modal box).</summary>
+    Private Shared Sub Pulsar(b As Button)
+        GetType(Button).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(b, {EventArgs.Empty})
+    End Sub
+
+    ''' <summary>Clicks "Importar" (the import runs to its end message) and returns the messages shown.</summary>
+    Private Function Importar(boton As Func(Of Button)) As List(Of String)
+        Dim antes = Mensajes.Count
+        Ui(Sub() Pulsar(boton()))
+        SyncLock Mensajes
+            Return Mensajes.Skip(antes).ToList()
+        End SyncLock
+    End Function
+
+    ''' <summary>
+    ''' Clicks "Cargar archivo Excel" (posted: it asks the sheet's name in a modal InputBox), answers
+    ''' the InputBox with its default and returns the messages shown.
+    ''' </summary>
+    Private Function Cargar_hoja(boton As Func(Of Button)) As List(Of String)
+        Dim antes = Mensajes.Count
+        Ui(Sub()
+               Dim b = boton()
+               F.Form1.BeginInvoke(New Action(Sub() Pulsar(b)))
+           End Sub)
+        Dim fin = Now.AddSeconds(15)
+        Dim respondido = False
+        While Now < fin AndAlso Mensajes.Count = antes
+            If Not respondido Then
+                respondido = Ui(Function()
+                                    Dim caja = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) f.Visible AndAlso f.Modal AndAlso TypeOf f.AcceptButton Is Button AndAlso Not f.GetType().Name.Contains("MessageBox"))
+                                    If caja Is Nothing Then Return False
+                                    Pulsar(CType(caja.AcceptButton, Button))
+                                    Return True
+                                End Function)
+            End If
+            Esperar(50)
+        End While
+        Assert.True(respondido, "the sheet name was not asked")
+        SyncLock Mensajes
+            Return Mensajes.Skip(antes).ToList()
+        End SyncLock
+    End Function
+
+    <Fact>
+    Sub Importar_articulos_desde_Excel_da_de_alta_las_filas_con_descripcion()
+        Dim marca = "IMPART " & Guid.NewGuid().ToString().Substring(0, 8)
+        Menu("Importar articulos desde Excel")
+        Ui(Sub()
+               Dim v = F.importar_art_desde_excel
+               ' The sheet as the OleDb read would fill the grid: first row as names, numbers as Double.
+               Dim hoja As New DataTable
+               hoja.Columns.Add("codigo") : hoja.Columns.Add("descripcion") : hoja.Columns.Add("codigo_de_barras")
+               hoja.Columns.Add("precio_sin_iva", GetType(Double)) : hoja.Columns.Add("precio_con_iva", GetType(Double))
+               hoja.Rows.Add("IA1", marca & " uno", "7001", 1.5, 1.82)
+               hoja.Rows.Add("IA2", marca & " dos", "7002", 10, 12.1)
+               hoja.Rows.Add("IA3", DBNull.Value, "7003", 3, 3.63) ' no description: skipped
+               v.datagridview1.DataSource = hoja
+               ' Columns linked as the user types them (Auto ID is ticked); the rest keep their defaults.
+               v.I_ID1.Text = "0" : v.I_ID2.Text = "1" : v.I_ID33.Text = "2" : v.I_ID34.Text = "3" : v.I_ID43.Text = "4"
+           End Sub)
+        Assert.Contains(Importar(Function() F.importar_art_desde_excel.Button2), Function(t) t.Contains("Importacion finalizada"))
+        Assert.Equal(0, Ui(Function() F.importar_art_desde_excel.ListBox1.Items.Count))
+        Assert.Equal(2L, CLng(Valor("SELECT COUNT(*) FROM ARTICULOS WHERE descripcion LIKE @p0", marca & "%")))
+        Assert.Equal("IA1|7001|1,5|1,82|1", Valor("SELECT CONCAT_WS('|', codigo, codigo_de_barras, ps1, pc1, activo) FROM ARTICULOS WHERE descripcion=@p0", marca & " uno"))
+        Assert.Equal(0L, CLng(Valor("SELECT COUNT(*) FROM ARTICULOS WHERE codigo_de_barras='7003'")))
+    End Sub
+
+    <Fact>
+    Sub Importar_clientes_desde_Excel_da_de_alta_los_clientes_con_nombre()
+        Dim marca = "IMPCLI " & Guid.NewGuid().ToString().Substring(0, 8)
+        Menu("Importar clientes desde Excel")
+        Ui(Sub()
+               Dim v = F.Importar_desde_Excel
+               Dim hoja As New DataTable
+               hoja.Columns.Add("nombre") : hoja.Columns.Add("apellido1") : hoja.Columns.Add("apellido2") : hoja.Columns.Add("telefono")
+               hoja.Columns.Add("email") : hoja.Columns.Add("fecha_alta", GetType(Date)) : hoja.Columns.Add("dni") : hoja.Columns.Add("saldo", GetType(Double))
+               hoja.Rows.Add(marca & " Ana", "Gil", "Paz", "600111222", "ana@example.org", New Date(2023, 5, 4), "11111111H", 12.5)
+               hoja.Rows.Add(marca & " Luis", "Ruiz", "Sanz", "600333444", "luis@example.org", New Date(2022, 1, 31), "22222222J", 0)
+               hoja.Rows.Add(DBNull.Value, "Sin", "Nombre", "600", "x@example.org", New Date(2022, 1, 1), "33333333P", 0) ' no name: skipped
+               v.datagridview1.DataSource = hoja
+               v.I_NOM.Text = "0" : v.I_APEL.Text = "1" : v.I_APEL_2.Text = "2" : v.I_TEL.Text = "3" : v.I_EMAIL.Text = "4"
+               v.I_F_ALTA.Text = "5" : v.I_DNI.Text = "6" : v.I_NSOC.Text = "7"
+               ' Fields the sheet lacks are ticked "Vacio" / "Hoy".
+               For Each c In {v.CheckBox8, v.CheckBox10, v.CheckBox11, v.CheckBox12, v.CheckBox13, v.CheckBox15, v.CheckBox16, v.CheckBox17}
+                   c.Checked = True
+               Next
+               If v.Tcli.Items.Count > 0 Then v.Tcli.SelectedIndex = 0
+           End Sub)
+        Assert.Contains(Importar(Function() F.Importar_desde_Excel.Button2), Function(t) t.Contains("Importacion finalizada"))
+        Assert.Equal(0, Ui(Function() F.Importar_desde_Excel.ListBox1.Items.Count))
+        Assert.Equal(2L, CLng(Valor("SELECT COUNT(*) FROM CLIENTES WHERE nombre LIKE @p0", marca & "%")))
+        Assert.Equal("Gil|Paz|600111222|11111111H|2023-05-04|12,5|1", Valor("SELECT CONCAT_WS('|', apellidos, APELLIDOS_2, telefono, dni, fechaalta, saldo, activo) FROM CLIENTES WHERE nombre=@p0", marca & " Ana"))
+        Assert.Equal(0L, CLng(Valor("SELECT COUNT(*) FROM CLIENTES WHERE dni='33333333P'")))
+    End Sub
+
+    <Fact>
+    Sub Importar_familias_desde_Excel_da_de_alta_las_familias_con_su_iva()
+        Dim marca = "IMPFAM " & Guid.NewGuid().ToString().Substring(0, 8)
+        Menu("Importar familias desde Excel")
+        Ui(Sub()
+               Dim v = F.Importar_Familias_desde_Excel
+               Dim hoja As New DataTable
+               For Each n In {"id", "codigo", "descripcion", "pagina", "cobro_unico", "precio_c_iva", "precio_s_iva", "posicion", "libre1", "libre2", "grupo", "cod_barr_especial", "iva", "mostrar_en_carta"}
+                   hoja.Columns.Add(n)
+               Next
+               hoja.Rows.Add("", "IF1", marca & " uno", "1", "0", "0", "0", "3", "", "", "0", "", "2", "0")
+               hoja.Rows.Add("", "IF2", marca & " dos", "1", "0", "0", "0", "4", "", "", "0", "", "1", "1")
+               hoja.Rows.Add("", "IF3", "", "1", "0", "0", "0", "5", "", "", "0", "", "1", "1") ' no description: skipped
+               v.datagridview1.DataSource = hoja
+               v.CheckBox4.Checked = True ' columns in the order the window proposes
+           End Sub)
+        Assert.Contains(Importar(Function() F.Importar_Familias_desde_Excel.Button2), Function(t) t.Contains("Importacion finalizada"))
+        Assert.Equal(0, Ui(Function() F.Importar_Familias_desde_Excel.ListBox1.Items.Count))
+        Assert.Equal(2L, CLng(Valor("SELECT COUNT(*) FROM FAMILIAS WHERE descripcion LIKE @p0", marca & "%")))
+        Assert.Equal("IF1|3|2|0", Valor("SELECT CONCAT_WS('|', codigo, posicion, iva, mostrar_en_carta_virtual) FROM FAMILIAS WHERE descripcion=@p0", marca & " uno"))
+        Assert.Equal(0L, CLng(Valor("SELECT COUNT(*) FROM FAMILIAS WHERE codigo='IF3'")))
+    End Sub
+
+    ''' <summary>
+    ''' Reading the workbook goes through OleDb's Jet provider. Under Mono OleDbConnection throws
+    ''' before the file is even looked for, so a missing workbook and an existing one both get the
+    ''' message with the error's details, and nothing is loaded.
+    ''' </summary>
+    <Fact>
+    Sub Cargar_Excel_sin_libro_legible_avisa_y_no_carga_nada()
+        Menu("Importar articulos desde Excel")
+        Dim libro = Path.Combine(Path.GetTempPath(), "articulos-" & Guid.NewGuid().ToString().Substring(0, 8) & ".xls")
+        Ui(Sub() F.importar_art_desde_excel.datagridview1.DataSource = Nothing)
+        For Each existe In {False, True}
+            If existe Then File.WriteAllText(libro, "codigo;descripcion" & vbLf & "1;Una")
+            Ui(Sub() F.importar_art_desde_excel.TextBox1.Text = libro)
+            Dim m = Cargar_hoja(Function() F.importar_art_desde_excel.Button1)
+            Assert.Contains(m, Function(t) t.Contains("No se encontro un libro válido") AndAlso t.Contains("Detalles error"))
+        Next
+        File.Delete(libro)
+        Assert.Equal(0, Ui(Function() F.importar_art_desde_excel.datagridview1.Rows.Cast(Of DataGridViewRow).Count(Function(r) Not r.IsNewRow)))
+    End Sub
 End Class

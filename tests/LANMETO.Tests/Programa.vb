@@ -45,7 +45,9 @@ Public Module Programa
         For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
             If f.GetType().Name.Contains("MessageBox") Then
                 SyncLock Mensajes
-                    Mensajes.Add(String.Join(" ", f.Controls.Cast(Of Control).Select(Function(c) c.Text)) & " " & f.Text)
+                    ' Mono's box draws its message: the text is in a private field of the box.
+                    Dim texto = f.GetType().GetFields(Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Where(Function(c) c.FieldType Is GetType(String)).Select(Function(c) CStr(c.GetValue(f)))
+                    Mensajes.Add(String.Join(" ", f.Controls.Cast(Of Control).Select(Function(c) c.Text)) & " " & f.Text & " " & String.Join(" ", texto))
                 End SyncLock
                 f.Close()
             End If
