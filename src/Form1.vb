@@ -41,6 +41,7 @@ Public Class Form1
         ntpv.Text = My.Settings.n_tpv
         simbolo_moneda.Text = My.Settings.Simbolo_moneda
         ver.Text = Application.ProductVersion
+        AddHandler Application.Idle, AddressOf reactivar_ventanas
         Conexion()
         inicio.Show()
         inicio.Timer1.Enabled = True
@@ -56,6 +57,18 @@ Public Class Form1
         menu_tables_devices_misc()
         menu_families_stock()
         Show()
+    End Sub
+
+    ''' <summary>
+    ''' Under Mono a modal window that ends with Me.Hide (as most dialogs here do) leaves the windows
+    ''' behind it disabled: once no modal window is shown they are enabled again.
+    ''' </summary>
+    Private Sub reactivar_ventanas(sender As Object, e As EventArgs)
+        Dim abiertas = Application.OpenForms.Cast(Of Form).ToList()
+        If abiertas.Any(Function(f) f.Visible AndAlso f.Modal) Then Exit Sub
+        For Each f In abiertas
+            If Not f.Enabled Then f.Enabled = True
+        Next
     End Sub
 
     Private Sub cargar_datos_inicio()

@@ -40,4 +40,13 @@ Public Class Inicio
         Assert.Equal("45,00", Ui(Function() F.Form1.poner_ceros_importes(45)))
         Assert.Equal("0,70", Ui(Function() F.Form1.poner_ceros_importes("0,7")))
     End Sub
+    <Fact>
+    Sub Una_ventana_modal_que_se_oculta_deja_activa_la_que_la_abrio()
+        Ui(Sub() F.Form1.BeginInvoke(Sub() F.acerca.ShowDialog()))
+        Esperar(500)
+        Ui(Sub() F.acerca.Button31.PerformClick())
+        Esperar(500)
+        Assert.False(Ui(Function() F.acerca.Visible))
+        Assert.True(Ui(Function() F.Form1.Enabled))
+    End Sub
 End Class
