@@ -18,12 +18,31 @@ Public Class TillsCash
         Ui(Sub() F.Form1.BeginInvoke(clic))
     End Sub
 
-    Private Sub EsperarA(condicion As Func(Of Boolean))
+    Private Sub EsperarA(condicion As Func(Of Boolean), Optional que As String = "la ventana no llegó a mostrarse")
         For i = 1 To 100
             If Ui(condicion) Then Exit Sub
             Esperar(100)
         Next
-        Assert.True(False, "la ventana no llegó a mostrarse")
+        Assert.True(False, que)
+    End Sub
+
+    ''' <summary>
+    ''' Opens a modal dialog with a posted click, drives it with later steps and waits until
+    ''' ShowDialog has returned. Under Mono a dialog ended by Hide() (as the program's dialogs end)
+    ''' leaves the windows it disabled disabled, which Windows does not: they are enabled again here,
+    ''' as Windows does, so that their menus can be clicked once more.
+    ''' </summary>
+    Private Sub Dialogo(clic As Action, abierto As Func(Of Boolean), manejar As Action)
+        Dim activas = Ui(Function() Application.OpenForms.Cast(Of Form).Where(Function(f) f.Enabled).ToList())
+        Dim cerrado = False
+        ClicSinEsperar(Sub()
+                           clic()
+                           cerrado = True
+                       End Sub)
+        EsperarA(abierto)
+        manejar()
+        EsperarA(Function() cerrado, "el diálogo no terminó")
+        Ui(Sub() activas.ForEach(Sub(f) f.Enabled = True))
     End Sub
 
     Private Function Indice(combo As Func(Of ComboBox), codigo As String) As Integer
@@ -47,7 +66,7 @@ Public Class TillsCash
     End Sub
 
     <Fact>
-    Sub Tpvs_alta_con_licencia_por_defecto()
+    Sub Tpvs_alta_modificacion_y_tpv_del_puesto()
         Locales()
         Ejecutar("INSERT INTO FAMILIAS (id, descripcion) VALUES (9101, 'Bebidas') ON DUPLICATE KEY UPDATE id = id")
         ' Price tables of tills left by an earlier run (only existing ones: a DROP of a missing
@@ -62,62 +81,79 @@ Public Class TillsCash
         Menu("TPV's")
         Assert.True(Ui(Function() F.TPVs.Visible))
         Dim codigos As New List(Of String)
-        ' Under Mono a hidden modal dialog keeps its modal loop, so the add dialog opens once here.
-        For Each desc In {"PruebaTC Terraza"}
-            ClicSinEsperar(Sub() F.TPVs.ToolStripMenuItem1.PerformClick())
-            EsperarA(Function() F.alta_TPVs.Visible)
-            ' Default edition: the paid-tier option stays off and the notice shows.
-            Assert.DoesNotContain(Ui(Function() LANMETO.My.Settings.Tipo_licencia), {"Professional", "Demo"})
-            Assert.True(Ui(Function() F.alta_TPVs.aviso_version.Visible))
-            Assert.False(Ui(Function() F.alta_TPVs.es_Serv_bolsa.Enabled))
-            Dim fam = Indice(Function() F.alta_TPVs.ComboBox2, "9101")
-            codigos.Add(Ui(Function() F.alta_TPVs.codseccion.Text))
-            Dim n1 = NMensajes()
-            Ui(Sub()
-                   F.alta_TPVs.depsec.SelectedIndex = 2
-                   F.alta_TPVs.descseccion.Text = ""
-                   F.alta_TPVs.ComboBox1.SelectedIndex = 3
-                   F.alta_TPVs.ComboBox2.SelectedIndex = fam
-                   F.alta_TPVs.TextBox1.Text = "5"
-                   F.alta_TPVs.guarsec.PerformClick()
-               End Sub)
-            Assert.True(HuboMensaje(n1))
-            Assert.Equal(0L, Valor("SELECT COUNT(*) FROM TPV WHERE id=@p0", codigos.Last()))
-            Dim n2 = NMensajes()
-            Ui(Sub()
-                   F.alta_TPVs.descseccion.Text = desc
-                   F.alta_TPVs.guarsec.PerformClick()
-               End Sub)
-            Assert.True(HuboMensaje(n2))
-            EsperarA(Function() Not F.alta_TPVs.Visible)
+        ' Two tills in one run: the default edition sets no limit on their number.
+        For Each desc In {"PruebaTC Terraza", "PruebaTC Barra"}
+            Dialogo(Sub() F.TPVs.ToolStripMenuItem1.PerformClick(), Function() F.alta_TPVs.Visible,
+                    Sub()
+                        ' Default edition: the paid-tier option stays off and the notice shows.
+                        Assert.DoesNotContain(Ui(Function() LANMETO.My.Settings.Tipo_licencia), {"Professional", "Demo"})
+                        Assert.True(Ui(Function() F.alta_TPVs.aviso_version.Visible))
+                        Assert.False(Ui(Function() F.alta_TPVs.es_Serv_bolsa.Enabled))
+                        Dim fam = Indice(Function() F.alta_TPVs.ComboBox2, "9101")
+                        codigos.Add(Ui(Function() F.alta_TPVs.codseccion.Text))
+                        Dim n1 = NMensajes()
+                        Ui(Sub()
+                               F.alta_TPVs.depsec.SelectedIndex = 2
+                               F.alta_TPVs.descseccion.Text = ""
+                               F.alta_TPVs.ComboBox1.SelectedIndex = 3
+                               F.alta_TPVs.ComboBox2.SelectedIndex = fam
+                               F.alta_TPVs.TextBox1.Text = "5"
+                               F.alta_TPVs.guarsec.PerformClick()
+                           End Sub)
+                        Assert.True(HuboMensaje(n1))
+                        Assert.Equal(0L, Valor("SELECT COUNT(*) FROM TPV WHERE id=@p0", codigos.Last()))
+                        Ui(Sub()
+                               F.alta_TPVs.descseccion.Text = desc
+                               F.alta_TPVs.guarsec.PerformClick()
+                           End Sub)
+                    End Sub)
         Next
-        Assert.Equal("2", Valor("SELECT n_local FROM TPV WHERE id=@p0", codigos(0)))
-        Assert.Equal(168L, Valor("SELECT COUNT(*) FROM T_TARIFAS_" & CInt(codigos(0)) & " WHERE tarifa='3' AND familia='9101' AND dto='5'"))
+        Assert.Equal(CInt(codigos(0)) + 1, CInt(codigos(1)))
+        Assert.Equal("2", Valor("SELECT n_local FROM TPV WHERE id=@p0", codigos(1)))
+        Assert.Equal(168L, Valor("SELECT COUNT(*) FROM T_TARIFAS_" & CInt(codigos(1)) & " WHERE tarifa='3' AND familia='9101' AND dto='5'"))
+        ' Change: a click on the second till's row picks it; MOD_TPV loads it by its timer.
+        Ui(Sub()
+               Dim fila = F.TPVs.DataGrid4.Rows.Cast(Of DataGridViewRow).First(Function(r) r.Cells(0).Value.ToString = codigos(1)).Index
+               GetType(DataGridView).GetMethod("OnCellClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(F.TPVs.DataGrid4, {New DataGridViewCellEventArgs(1, fila)})
+           End Sub)
+        Dialogo(Sub() F.TPVs.ToolStripMenuItem2.PerformClick(), Function() F.MOD_TPV.Visible AndAlso F.MOD_TPV.descripcion.Text = "PruebaTC Barra",
+                Sub()
+                    Assert.Equal(2, Ui(Function() F.MOD_TPV.local.SelectedIndex))
+                    Dim n3 = NMensajes()
+                    Ui(Sub()
+                           F.MOD_TPV.descripcion.Text = ""
+                           F.MOD_TPV.Button5.PerformClick()
+                       End Sub)
+                    Assert.True(HuboMensaje(n3))
+                    Ui(Sub()
+                           F.MOD_TPV.descripcion.Text = "PruebaTC Barra 2"
+                           F.MOD_TPV.local.SelectedIndex = 1
+                           F.MOD_TPV.eur_punt.Text = "20"
+                           F.MOD_TPV.Button5.PerformClick()
+                       End Sub)
+                End Sub)
+        Assert.Equal("PruebaTC Barra 2|1|20", Valor("SELECT CONCAT_WS('|', descripcion, n_local, euros_punto) FROM TPV WHERE id=@p0", codigos(1)))
         Dim enLista = Ui(Function() F.TPVs.DataGrid4.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells(1).Value.ToString).ToList())
         Assert.Contains("PruebaTC Terraza", enLista)
-    End Sub
-
-    <Fact>
-    Sub SelecTPV_guarda_la_tpv_de_este_puesto()
-        Locales()
-        Ejecutar("REPLACE INTO TPV (id, descripcion, n_local) VALUES (9801, 'PruebaTC Caja', '1')")
+        Assert.Contains("PruebaTC Barra 2", enLista)
+        ' Choose the till of this station: first without a store (refused), then the changed till.
         Dim antes = Ui(Function() {LANMETO.My.Settings.n_tpv, LANMETO.My.Settings.n_local})
         Try
             Menu("Seleccionar TPV de este puesto")
-            Dim n3 = NMensajes()
+            Dim n4 = NMensajes()
             Ui(Sub()
                    F.selecTPV.depsec.SelectedIndex = 0
                    F.selecTPV.Button1.PerformClick()
                End Sub)
-            Assert.True(HuboMensaje(n3))
+            Assert.True(HuboMensaje(n4))
             Ui(Sub() F.selecTPV.depsec.SelectedIndex = 1)
-            Dim i = Indice(Function() F.selecTPV.ComboBox1, "9801")
+            Dim i = Indice(Function() F.selecTPV.ComboBox1, codigos(1))
             Ui(Sub()
                    F.selecTPV.ComboBox1.SelectedIndex = i
                    F.selecTPV.Button1.PerformClick()
                End Sub)
-            Assert.Equal("9801", Ui(Function() F.Form1.ntpv.Text))
-            Assert.Equal("9801", Valor("SELECT VALOR FROM CONFIGURACION WHERE id='s_tp.dp'"))
+            Assert.Equal(codigos(1), Ui(Function() F.Form1.ntpv.Text))
+            Assert.Equal(codigos(1), Valor("SELECT VALOR FROM CONFIGURACION WHERE id='s_tp.dp'"))
             Assert.False(Ui(Function() F.selecTPV.Visible))
         Finally
             Ui(Sub()
