@@ -28,12 +28,9 @@ Public Class TillsCash
 
     ''' <summary>
     ''' Opens a modal dialog with a posted click, drives it with later steps and waits until
-    ''' ShowDialog has returned. Under Mono a dialog ended by Hide() (as the program's dialogs end)
-    ''' leaves the windows it disabled disabled, which Windows does not: they are enabled again here,
-    ''' as Windows does, so that their menus can be clicked once more.
+    ''' ShowDialog has returned and the program has enabled the windows behind it again.
     ''' </summary>
     Private Sub Dialogo(clic As Action, abierto As Func(Of Boolean), manejar As Action)
-        Dim activas = Ui(Function() Application.OpenForms.Cast(Of Form).Where(Function(f) f.Enabled).ToList())
         Dim cerrado = False
         ClicSinEsperar(Sub()
                            clic()
@@ -42,7 +39,7 @@ Public Class TillsCash
         EsperarA(abierto)
         manejar()
         EsperarA(Function() cerrado, "el diálogo no terminó")
-        Ui(Sub() activas.ForEach(Sub(f) f.Enabled = True))
+        Esperar(300)
     End Sub
 
     Private Function Indice(combo As Func(Of ComboBox), codigo As String) As Integer
