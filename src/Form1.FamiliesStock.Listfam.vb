@@ -47,6 +47,6 @@ Partial Public Class Form1
     Public Sub llenarFAMILIAS()
         Dim ventana As Object = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) f.Name = "FAMILIAS")
         If ventana Is Nothing Then Exit Sub
-        ventana.DataGrid4.DataSource = tabla_fs("SELECT id, codigo, descripcion, pagina, posicion FROM FAMILIAS ORDER BY id")
+        ventana.DataGrid4.DataSource = tabla_sql("SELECT id, codigo, descripcion, pagina, posicion FROM FAMILIAS ORDER BY id")
     End Sub
 End Class

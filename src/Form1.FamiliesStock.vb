@@ -6,29 +6,6 @@ Imports MySql.Data.MySqlClient
 ''' </summary>
 Partial Public Class Form1
 
-    ''' <summary>Runs a query with @p0, @p1 … parameters and returns its rows.</summary>
-    Private Function tabla_fs(ByVal sql As String, ByVal ParamArray valores() As Object) As DataTable
-        Dim tabla As New DataTable
-        Using con As New MySqlConnection(constr), cmd As New MySqlCommand(sql, con)
-            For i = 0 To valores.Length - 1
-                cmd.Parameters.AddWithValue("@p" & i, valores(i))
-            Next
-            Dim da As New MySqlDataAdapter(cmd)
-            da.Fill(tabla)
-        End Using
-        Return tabla
-    End Function
-
-    Private Sub ejecutar_fs(ByVal sql As String, ByVal ParamArray valores() As Object)
-        Using con As New MySqlConnection(constr), cmd As New MySqlCommand(sql, con)
-            For i = 0 To valores.Length - 1
-                cmd.Parameters.AddWithValue("@p" & i, valores(i))
-            Next
-            con.Open()
-            cmd.ExecuteNonQuery()
-        End Using
-    End Sub
-
     ''' <summary>The bytes of a picture file, or Nothing when there is no such file.</summary>
     Private Function bytes_fichero_fs(ByVal ruta As String) As Byte()
         If ruta Is Nothing OrElse ruta = "" OrElse Not IO.File.Exists(ruta) Then Return Nothing
@@ -58,17 +35,17 @@ Partial Public Class Form1
     ' ---- Subfamilies ----
 
     Public Sub Guardar_sub_familia(ByVal id As Integer, ByVal idfam As String, ByVal fichero As String)
-        ejecutar_fs("INSERT INTO SUBFAMILIAS (id, descripcion, id_familia, pagina, posicion, filename, imagen) VALUES (@p0,@p1,@p2,@p3,@p4,@p5,@p6)",
+        ejecutar_sql("INSERT INTO SUBFAMILIAS (id, descripcion, id_familia, pagina, posicion, filename, imagen) VALUES (@p0,@p1,@p2,@p3,@p4,@p5,@p6)",
                     id, altasubfamilia.desc.Text, idfam, altasubfamilia.pag.Text, altasubfamilia.pos.Text, fichero, bytes_fichero_fs(fichero))
     End Sub
 
     ''' <summary>Saves listsubfam's fields; the picture only changes when a new file was chosen (Label1).</summary>
     Public Sub Modificar_sub_familia(ByVal id As Integer, ByVal idfam As String, ByVal fichero As String)
-        ejecutar_fs("UPDATE SUBFAMILIAS SET descripcion=@p1, id_familia=@p2, pagina=@p3, posicion=@p4 WHERE id=@p0",
+        ejecutar_sql("UPDATE SUBFAMILIAS SET descripcion=@p1, id_familia=@p2, pagina=@p3, posicion=@p4 WHERE id=@p0",
                     id, listsubfam.desc.Text, idfam, listsubfam.pag.Text, listsubfam.pos.Text)
         Dim nueva = bytes_fichero_fs(listsubfam.Label1.Text)
         If nueva IsNot Nothing Then
-            ejecutar_fs("UPDATE SUBFAMILIAS SET filename=@p1, imagen=@p2 WHERE id=@p0", id, listsubfam.Label1.Text, nueva)
+            ejecutar_sql("UPDATE SUBFAMILIAS SET filename=@p1, imagen=@p2 WHERE id=@p0", id, listsubfam.Label1.Text, nueva)
         End If
     End Sub
 
@@ -79,7 +56,7 @@ Partial Public Class Form1
     Public Sub llenarSUBFAMILIAS(ByVal idfam As String)
         Dim ventana As Object = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) f.Name = "SUBFAMILIAS")
         If ventana Is Nothing Then Exit Sub
-        ventana.DataGrid4.DataSource = tabla_fs("SELECT id, descripcion, pagina, posicion FROM SUBFAMILIAS WHERE id_familia=@p0 ORDER BY id", idfam)
+        ventana.DataGrid4.DataSource = tabla_sql("SELECT id, descripcion, pagina, posicion FROM SUBFAMILIAS WHERE id_familia=@p0 ORDER BY id", idfam)
     End Sub
 
     ' ---- Stock ----
@@ -92,7 +69,7 @@ Partial Public Class Form1
     End Function
 
     Private Sub mostrar_stock_fs(ByVal condicion As String, ByVal valor As String)
-        cons_stock.DataGrid5.DataSource = tabla_fs("SELECT id AS ID, descripcion AS Descripcion, " & columna_stock_fs() & " AS Stock, STOCK_minimo AS Minimo FROM INGREDIENTES WHERE " & condicion & " ORDER BY descripcion", valor)
+        cons_stock.DataGrid5.DataSource = tabla_sql("SELECT id AS ID, descripcion AS Descripcion, " & columna_stock_fs() & " AS Stock, STOCK_minimo AS Minimo FROM INGREDIENTES WHERE " & condicion & " ORDER BY descripcion", valor)
     End Sub
 
     Public Sub showgridbus_compro_STOCK(ByVal que As String)
@@ -105,7 +82,7 @@ Partial Public Class Form1
 
     ''' <summary>Fills Con_STOCK_MR with the stock of the articles marked M.R.</summary>
     Public Sub showgrid_STOCK_MR()
-        Con_STOCK_MR.DataGrid5.DataSource = tabla_fs("SELECT a.ID, a.codigo AS Codigo, a.descripcion AS Descripcion, a.mr AS MR, i." & columna_stock_fs() & " AS Stock FROM ARTICULOS a LEFT JOIN INGREDIENTES i ON i.id=a.ID WHERE a.mr='1' ORDER BY a.descripcion")
+        Con_STOCK_MR.DataGrid5.DataSource = tabla_sql("SELECT a.ID, a.codigo AS Codigo, a.descripcion AS Descripcion, a.mr AS MR, i." & columna_stock_fs() & " AS Stock FROM ARTICULOS a LEFT JOIN INGREDIENTES i ON i.id=a.ID WHERE a.mr='1' ORDER BY a.descripcion")
     End Sub
 
     Private Function desde_fs(ByVal fecha As String) As String
@@ -119,19 +96,19 @@ Partial Public Class Form1
     Private Const incrementos_fs As String = "SELECT id_proveedor AS Proveedor, nombre_ingrediente AS Articulo, cantidad_incrementada_ingrediente AS Unidades, lote AS Lote, DATE_FORMAT(fecha,'%Y-%m-%d') AS Fecha, fecha_caducidad AS Caducidad, albaran AS Albaran FROM INCREMENTOS_DE_STOCK WHERE fecha BETWEEN @p0 AND @p1"
 
     Public Sub show_incrementos()
-        Incrementos_de_stock.DataGrid4.DataSource = tabla_fs(incrementos_fs & " ORDER BY fecha, ID",
+        Incrementos_de_stock.DataGrid4.DataSource = tabla_sql(incrementos_fs & " ORDER BY fecha, ID",
             desde_fs(Incrementos_de_stock.fechalistados1.Text), hasta_fs(Incrementos_de_stock.fechalistados2.Text))
     End Sub
 
     ''' <summary>The same list ordered by supplier; with "1" only veterinary articles.</summary>
     Public Sub show_incrementos_proveedor(ByVal solo_veterinaria As String)
-        Incrementos_de_stock.DataGrid4.DataSource = tabla_fs(incrementos_fs & If(solo_veterinaria = "1", " AND veterinaria='1'", "") & " ORDER BY id_proveedor, fecha, ID",
+        Incrementos_de_stock.DataGrid4.DataSource = tabla_sql(incrementos_fs & If(solo_veterinaria = "1", " AND veterinaria='1'", "") & " ORDER BY id_proveedor, fecha, ID",
             desde_fs(Incrementos_de_stock.fechalistados1.Text), hasta_fs(Incrementos_de_stock.fechalistados2.Text))
     End Sub
 
     ''' <summary>Cash movements between the two dates; a blank filter stands for all.</summary>
     Public Sub showgrid_MOVIMIENTOS(ByVal texto As String, ByVal id_local As String, ByVal id_tpv As String)
-        MOVIMIENTOS.DataGrid4.DataSource = tabla_fs("SELECT DATE_FORMAT(fecha,'%Y-%m-%d') AS Fecha, hora AS Hora, tipo_movimiento AS Tipo, descripcion AS Descripcion, importe AS Importe, local AS Local, TPV, sesion AS Sesion, saldo_caja AS Saldo FROM ANOTACIONES_DE_CAJA " &
+        MOVIMIENTOS.DataGrid4.DataSource = tabla_sql("SELECT DATE_FORMAT(fecha,'%Y-%m-%d') AS Fecha, hora AS Hora, tipo_movimiento AS Tipo, descripcion AS Descripcion, importe AS Importe, local AS Local, TPV, sesion AS Sesion, saldo_caja AS Saldo FROM ANOTACIONES_DE_CAJA " &
             "WHERE fecha BETWEEN @p0 AND @p1 AND (@p2='' OR descripcion LIKE CONCAT('%',@p2,'%')) AND (@p3='' OR local=@p3) AND (@p4='' OR TPV=@p4) AND (@p5='' OR tipo_movimiento=@p5) ORDER BY fecha, hora",
             desde_fs(MOVIMIENTOS.fechalistados1.Text), hasta_fs(MOVIMIENTOS.fechalistados2.Text), texto.Trim, id_local.Trim, id_tpv.Trim, MOVIMIENTOS.USUARIOSlistados.Text)
     End Sub
@@ -139,7 +116,7 @@ Partial Public Class Form1
     ' ---- Points catalogue ----
 
     Private Sub llenar_categorias_catalogo_fs()
-        Dim categorias = tabla_fs("SELECT ID, DESCRIPCION FROM CATEGORIAS_PUNTOS ORDER BY ID")
+        Dim categorias = tabla_sql("SELECT ID, DESCRIPCION FROM CATEGORIAS_PUNTOS ORDER BY ID")
         cat_catalogo.DataGrid2.DataSource = categorias
         cat_catalogo.coddepartamento.Text = siguiente_id_fs("CATEGORIAS_PUNTOS")
         ' The category is stored as the combo index: entry 0 is "none", entry n the category n.
@@ -153,12 +130,12 @@ Partial Public Class Form1
     End Sub
 
     Public Sub nuevACATEGORIA()
-        ejecutar_fs("INSERT INTO CATEGORIAS_PUNTOS (DESCRIPCION) VALUES (@p0)", cat_catalogo.nempresa.Text)
+        ejecutar_sql("INSERT INTO CATEGORIAS_PUNTOS (DESCRIPCION) VALUES (@p0)", cat_catalogo.nempresa.Text)
         llenar_categorias_catalogo_fs()
     End Sub
 
     Public Sub guardarCATEGORIA()
-        ejecutar_fs("UPDATE CATEGORIAS_PUNTOS SET DESCRIPCION=@p1 WHERE ID=@p0", cat_catalogo.coddepartamenton.Text, cat_catalogo.nempresan.Text)
+        ejecutar_sql("UPDATE CATEGORIAS_PUNTOS SET DESCRIPCION=@p1 WHERE ID=@p0", cat_catalogo.coddepartamenton.Text, cat_catalogo.nempresan.Text)
         llenar_categorias_catalogo_fs()
     End Sub
 
@@ -169,12 +146,12 @@ Partial Public Class Form1
     ''' <summary>The catalogue articles of the chosen category (all while none is chosen).</summary>
     Public Sub showgridART_PUNTOS()
         Dim categoria As Integer = art_catalogo.nempresa.SelectedIndex
-        art_catalogo.DataGrid3.DataSource = tabla_fs("SELECT ID, REFERENCIA, DESCRIPCION, COSTE_PUNTOS, CATEGORIA FROM ARTICULOS_PUNTOS WHERE (@p0<=0 OR CATEGORIA=@p0) ORDER BY ID", categoria)
+        art_catalogo.DataGrid3.DataSource = tabla_sql("SELECT ID, REFERENCIA, DESCRIPCION, COSTE_PUNTOS, CATEGORIA FROM ARTICULOS_PUNTOS WHERE (@p0<=0 OR CATEGORIA=@p0) ORDER BY ID", categoria)
     End Sub
 
     Public Sub nuevoART(ByVal id As String, ByVal fichero As String)
         With art_catalogo
-            ejecutar_fs("INSERT INTO ARTICULOS_PUNTOS (ID, CATEGORIA, COSTE_PUNTOS, DESCRIPCION, DESCRIPCION_EXTENDIDA, REFERENCIA, filename, imagen) VALUES (@p0,@p1,@p2,@p3,@p4,@p5,@p6,@p7)",
+            ejecutar_sql("INSERT INTO ARTICULOS_PUNTOS (ID, CATEGORIA, COSTE_PUNTOS, DESCRIPCION, DESCRIPCION_EXTENDIDA, REFERENCIA, filename, imagen) VALUES (@p0,@p1,@p2,@p3,@p4,@p5,@p6,@p7)",
                         id, .nempresa.SelectedIndex.ToString, .eur_punt.Text, .nestablecimiento.Text, .desc_Ext.Text, .REF_aRT.Text, fichero, bytes_fichero_fs(fichero))
         End With
     End Sub
@@ -182,18 +159,18 @@ Partial Public Class Form1
     ''' <summary>Saves the edited article; with "Si" the newly chosen picture too.</summary>
     Public Sub guardarARTICULOS(ByVal id As String, ByVal fichero As String, ByVal imagen_nueva As String)
         With art_catalogo
-            ejecutar_fs("UPDATE ARTICULOS_PUNTOS SET CATEGORIA=@p1, COSTE_PUNTOS=@p2, DESCRIPCION=@p3, DESCRIPCION_EXTENDIDA=@p4, REFERENCIA=@p5 WHERE ID=@p0",
+            ejecutar_sql("UPDATE ARTICULOS_PUNTOS SET CATEGORIA=@p1, COSTE_PUNTOS=@p2, DESCRIPCION=@p3, DESCRIPCION_EXTENDIDA=@p4, REFERENCIA=@p5 WHERE ID=@p0",
                         id, .nempresan.SelectedIndex.ToString, .euro_punton.Text, .nestablecimienton.Text, .desc_Extn.Text, .REF_aRTN.Text)
         End With
         If imagen_nueva = "Si" Then
-            ejecutar_fs("UPDATE ARTICULOS_PUNTOS SET filename=@p1, imagen=@p2 WHERE ID=@p0", id, fichero, bytes_fichero_fs(fichero))
+            ejecutar_sql("UPDATE ARTICULOS_PUNTOS SET filename=@p1, imagen=@p2 WHERE ID=@p0", id, fichero, bytes_fichero_fs(fichero))
         End If
     End Sub
 
     ' ---- Veterinary treatments ----
 
     Public Sub showgrid_veterinaria_list_art(ByVal id_articulo As String)
-        listart.DataGrid1.DataSource = tabla_fs("SELECT ID, carne_huevos, leche, especie, tratamiento FROM TRATAMIENTOS WHERE id_articulo=@p0 ORDER BY ID", id_articulo)
+        listart.DataGrid1.DataSource = tabla_sql("SELECT ID, carne_huevos, leche, especie, tratamiento FROM TRATAMIENTOS WHERE id_articulo=@p0 ORDER BY ID", id_articulo)
     End Sub
 
     ' ---- Menu ----
@@ -208,7 +185,7 @@ Partial Public Class Form1
         stock.DropDownItems.Add("Movimientos de caja", Nothing, Sub()
                                                                     MOVIMIENTOS.USUARIOSlistados.Items.Clear()
                                                                     MOVIMIENTOS.USUARIOSlistados.Items.Add("")
-                                                                    For Each fila As DataRow In tabla_fs("SELECT DISTINCT tipo_movimiento FROM ANOTACIONES_DE_CAJA ORDER BY 1").Rows
+                                                                    For Each fila As DataRow In tabla_sql("SELECT DISTINCT tipo_movimiento FROM ANOTACIONES_DE_CAJA ORDER BY 1").Rows
                                                                         MOVIMIENTOS.USUARIOSlistados.Items.Add(fila(0).ToString)
                                                                     Next
                                                                     MOVIMIENTOS.Show()

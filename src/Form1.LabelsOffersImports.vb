@@ -6,34 +6,12 @@ Imports MySql.Data.MySqlClient
 ''' </summary>
 Partial Public Class Form1
 
-    Private Function TablaDe(sql As String, ParamArray valores() As Object) As DataTable
-        Dim tabla As New DataTable
-        Using con As New MySqlConnection(constr), cmd As New MySqlCommand(sql, con)
-            For i As Integer = 0 To valores.Length - 1
-                cmd.Parameters.AddWithValue("@p" & i, valores(i))
-            Next
-            Dim da As New MySqlDataAdapter(cmd)
-            da.Fill(tabla)
-        End Using
-        Return tabla
-    End Function
-
-    Private Function EjecutarSql(sql As String, ParamArray valores() As Object) As Integer
-        Using con As New MySqlConnection(constr), cmd As New MySqlCommand(sql, con)
-            For i As Integer = 0 To valores.Length - 1
-                cmd.Parameters.AddWithValue("@p" & i, valores(i))
-            Next
-            con.Open()
-            Return cmd.ExecuteNonQuery()
-        End Using
-    End Function
-
     ''' <summary>Families in a combo: shows descripcion, value = family id (ARTICULOS.familia holds the id).</summary>
     Private Sub llenar_combo_familias(combo As ComboBox)
         combo.DataSource = Nothing
         combo.DisplayMember = "descripcion"
         combo.ValueMember = "id"
-        combo.DataSource = TablaDe("SELECT id, descripcion FROM FAMILIAS ORDER BY descripcion")
+        combo.DataSource = tabla_sql("SELECT id, descripcion FROM FAMILIAS ORDER BY descripcion")
         combo.SelectedIndex = -1
     End Sub
 
@@ -55,7 +33,7 @@ Partial Public Class Form1
     ''' <summary>Offers valid in the period fechalistados1..fechalistados2 of the labels window (all when empty).</summary>
     Public Sub showgrid_OFERTAS_eti()
         Dim e = etiquetas
-        con_seleccion(e.DataGrid4, TablaDe("SELECT id, id_Art AS id_art, art, precio_oferta_c AS Precio_oferta_C, fecha_desde, fecha_hasta FROM OFERTAS " &
+        con_seleccion(e.DataGrid4, tabla_sql("SELECT id, id_Art AS id_art, art, precio_oferta_c AS Precio_oferta_C, fecha_desde, fecha_hasta FROM OFERTAS " &
             "WHERE fecha_hasta >= @p0 AND fecha_desde <= @p1 ORDER BY id",
             If(e.fechalistados1.Text = "", "1900-01-01", e.fechalistados1.Text), If(e.fechalistados2.Text = "", "9999-12-31", e.fechalistados2.Text)))
     End Sub
@@ -66,29 +44,29 @@ Partial Public Class Form1
     Public Sub showgrid_art_fam_eti()
         Dim fam = etiquetas.ComboBox2.SelectedValue
         If fam Is Nothing OrElse TypeOf fam Is DataRowView Then Exit Sub
-        con_seleccion(etiquetas.DataGrid5, TablaDe(COLUMNAS_ART_ETI & "WHERE familia = @p0 ORDER BY descripcion", fam.ToString()))
+        con_seleccion(etiquetas.DataGrid5, tabla_sql(COLUMNAS_ART_ETI & "WHERE familia = @p0 ORDER BY descripcion", fam.ToString()))
     End Sub
 
     ''' <summary>Articles whose description, code or barcode contains the text typed in the labels window.</summary>
     Public Sub showgridbus_list_Art_eti(texto As String)
-        con_seleccion(etiquetas.DataGrid5, TablaDe(COLUMNAS_ART_ETI & "WHERE descripcion LIKE @p0 OR codigo LIKE @p0 OR codigo_de_barras LIKE @p0 ORDER BY descripcion", "%" & texto & "%"))
+        con_seleccion(etiquetas.DataGrid5, tabla_sql(COLUMNAS_ART_ETI & "WHERE descripcion LIKE @p0 OR codigo LIKE @p0 OR codigo_de_barras LIKE @p0 ORDER BY descripcion", "%" & texto & "%"))
     End Sub
 
     ''' <summary>Queues one label of the article id.</summary>
     Public Sub añadir_a_lista_impresion(id As String)
-        EjecutarSql("INSERT INTO COLA_IMPRESION (id_articulo) VALUES (@p0)", id)
+        ejecutar_sql("INSERT INTO COLA_IMPRESION (id_articulo) VALUES (@p0)", id)
         showgrid_cola_impre()
     End Sub
 
     ''' <summary>The label queue in DataGrid1 of the labels window; n_Eti shows how many labels it holds.</summary>
     Public Sub showgrid_cola_impre()
-        Dim tabla = TablaDe("SELECT c.id, c.id_articulo, a.descripcion, a.codigo_de_barras, a.pc1 FROM COLA_IMPRESION c LEFT JOIN ARTICULOS a ON a.ID = c.id_articulo ORDER BY c.id")
+        Dim tabla = tabla_sql("SELECT c.id, c.id_articulo, a.descripcion, a.codigo_de_barras, a.pc1 FROM COLA_IMPRESION c LEFT JOIN ARTICULOS a ON a.ID = c.id_articulo ORDER BY c.id")
         etiquetas.DataGrid1.DataSource = tabla
         etiquetas.n_Eti.Text = tabla.Rows.Count.ToString()
     End Sub
 
     Public Sub vaciar_COLA_IMPRESION()
-        EjecutarSql("DELETE FROM COLA_IMPRESION")
+        ejecutar_sql("DELETE FROM COLA_IMPRESION")
     End Sub
 
     '--------------------------------------------------------------- offers
@@ -101,7 +79,7 @@ Partial Public Class Form1
             .DataSource = Nothing
             .DisplayMember = "descripcion"
             .ValueMember = "ID"
-            .DataSource = TablaDe("SELECT ID, descripcion FROM ARTICULOS WHERE familia = @p0 ORDER BY descripcion", fam.ToString())
+            .DataSource = tabla_sql("SELECT ID, descripcion FROM ARTICULOS WHERE familia = @p0 ORDER BY descripcion", fam.ToString())
             .SelectedIndex = -1
         End With
     End Sub
@@ -110,7 +88,7 @@ Partial Public Class Form1
     Public Sub llenar_dar_art_oferta()
         Dim id = alta_Oferta.articulo.SelectedValue
         If id Is Nothing OrElse TypeOf id Is DataRowView Then Exit Sub
-        Dim tabla = TablaDe("SELECT descripcion, ps1, pc1, iva FROM ARTICULOS WHERE ID = @p0", id)
+        Dim tabla = tabla_sql("SELECT descripcion, ps1, pc1, iva FROM ARTICULOS WHERE ID = @p0", id)
         If tabla.Rows.Count = 0 Then Exit Sub
         Dim fila = tabla.Rows(0)
         With alta_Oferta
@@ -133,7 +111,7 @@ Partial Public Class Form1
                 MsgBox("Seleccione articulo y fechas de la oferta")
                 Exit Sub
             End If
-            EjecutarSql("INSERT INTO OFERTAS (art, id_Art, fecha_desde, fecha_hasta, precio_oferta, precio_oferta_c) VALUES (@p0, @p1, @p2, @p3, @p4, @p5)",
+            ejecutar_sql("INSERT INTO OFERTAS (art, id_Art, fecha_desde, fecha_hasta, precio_oferta, precio_oferta_c) VALUES (@p0, @p1, @p2, @p3, @p4, @p5)",
                         .nom_art.Text, id.ToString(), .fechalistados1.Text, .fechalistados2.Text, .pso1.Text, .pco1.Text)
         End With
     End Sub
@@ -141,7 +119,7 @@ Partial Public Class Form1
     ''' <summary>Offers in alta_Oferta.DataGrid4 (ID first): those valid in its date period, all when it is empty.</summary>
     Public Sub showgrid_OFERTAS()
         With alta_Oferta
-            .DataGrid4.DataSource = TablaDe("SELECT id AS ID, id_Art, art, fecha_desde, fecha_hasta, precio_oferta, precio_oferta_c FROM OFERTAS " &
+            .DataGrid4.DataSource = tabla_sql("SELECT id AS ID, id_Art, art, fecha_desde, fecha_hasta, precio_oferta, precio_oferta_c FROM OFERTAS " &
                 "WHERE fecha_hasta >= @p0 AND fecha_desde <= @p1 ORDER BY id",
                 If(.fechalistados1.Text = "", "1900-01-01", .fechalistados1.Text), If(.fechalistados2.Text = "", "9999-12-31", .fechalistados2.Text))
         End With
@@ -150,7 +128,7 @@ Partial Public Class Form1
     ''' <summary>Saves the dates and prices edited in mod_oferta over the offer id_o.</summary>
     Public Sub Modificar_OFerta()
         With mod_oferta
-            EjecutarSql("UPDATE OFERTAS SET fecha_desde = @p0, fecha_hasta = @p1, precio_oferta = @p2, precio_oferta_c = @p3 WHERE id = @p4",
+            ejecutar_sql("UPDATE OFERTAS SET fecha_desde = @p0, fecha_hasta = @p1, precio_oferta = @p2, precio_oferta_c = @p3 WHERE id = @p4",
                         .fechalistados1.Text, .fechalistados2.Text, .pso1.Text, .pco1.Text, .id_o.Text)
         End With
     End Sub
@@ -158,19 +136,19 @@ Partial Public Class Form1
     '--------------------------------------------------------------- amount promotions
 
     Public Sub showgridPROMO_AUT_IMPORTE()
-        promociones_Automaticas.DataGrid1.DataSource = TablaDe("SELECT ID, DESCRIPCION, IMPORTE_DESDE, IMPORTE_HASTA, IMPORTE_VALE, DIAS_VALIDO FROM PROMO_IMPORTE ORDER BY ID")
+        promociones_Automaticas.DataGrid1.DataSource = tabla_sql("SELECT ID, DESCRIPCION, IMPORTE_DESDE, IMPORTE_HASTA, IMPORTE_VALE, DIAS_VALIDO FROM PROMO_IMPORTE ORDER BY ID")
     End Sub
 
     Public Sub ALTA_PROMO()
         With promociones_Automaticas
-            EjecutarSql("INSERT INTO PROMO_IMPORTE (DESCRIPCION, DIAS_VALIDO, IMPORTE_DESDE, IMPORTE_HASTA, IMPORTE_VALE) VALUES (@p0, @p1, @p2, @p3, @p4)",
+            ejecutar_sql("INSERT INTO PROMO_IMPORTE (DESCRIPCION, DIAS_VALIDO, IMPORTE_DESDE, IMPORTE_HASTA, IMPORTE_VALE) VALUES (@p0, @p1, @p2, @p3, @p4)",
                         .DESC_VALE.Text, .DIAS_VALE.Text, .IMP_DSD.Text, .IMP_HST.Text, .IMP_VALE.Text)
         End With
     End Sub
 
     Public Sub ACTUALIZAR_PROMOCION()
         With promociones_Automaticas
-            EjecutarSql("UPDATE PROMO_IMPORTE SET DESCRIPCION = @p0, DIAS_VALIDO = @p1, IMPORTE_DESDE = @p2, IMPORTE_HASTA = @p3, IMPORTE_VALE = @p4 WHERE ID = @p5",
+            ejecutar_sql("UPDATE PROMO_IMPORTE SET DESCRIPCION = @p0, DIAS_VALIDO = @p1, IMPORTE_DESDE = @p2, IMPORTE_HASTA = @p3, IMPORTE_VALE = @p4 WHERE ID = @p5",
                         .DESC_VALE_M.Text, .DIAS_VALE_M.Text, .IMP_DSD_M.Text, .IMP_HST_M.Text, .IMP_VALE_M.Text, .ID_M.Text)
         End With
     End Sub
@@ -210,7 +188,7 @@ Partial Public Class Form1
     Public Sub llenardiseños()
         dise_tarj.disenos.Items.Clear()
         dise_tarj.disenos.Items.Add("Ninguno")
-        For Each fila As DataRow In TablaDe("SELECT NOMBRE FROM D_TAR ORDER BY ID").Rows
+        For Each fila As DataRow In tabla_sql("SELECT NOMBRE FROM D_TAR ORDER BY ID").Rows
             dise_tarj.disenos.Items.Add(fila("NOMBRE").ToString())
         Next
     End Sub
@@ -223,7 +201,7 @@ Partial Public Class Form1
             columnas.Add(CamposDiseño(i, 0))
         Next
         valores.AddRange(ValoresDiseño())
-        EjecutarSql("INSERT INTO D_TAR (" & String.Join(", ", columnas) & ") VALUES (" &
+        ejecutar_sql("INSERT INTO D_TAR (" & String.Join(", ", columnas) & ") VALUES (" &
                     String.Join(", ", Enumerable.Range(0, valores.Count).Select(Function(i) "@p" & i)) & ")", valores.ToArray())
     End Sub
 
@@ -235,7 +213,7 @@ Partial Public Class Form1
             sets.Add(CamposDiseño(i, 0) & " = @p" & i)
         Next
         valores.Add(id)
-        EjecutarSql("UPDATE D_TAR SET " & String.Join(", ", sets) & " WHERE ID = @p" & (valores.Count - 1), valores.ToArray())
+        ejecutar_sql("UPDATE D_TAR SET " & String.Join(", ", sets) & " WHERE ID = @p" & (valores.Count - 1), valores.ToArray())
     End Sub
 
     '--------------------------------------------------------------- imports from Excel
@@ -253,7 +231,7 @@ Partial Public Class Form1
     Public Sub llenarARTICULOS_nuevo()
         Dim ventana As Object = Ventana_abierta("ARTICULOS")
         If ventana Is Nothing Then Exit Sub
-        ventana.DataGrid4.DataSource = TablaDe("SELECT ID, descripcion, codigo, ps1, pc1, descripcion AS descripcion_2, ps_Compra, ref_compra, iva, familia, codigo_de_barras FROM ARTICULOS ORDER BY ID")
+        ventana.DataGrid4.DataSource = tabla_sql("SELECT ID, descripcion, codigo, ps1, pc1, descripcion AS descripcion_2, ps_Compra, ref_compra, iva, familia, codigo_de_barras FROM ARTICULOS ORDER BY ID")
     End Sub
 
     ''' <summary>
@@ -263,13 +241,13 @@ Partial Public Class Form1
     Public Sub llenarCLIENTES_nuevo()
         Dim ventana As Object = Ventana_abierta("CLIENTES")
         If ventana Is Nothing Then Exit Sub
-        ventana.DataGrid4.DataSource = TablaDe("SELECT id, n_tarjeta, nombre, apellidos, APELLIDOS_2, telefono, EMAIL, direccion, fechaalta, saldo, puntos, dni, activo FROM CLIENTES ORDER BY id")
+        ventana.DataGrid4.DataSource = tabla_sql("SELECT id, n_tarjeta, nombre, apellidos, APELLIDOS_2, telefono, EMAIL, direccion, fechaalta, saldo, puntos, dni, activo FROM CLIENTES ORDER BY id")
     End Sub
 
     ''' <summary>Customer types into the customer import's Tcli: a type's place in the list is what the import stores.</summary>
     Public Sub llenarTIPO_CLIENTE_importacion()
         Importar_desde_Excel.Tcli.Items.Clear()
-        For Each fila As DataRow In TablaDe("SELECT descripcion FROM TIPO_CLIENTE ORDER BY ID").Rows
+        For Each fila As DataRow In tabla_sql("SELECT descripcion FROM TIPO_CLIENTE ORDER BY ID").Rows
             Importar_desde_Excel.Tcli.Items.Add(fila("descripcion").ToString())
         Next
     End Sub

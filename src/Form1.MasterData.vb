@@ -8,30 +8,6 @@ Imports MySql.Data.MySqlClient
 ''' </summary>
 Partial Public Class Form1
 
-    ''' <summary>Rows of a query, for a grid's DataSource. Parameters are named @p0, @p1 …</summary>
-    Private Function tabla_maestra(ByVal sql As String, ByVal ParamArray valores() As Object) As DataTable
-        Dim tabla As New DataTable
-        Using con As New MySqlConnection(constr), cmd As New MySqlCommand(sql, con)
-            For i = 0 To valores.Length - 1
-                cmd.Parameters.AddWithValue("@p" & i, valores(i))
-            Next
-            Using da As New MySqlDataAdapter(cmd)
-                da.Fill(tabla)
-            End Using
-        End Using
-        Return tabla
-    End Function
-
-    Private Sub ejecutar_maestro(ByVal sql As String, ByVal ParamArray valores() As Object)
-        Using con As New MySqlConnection(constr), cmd As New MySqlCommand(sql, con)
-            For i = 0 To valores.Length - 1
-                cmd.Parameters.AddWithValue("@p" & i, valores(i))
-            Next
-            con.Open()
-            cmd.ExecuteNonQuery()
-        End Using
-    End Sub
-
     ''' <summary>Next code of a table: one more than its highest id, "1" when it is empty.</summary>
     Private Function siguiente_codigo(ByVal tabla As String) As String
         Using con As New MySqlConnection(constr), cmd As New MySqlCommand("SELECT IFNULL(MAX(id), 0) + 1 FROM " & tabla, con)
@@ -55,14 +31,14 @@ Partial Public Class Form1
 
     ''' <summary>Name of the country with that code, Nothing when there is none.</summary>
     Private Function nombre_pais(ByVal codigo As String) As String
-        Dim t = tabla_maestra("SELECT descripcion FROM PAISES WHERE id=@p0", codigo)
+        Dim t = tabla_sql("SELECT descripcion FROM PAISES WHERE id=@p0", codigo)
         If t.Rows.Count = 0 Then Return Nothing
         Return Convert.ToString(t.Rows(0)(0))
     End Function
 
     ''' <summary>Code (four digits) of the country with that name, Nothing when there is none.</summary>
     Private Function codigo_pais(ByVal nombre As String) As String
-        Dim t = tabla_maestra("SELECT id FROM PAISES WHERE descripcion=@p0 ORDER BY id", nombre)
+        Dim t = tabla_sql("SELECT id FROM PAISES WHERE descripcion=@p0 ORDER BY id", nombre)
         If t.Rows.Count = 0 Then Return Nothing
         Return cuatro_cifras(t.Rows(0)(0))
     End Function
@@ -75,7 +51,7 @@ Partial Public Class Form1
     Private Sub llenar_paises_combo(ByVal combo As ComboBox, ByVal seleccionar As Boolean)
         combo.Items.Clear()
         combo.Items.Add(texto_seleccione_pais())
-        For Each fila As DataRow In tabla_maestra("SELECT descripcion FROM PAISES ORDER BY id").Rows
+        For Each fila As DataRow In tabla_sql("SELECT descripcion FROM PAISES ORDER BY id").Rows
             combo.Items.Add(Convert.ToString(fila(0)))
         Next
         If seleccionar Then combo.SelectedIndex = 0
@@ -93,7 +69,7 @@ Partial Public Class Form1
     Public Sub busqu_pais_provi(ByVal codigo As String)
         Dim nombre = nombre_pais(codigo)
         If nombre IsNot Nothing Then poner_pais(PROVINCIAS.pais, nombre)
-        PROVINCIAS.DataGrid4.DataSource = tabla_maestra("SELECT id, descripcion FROM PROVINCIAS WHERE cod_pais=@p0 ORDER BY id", codigo)
+        PROVINCIAS.DataGrid4.DataSource = tabla_sql("SELECT id, descripcion FROM PROVINCIAS WHERE cod_pais=@p0 ORDER BY id", codigo)
     End Sub
 
     ''' <summary>PROVINCIAS: a country chosen by name puts its code in cod_pais, which lists its provinces.</summary>
@@ -136,7 +112,7 @@ Partial Public Class Form1
     ' ---- Countries ----
 
     Public Sub llenar_PAISES_PAISES()
-        PAISES.DataGrid4.DataSource = tabla_maestra("SELECT id, descripcion FROM PAISES ORDER BY id")
+        PAISES.DataGrid4.DataSource = tabla_sql("SELECT id, descripcion FROM PAISES ORDER BY id")
     End Sub
 
     Public Function ultpais() As String
@@ -147,7 +123,7 @@ Partial Public Class Form1
 
     ''' <summary>Fills the LOCALES list (its dialogs and the document windows call it before showing LOCALES).</summary>
     Public Sub showgrid2()
-        LOCALES.DataGrid4.DataSource = tabla_maestra("SELECT id, descripcion, REFERENCIA FROM LOCALES ORDER BY id")
+        LOCALES.DataGrid4.DataSource = tabla_sql("SELECT id, descripcion, REFERENCIA FROM LOCALES ORDER BY id")
     End Sub
 
     Public Function ultloc() As String
@@ -157,14 +133,14 @@ Partial Public Class Form1
     ''' <summary>Stores the shop entered in alta_LOCALES under the code it shows.</summary>
     Public Sub nuevodepartamento()
         With alta_LOCALES
-            ejecutar_maestro("INSERT INTO LOCALES (id, descripcion, PASSWORD, REFERENCIA) VALUES (@p0, @p1, @p2, @p3)", CInt(Val(.cod.Text)), .descdepartamento.Text, .pw.Text, .ref.Text)
+            ejecutar_sql("INSERT INTO LOCALES (id, descripcion, PASSWORD, REFERENCIA) VALUES (@p0, @p1, @p2, @p3)", CInt(Val(.cod.Text)), .descdepartamento.Text, .pw.Text, .ref.Text)
         End With
     End Sub
 
     ''' <summary>Stores the changes of modificar_local in the shop with that code.</summary>
     Public Sub guardardepartamento(ByVal codigo As String)
         With modificar_local
-            ejecutar_maestro("UPDATE LOCALES SET descripcion=@p0, PASSWORD=@p1, REFERENCIA=@p2 WHERE id=@p3", .local.Text, .pw.Text, .ref.Text, codigo)
+            ejecutar_sql("UPDATE LOCALES SET descripcion=@p0, PASSWORD=@p1, REFERENCIA=@p2 WHERE id=@p3", .local.Text, .pw.Text, .ref.Text, codigo)
         End With
     End Sub
 
@@ -175,7 +151,7 @@ Partial Public Class Form1
     ''' show DIVISAS as a picker; this fills only the DIVISAS window.
     ''' </summary>
     Public Sub llenar_DIVISAS_divisa_Cuadro()
-        DIVISAS.DataGrid4.DataSource = tabla_maestra("SELECT id, descripcion, simbolo FROM DIVISAS ORDER BY id")
+        DIVISAS.DataGrid4.DataSource = tabla_sql("SELECT id, descripcion, simbolo FROM DIVISAS ORDER BY id")
     End Sub
 
     Public Function ultdiv() As String
@@ -186,7 +162,7 @@ Partial Public Class Form1
 
     ''' <summary>Fills the FORMAS_DE_PAGO list; its selection reads the columns in this order.</summary>
     Public Sub llenar_formas_depago_FORMAS_DE_PAGO()
-        FORMAS_DE_PAGO.DataGrid4.DataSource = tabla_maestra("SELECT id, descripcion, tipo_de_aplazamiento, recibos_por_defecto, dias_aplazados, plazos, importe_Aplazado, pagado_al_vencimiento, pago_metalico FROM FORMAS_DE_PAGO ORDER BY id")
+        FORMAS_DE_PAGO.DataGrid4.DataSource = tabla_sql("SELECT id, descripcion, tipo_de_aplazamiento, recibos_por_defecto, dias_aplazados, plazos, importe_Aplazado, pagado_al_vencimiento, pago_metalico FROM FORMAS_DE_PAGO ORDER BY id")
     End Sub
 
     Public Function ultf_p() As String
@@ -196,7 +172,7 @@ Partial Public Class Form1
     ' ---- VAT types ----
 
     Public Sub llenar_ivas_ivas()
-        IVAs.DataGrid4.DataSource = tabla_maestra("SELECT ID, tipo FROM TIPOS_DE_IVA ORDER BY ID")
+        IVAs.DataGrid4.DataSource = tabla_sql("SELECT ID, tipo FROM TIPOS_DE_IVA ORDER BY ID")
     End Sub
 
     Public Function ultiva() As String
@@ -206,7 +182,7 @@ Partial Public Class Form1
     ' ---- Sizes ----
 
     Public Sub showgrid_TALLAS()
-        TALLAS.DataGrid4.DataSource = tabla_maestra("SELECT id, descripcion FROM TALLAS ORDER BY id")
+        TALLAS.DataGrid4.DataSource = tabla_sql("SELECT id, descripcion FROM TALLAS ORDER BY id")
     End Sub
 
     Public Function ulttal() As String
@@ -214,17 +190,17 @@ Partial Public Class Form1
     End Function
 
     Public Sub nuevatalla()
-        ejecutar_maestro("INSERT INTO TALLAS (id, descripcion) VALUES (@p0, @p1)", CInt(Val(nueva_talla.cod.Text)), nueva_talla.descdepartamento.Text)
+        ejecutar_sql("INSERT INTO TALLAS (id, descripcion) VALUES (@p0, @p1)", CInt(Val(nueva_talla.cod.Text)), nueva_talla.descdepartamento.Text)
     End Sub
 
     Public Sub guardartalla(ByVal codigo As String)
-        ejecutar_maestro("UPDATE TALLAS SET descripcion=@p0 WHERE id=@p1", modificar_talla.descdepartamento.Text, codigo)
+        ejecutar_sql("UPDATE TALLAS SET descripcion=@p0 WHERE id=@p1", modificar_talla.descdepartamento.Text, codigo)
     End Sub
 
     ' ---- Colours ----
 
     Public Sub showgrid_COLORES()
-        colores.DataGrid4.DataSource = tabla_maestra("SELECT id, descripcion FROM COLORES ORDER BY id")
+        colores.DataGrid4.DataSource = tabla_sql("SELECT id, descripcion FROM COLORES ORDER BY id")
     End Sub
 
     Public Function ultcol() As String
@@ -232,49 +208,49 @@ Partial Public Class Form1
     End Function
 
     Public Sub nuevocolor()
-        ejecutar_maestro("INSERT INTO COLORES (id, descripcion) VALUES (@p0, @p1)", CInt(Val(nuevo_color.cod.Text)), nuevo_color.descdepartamento.Text)
+        ejecutar_sql("INSERT INTO COLORES (id, descripcion) VALUES (@p0, @p1)", CInt(Val(nuevo_color.cod.Text)), nuevo_color.descdepartamento.Text)
     End Sub
 
     Public Sub guardarcolor(ByVal codigo As String)
-        ejecutar_maestro("UPDATE COLORES SET descripcion=@p0 WHERE id=@p1", modificar_Color.descdepartamento.Text, codigo)
+        ejecutar_sql("UPDATE COLORES SET descripcion=@p0 WHERE id=@p1", modificar_Color.descdepartamento.Text, codigo)
     End Sub
 
     ' ---- Groups ----
 
     ''' <summary>Lists the groups in GRUPOs and puts the next code in its "new" box.</summary>
     Private Sub showgrid_GRUPOS()
-        GRUPOs.DataGrid2.DataSource = tabla_maestra("SELECT id, descripcion FROM GRUPO ORDER BY id")
+        GRUPOs.DataGrid2.DataSource = tabla_sql("SELECT id, descripcion FROM GRUPO ORDER BY id")
         GRUPOs.coddepartamento.Text = siguiente_codigo("GRUPO")
     End Sub
 
     Public Sub nuevoGRUPO()
-        ejecutar_maestro("INSERT INTO GRUPO (id, descripcion) VALUES (@p0, @p1)", CInt(Val(GRUPOs.coddepartamento.Text)), GRUPOs.descdepartamento.Text)
+        ejecutar_sql("INSERT INTO GRUPO (id, descripcion) VALUES (@p0, @p1)", CInt(Val(GRUPOs.coddepartamento.Text)), GRUPOs.descdepartamento.Text)
         showgrid_GRUPOS()
     End Sub
 
     Public Sub guardarmod_GRUPO()
-        ejecutar_maestro("UPDATE GRUPO SET descripcion=@p0 WHERE id=@p1", GRUPOs.descdepartamenton.Text, GRUPOs.coddepartamenton.Text)
+        ejecutar_sql("UPDATE GRUPO SET descripcion=@p0 WHERE id=@p1", GRUPOs.descdepartamenton.Text, GRUPOs.coddepartamenton.Text)
         showgrid_GRUPOS()
     End Sub
 
     ' ---- Relation types ----
 
     Public Sub showgrid_relaciones()
-        Tipos_relaciones.DataGrid4.DataSource = tabla_maestra("SELECT id, descripcion FROM RELACIONES ORDER BY id")
+        Tipos_relaciones.DataGrid4.DataSource = tabla_sql("SELECT id, descripcion FROM RELACIONES ORDER BY id")
     End Sub
 
     Public Sub nuevA_RELACION()
-        ejecutar_maestro("INSERT INTO RELACIONES (descripcion) VALUES (@p0)", ALTA_RELACION.descdepartamento.Text)
+        ejecutar_sql("INSERT INTO RELACIONES (descripcion) VALUES (@p0)", ALTA_RELACION.descdepartamento.Text)
     End Sub
 
     Public Sub guardar_cambios_relacion(ByVal codigo As String)
-        ejecutar_maestro("UPDATE RELACIONES SET descripcion=@p0 WHERE id=@p1", modificar_relacion.local.Text, codigo)
+        ejecutar_sql("UPDATE RELACIONES SET descripcion=@p0 WHERE id=@p1", modificar_relacion.local.Text, codigo)
     End Sub
 
     ' ---- Customer types ----
 
     Public Sub llenartipocli()
-        tipcli.DataGrid3.DataSource = tabla_maestra("SELECT ID, codigo, descripcion, descuento FROM TIPO_CLIENTE ORDER BY ID")
+        tipcli.DataGrid3.DataSource = tabla_sql("SELECT ID, codigo, descripcion, descuento FROM TIPO_CLIENTE ORDER BY ID")
     End Sub
 
     Public Function ulttipcli() As String
@@ -283,12 +259,12 @@ Partial Public Class Form1
 
     ''' <summary>Stores the new customer type entered in tipcli under that code.</summary>
     Public Sub Guardar_TIPO_CLIENTE(ByVal id As Integer)
-        ejecutar_maestro("INSERT INTO TIPO_CLIENTE (ID, codigo, descripcion, descuento) VALUES (@p0, @p1, @p2, @p3)", id, tipcli.Ncod.Text, tipcli.desc.Text, tipcli.dto.Text)
+        ejecutar_sql("INSERT INTO TIPO_CLIENTE (ID, codigo, descripcion, descuento) VALUES (@p0, @p1, @p2, @p3)", id, tipcli.Ncod.Text, tipcli.desc.Text, tipcli.dto.Text)
     End Sub
 
     ''' <summary>Stores the changes of the customer type chosen in tipcli's list.</summary>
     Public Sub modificartipocli()
-        ejecutar_maestro("UPDATE TIPO_CLIENTE SET codigo=@p0, descripcion=@p1, descuento=@p2 WHERE ID=@p3", tipcli.modcod.Text, tipcli.moddesc.Text, tipcli.moddescu.Text, tipcli.elcod.Text)
+        ejecutar_sql("UPDATE TIPO_CLIENTE SET codigo=@p0, descripcion=@p1, descuento=@p2 WHERE ID=@p3", tipcli.modcod.Text, tipcli.moddesc.Text, tipcli.moddescu.Text, tipcli.elcod.Text)
     End Sub
 
     ''' <summary>

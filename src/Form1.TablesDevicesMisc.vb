@@ -6,29 +6,6 @@ Imports MySql.Data.MySqlClient
 ''' </summary>
 Partial Public Class Form1
 
-    ''' <summary>Runs a query (parameters @p0, @p1 …) into a table.</summary>
-    Private Function tabla_mesas(sql As String, ParamArray p() As Object) As DataTable
-        Dim tabla As New DataTable
-        Using con As New MySqlConnection(constr), cmd As New MySqlCommand(sql, con)
-            For i = 0 To p.Length - 1
-                cmd.Parameters.AddWithValue("@p" & i, p(i))
-            Next
-            Dim da As New MySqlDataAdapter(cmd)
-            da.Fill(tabla)
-        End Using
-        Return tabla
-    End Function
-
-    Private Function orden_mesas(sql As String, ParamArray p() As Object) As Integer
-        Using con As New MySqlConnection(constr), cmd As New MySqlCommand(sql, con)
-            For i = 0 To p.Length - 1
-                cmd.Parameters.AddWithValue("@p" & i, p(i))
-            Next
-            con.Open()
-            Return cmd.ExecuteNonQuery()
-        End Using
-    End Function
-
     ''' <summary>
     ''' Fills a list with the dining rooms in number order after a first entry, so that a room's
     ''' position in the list is its number.
@@ -36,7 +13,7 @@ Partial Public Class Form1
     Private Sub llenar_lista_comedores(lista As ComboBox, primero As String)
         lista.Items.Clear()
         lista.Items.Add(primero)
-        For Each fila As DataRow In tabla_mesas("SELECT descripcion FROM COMEDORES ORDER BY id").Rows
+        For Each fila As DataRow In tabla_sql("SELECT descripcion FROM COMEDORES ORDER BY id").Rows
             lista.Items.Add(fila("descripcion").ToString)
         Next
         lista.SelectedIndex = 0
@@ -45,16 +22,16 @@ Partial Public Class Form1
     ' ---- Dining rooms (configMESAS) ----
 
     Private Sub showgridCOMEDORES()
-        configMESAS.DataGrid2.DataSource = tabla_mesas("SELECT id AS ID, descripcion AS Descripcion FROM COMEDORES ORDER BY id")
+        configMESAS.DataGrid2.DataSource = tabla_sql("SELECT id AS ID, descripcion AS Descripcion FROM COMEDORES ORDER BY id")
     End Sub
 
     Public Sub nuevocomedor()
-        orden_mesas("INSERT INTO COMEDORES (descripcion) VALUES (@p0)", configMESAS.descdepartamento.Text)
+        ejecutar_sql("INSERT INTO COMEDORES (descripcion) VALUES (@p0)", configMESAS.descdepartamento.Text)
         showgridCOMEDORES()
     End Sub
 
     Public Sub guardarcomedor()
-        orden_mesas("UPDATE COMEDORES SET descripcion=@p0 WHERE id=@p1", configMESAS.descdepartamenton.Text, Val(configMESAS.coddepartamenton.Text))
+        ejecutar_sql("UPDATE COMEDORES SET descripcion=@p0 WHERE id=@p1", configMESAS.descdepartamenton.Text, Val(configMESAS.coddepartamenton.Text))
         showgridCOMEDORES()
     End Sub
 
@@ -64,22 +41,22 @@ Partial Public Class Form1
     Public Sub showgridMESAS()
         Dim sql = "SELECT m.id AS ID, c.descripcion AS Comedor, m.n_mesa AS Mesa, m.n_comensales AS Comensales, m.descripcion AS Descripcion FROM MESAS m LEFT JOIN COMEDORES c ON c.id = m.N_comedor"
         If MESAS.depsec.SelectedIndex > 0 Then sql &= " WHERE m.N_comedor = @p0"
-        MESAS.DataGrid3.DataSource = tabla_mesas(sql & " ORDER BY m.id", MESAS.depsec.SelectedIndex.ToString)
+        MESAS.DataGrid3.DataSource = tabla_sql(sql & " ORDER BY m.id", MESAS.depsec.SelectedIndex.ToString)
     End Sub
 
     Public Sub nuevamesa()
-        orden_mesas("INSERT INTO MESAS (N_comedor, n_mesa, n_comensales, descripcion) VALUES (@p0, @p1, @p2, @p3)",
+        ejecutar_sql("INSERT INTO MESAS (N_comedor, n_mesa, n_comensales, descripcion) VALUES (@p0, @p1, @p2, @p3)",
                     MESAS.depsec.SelectedIndex.ToString, MESAS.n_mesa.Text, MESAS.comensales.Text, MESAS.descseccion.Text)
     End Sub
 
     Public Sub guardarMESAS()
-        orden_mesas("UPDATE MESAS SET N_comedor=@p0, n_mesa=@p1, n_comensales=@p2, descripcion=@p3 WHERE id=@p4",
+        ejecutar_sql("UPDATE MESAS SET N_comedor=@p0, n_mesa=@p1, n_comensales=@p2, descripcion=@p3 WHERE id=@p4",
                     MESAS.depsecn.SelectedIndex.ToString, MESAS.n_mesan.Text, MESAS.comensalesn.Text, MESAS.descseccionn.Text, Val(MESAS.codseccionn.Text))
     End Sub
 
     ''' <summary>The code the next new table will get.</summary>
     Public Function ultmesa() As String
-        Return tabla_mesas("SELECT IFNULL(MAX(id), 0) + 1 FROM MESAS").Rows(0)(0).ToString
+        Return tabla_sql("SELECT IFNULL(MAX(id), 0) + 1 FROM MESAS").Rows(0)(0).ToString
     End Function
 
     ' ---- Bookings (RESERVAS) ----
@@ -91,7 +68,7 @@ Partial Public Class Form1
             mesa.Text = "Seleccionar Comedor primero."
             Exit Sub
         End If
-        For Each fila As DataRow In tabla_mesas("SELECT n_mesa FROM MESAS WHERE N_comedor = @p0 ORDER BY id", comedor.SelectedIndex.ToString).Rows
+        For Each fila As DataRow In tabla_sql("SELECT n_mesa FROM MESAS WHERE N_comedor = @p0 ORDER BY id", comedor.SelectedIndex.ToString).Rows
             mesa.Items.Add(fila("n_mesa").ToString)
         Next
         mesa.Text = ""
@@ -115,7 +92,7 @@ Partial Public Class Form1
             RESERVAS.occ = True
             Exit Sub
         End If
-        Dim n = CLng(tabla_mesas("SELECT COUNT(*) FROM RESERVAS WHERE comedor = @p0 AND mesa = @p1 AND fecha = @p2 AND id <> @p3",
+        Dim n = CLng(tabla_sql("SELECT COUNT(*) FROM RESERVAS WHERE comedor = @p0 AND mesa = @p1 AND fecha = @p2 AND id <> @p3",
                                  comedor.SelectedIndex.ToString, mesa.Text, fecha, Val(excepto)).Rows(0)(0))
         RESERVAS.occ = n > 0
         RESERVAS.Label14.Text = If(RESERVAS.occ, "Mesa ocupada", "Disponible")
@@ -131,14 +108,14 @@ Partial Public Class Form1
 
     Public Sub Guardar_reserva()
         With RESERVAS
-            orden_mesas("INSERT INTO RESERVAS (local, cod_cliente, nombre_cliente, apellidos_cliente, telefono_cliente, comedor, mesa, comensales, fecha, hora, comentarios) VALUES (@p0, @p1, @p2, @p3, @p4, @p5, @p6, @p7, @p8, @p9, @p10)",
+            ejecutar_sql("INSERT INTO RESERVAS (local, cod_cliente, nombre_cliente, apellidos_cliente, telefono_cliente, comedor, mesa, comensales, fecha, hora, comentarios) VALUES (@p0, @p1, @p2, @p3, @p4, @p5, @p6, @p7, @p8, @p9, @p10)",
                         Nlocal.Text, .cod.Text, .nombre.Text, .apellidos.Text, .telefono.Text, .ComboBox2.SelectedIndex.ToString, .ComboBox3.Text, .comensales.Text, .fechareservas.Text, .hora.Text, .comentarios.Text)
         End With
     End Sub
 
     Public Sub MODIFICAR_reserva()
         With RESERVAS
-            orden_mesas("UPDATE RESERVAS SET cod_cliente=@p0, nombre_cliente=@p1, apellidos_cliente=@p2, telefono_cliente=@p3, comedor=@p4, mesa=@p5, comensales=@p6, fecha=@p7, hora=@p8, comentarios=@p9 WHERE id=@p10",
+            ejecutar_sql("UPDATE RESERVAS SET cod_cliente=@p0, nombre_cliente=@p1, apellidos_cliente=@p2, telefono_cliente=@p3, comedor=@p4, mesa=@p5, comensales=@p6, fecha=@p7, hora=@p8, comentarios=@p9 WHERE id=@p10",
                         .cod2.Text, .nombre2.Text, .apellidos2.Text, .telefono2.Text, .comedor2.SelectedIndex.ToString, .mesa2.Text, .comensales2.Text, .fechareserva2.Text, .hora2.Text, .comentarios2.Text, Val(.Label30.Text))
         End With
     End Sub
@@ -147,30 +124,30 @@ Partial Public Class Form1
 
     ''' <summary>The bookings of the day in fechalistados1 for the dining room chosen in ComboBox1.</summary>
     Public Sub showgridRESERVAS()
-        RESERVAS.datagrid2.DataSource = tabla_mesas(sql_reservas & " AND r.comedor = @p1 ORDER BY r.hora, r.id", RESERVAS.fechalistados1.Text, RESERVAS.ComboBox1.SelectedIndex.ToString)
+        RESERVAS.datagrid2.DataSource = tabla_sql(sql_reservas & " AND r.comedor = @p1 ORDER BY r.hora, r.id", RESERVAS.fechalistados1.Text, RESERVAS.ComboBox1.SelectedIndex.ToString)
     End Sub
 
     ''' <summary>The bookings of the day in fechalistados1 in every dining room.</summary>
     Public Sub showgridRESERVAS_todos()
-        RESERVAS.datagrid2.DataSource = tabla_mesas(sql_reservas & " ORDER BY r.hora, r.id", RESERVAS.fechalistados1.Text)
+        RESERVAS.datagrid2.DataSource = tabla_sql(sql_reservas & " ORDER BY r.hora, r.id", RESERVAS.fechalistados1.Text)
     End Sub
 
     ''' <summary>Customers whose name or surname holds the text, in the bookings' customer grids.</summary>
     Public Sub showgridbus(texto As String)
-        Dim t = tabla_mesas("SELECT id AS ID, nombre AS Nombre, apellidos AS Apellidos, telefono AS Telefono FROM CLIENTES WHERE nombre LIKE @p0 OR apellidos LIKE @p0 ORDER BY id", "%" & texto & "%")
+        Dim t = tabla_sql("SELECT id AS ID, nombre AS Nombre, apellidos AS Apellidos, telefono AS Telefono FROM CLIENTES WHERE nombre LIKE @p0 OR apellidos LIKE @p0 ORDER BY id", "%" & texto & "%")
         RESERVAS.DataGrid1.DataSource = t
         RESERVAS.DataGridView1.DataSource = t
     End Sub
 
     Public Sub showgridbusid(texto As String)
-        RESERVAS.DataGrid1.DataSource = tabla_mesas("SELECT id AS ID, nombre AS Nombre, apellidos AS Apellidos, telefono AS Telefono FROM CLIENTES WHERE id = @p0", Val(texto))
+        RESERVAS.DataGrid1.DataSource = tabla_sql("SELECT id AS ID, nombre AS Nombre, apellidos AS Apellidos, telefono AS Telefono FROM CLIENTES WHERE id = @p0", Val(texto))
     End Sub
 
     ' ---- Attendance list ----
 
     ''' <summary>The customers' visits between the two dates of Listado_asistencia.</summary>
     Public Sub showgridass()
-        Listado_asistencia.DataGrid4.DataSource = tabla_mesas("SELECT a.id_cliente AS Codigo, TRIM(CONCAT(IFNULL(c.nombre, ''), ' ', IFNULL(c.apellidos, ''))) AS Cliente, DATE_FORMAT(a.fecha, '%Y-%m-%d') AS Fecha, a.hora AS Hora FROM ASISTENCIAS a LEFT JOIN CLIENTES c ON c.id = a.id_cliente WHERE a.fecha BETWEEN @p0 AND @p1 ORDER BY a.fecha, a.hora",
+        Listado_asistencia.DataGrid4.DataSource = tabla_sql("SELECT a.id_cliente AS Codigo, TRIM(CONCAT(IFNULL(c.nombre, ''), ' ', IFNULL(c.apellidos, ''))) AS Cliente, DATE_FORMAT(a.fecha, '%Y-%m-%d') AS Fecha, a.hora AS Hora FROM ASISTENCIAS a LEFT JOIN CLIENTES c ON c.id = a.id_cliente WHERE a.fecha BETWEEN @p0 AND @p1 ORDER BY a.fecha, a.hora",
             If(Listado_asistencia.fechalistados1.Text = "", "1900-01-01", Listado_asistencia.fechalistados1.Text),
             If(Listado_asistencia.fechalistados2.Text = "", "9999-12-31", Listado_asistencia.fechalistados2.Text))
     End Sub

@@ -10,28 +10,6 @@ Partial Public Class Form1
     Public ID_Usuario As String = ""
     Public N_usuario As String = ""
 
-    Private Function tabla_sql(ByVal sql As String, ParamArray valores() As Object) As DataTable
-        Dim tabla As New DataTable
-        Using con As New MySqlConnection(constr), cmd As New MySqlCommand(sql, con)
-            For i = 0 To valores.Length - 1
-                cmd.Parameters.AddWithValue("@p" & i, valores(i))
-            Next
-            Dim da As New MySqlDataAdapter(cmd)
-            da.Fill(tabla)
-        End Using
-        Return tabla
-    End Function
-
-    Private Sub ejecutar_sql(ByVal sql As String, ParamArray valores() As Object)
-        Using con As New MySqlConnection(constr), cmd As New MySqlCommand(sql, con)
-            For i = 0 To valores.Length - 1
-                cmd.Parameters.AddWithValue("@p" & i, valores(i))
-            Next
-            con.Open()
-            cmd.ExecuteNonQuery()
-        End Using
-    End Sub
-
     ''' <summary>The text before the first space of a list entry ("3 - Barra" gives "3").</summary>
     Private Function codigo_de(ByVal entrada As Object) As String
         Dim t As String = If(entrada, "").ToString

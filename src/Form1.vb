@@ -71,6 +71,31 @@ Public Class Form1
         Next
     End Sub
 
+    ''' <summary>Rows of a query, for a grid or a list. Parameters are named @p0, @p1 …</summary>
+    Private Function tabla_sql(ByVal sql As String, ByVal ParamArray valores() As Object) As DataTable
+        Dim tabla As New DataTable
+        Using con As New MySqlConnection(constr), cmd As New MySqlCommand(sql, con)
+            For i = 0 To valores.Length - 1
+                cmd.Parameters.AddWithValue("@p" & i, valores(i))
+            Next
+            Using da As New MySqlDataAdapter(cmd)
+                da.Fill(tabla)
+            End Using
+        End Using
+        Return tabla
+    End Function
+
+    ''' <summary>Runs a statement (parameters @p0, @p1 …) and gives the number of rows it changed.</summary>
+    Private Function ejecutar_sql(ByVal sql As String, ByVal ParamArray valores() As Object) As Integer
+        Using con As New MySqlConnection(constr), cmd As New MySqlCommand(sql, con)
+            For i = 0 To valores.Length - 1
+                cmd.Parameters.AddWithValue("@p" & i, valores(i))
+            Next
+            con.Open()
+            Return cmd.ExecuteNonQuery()
+        End Using
+    End Function
+
     Private Sub cargar_datos_inicio()
         Using con As New MySqlConnection(constr)
             con.Open()
