@@ -74,28 +74,12 @@ Public Class MasterData
 
     ''' <summary>Runs a step that asks Yes/No and answers Yes (the other message boxes close as usual).</summary>
     Private Shared Sub ConfirmandoSi(paso As Action)
-        Dim responder = Sub()
-                            For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
-                                If f.GetType().Name.Contains("MessageBox") Then
-                                    For Each b In f.Controls.OfType(Of Button)()
-                                        If {"Yes", "Sí", "Si"}.Contains(b.Text.Replace("&", "")) Then Clic(b) : Exit For
-                                    Next
-                                End If
-                            Next
-                        End Sub
-        Ui(Sub()
-               Dim reloj As New Windows.Forms.Timer With {.Interval = 1}
-               Dim alReposo As EventHandler = Sub() responder()
-               AddHandler reloj.Tick, Sub() responder()
-               AddHandler Application.Idle, alReposo
-               reloj.Start()
-               Try
-                   paso()
-               Finally
-                   reloj.Stop()
-                   RemoveHandler Application.Idle, alReposo
-               End Try
-           End Sub)
+        ContestarSi = True
+        Try
+            Ui(paso)
+        Finally
+            ContestarSi = False
+        End Try
     End Sub
 
     ''' <summary>Texts of the self-closing notices (Form1.Msg_temp) now open.</summary>

@@ -10,6 +10,8 @@ Public Module Programa
     Private contexto As WindowsFormsSynchronizationContext
     Private ReadOnly listo As New ManualResetEvent(False)
     Public ReadOnly Mensajes As New List(Of String)
+    ''' <summary>While True, a box with a Yes button is answered Yes instead of being closed.</summary>
+    Public ContestarSi As Boolean
 
     ''' <summary>The program's forms (default instances of the UI thread): use inside Ui.</summary>
     Friend ReadOnly Property F As LANMETO.My.MyProject.MyForms
@@ -49,7 +51,12 @@ Public Module Programa
                     Dim texto = f.GetType().GetFields(Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Where(Function(c) c.FieldType Is GetType(String)).Select(Function(c) CStr(c.GetValue(f)))
                     Mensajes.Add(String.Join(" ", f.Controls.Cast(Of Control).Select(Function(c) c.Text)) & " " & f.Text & " " & String.Join(" ", texto))
                 End SyncLock
-                f.Close()
+                Dim si = f.Controls.OfType(Of Button)().FirstOrDefault(Function(b) {"Yes", "Sí", "Si"}.Contains(b.Text.Replace("&", "")))
+                If ContestarSi AndAlso si IsNot Nothing Then
+                    GetType(Button).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(si, {EventArgs.Empty})
+                Else
+                    f.Close()
+                End If
             End If
         Next
     End Sub
