@@ -1,8 +1,8 @@
 Imports MySql.Data.MySqlClient
 
 ''' <summary>
-''' Form1 members of listfam (family change), which joins the build with the VAT rates window IVAs
-''' that listfam opens.
+''' Form1 members of the families windows: FAMILIAS' list and export, and the VAT and group lists of
+''' altafamilia (add) and listfam (change).
 ''' </summary>
 Partial Public Class Form1
 
@@ -41,12 +41,53 @@ Partial Public Class Form1
     End Sub
 
     ''' <summary>
-    ''' Refills the families list of the FAMILIAS window when it is open (that window is reached by
-    ''' name, as it belongs to another part).
+    ''' Refills the families list of the FAMILIAS window: 0 id (FAMILIAS picks it with Str, so it
+    ''' must be a number) and 1 description, as FAMILIAS reads its cells.
     ''' </summary>
     Public Sub llenarFAMILIAS()
-        Dim ventana As Object = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) f.Name = "FAMILIAS")
-        If ventana Is Nothing Then Exit Sub
-        ventana.DataGrid4.DataSource = tabla_sql("SELECT id, codigo, descripcion, pagina, posicion FROM FAMILIAS ORDER BY id")
+        FAMILIAS.DataGrid4.DataSource = tabla_sql("SELECT id, descripcion, codigo, pagina, posicion FROM FAMILIAS ORDER BY id")
+    End Sub
+
+    ''' <summary>Every column of the families (but the picture) in FAMILIAS' list, for the export.</summary>
+    Public Sub llenarFAMILIAS_TOTAL_nuevo()
+        FAMILIAS.DataGrid4.DataSource = tabla_sql("SELECT id, descripcion, codigo, iva, GRUPO, pagina, posicion, cobro_unico, precio_c_iva, precio_s_iva, usa_sub_fam, mostrar_en_carta_virtual, Cod_Barr_especial, filename FROM FAMILIAS ORDER BY id")
+    End Sub
+
+    Public Sub Exportar_esp_FAMILIAS(ByVal grid As DataGridView)
+        Exportar(grid)
+    End Sub
+
+    ''' <summary>Position in the VAT lists (the default VAT setting) that FAMILIAS and ARTICULOS preselect.</summary>
+    Friend ReadOnly index_iva_d As New TextBox With {.Text = My.Settings.iva_defecto}
+
+    ''' <summary>
+    ''' Fills the VAT lists of the family and article windows with the rates of TIPOS_DE_IVA by ID:
+    ''' a list position is the ID less one, as IVAs gives it and the windows store it.
+    ''' </summary>
+    Public Sub llenar_ivas_ventanas()
+        index_iva_d.Text = My.Settings.iva_defecto
+        Dim tipos = tabla_sql("SELECT tipo FROM TIPOS_DE_IVA ORDER BY ID")
+        For Each combo In {altafamilia.iva, listfam.iva, listart.iva}
+            combo.Items.Clear()
+            For Each fila As DataRow In tipos.Rows
+                combo.Items.Add(fila("tipo").ToString)
+            Next
+        Next
+    End Sub
+
+    ''' <summary>The product groups as "id description": the windows keep the text before the space.</summary>
+    Private Sub llenar_grupos_fs(ByVal combo As ComboBox)
+        combo.Items.Clear()
+        For Each fila As DataRow In tabla_sql("SELECT id, descripcion FROM GRUPO ORDER BY id").Rows
+            combo.Items.Add(fila("id").ToString & " " & fila("descripcion").ToString)
+        Next
+    End Sub
+
+    Public Sub llenarGRUPOs()
+        llenar_grupos_fs(altafamilia.grupo)
+    End Sub
+
+    Public Sub llenarGRUPOs_list_fam()
+        llenar_grupos_fs(listfam.grupo)
     End Sub
 End Class

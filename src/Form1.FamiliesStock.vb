@@ -49,14 +49,37 @@ Partial Public Class Form1
         End If
     End Sub
 
+    Public Function ultsubfam() As String
+        Return siguiente_id_fs("SUBFAMILIAS")
+    End Function
+
     ''' <summary>
-    ''' Refills the subfamily list of a family in the SUBFAMILIAS window when it is open (that
-    ''' window is reached by name, as it belongs to another part).
+    ''' The families as "id description" after a first entry that stands for none chosen: the
+    ''' subfamily windows treat position 0 as no family and keep the text before the space.
     ''' </summary>
+    Private Sub llenar_familias_sub_fs(ByVal combo As ComboBox)
+        combo.Items.Clear()
+        combo.Items.Add("Seleccione familia")
+        For Each fila As DataRow In tabla_sql("SELECT id, descripcion FROM FAMILIAS ORDER BY id").Rows
+            combo.Items.Add(fila("id").ToString & " " & fila("descripcion").ToString)
+        Next
+    End Sub
+
+    ''' <summary>The add window starts on "none chosen", which its save refuses.</summary>
+    Public Sub llenarfamalt_sub_nuev()
+        llenar_familias_sub_fs(altasubfamilia.fam1)
+        altasubfamilia.fam1.SelectedIndex = 0
+    End Sub
+
+    ''' <summary>The change window shows the stored family as its text (listsubfam loads it).</summary>
+
+    Public Sub llenarfamlist_sub_nuev()
+        llenar_familias_sub_fs(listsubfam.fam1)
+    End Sub
+
+    ''' <summary>Refills the subfamily list of a family in the SUBFAMILIAS window (0 id, 1 description).</summary>
     Public Sub llenarSUBFAMILIAS(ByVal idfam As String)
-        Dim ventana As Object = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) f.Name = "SUBFAMILIAS")
-        If ventana Is Nothing Then Exit Sub
-        ventana.DataGrid4.DataSource = tabla_sql("SELECT id, descripcion, pagina, posicion FROM SUBFAMILIAS WHERE id_familia=@p0 ORDER BY id", idfam)
+        SUBFAMILIAS.DataGrid4.DataSource = tabla_sql("SELECT id, descripcion, pagina, posicion FROM SUBFAMILIAS WHERE id_familia=@p0 ORDER BY id", idfam)
     End Sub
 
     ' ---- Stock ----
@@ -191,6 +214,15 @@ Partial Public Class Form1
                                                                     MOVIMIENTOS.Show()
                                                                 End Sub)
         stock.DropDownItems.Add("Adaptación de precios al tipo de IVA", Nothing, Sub() Adaptacion_IVA.Show())
+        stock.DropDownItems.Insert(0, New ToolStripMenuItem("Familias", Nothing, Sub()
+                                                                        llenarFAMILIAS()
+                                                                        FAMILIAS.Show()
+                                                                    End Sub))
+        stock.DropDownItems.Insert(1, New ToolStripMenuItem("Subfamilias", Nothing, Sub()
+                                                                           llenar_familias_sub_fs(SUBFAMILIAS.fam1)
+                                                                           SUBFAMILIAS.fam1.SelectedIndex = 0
+                                                                           SUBFAMILIAS.Show()
+                                                                       End Sub))
         Dim catalogo As New ToolStripMenuItem("Catálogo de puntos")
         catalogo.DropDownItems.Add("Categorías", Nothing, Sub()
                                                               llenar_categorias_catalogo_fs()
