@@ -61,14 +61,24 @@ Public Class Form1
 
     ''' <summary>
     ''' Under Mono a modal window that ends with Me.Hide (as most dialogs here do) leaves the windows
-    ''' behind it disabled: once no modal window is shown they are enabled again.
+    ''' behind it disabled: a dialog that opened it is enabled again at once, the other windows once
+    ''' no modal window is shown. Windows hidden meanwhile (which Mono drops from OpenForms) are
+    ''' remembered, or a dialog hidden while disabled could not be shown again.
     ''' </summary>
+    Private deshabilitadas As New List(Of Form)
+
     Private Sub reactivar_ventanas(sender As Object, e As EventArgs)
         Dim abiertas = Application.OpenForms.Cast(Of Form).ToList()
-        If abiertas.Any(Function(f) f.Visible AndAlso f.Modal) Then Exit Sub
-        For Each f In abiertas
-            If Not f.Enabled Then f.Enabled = True
+        deshabilitadas.AddRange(abiertas.Where(Function(f) Not f.Enabled).Except(deshabilitadas))
+        Dim modales = abiertas.Where(Function(f) f.Visible AndAlso f.Modal).ToList()
+        If modales.Count > 0 Then
+            If Not modales.Any(Function(f) f.Enabled) Then modales.ForEach(Sub(f) f.Enabled = True)
+            Exit Sub
+        End If
+        For Each f In deshabilitadas.Concat(abiertas)
+            If Not f.IsDisposed AndAlso Not f.Enabled Then f.Enabled = True
         Next
+        deshabilitadas.Clear()
     End Sub
 
     ''' <summary>Rows of a query, for a grid or a list. Parameters are named @p0, @p1 …</summary>

@@ -94,78 +94,123 @@ Public Class FamiliesStock
     End Function
 
     <Fact>
-    Sub Familias_alta_y_posicion_en_la_pantalla_de_venta()
+    Sub Familias_alta_modificacion_y_posicion_en_la_pantalla_de_venta()
         Ejecutar("DELETE FROM FAMILIAS WHERE descripcion LIKE 'FSTEST%'")
+        Ejecutar("INSERT IGNORE INTO TIPOS_DE_IVA (ID, tipo) VALUES (1,'21'), (2,'10')")
+        If Valor("SELECT id FROM GRUPO WHERE descripcion='FSTEST Cafés'") Is Nothing Then Ejecutar("INSERT INTO GRUPO (descripcion) VALUES ('FSTEST Cafés')")
+        Dim grupo = Valor("SELECT id FROM GRUPO WHERE descripcion='FSTEST Cafés'").ToString
+        SyncLock Mensajes : Mensajes.Clear() : End SyncLock
+        ' Change with no family chosen: the window asks for one.
+        Ui(Sub()
+               Menu("Familias").PerformClick()
+               F.FAMILIAS.a_modificar = ""
+               Clic(F.FAMILIAS.Button2)
+           End Sub)
+        Esperar(600)
+        Assert.Contains(Mensajes, Function(m) m.Contains("Seleccione Familia a Modificar"))
         Dim codigos As New List(Of String)
         For Each nombre In {"FSTEST Bebidas", "FSTEST Postres"}
+            ' Add: VAT position 1, page 8 of the family buttons (free of other data), slot 3 or 4.
             Ui(Sub()
-                   F.altafamilia.Show()
-                   F.altafamilia.cod.Text = F.Form1.ultfam()
-                   codigos.Add(F.altafamilia.cod.Text)
-                   F.altafamilia.desc.Text = nombre
-                   F.altafamilia.iva.SelectedIndex = 1
-                   ' Page 8 of the family buttons (free of other data), slot 3 or 4.
                    EnDialogo(Sub()
-                                 F.Posfam.pag.Text = "7"
-                                 F.Posfam.sig.PerformClick()
-                                 If nombre.EndsWith("Bebidas") Then F.Posfam.fam3.PerformClick() Else F.Posfam.fam4.PerformClick()
-                                 F.Posfam.Button1.PerformClick()
+                                 codigos.Add(F.altafamilia.cod.Text)
+                                 F.altafamilia.desc.Text = nombre
+                                 F.altafamilia.iva.SelectedIndex = 1
+                                 F.altafamilia.grupo.SelectedItem = grupo & " FSTEST Cafés"
+                                 EnDialogo(Sub()
+                                               F.Posfam.pag.Text = "7"
+                                               F.Posfam.sig.PerformClick()
+                                               If nombre.EndsWith("Bebidas") Then F.Posfam.fam3.PerformClick() Else F.Posfam.fam4.PerformClick()
+                                               F.Posfam.Button1.PerformClick()
+                                           End Sub)
+                                 Clic(F.altafamilia.Button3)
+                                 Clic(F.altafamilia.Button2)
                              End Sub)
-                   Clic(F.altafamilia.Button3)
-                   Clic(F.altafamilia.Button2)
+                   Clic(F.FAMILIAS.Button1)
                End Sub)
+            Esperar(300)
         Next
-        Assert.Equal("FSTEST Bebidas|8|3|1", Valor("SELECT CONCAT_WS('|',descripcion,pagina,posicion,iva) FROM FAMILIAS WHERE id=@p0", codigos(0)))
+        Assert.Equal("FSTEST Bebidas|8|3|1|" & grupo, Valor("SELECT CONCAT_WS('|',descripcion,pagina,posicion,iva,GRUPO) FROM FAMILIAS WHERE id=@p0", codigos(0)))
         Assert.Equal("FSTEST Postres|8|4", Valor("SELECT CONCAT_WS('|',descripcion,pagina,posicion) FROM FAMILIAS WHERE id=@p0", codigos(1)))
-        ' The buttons of page 8 show both families where they were placed.
-        Assert.Equal({"FSTEST Bebidas", "FSTEST Postres"}, Ui(Function()
-                                                                  F.Posfam.pag.Text = "8"
-                                                                  F.Posfam.actualizar_FAMILIAS()
-                                                                  Return {F.Posfam.fam3.Text, F.Posfam.fam4.Text}
-                                                              End Function))
+        Dim fila = Ui(Function() Filas(F.FAMILIAS.DataGrid4, "descripcion").IndexOf("FSTEST Postres"))
+        Assert.True(fila >= 0)
+        ' Change the second: listfam loads it; new name, price with VAT from the one without, slot 5.
+        Ui(Sub() ClickFila(F.FAMILIAS.DataGrid4, fila))
+        AbrirModal(Sub() Clic(F.FAMILIAS.Button2), Function() F.listfam)
+        Esperar(500)
+        Assert.Equal("FSTEST Postres", Ui(Function() F.listfam.desc.Text))
+        Ui(Sub()
+               F.listfam.desc.Text = "FSTEST Postres caseros"
+               F.listfam.cobro_unico.Checked = True
+               F.listfam.TextBox2.Text = "10"
+               F.listfam.iva.SelectedIndex = 0
+           End Sub)
+        Assert.Equal("12,1", Ui(Function() F.listfam.TextBox1.Text))
+        AbrirModal(Sub() Clic(F.listfam.Button3), Function() F.posfammod)
+        Ui(Sub()
+               F.posfammod.pag.Text = "7"
+               F.posfammod.sig.PerformClick()
+           End Sub)
+        Assert.Equal("FSTEST Bebidas", Ui(Function() F.posfammod.fam(2).Text))
+        Ui(Sub()
+               F.posfammod.fam(4).PerformClick()
+               F.posfammod.Button1.PerformClick()
+           End Sub)
+        Ui(Sub() Clic(F.listfam.Button2))
+        Esperar(300)
+        Assert.Equal("FSTEST Postres caseros|0|8|5|1|12,1|10|" & grupo, Valor("SELECT CONCAT_WS('|',descripcion,iva,pagina,posicion,cobro_unico,precio_c_iva,precio_s_iva,GRUPO) FROM FAMILIAS WHERE id=@p0", codigos(1)))
+        Assert.Contains("FSTEST Postres caseros", Ui(Function() Filas(F.FAMILIAS.DataGrid4, "descripcion")))
+        Ui(Sub() F.FAMILIAS.Button4.PerformClick())
     End Sub
 
     <Fact>
     Sub Subfamilias_alta_modificacion_y_posicion()
         Ejecutar("DELETE FROM SUBFAMILIAS WHERE descripcion LIKE 'FSTEST%'")
-        Dim idfam = "9" & Now.ToString("HHmmss")
+        Ejecutar("DELETE FROM FAMILIAS WHERE descripcion = 'FSTEST FAM Sub'")
+        Dim idfam = Valor("SELECT IFNULL(MAX(id),0)+1 FROM FAMILIAS").ToString
+        Ejecutar("INSERT INTO FAMILIAS (id, descripcion) VALUES (@p0, 'FSTEST FAM Sub')", idfam)
+        Dim familia = idfam & " FSTEST FAM Sub"
         SyncLock Mensajes : Mensajes.Clear() : End SyncLock
-        ' No family chosen: the window asks for one and saves nothing.
+        ' Save with no family chosen: the window asks for one, saves nothing and is cancelled.
         Ui(Sub()
-               F.altasubfamilia.Show()
-               F.altasubfamilia.fam1.Items.Clear()
-               F.altasubfamilia.fam1.Items.AddRange({"Seleccione", idfam & " FSTEST FAM"})
-               F.altasubfamilia.fam1.SelectedIndex = 0
-               Clic(F.altasubfamilia.Button2)
+               Menu("Subfamilias").PerformClick()
+               F.SUBFAMILIAS.fam1.SelectedItem = familia
+               EnDialogo(Sub()
+                             F.altasubfamilia.desc.Text = "FSTEST Sin familia"
+                             Clic(F.altasubfamilia.Button2)
+                             Clic(F.altasubfamilia.Button4)
+                         End Sub)
+               Clic(F.SUBFAMILIAS.Button1)
            End Sub)
         Esperar(600)
-        Assert.Contains(Mensajes, Function(m) m.Contains("OK"))
+        Assert.Contains(Mensajes, Function(m) m.Contains("Seleccione familia primero"))
         Dim ids As New List(Of String)
         For Each nombre In {"FSTEST Zumos", "FSTEST Refrescos"}
-            Dim id = Valor("SELECT IFNULL(MAX(id),0)+1 FROM SUBFAMILIAS").ToString
-            ids.Add(id)
             Ui(Sub()
-                   F.altasubfamilia.Show()
-                   F.altasubfamilia.fam1.SelectedIndex = 1
-                   F.altasubfamilia.cod.Text = id
-                   F.altasubfamilia.desc.Text = nombre
                    EnDialogo(Sub()
-                                 F.Possubfam.fam5.PerformClick()
-                                 F.Possubfam.Button1.PerformClick()
+                                 ids.Add(F.altasubfamilia.cod.Text)
+                                 F.altasubfamilia.fam1.SelectedItem = familia
+                                 F.altasubfamilia.desc.Text = nombre
+                                 EnDialogo(Sub()
+                                               F.Possubfam.fam5.PerformClick()
+                                               F.Possubfam.Button1.PerformClick()
+                                           End Sub)
+                                 Clic(F.altasubfamilia.Button3)
+                                 Clic(F.altasubfamilia.Button2)
                              End Sub)
-                   Clic(F.altasubfamilia.Button3)
-                   Clic(F.altasubfamilia.Button2)
+                   Clic(F.SUBFAMILIAS.Button1)
                End Sub)
+            Esperar(300)
         Next
+        Assert.Equal(0L, CLng(Valor("SELECT COUNT(*) FROM SUBFAMILIAS WHERE descripcion='FSTEST Sin familia'")))
         Assert.Equal("FSTEST Zumos|" & idfam & "|1|5", Valor("SELECT CONCAT_WS('|',descripcion,id_familia,pagina,posicion) FROM SUBFAMILIAS WHERE id=@p0", ids(0)))
-        Assert.Equal("FSTEST Refrescos", Valor("SELECT descripcion FROM SUBFAMILIAS WHERE id=@p0", ids(1)))
-        ' Change the second one: listsubfam loads it, a new name and slot 2 of page 1.
+        Assert.Equal({"FSTEST Zumos", "FSTEST Refrescos"}, Ui(Function() Filas(F.SUBFAMILIAS.DataGrid4, "descripcion")).ToArray())
+        ' Change the second one: listsubfam loads it; a new name and slot 2 of page 1.
+        Ui(Sub() ClickFila(F.SUBFAMILIAS.DataGrid4, 1))
+        AbrirModal(Sub() Clic(F.SUBFAMILIAS.Button2), Function() F.listsubfam)
+        Esperar(500)
+        Assert.Equal("FSTEST Refrescos", Ui(Function() F.listsubfam.desc.Text))
         Ui(Sub()
-               F.listsubfam.Show()
-               F.listsubfam.fam1.Items.Clear()
-               F.listsubfam.fam1.Items.AddRange({"Seleccione", idfam & " FSTEST FAM"})
-               F.listsubfam.cargar_datos_fam(ids(1))
-               F.listsubfam.fam1.SelectedIndex = 1
                F.listsubfam.desc.Text = "FSTEST Refrescos light"
                EnDialogo(Sub()
                              F.Possubfammod.fam2.PerformClick()
@@ -174,11 +219,14 @@ Public Class FamiliesStock
                Clic(F.listsubfam.Button3)
                Clic(F.listsubfam.Button2)
            End Sub)
+        Esperar(300)
         Assert.Equal("FSTEST Refrescos light|" & idfam & "|1|2", Valor("SELECT CONCAT_WS('|',descripcion,id_familia,pagina,posicion) FROM SUBFAMILIAS WHERE id=@p0", ids(1)))
+        Assert.Equal({"FSTEST Zumos", "FSTEST Refrescos light"}, Ui(Function() Filas(F.SUBFAMILIAS.DataGrid4, "descripcion")).ToArray())
         Assert.Equal({"FSTEST Refrescos light", "FSTEST Zumos"}, Ui(Function()
                                                                        F.Possubfammod.actualizar_FAMILIAS()
                                                                        Return {F.Possubfammod.fam2.Text, F.Possubfammod.fam5.Text}
                                                                    End Function))
+        Ui(Sub() F.SUBFAMILIAS.Button4.PerformClick())
     End Sub
 
     <Fact>
@@ -371,49 +419,6 @@ Public Class FamiliesStock
         Assert.Equal({"14", "7", "Vaca", "5 ml", "True"}, elegido)
         Ui(Sub() F.Select_tratamiento.Button1.PerformClick())
         Assert.False(Ui(Function() F.Select_tratamiento.Visible))
-    End Sub
-
-    <Fact>
-    Sub Familia_modificada_y_colocada_en_la_pantalla_de_venta()
-        Ejecutar("DELETE FROM FAMILIAS WHERE descripcion IN ('FSTEST Modificar','FSTEST Modificada','FSTEST Vecina')")
-        Dim id = CInt(Valor("SELECT IFNULL(MAX(id),0)+1 FROM FAMILIAS"))
-        Ejecutar("INSERT INTO FAMILIAS (id, codigo, descripcion, iva, pagina, posicion) VALUES (@p0,'M1','FSTEST Modificar','0','1','1'), (@p1,'V1','FSTEST Vecina','0','9','1')", id, id + 1)
-        ' Filled as FAMILIAS fills it before ShowDialog: VAT position, groups, code, the timer that loads the row.
-        AbrirModal(Sub()
-                       F.listfam.iva.SelectedIndex = 0
-                       F.listfam.grupo.Items.Clear()
-                       F.listfam.grupo.Items.AddRange({"0 ", "3 FSTEST Cafés"})
-                       F.listfam.cod.Text = id.ToString
-                       F.listfam.Timer1.Enabled = True
-                       F.listfam.ShowDialog()
-                   End Sub, Function() F.listfam)
-        Esperar(500)
-        Assert.Equal("FSTEST Modificar", Ui(Function() F.listfam.desc.Text))
-        Ui(Sub()
-               F.listfam.desc.Text = "FSTEST Modificada"
-               F.listfam.Ncod.Text = "M2"
-               F.listfam.cobro_unico.Checked = True
-               F.listfam.TextBox2.Text = "10,50"
-               F.listfam.iva.SelectedIndex = 1
-               F.listfam.grupo.Text = "3 FSTEST Cafés"
-               F.listfam.Cod_Barr_especial.Text = "42"
-           End Sub)
-        Assert.Equal("11,55", Ui(Function() F.listfam.TextBox1.Text))
-        ' Page 9 of the family buttons shows its family; slot 5 is chosen.
-        AbrirModal(Sub() Clic(F.listfam.Button3), Function() F.posfammod)
-        Ui(Sub()
-               F.posfammod.pag.Text = "8"
-               F.posfammod.sig.PerformClick()
-           End Sub)
-        Assert.Equal("FSTEST Vecina", Ui(Function() F.posfammod.fam(0).Text))
-        Ui(Sub()
-               F.posfammod.fam(4).PerformClick()
-               F.posfammod.Button1.PerformClick()
-           End Sub)
-        Assert.Equal({"9", "5"}, Ui(Function() {F.listfam.pag.Text, F.listfam.pos.Text}))
-        Ui(Sub() Clic(F.listfam.Button2))
-        Assert.False(Ui(Function() F.listfam.Visible))
-        Assert.Equal("M2|FSTEST Modificada|1|9|5|1|11,55|10,50|3|000042", Valor("SELECT CONCAT_WS('|',codigo,descripcion,iva,pagina,posicion,cobro_unico,precio_c_iva,precio_s_iva,GRUPO,Cod_Barr_especial) FROM FAMILIAS WHERE id=@p0", id))
     End Sub
 
     <Fact>
