@@ -96,7 +96,8 @@ Public Class FamiliesStock
     <Fact>
     Sub Familias_alta_modificacion_y_posicion_en_la_pantalla_de_venta()
         Ejecutar("DELETE FROM FAMILIAS WHERE descripcion LIKE 'FSTEST%'")
-        Ejecutar("INSERT IGNORE INTO TIPOS_DE_IVA (ID, tipo) VALUES (1,'21'), (2,'10')")
+        ' The shop's VAT types: FAMILIAS fills the VAT lists with them (list position = ID - 1).
+        Ejecutar("INSERT IGNORE INTO TIPOS_DE_IVA (ID, tipo) VALUES (1,'21'), (2,'10'), (3,'4'), (4,'21'), (5,'22'), (6,'0'), (7,'5')")
         If Valor("SELECT id FROM GRUPO WHERE descripcion='FSTEST Cafés'") Is Nothing Then Ejecutar("INSERT INTO GRUPO (descripcion) VALUES ('FSTEST Cafés')")
         Dim grupo = Valor("SELECT id FROM GRUPO WHERE descripcion='FSTEST Cafés'").ToString
         SyncLock Mensajes : Mensajes.Clear() : End SyncLock
