@@ -72,7 +72,6 @@ Partial Public Class Form1
     End Sub
 
     ''' <summary>The change window shows the stored family as its text (listsubfam loads it).</summary>
-
     Public Sub llenarfamlist_sub_nuev()
         llenar_familias_sub_fs(listsubfam.fam1)
     End Sub
