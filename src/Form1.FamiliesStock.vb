@@ -12,24 +12,16 @@ Partial Public Class Form1
         Return IO.File.ReadAllBytes(ruta)
     End Function
 
-    ''' <summary>Next code of a table: its highest id plus one (1 when empty).</summary>
-    Private Function siguiente_id_fs(ByVal tabla As String) As String
-        Using con As New MySqlConnection(constr), cmd As New MySqlCommand("SELECT IFNULL(MAX(ID),0)+1 FROM `" & tabla & "`", con)
-            con.Open()
-            Return cmd.ExecuteScalar().ToString
-        End Using
-    End Function
-
     Public Function ultfam() As String
-        Return siguiente_id_fs("FAMILIAS")
+        Return siguiente_codigo("FAMILIAS")
     End Function
 
     Public Function ultart() As String
-        Return siguiente_id_fs("ARTICULOS")
+        Return siguiente_codigo("ARTICULOS")
     End Function
 
     Public Function ulting() As String
-        Return siguiente_id_fs("INGREDIENTES")
+        Return siguiente_codigo("INGREDIENTES")
     End Function
 
     ' ---- Subfamilies ----
@@ -50,7 +42,7 @@ Partial Public Class Form1
     End Sub
 
     Public Function ultsubfam() As String
-        Return siguiente_id_fs("SUBFAMILIAS")
+        Return siguiente_codigo("SUBFAMILIAS")
     End Function
 
     ''' <summary>
@@ -140,7 +132,7 @@ Partial Public Class Form1
     Private Sub llenar_categorias_catalogo_fs()
         Dim categorias = tabla_sql("SELECT ID, DESCRIPCION FROM CATEGORIAS_PUNTOS ORDER BY ID")
         cat_catalogo.DataGrid2.DataSource = categorias
-        cat_catalogo.coddepartamento.Text = siguiente_id_fs("CATEGORIAS_PUNTOS")
+        cat_catalogo.coddepartamento.Text = siguiente_codigo("CATEGORIAS_PUNTOS")
         ' The category is stored as the combo index: entry 0 is "none", entry n the category n.
         For Each combo In {art_catalogo.nempresa, art_catalogo.nempresan}
             combo.Items.Clear()
@@ -162,7 +154,7 @@ Partial Public Class Form1
     End Sub
 
     Public Sub ultidART_CATALOGO()
-        art_catalogo.codseccion.Text = siguiente_id_fs("ARTICULOS_PUNTOS")
+        art_catalogo.codseccion.Text = siguiente_codigo("ARTICULOS_PUNTOS")
     End Sub
 
     ''' <summary>The catalogue articles of the chosen category (all while none is chosen).</summary>

@@ -8,14 +8,6 @@ Imports MySql.Data.MySqlClient
 ''' </summary>
 Partial Public Class Form1
 
-    ''' <summary>Next code of a table: one more than its highest id, "1" when it is empty.</summary>
-    Private Function siguiente_codigo(ByVal tabla As String) As String
-        Using con As New MySqlConnection(constr), cmd As New MySqlCommand("SELECT IFNULL(MAX(id), 0) + 1 FROM " & tabla, con)
-            con.Open()
-            Return Convert.ToString(cmd.ExecuteScalar())
-        End Using
-    End Function
-
     Private Function cuatro_cifras(ByVal codigo As Object) As String
         Return Convert.ToString(codigo).PadLeft(4, "0"c)
     End Function

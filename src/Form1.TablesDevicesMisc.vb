@@ -56,7 +56,7 @@ Partial Public Class Form1
 
     ''' <summary>The code the next new table will get.</summary>
     Public Function ultmesa() As String
-        Return tabla_sql("SELECT IFNULL(MAX(id), 0) + 1 FROM MESAS").Rows(0)(0).ToString
+        Return siguiente_codigo("MESAS")
     End Function
 
     ' ---- Bookings (RESERVAS) ----

@@ -64,8 +64,7 @@ Partial Public Class Form1
 
     ''' <summary>The code proposed for a new till: the highest code plus one.</summary>
     Public Function ultTPV() As String
-        Dim t = tabla_sql("SELECT IFNULL(MAX(id), 0) + 1 FROM TPV")
-        Return t.Rows(0)(0).ToString
+        Return siguiente_codigo("TPV")
     End Function
 
     ''' <summary>Fills TPVs' grid with the tills of the store chosen in its list (0 = all).</summary>

@@ -106,6 +106,11 @@ Public Class Form1
         End Using
     End Function
 
+    ''' <summary>The next free id of a table (its largest id plus one).</summary>
+    Private Function siguiente_codigo(ByVal tabla As String) As String
+        Return Convert.ToString(tabla_sql("SELECT IFNULL(MAX(id), 0) + 1 FROM `" & tabla & "`").Rows(0)(0))
+    End Function
+
     Private Sub cargar_datos_inicio()
         Using con As New MySqlConnection(constr)
             con.Open()
