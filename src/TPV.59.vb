@@ -13,14 +13,6 @@ Imports LANMETO.RawPrinterHelper
 Partial Public Class TPV
     Inherits System.Windows.Forms.Form
 
-    ''' <summary>
-    ''' CreateFileA is the ANSI variant, and the handle is returned as a 32-bit Integer.
-    ''' </summary>
-    Public Declare Function CreateFile Lib "kernel32" Alias "CreateFileA" (ByVal lpFileName As String, ByVal dwDesiredAccess As Integer, ByVal dwShareMode As _
-    Integer, ByRef lpSecurityAttributes As TPV.SECURITY_ATTRIBUTES, ByVal dwCreationDisposition As Integer, ByVal dwFlagsAndAttributes As Integer, ByVal hTemplateFile As _
-    Integer) As Integer
-
-    Public Declare Function CloseHandle Lib "kernel32" (ByVal hObject As Integer) As Integer
 
 
     ''' <summary>
