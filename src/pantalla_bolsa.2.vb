@@ -1,7 +1,7 @@
 Partial Public Class pantalla_bolsa
     Inherits System.Windows.Forms.Form
 
-    Private Sub pantalla_bolsa_KeyDown(sender As Object, e As System.Windows.Forms.KeyEventArgs)
+    Private Sub pantalla_bolsa_KeyDown(sender As Object, e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         Try
             ' KeyData must equal the exact combination, so adding Alt or any other modifier
             ' matches none of these branches. Only one branch can match per key press.
@@ -74,7 +74,7 @@ Partial Public Class pantalla_bolsa
         End Try
     End Sub
 
-    Private Sub pantalla_bolsa_Load(sender As System.Object, e As System.EventArgs)
+    Private Sub pantalla_bolsa_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
         cabecero_bolsa.Image = configuracion_bolsa.pc1.Image
         ' The counter goes up by one each time the form loads, so reloading the form changes it.
         numero_imagen = numero_imagen + 1

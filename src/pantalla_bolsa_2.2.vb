@@ -4,7 +4,7 @@ Imports MySql.Data.MySqlClient
 Partial Public Class pantalla_bolsa_2
     Inherits System.Windows.Forms.Form
 
-    Private Sub pantalla_bolsa_KeyDown(sender As Object, e As KeyEventArgs)
+    Private Sub pantalla_bolsa_KeyDown(sender As Object, e As KeyEventArgs) Handles Me.KeyDown
 
 
         Try
@@ -81,7 +81,7 @@ Partial Public Class pantalla_bolsa_2
         End Try
 
     End Sub
-    Private Sub pantalla_bolsa_Load(sender As Object, e As EventArgs)
+    Private Sub pantalla_bolsa_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
 
         cabecero_bolsa.Image = configuracion_bolsa.pc1.Image
