@@ -334,4 +334,40 @@ Partial Public Class Form1
         End Try
     End Sub
 
+    '--------------------------------------------------------------- menu
+
+    ''' <summary>Menu "Más": the windows of this part that no other window opens.</summary>
+    Public Sub menu_after_rest()
+        Dim menu As New ToolStripMenuItem("Más") With {.Name = "menu_after_rest"}
+        Dim item = Sub(texto As String, accion As Action)
+                       Dim m As New ToolStripMenuItem(texto)
+                       AddHandler m.Click, Sub() accion()
+                       menu.DropDownItems.Add(m)
+                   End Sub
+        item("Vendedores", Sub()
+                               vendedores.Show()
+                               llenarvendedores()
+                           End Sub)
+        item("Listado de arqueos", Sub() listARQUEOS.Show())
+        item("Listado de tickets", Sub() listtick.Show())
+        item("Listado de vales", Sub() Listado_VALES.Show())
+        item("Ver saldo de cliente", Sub() versaldo.Show())
+        item("Conteo de monedas y billetes (caja)", Sub()
+                                                        Conteo_monedas_billetes.RESET_DATOS()
+                                                        Conteo_monedas_billetes.Show()
+                                                    End Sub)
+        item("Añadir stock por código de barras", Sub() Añadir_STOCK_cb.Show())
+        item("Diseño de tarjeta de cliente 2", Sub()
+                                                   llenardiseños2()
+                                                   dise_tarj2.Show()
+                                               End Sub)
+        item("Pantalla bolsa", Sub() pantalla_bolsa.Show())
+        item("Pantalla bolsa 2", Sub() pantalla_bolsa_2.Show())
+        item("Configuración pantalla bolsa", Sub() configuracion_bolsa.Show())
+        item("Venta de billetes", Sub() v_e_1.Show())
+        item("Copia de seguridad", Sub() COPIA_SEGURIDAD.Show())
+        item("Registro y licencia", Sub() registro.Show())
+        MenuStrip1.Items.Add(menu)
+    End Sub
+
 End Class

@@ -7,7 +7,7 @@ Partial Public Class dise_tarj2
     Private Sub Panel1_Resize(ByVal sender As System.Object, ByVal e As System.EventArgs)
     End Sub
 
-    Private Sub dise_tarj_Load(sender As System.Object, e As System.EventArgs)
+    Private Sub dise_tarj_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
         Call AsignarEventos(Me)
     End Sub
 
