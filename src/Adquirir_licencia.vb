@@ -1,7 +1,7 @@
 ''' <summary>
 ''' Purchase of a licence, opened by web_login once the web account (usu, idu, passsa) is checked:
-''' the edition is chosen and the maker's payment page opened; Form1.Timer11 then waits for the
-''' payment (the licence itself is entered later in registro).
+''' the edition is chosen and the maker's payment page (setting url_cobro) opened; the licence
+''' itself is entered later in registro.
 ''' </summary>
 Public Class Adquirir_licencia
     Inherits Form
@@ -42,7 +42,7 @@ Public Class Adquirir_licencia
         Form1.avi_inter.Visible = True
         Dim encrip As New encriptador
         Try
-            Process.Start(Replace("http://www.vendor.example/SoftServer/Recepcion_cobro2.aspx?USU_IAD=" & encrip.EncriptarCadena(idu.Text) & "&N_MAQ=" & encrip.EncriptarCadena(registro.nmaquina.Text) &
+            Process.Start(Replace(If(My.Settings.url_cobro <> "", My.Settings.url_cobro, "http://www.vendor.example/SoftServer/Recepcion_cobro2.aspx") & "?USU_IAD=" & encrip.EncriptarCadena(idu.Text) & "&N_MAQ=" & encrip.EncriptarCadena(registro.nmaquina.Text) &
                                   "&REF=" & encrip.EncriptarCadena("Licencia_LANMETO_" & tipo_lic) & "&SOFT=" & encrip.EncriptarCadena("LANMETO") & "&EMAIL=" & encrip.EncriptarCadena(registro.email.Text), " ", ""))
         Catch ex As Exception
             Form1.insertar_notificacion("No se pudo abrir la pagina de pago: " & ex.Message)

@@ -84,8 +84,7 @@ Partial Public Class Form1
 
     Private _tipo_licencia, _avi_inter, _f_hasta_Asis, _usuDK, _idDK As Label
     Public id_usuario_licencia As String = ""
-    Public WithEvents Timer11 As New Timer With {.Interval = 10000}
-    Private esperas_cobro As Integer
+    Public WithEvents Timer11 As New Timer With {.Interval = 3000}
 
     Private Function etiqueta(ByRef campo As Label, ByVal texto As String, ByVal visible As Boolean) As Label
         If campo Is Nothing Then
@@ -105,7 +104,7 @@ Partial Public Class Form1
     ''' <summary>Shown while the program waits for a purchase to be paid.</summary>
     Public ReadOnly Property avi_inter As Label
         Get
-            Return etiqueta(_avi_inter, "Esperando confirmacion del pago por Internet...", False)
+            Return etiqueta(_avi_inter, "Abriendo la pagina de pago en Internet...", False)
         End Get
     End Property
 
@@ -158,10 +157,10 @@ Partial Public Class Form1
         End Try
     End Function
 
-    ''' <summary>Vendor's web account database (reached through the licence server's address).</summary>
+    ''' <summary>The maker's web account database (setting constr_licencias).</summary>
     Public ReadOnly Property constr_Ext As String
         Get
-            Return ServidorLicencias.cadena_conexion
+            Return My.Settings.constr_licencias
         End Get
     End Property
 
@@ -173,25 +172,10 @@ Partial Public Class Form1
         End Get
     End Property
 
-    ''' <summary>After a purchase page was opened: asks every 10 s whether it was paid, for 10 minutes.</summary>
+    ''' <summary>The notice shown while the payment page opens goes after 3 s (as in web_login).</summary>
     Private Sub Timer11_Tick(sender As Object, e As EventArgs) Handles Timer11.Tick
-        esperas_cobro += 1
-        Dim pagado As Boolean = False
-        Try
-            pagado = ServidorCobros.pago_confirmado(My.Settings.ID_IAE, id_usuario_licencia)
-        Catch ex As Exception
-            insertar_notificacion("Cobro: " & ex.Message)
-        End Try
-        If pagado Then
-            Timer11.Enabled = False
-            avi_inter.Visible = False
-            esperas_cobro = 0
-            MsgBox("Pago recibido. Introduzca en Registro los datos de la licencia que recibira por email.")
-        ElseIf esperas_cobro >= 60 Then
-            Timer11.Enabled = False
-            avi_inter.Visible = False
-            esperas_cobro = 0
-        End If
+        avi_inter.Visible = False
+        Timer11.Enabled = False
     End Sub
 
     '--------------------------------------------------------------- sellers
