@@ -101,7 +101,7 @@ Partial Public Class Form1
         End Get
     End Property
 
-    ''' <summary>Shown while the program waits for a purchase to be paid.</summary>
+    ''' <summary>Notice shown while the payment page opens.</summary>
     Public ReadOnly Property avi_inter As Label
         Get
             Return etiqueta(_avi_inter, "Abriendo la pagina de pago en Internet...", False)
