@@ -292,7 +292,7 @@ Partial Public Class Form1
             Exit Sub
         End If
         TPV.codcli.Text = t.Rows(0)(0).ToString
-        identificacion_cliente_ID_Aparcado(TPV.codcli.Text)
+        Me.identificacion_cliente_ID_Aparcado(TPV.codcli.Text)
     End Sub
 
     ''' <summary>Asks the booking service (GET) and shows its answer in v_e_1.TextBox2.</summary>
