@@ -451,4 +451,29 @@ Partial Public Class Form1
     Public Sub guardarcomensales_temp(ByVal mesa As String, ByVal comensales As String)
         ejecutar_sql("UPDATE MESAS SET n_comensales_temp = @p1 WHERE id = @p0", mesa, comensales)
     End Sub
+
+    ' ---- Menu ----
+
+    ''' <summary>Menu items of the article windows that no other window opens (iniciar_todo calls it).</summary>
+    Public Sub menu_articles()
+        Dim menu_art As New ToolStripMenuItem("Artículos")
+        menu_art.DropDownItems.Add("Artículos", Nothing, Sub()
+                                                             llenar_familias_art({ARTICULOS.fam1})
+                                                             ARTICULOS.fam1.SelectedIndex = 0
+                                                             ARTICULOS.Show()
+                                                         End Sub)
+        menu_art.DropDownItems.Add("Ingredientes", Nothing, Sub()
+                                                                showgridbus_list_ingre("")
+                                                                INGREDIENTES.Show()
+                                                            End Sub)
+        menu_art.DropDownItems.Add("Proveedores", Nothing, Sub()
+                                                               showgridbus_list_provee("")
+                                                               PROVEEDORES.Show()
+                                                           End Sub)
+        menu_art.DropDownItems.Add("Añadir stock", Nothing, Sub()
+                                                                añadir_estock_ref_desc.nlocal.Text = Nlocal.Text
+                                                                añadir_estock_ref_desc.Show()
+                                                            End Sub)
+        MenuStrip1.Items.Add(menu_art)
+    End Sub
 End Class
