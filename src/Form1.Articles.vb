@@ -247,6 +247,11 @@ Partial Public Class Form1
             v("pirotecnia") = valor_check(.CheckBox8)
             v("veterinaria") = valor_check(.CheckBox12)
             v("talla_color") = valor_check(.CheckBox13)
+            v("lote") = valor_check(.CheckBox9)
+            v("t_e_c_h") = .t_e_c_h.Text
+            v("t_e_l") = .t_e_l.Text
+            v("p_tratamiento") = .p_tratamiento.Text
+            v("especie") = .especie.Text
             v("pb_es_bolsa") = valor_check(.CheckBox7)
             v("tarificacion_minutos") = valor_check(.tari_minutos)
             v("minutos_gratis") = .min_gratu.Text
