@@ -215,6 +215,14 @@ Partial Public Class Form1
         If Not ultitick.Visible Then ultitick.Show()
     End Sub
 
+    ''' <summary>
+    ''' The sizes and colours an article of size/colour can be sold in (every size with every
+    ''' colour), in the grid of TPV_talla_color: ids in cells 0 and 2.
+    ''' </summary>
+    Public Sub showgrid_talla_TPV_art(ByVal id As Object)
+        TPV_talla_color.DataGridView1.DataSource = tabla_sql("SELECT t.id AS Id_talla, t.descripcion AS Talla, c.id AS Id_color, c.descripcion AS Color FROM TALLAS t CROSS JOIN COLORES c ORDER BY t.id, c.id")
+    End Sub
+
     ' ---- Serial tags ----
 
     ''' <summary>Number of unsold tags of an article.</summary>

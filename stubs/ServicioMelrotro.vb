@@ -1,7 +1,7 @@
 ' Stand-in for the establishment web service that the program posts its XML commands to
 ' (<ws-v1c> with <login>, <pass> and <comando nombre="...">). It answers the command
-' LoginComercio: <ws-v1c><respuesta estado="OK"/></ws-v1c> when login and password are those of an
-' account it was given, estado="ERROR" otherwise. The program reaches it through the setting
+' LoginComercio and CompraRegistrar: <ws-v1c><respuesta estado="OK"/></ws-v1c> when login and
+' password are those of an account it was given, estado="ERROR" otherwise. The program reaches it through the setting
 ' url_melrotro.
 Imports System.Net
 
@@ -38,7 +38,7 @@ Public Class ServicioMelrotro
                 Dim login = CStr(doc.Root.Element("login"))
                 Dim pass = CStr(doc.Root.Element("pass"))
                 Dim comando = CStr(doc.Root.Element("comando")?.Attribute("nombre"))
-                If comando = "LoginComercio" AndAlso login <> "" AndAlso cuentas.ContainsKey(login) AndAlso cuentas(login) = pass Then estado = "OK"
+                If (comando = "LoginComercio" OrElse comando = "CompraRegistrar") AndAlso login <> "" AndAlso cuentas.ContainsKey(login) AndAlso cuentas(login) = pass Then estado = "OK"
             Catch
             End Try
             Dim respuesta = Text.Encoding.UTF8.GetBytes("<?xml version=""1.0"" encoding=""UTF-8""?><ws-v1c><respuesta estado=""" & estado & """/></ws-v1c>")
