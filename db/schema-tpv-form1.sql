@@ -1,5 +1,7 @@
 -- Sales screen (TPV) Form1 members: sessions of the tills, the TicketBAI record of each ticket,
--- the way of payment of an invoice made from a ticket, the article of a serial tag.
+-- the way of payment of an invoice made from a ticket. (The article of a serial tag,
+-- TAGS_NUMEROS.id_articulo, and the sizes/colours of an article, INGREDIENTES.id_articulo/talla/
+-- color, come with schema-articles.sql.)
 CREATE TABLE IF NOT EXISTS SESIONES (
   id INT NOT NULL AUTO_INCREMENT PRIMARY KEY,
   TPV VARCHAR(25) DEFAULT '0',
@@ -16,4 +18,3 @@ CREATE TABLE IF NOT EXISTS TICKETS_BAI (
   respuesta TEXT
 );
 ALTER TABLE FACTURAS ADD COLUMN IF NOT EXISTS f_pago VARCHAR(150) DEFAULT '';
-ALTER TABLE TAGS_NUMEROS ADD COLUMN IF NOT EXISTS cod_art VARCHAR(25) DEFAULT '0';

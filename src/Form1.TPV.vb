@@ -167,20 +167,20 @@ Partial Public Class Form1
 
     ' ---- Lists and grids of the sales screen ----
 
-    ''' <summary>The ingredient lists of the article data window: "id description", the position is the id.</summary>
+    ''' <summary>The ingredient lists of the article data window: "0 - Ninguno", then "id - description"; the position is the id.</summary>
     Public Sub llenaringTPVdatart()
         Dim ingredientes = tabla_sql("SELECT id, descripcion FROM INGREDIENTES ORDER BY id")
-        Dim listas As New List(Of ComboBox) From {dat_Art_temp.ingre_1, dat_Art_temp.ingre_2, dat_Art_temp.ingre_3, dat_Art_temp.ingre_4, dat_Art_temp.ingre_5, dat_Art_temp.ingre_6, dat_Art_temp.ingre_7, dat_Art_temp.ingre_8, dat_Art_temp.ingre_9}
-        For i = 1 To 30
-            listas.Add(CType(dat_Art_temp.Controls.Find("ci" & i, True)(0), ComboBox))
-        Next
-        For Each lista In listas
-            lista.Items.Clear()
-            lista.Items.Add("0 Ninguno")
-            For Each r As DataRow In ingredientes.Rows
-                lista.Items.Add(r("id").ToString & " " & r("descripcion").ToString)
+        With dat_Art_temp
+            For Each lista In { .ingre_1, .ingre_2, .ingre_3, .ingre_4, .ingre_5, .ingre_6, .ingre_7, .ingre_8, .ingre_9,
+                    .ci1, .ci2, .ci3, .ci4, .ci5, .ci6, .ci7, .ci8, .ci9, .ci10, .ci11, .ci12, .ci13, .ci14, .ci15, .ci16, .ci17,
+                    .ci18, .ci19, .ci20, .ci21, .ci22, .ci23, .ci24, .ci25, .ci26, .ci27, .ci28, .ci29, .ci30}
+                lista.Items.Clear()
+                lista.Items.Add("0 - Ninguno")
+                For Each r As DataRow In ingredientes.Rows
+                    lista.Items.Add(r("id").ToString & " - " & r("descripcion").ToString)
+                Next
             Next
-        Next
+        End With
     End Sub
 
     Public Sub llenarCOMEDORES()
@@ -209,30 +209,29 @@ Partial Public Class Form1
         showgridbus_compro_STOCK("")
     End Sub
 
-    ''' <summary>The last tickets of the till's session in ultitick (cell 0 the ticket number), shown.</summary>
+    ''' <summary>The last tickets of the till's session in ultitick (cell 0 the ticket number).</summary>
     Public Sub showgridultitck(ByVal local As String, ByVal tpv As String, ByVal sesion As String)
         ultitick.DataGrid4.DataSource = tabla_sql("SELECT n_ticket AS Ticket, DATE_FORMAT(fecha, '%Y-%m-%d') AS Fecha, hora AS Hora, nombre_cliente AS Cliente, f_pago AS Pago, importe_total AS Importe FROM TICKETS WHERE local = @p0 AND TPV = @p1 AND sesion = @p2 AND anulado <> '1' ORDER BY ID DESC", local, tpv, sesion)
-        If Not ultitick.Visible Then ultitick.Show()
     End Sub
 
     ''' <summary>
-    ''' The sizes and colours an article of size/colour can be sold in (every size with every
-    ''' colour), in the grid of TPV_talla_color: ids in cells 0 and 2.
+    ''' The sizes and colours of an article (its INGREDIENTES rows, as the article windows make
+    ''' them) with this store's stock, in the grid of TPV_talla_color: cell 0 is the row's id.
     ''' </summary>
     Public Sub showgrid_talla_TPV_art(ByVal id As Object)
-        TPV_talla_color.DataGridView1.DataSource = tabla_sql("SELECT t.id AS Id_talla, t.descripcion AS Talla, c.id AS Id_color, c.descripcion AS Color FROM TALLAS t CROSS JOIN COLORES c ORDER BY t.id, c.id")
+        TPV_talla_color.DataGridView1.DataSource = tabla_sql("SELECT id, talla AS Talla, color AS Color, " & columna_stock_fs() & " AS Stock, codigo_de_barras AS Codigo FROM INGREDIENTES WHERE id_articulo = @p0 AND id_articulo <> '0' ORDER BY talla, color, id", CStr(id))
     End Sub
 
     ' ---- Serial tags ----
 
     ''' <summary>Number of unsold tags of an article.</summary>
     Public Function ex_tag_en_art(ByVal cod_art As String) As Integer
-        Return CInt(tabla_sql("SELECT COUNT(*) FROM TAGS_NUMEROS WHERE cod_art = @p0 AND Vendido <> '1'", cod_art).Rows(0)(0))
+        Return CInt(tabla_sql("SELECT COUNT(*) FROM TAGS_NUMEROS WHERE id_articulo = @p0 AND Vendido <> '1'", cod_art).Rows(0)(0))
     End Function
 
     ''' <summary>The unsold tags of the article being sold (cell 0 the tag's id).</summary>
     Public Sub showgridbus_TPV_tag()
-        TAG_numero_de_serie.DataGridView1.DataSource = tabla_sql("SELECT ID, N_TAG_Serie AS Tag FROM TAGS_NUMEROS WHERE cod_art = @p0 AND Vendido <> '1' ORDER BY ID", dat_Art_temp.cod.Text)
+        TAG_numero_de_serie.DataGridView1.DataSource = tabla_sql("SELECT ID, N_TAG_Serie, Vendido FROM TAGS_NUMEROS WHERE id_articulo = @p0 AND Vendido <> '1' ORDER BY ID", dat_Art_temp.cod.Text)
     End Sub
 
     ''' <summary>Stores a tag's number and whether it is sold.</summary>
@@ -332,7 +331,7 @@ Partial Public Class Form1
 
     ''' <summary>The article sold (quantity and amount) and the ticket total.</summary>
     Public Sub escribir_lineas(ByVal articulo As Object, ByVal cantidad As Object, ByVal importe As Object, ByVal total As Object)
-        Dim linea1 = linea_visor(CStr(cantidad) & " " & CStr(articulo), " " & CStr(importe))
+        Dim linea1 = linea_visor(Trim(CStr(cantidad) & " " & CStr(articulo)), " " & CStr(importe))
         Dim linea2 = linea_visor("TOTAL", CStr(total) & simbolo_moneda.Text)
         VisorCliente.Escribir(My.Settings.Puerto_visor, linea1, linea2)
     End Sub
