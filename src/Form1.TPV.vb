@@ -61,7 +61,7 @@ Partial Public Class Form1
     Public saldo_caja_actual As Double
 
     ''' <summary>TICKETS or TICKETS_TEMP, as conn says (the working copy has no annulment or signature).</summary>
-    Private Function tabla_tickets() As String
+    Private Function tabla_tickets_tpv() As String
         Return If(conn.Text = "2", "TICKETS_TEMP", "TICKETS")
     End Function
 
@@ -85,7 +85,7 @@ Partial Public Class Form1
 
     ''' <summary>The number of the next ticket: one more than the highest closed or parked ticket.</summary>
     Public Function ultticket() As String
-        Dim t = tabla_sql("SELECT GREATEST(IFNULL((SELECT MAX(CAST(n_ticket AS UNSIGNED)) FROM " & tabla_tickets() & "), 0), IFNULL((SELECT MAX(CAST(ticket AS UNSIGNED)) FROM TICKETS_APAR), 0)) + 1")
+        Dim t = tabla_sql("SELECT GREATEST(IFNULL((SELECT MAX(CAST(n_ticket AS UNSIGNED)) FROM " & tabla_tickets_tpv() & "), 0), IFNULL((SELECT MAX(CAST(ticket AS UNSIGNED)) FROM TICKETS_APAR), 0)) + 1")
         Return t.Rows(0)(0).ToString
     End Function
 
@@ -113,17 +113,17 @@ Partial Public Class Form1
 
     ' ---- Sales summaries ----
 
-    Private Sub resumen_ventas(ByVal titulo As String, ByVal desde As Date)
+    Private Sub resumen_ventas_tpv(ByVal titulo As String, ByVal desde As Date)
         Dim t = tabla_sql("SELECT COUNT(*), IFNULL(SUM(REPLACE(importe_total, ',', '.')), 0) FROM TICKETS WHERE fecha >= @p0 AND local = @p1 AND anulado <> '1'", desde, Nlocal.Text)
         Msg_temp(8, titulo, t.Rows(0)(0).ToString & " tickets - " & poner_ceros_importes(t.Rows(0)(1)) & " " & simbolo_moneda.Text, 1)
     End Sub
 
     Public Sub SACAR_vENTAS_MES()
-        resumen_ventas("Ventas del mes", New Date(Now.Year, Now.Month, 1))
+        resumen_ventas_tpv("Ventas del mes", New Date(Now.Year, Now.Month, 1))
     End Sub
 
     Public Sub SACAR_vENTAS_dia()
-        resumen_ventas("Ventas del día", Now.Date)
+        resumen_ventas_tpv("Ventas del día", Now.Date)
     End Sub
 
     ''' <summary>
@@ -145,7 +145,7 @@ Partial Public Class Form1
     ' ---- Cash entries ----
 
     ''' <summary>The cash in the till: the balance of its latest cash entry.</summary>
-    Private Function saldo_de_caja() As Double
+    Private Function saldo_de_caja_tpv() As Double
         Dim t = tabla_sql("SELECT saldo_caja FROM ANOTACIONES_DE_CAJA WHERE TPV = @p0 AND local = @p1 ORDER BY fecha DESC, hora DESC LIMIT 1", TPV.Ntpv.Text, TPV.Nlocal.Text)
         If t.Rows.Count = 0 Then Return 0
         Return Val(Replace(t.Rows(0)(0).ToString, ",", "."))
@@ -153,16 +153,16 @@ Partial Public Class Form1
 
     ''' <summary>anot_ini shows the cash now in the till.</summary>
     Public Sub show_anotacion_act_caja()
-        saldo_caja_actual = saldo_de_caja()
+        saldo_caja_actual = saldo_de_caja_tpv()
         anot_ini.TextBox1.Text = poner_ceros_importes(saldo_caja_actual)
     End Sub
 
     Public Sub show_anotacion_añadir_caja()
-        saldo_caja_actual = saldo_de_caja()
+        saldo_caja_actual = saldo_de_caja_tpv()
     End Sub
 
     Public Sub show_anotacion_descontar_caja()
-        saldo_caja_actual = saldo_de_caja()
+        saldo_caja_actual = saldo_de_caja_tpv()
     End Sub
 
     ' ---- Lists and grids of the sales screen ----
@@ -319,29 +319,29 @@ Partial Public Class Form1
     ' ---- Customer display ----
 
     ''' <summary>A text cut or filled with spaces to the 20 characters of a display line.</summary>
-    Private Function linea_visor(ByVal texto As String) As String
+    Private Function linea_visor_tpv(ByVal texto As String) As String
         Return Strings.Left(If(texto, "") & Space(20), 20)
     End Function
 
     ''' <summary>Text on the left, amount on the right of a display line.</summary>
-    Private Function linea_visor(ByVal texto As String, ByVal importe As String) As String
+    Private Function linea_visor_tpv(ByVal texto As String, ByVal importe As String) As String
         Dim derecha As String = Strings.Left(If(importe, ""), 20)
         Return Strings.Left(If(texto, "") & Space(20), 20 - Len(derecha)) & derecha
     End Function
 
     ''' <summary>The article sold (quantity and amount) and the ticket total.</summary>
     Public Sub escribir_lineas(ByVal articulo As Object, ByVal cantidad As Object, ByVal importe As Object, ByVal total As Object)
-        Dim linea1 = linea_visor(Trim(CStr(cantidad) & " " & CStr(articulo)), " " & CStr(importe))
-        Dim linea2 = linea_visor("TOTAL", CStr(total) & simbolo_moneda.Text)
+        Dim linea1 = linea_visor_tpv(Trim(CStr(cantidad) & " " & CStr(articulo)), " " & CStr(importe))
+        Dim linea2 = linea_visor_tpv("TOTAL", CStr(total) & simbolo_moneda.Text)
         VisorCliente.Escribir(My.Settings.Puerto_visor, linea1, linea2)
     End Sub
 
     Public Sub escribir_lineas_texto(ByVal linea1 As String, ByVal linea2 As String)
-        VisorCliente.Escribir(My.Settings.Puerto_visor, linea_visor(linea1), linea_visor(linea2))
+        VisorCliente.Escribir(My.Settings.Puerto_visor, linea_visor_tpv(linea1), linea_visor_tpv(linea2))
     End Sub
 
     Public Sub escribir_lineas_total(ByVal linea1 As String, ByVal total As String)
-        VisorCliente.Escribir(My.Settings.Puerto_visor, linea_visor(linea1), linea_visor("", total & simbolo_moneda.Text))
+        VisorCliente.Escribir(My.Settings.Puerto_visor, linea_visor_tpv(linea1), linea_visor_tpv("", total & simbolo_moneda.Text))
     End Sub
 
     ' ---- TicketBAI ----
@@ -532,7 +532,7 @@ Partial Public Class Form1
     ''' <summary>
     ''' Posts a signed record to the tax authority and stores its answer; state "00" is accepted.
     ''' </summary>
-    Private Function enviar_ticketbai(ByVal url As String, ByVal nombre As String, ByVal ticket As String, ByVal sesion As String) As Boolean
+    Private Function enviar_ticketbai_tpv(ByVal url As String, ByVal nombre As String, ByVal ticket As String, ByVal sesion As String) As Boolean
         Try
             Dim respuesta As XDocument
             Using cliente As New Net.WebClient()
@@ -550,11 +550,11 @@ Partial Public Class Form1
     End Function
 
     Public Function enviar_ticketbai_gipuzkoa(ByVal nombre As String, ByVal ticket As String, ByVal sesion As String) As Boolean
-        Return enviar_ticketbai(My.Settings.url_tbai_gipuzkoa, nombre, ticket, sesion)
+        Return enviar_ticketbai_tpv(My.Settings.url_tbai_gipuzkoa, nombre, ticket, sesion)
     End Function
 
     Public Function enviar_ticketbai_araba(ByVal nombre As String, ByVal ticket As String, ByVal sesion As String) As Boolean
-        Return enviar_ticketbai(My.Settings.url_tbai_araba, nombre, ticket, sesion)
+        Return enviar_ticketbai_tpv(My.Settings.url_tbai_araba, nombre, ticket, sesion)
     End Function
 
 End Class
