@@ -216,10 +216,11 @@ Partial Public Class Form1
 
     ''' <summary>
     ''' The sizes and colours of an article (its INGREDIENTES rows, as the article windows make
-    ''' them) with this store's stock, in the grid of TPV_talla_color: cell 0 is the row's id.
+    ''' them) in the grid of TPV_talla_color: the row's id, then the size and colour the chosen
+    ''' line is described with.
     ''' </summary>
     Public Sub showgrid_talla_TPV_art(ByVal id As Object)
-        TPV_talla_color.DataGridView1.DataSource = tabla_sql("SELECT id, talla AS Talla, color AS Color, " & columna_stock_fs() & " AS Stock, codigo_de_barras AS Codigo FROM INGREDIENTES WHERE id_articulo = @p0 AND id_articulo <> '0' ORDER BY talla, color, id", CStr(id))
+        TPV_talla_color.DataGridView1.DataSource = tabla_sql("SELECT id, talla AS Talla, color AS Color FROM INGREDIENTES WHERE id_articulo = @p0 AND id_articulo <> '0' ORDER BY talla, color, id", CStr(id))
     End Sub
 
     ' ---- Serial tags ----
