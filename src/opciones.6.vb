@@ -7,7 +7,7 @@ Partial Public Class opciones
     Public Sub enviar_mensaje()
         Try
             Dim mensaje$ = txtMensaje.Text
-            socketCliente.EnviarDatos(ControlChars.Stx & mensaje & ControlChars.Etx)
+            socketCliente.EnviarDatos(Chr(2) & mensaje & Chr(3))
         Catch exc As Exception
             ' The error is only shown to the user. The caller gets no indication that the send
             ' failed.
