@@ -54,7 +54,7 @@ Public Class ALBARANES_DE_CLIENTES
         Call Form1.llenar_DIVISAS_alta_albaran_cliente()
 
 
-        Call Form1.llenar_lineas_albaran_de_CLIENTES(alta_pedido_De_clientes.cod_pedido.Text, alta_pedido_De_clientes.serie.SelectedIndex)
+        Call Form1.llenar_lineas_albaran_de_CLIENTES(alta_albaran_de_clientes.cod_pedido.Text, alta_albaran_de_clientes.serie.SelectedIndex)
 
 
         alta_albaran_de_clientes.ShowDialog()

@@ -186,7 +186,7 @@ Public Class linea_de_pedido_de_CLIENTES
         If proviene_de = "Alta" Then
             serie_linea = CStr(alta_pedido_De_clientes.serie.SelectedIndex)
         End If
-        Select_menu.CommandText = "INSERT INTO LINEAS_ALBARANES_DE_CLIENTES (codigo_albaran,serie_albaran,codigo_Articulo, referencia,descripcion_articulo,tipo_iva,cantidad,precio_compra_unidad,descuento_linea,total_linea,Articulo_Enviado,comentarios_Articulo) values(@codigo_albaran,@serie_albaran,@codigo_Articulo,@referencia,@descripcion_articulo,@tipo_iva,@cantidad,@precio_compra_unidad,@descuento_linea,@total_linea,'No',@comentarios_Articulo)"
+        Select_menu.CommandText = "INSERT INTO LINEAS_PEDIDOS_DE_CLIENTES (codigo_pedido,serie_pedido,codigo_Articulo, referencia,descripcion_articulo,tipo_iva,cantidad,precio_compra_unidad,descuento_linea,total_linea,Articulo_Enviado,comentarios_Articulo) values(@codigo_albaran,@serie_albaran,@codigo_Articulo,@referencia,@descripcion_articulo,@tipo_iva,@cantidad,@precio_compra_unidad,@descuento_linea,@total_linea,'No',@comentarios_Articulo)"
         Select_menu.Parameters.AddWithValue("@codigo_albaran", n_pedido.Text)
         Select_menu.Parameters.AddWithValue("@serie_albaran", serie_linea)
         Select_menu.Parameters.AddWithValue("@codigo_Articulo", id.Text)
