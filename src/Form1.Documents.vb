@@ -28,6 +28,28 @@ Partial Public Class Form1
         End If
     End Sub
 
+    ''' <summary>Menu of the order and delivery-note lists (iniciar_todo adds it with the other parts' menus).</summary>
+    Public Sub menu_documents()
+        Dim menu As New ToolStripMenuItem("Pedidos y albaranes") With {.Name = "PedidosYAlbaranesToolStripMenuItem"}
+        menu.DropDownItems.Add("Pedidos de clientes", Nothing, Sub()
+                                                                  llenar_PEDIDOS_DE_CLIENTES()
+                                                                  PEDIDOS_DE_CLIENTES.Show()
+                                                              End Sub)
+        menu.DropDownItems.Add("Albaranes de clientes", Nothing, Sub()
+                                                                    llenar_ALBARANES_DE_CLIENTES()
+                                                                    ALBARANES_DE_CLIENTES.Show()
+                                                                End Sub)
+        menu.DropDownItems.Add("Pedidos a proveedores", Nothing, Sub()
+                                                                    llenar_PEDIDOS_A_Proveedores()
+                                                                    PEDIDOS_A_PROVEEDORES.Show()
+                                                                End Sub)
+        menu.DropDownItems.Add("Albaranes de proveedores", Nothing, Sub()
+                                                                       llenar_ALBARANES_A_Proveedores()
+                                                                       ALBARANES_A_PROVEEDORES.Show()
+                                                                   End Sub)
+        MenuStrip1.Items.Add(menu)
+    End Sub
+
     ' ---- Next free numbers ----
 
     Public Function ultpedido_cliente() As String

@@ -40,6 +40,11 @@ Partial Public Class Form1
         End Try
     End Sub
 
+    ''' <summary>Menu item of the options window (iniciar_todo adds it with the other parts' menus).</summary>
+    Public Sub menu_orders_options()
+        MenuStrip1.Items.Add(New ToolStripMenuItem("Opciones", Nothing, Sub() opciones.Show()) With {.Name = "OpcionesToolStripMenuItem"})
+    End Sub
+
     ' ---- Shared helpers of the document windows ----
 
     ''' <summary>The default instance of a window by its class name (the document lists join the build later).</summary>

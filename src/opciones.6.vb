@@ -65,7 +65,7 @@ Partial Public Class opciones
         My.Settings.Save()
     End Sub
 
-    Private Sub opciones_Load(sender As Object, e As EventArgs)
+    Private Sub opciones_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Control.CheckForIllegalCrossThreadCalls = False
     End Sub
 
