@@ -202,9 +202,9 @@ Partial Public Class Form1
         Return doc_ventana(control, texto, "alta_pedido_De_clientes", "modificar_pedido_De_clientes", "alta_albaran_de_clientes", "modificar_albaran_de_clientes")
     End Function
 
-    ''' <summary>Lists the customer orders: 0 series, 1 number, 5 sent, 6 delivery note, 7 invoice, as PEDIDOS_DE_CLIENTES reads them.</summary>
+    ''' <summary>Lists the customer orders: 0 series (a number: the window reads it with Str), 1 number, 5 sent, 6 delivery note, 7 invoice, as PEDIDOS_DE_CLIENTES reads them.</summary>
     Public Sub llenar_PEDIDOS_DE_CLIENTES()
-        doc_form("PEDIDOS_DE_CLIENTES").DataGrid4.DataSource = tabla_sql("SELECT serie_pedido, numero_pedido, cliente, fecha, importe, enviado, Albaran, Factura, codigo_cliente FROM PEDIDOS_DE_CLIENTES ORDER BY CAST(serie_pedido AS UNSIGNED), CAST(numero_pedido AS UNSIGNED)")
+        doc_form("PEDIDOS_DE_CLIENTES").DataGrid4.DataSource = tabla_sql("SELECT CAST(serie_pedido AS UNSIGNED) AS serie_pedido, numero_pedido, cliente, fecha, importe, enviado, Albaran, Factura, codigo_cliente FROM PEDIDOS_DE_CLIENTES ORDER BY CAST(serie_pedido AS UNSIGNED), CAST(numero_pedido AS UNSIGNED)")
     End Sub
 
     ''' <summary>Lines of a new customer order (its number and series).</summary>
@@ -265,7 +265,7 @@ Partial Public Class Form1
 
     ''' <summary>Lists the customer delivery notes: 1 series, 2 number, 6 sent, 7 invoice, as ALBARANES_DE_CLIENTES reads them.</summary>
     Public Sub llenar_ALBARANES_DE_CLIENTES()
-        doc_form("ALBARANES_DE_CLIENTES").DataGrid4.DataSource = tabla_sql("SELECT pedido, serie_albaran, numero_albaran, cliente, Fecha, Importe, Enviado, Factura, codigo_cliente FROM ALBARANES_DE_CLIENTES ORDER BY CAST(serie_albaran AS UNSIGNED), CAST(numero_albaran AS UNSIGNED)")
+        doc_form("ALBARANES_DE_CLIENTES").DataGrid4.DataSource = tabla_sql("SELECT pedido, CAST(serie_albaran AS UNSIGNED) AS serie_albaran, numero_albaran, cliente, Fecha, Importe, Enviado, Factura, codigo_cliente FROM ALBARANES_DE_CLIENTES ORDER BY CAST(serie_albaran AS UNSIGNED), CAST(numero_albaran AS UNSIGNED)")
     End Sub
 
     Public Sub llenar_lineas_albaran_de_CLIENTES(ByVal albaran As String, ByVal serie As Object)
