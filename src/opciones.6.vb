@@ -7,7 +7,7 @@ Partial Public Class opciones
     Public Sub enviar_mensaje()
         Try
             Dim mensaje$ = txtMensaje.Text
-            socketCliente.EnviarDatos(ControlChars.Stx & mensaje & ControlChars.Etx)
+            socketCliente.EnviarDatos(Chr(2) & mensaje & Chr(3))
         Catch exc As Exception
             ' The error is only shown to the user. The caller gets no indication that the send
             ' failed.
@@ -65,7 +65,7 @@ Partial Public Class opciones
         My.Settings.Save()
     End Sub
 
-    Private Sub opciones_Load(sender As Object, e As EventArgs)
+    Private Sub opciones_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Control.CheckForIllegalCrossThreadCalls = False
     End Sub
 
