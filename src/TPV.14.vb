@@ -137,7 +137,7 @@ Partial Public Class TPV
                     Else
                     End If
 
-                    metalico.impt.Text = Math.Round(total.Text, 2)
+                    metalico.impt.Text = Math.Round(CDbl(total.Text), 2)
                     metalico.impe.Text = Math.Round(CDbl(scli.Text) + CDbl(scli_reg.Text), 2)
                     metalico.impp.Text = Math.Round(CDbl(total.Text) - (CDbl(scli.Text) + CDbl(scli_reg.Text)), 2)
                     metalico.codcli.Text = codcli.Text
@@ -176,7 +176,7 @@ Partial Public Class TPV
                     End If
 
                     If saldo_regalo_venta = 0 Then
-                        metalico.impfp1.Text = Math.Round(total.Text, 2)
+                        metalico.impfp1.Text = Math.Round(CDbl(total.Text), 2)
                     Else
 
                         metalico.impfp1.Text = saldo_normal_venta
@@ -193,7 +193,7 @@ Partial Public Class TPV
                     pasar_scan_temporales_Afinales()
                 End If
 
-                metalico.impfp1.Text = Math.Round(total.Text, 2)
+                metalico.impfp1.Text = Math.Round(CDbl(total.Text), 2)
 
                 cerrar_ticket_hu()
             End If

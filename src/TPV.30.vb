@@ -331,7 +331,7 @@ Partial Public Class TPV
                         direc = dataReadtickets.Item("importe")
                         ' The group subtotal adds each amount rounded to two decimals, taken
                         ' before the text is padded for display.
-                        v_total_importe = v_total_importe + Math.Round(direc, 2)
+                        v_total_importe = v_total_importe + Math.Round(CDbl(direc), 2)
 
                         Dim fila As Integer
                         fila = 0
@@ -480,7 +480,7 @@ Partial Public Class TPV
 
                         Dim direc As String
                         direc = dataReadtickets.Item("total_importe")
-                        v_total_importe = v_total_importe + Math.Round(direc, 2)
+                        v_total_importe = v_total_importe + Math.Round(CDbl(direc), 2)
                         Dim fila As Integer
                         fila = 0
                         Dim codigo As String

@@ -405,7 +405,7 @@ Partial Public Class TPV
                             Dim valor_d1 As String = miReader("importe")
                             ' The group total adds each amount rounded to 2 decimals, converted
                             ' from the text as read, before that text is padded for display.
-                            total = total + Math.Round(valor_d1, 2)
+                            total = total + Math.Round(CDbl(valor_d1), 2)
                             Dim i As Integer
                             Dim valor_f As String = ""
                             Dim tama_ent As Integer = 0
@@ -524,7 +524,7 @@ Partial Public Class TPV
                             e.Graphics.DrawString(miReader("Num_art"), fuente_individual, Brushes.Black, 340, v)
                             Dim ccampo_8 = 445
                             Dim valor_d1 As String = miReader("total_importe")
-                            total = total + Math.Round(valor_d1, 2)
+                            total = total + Math.Round(CDbl(valor_d1), 2)
                             Dim i As Integer
                             Dim valor_f As String = ""
                             Dim tama_ent As Integer = 0

@@ -583,13 +583,13 @@ Partial Public Class TPV
 
             Select Case My.Settings.idioma
                 Case "1"
-                    e.Graphics.DrawString(My.Settings.TP_importe_Ahorrado & " " & Math.Round(impdtocompra, 2) & " " & Form1.simbolo_moneda.Text, MyFont_Ticket, Brushes.Black, 10, Ypos)
+                    e.Graphics.DrawString(My.Settings.TP_importe_Ahorrado & " " & Math.Round(CDbl(impdtocompra), 2) & " " & Form1.simbolo_moneda.Text, MyFont_Ticket, Brushes.Black, 10, Ypos)
                 Case "2"
-                    e.Graphics.DrawString("Montant épargné: " & Math.Round(impdtocompra, 2) & " " & Form1.simbolo_moneda.Text, MyFont_Ticket, Brushes.Black, 10, Ypos)
+                    e.Graphics.DrawString("Montant épargné: " & Math.Round(CDbl(impdtocompra), 2) & " " & Form1.simbolo_moneda.Text, MyFont_Ticket, Brushes.Black, 10, Ypos)
                 Case "3"
-                    e.Graphics.DrawString("Amount Saved: " & Math.Round(impdtocompra, 2) & " " & Form1.simbolo_moneda.Text, MyFont_Ticket, Brushes.Black, 10, Ypos)
+                    e.Graphics.DrawString("Amount Saved: " & Math.Round(CDbl(impdtocompra), 2) & " " & Form1.simbolo_moneda.Text, MyFont_Ticket, Brushes.Black, 10, Ypos)
                 Case Else
-                    e.Graphics.DrawString(My.Settings.TP_importe_Ahorrado & " " & Math.Round(impdtocompra, 2) & " " & Form1.simbolo_moneda.Text, MyFont_Ticket, Brushes.Black, 10, Ypos)
+                    e.Graphics.DrawString(My.Settings.TP_importe_Ahorrado & " " & Math.Round(CDbl(impdtocompra), 2) & " " & Form1.simbolo_moneda.Text, MyFont_Ticket, Brushes.Black, 10, Ypos)
             End Select
 
             Ypos += 25
@@ -653,19 +653,19 @@ Partial Public Class TPV
             End If
             Select Case My.Settings.idioma
                 Case "1"
-                    e.Graphics.DrawString(My.Settings.TP_importe_ahorrado_en_dto_linea & ": " & Math.Round(impdtolinea, 2) & " " & Form1.simbolo_moneda.Text, MyFont_Ticket, Brushes.Black, 10, Ypos)
+                    e.Graphics.DrawString(My.Settings.TP_importe_ahorrado_en_dto_linea & ": " & Math.Round(CDbl(impdtolinea), 2) & " " & Form1.simbolo_moneda.Text, MyFont_Ticket, Brushes.Black, 10, Ypos)
                     Ypos += 15
                     e.Graphics.DrawString(My.Settings.TP_importe_sin_dto_de_lineas & ": " & Math.Round(total_sin_dto_lineas, 2) & " " & Form1.simbolo_moneda.Text, MyFont_Ticket, Brushes.Black, 10, Ypos)
                 Case "2"
-                    e.Graphics.DrawString("Montant épargné en ligne discount: " & Math.Round(impdtolinea, 2) & " " & Form1.simbolo_moneda.Text, MyFont_Ticket, Brushes.Black, 10, Ypos)
+                    e.Graphics.DrawString("Montant épargné en ligne discount: " & Math.Round(CDbl(impdtolinea), 2) & " " & Form1.simbolo_moneda.Text, MyFont_Ticket, Brushes.Black, 10, Ypos)
                     Ypos += 15
                     e.Graphics.DrawString("Montant sans appliquer de rabais: " & Math.Round(total_sin_dto_lineas, 2) & " " & Form1.simbolo_moneda.Text, MyFont_Ticket, Brushes.Black, 10, Ypos)
                 Case "3"
-                    e.Graphics.DrawString("Amount Saved on line discount:" & Math.Round(impdtolinea, 2) & " " & Form1.simbolo_moneda.Text, MyFont_Ticket, Brushes.Black, 10, Ypos)
+                    e.Graphics.DrawString("Amount Saved on line discount:" & Math.Round(CDbl(impdtolinea), 2) & " " & Form1.simbolo_moneda.Text, MyFont_Ticket, Brushes.Black, 10, Ypos)
                     Ypos += 15
                     e.Graphics.DrawString("No-line discount Amount:" & Math.Round(total_sin_dto_lineas, 2) & " " & Form1.simbolo_moneda.Text, MyFont_Ticket, Brushes.Black, 10, Ypos)
                 Case Else
-                    e.Graphics.DrawString(My.Settings.TP_importe_ahorrado_en_dto_linea & ": " & Math.Round(impdtolinea, 2) & " " & Form1.simbolo_moneda.Text, MyFont_Ticket, Brushes.Black, 10, Ypos)
+                    e.Graphics.DrawString(My.Settings.TP_importe_ahorrado_en_dto_linea & ": " & Math.Round(CDbl(impdtolinea), 2) & " " & Form1.simbolo_moneda.Text, MyFont_Ticket, Brushes.Black, 10, Ypos)
                     Ypos += 15
                     e.Graphics.DrawString(My.Settings.TP_importe_sin_dto_de_lineas & ": " & Math.Round(total_sin_dto_lineas, 2) & " " & Form1.simbolo_moneda.Text, MyFont_Ticket, Brushes.Black, 10, Ypos)
             End Select
