@@ -79,4 +79,16 @@ Partial Public Class TPV
             obli_factura.Text = obligatoria
         End Try
     End Sub
+    ''' <summary>
+    ''' The seller's card or number, typed into nt (Button7), is checked at once; nt is emptied
+    ''' afterwards so that the same number typed again is checked again.
+    ''' </summary>
+    Private Sub nt_TextChanged(sender As Object, e As EventArgs) Handles nt.TextChanged
+        If nt.Text = "" Then Exit Sub
+        Try
+            comprobacion()
+        Finally
+            nt.Text = ""
+        End Try
+    End Sub
 End Class
