@@ -1,7 +1,8 @@
 ''' <summary>
 ''' Size/colour choice for an article sold by size and colour: cod holds the article id (its data
 ''' are already in dat_Art_temp), DataGridView1 the sizes/colours to choose from. The chosen row is
-''' added to the ticket as one line, its text after the article's description.
+''' added to the ticket as one line, size and colour after the article's description, and taken
+''' from stock when stock is controlled.
 ''' </summary>
 Public Class TPV_talla_color
     Inherits Form
@@ -23,17 +24,18 @@ Public Class TPV_talla_color
 
     Private Sub elegir()
         If DataGridView1.CurrentRow Is Nothing Then Exit Sub
+        Dim fila As DataGridViewRow = DataGridView1.CurrentRow
         Dim partes As New List(Of String)
-        For Each celda As DataGridViewCell In DataGridView1.CurrentRow.Cells
-            If Not DataGridView1.Columns(celda.ColumnIndex).Name.Equals("id", StringComparison.OrdinalIgnoreCase) AndAlso celda.Value IsNot Nothing Then
-                partes.Add(celda.Value.ToString)
-            End If
+        For Each columna In {"Talla", "Color"}
+            If DataGridView1.Columns.Contains(columna) AndAlso fila.Cells(columna).Value IsNot Nothing Then partes.Add(fila.Cells(columna).Value.ToString)
         Next
         Hide()
         Dim cantidad As String = TPV.Cantidad.Text
         If cantidad = "" Or cantidad = "0" Then cantidad = "1"
         Dim importe As String = Form1.poner_ceros_importes(Math.Round(CDbl(cantidad) * CDbl(TPV.pc.Text), 2))
         TPV.añadir_linea(cod.Text, dat_Art_temp.desc.Text & " " & String.Join(" ", partes), cantidad, importe, TPV.grupo.Text, dat_Art_temp.iva.SelectedIndex, "0", "0", importe)
+        ' The size/colour row (cell 0 its id) is the stock unit that is sold.
+        If My.Settings.controlar_stock = "1" Then TPV.añadir_scan(fila.Cells(0).Value.ToString, cantidad)
     End Sub
 
     Private Sub DataGridView1_CellDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles DataGridView1.CellDoubleClick

@@ -24,7 +24,9 @@ Public Class añadir_saldo_caja
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
         If Not IsNumeric(TextBox1.Text) Then Exit Sub
         TextBox1.Text = Replace(TextBox1.Text, ".", ",")
-        TPV.añadir_saldo_a_caja(TextBox1.Text, TextBox2.Text, TextBox1.Text)
+        ' The till's balance after this movement (Form1 reads the current one before this window opens).
+        Dim saldo As String = Form1.poner_ceros_importes(Math.Round(Form1.saldo_caja_actual + Val(Replace(TextBox1.Text, ",", ".")), 2))
+        TPV.añadir_saldo_a_caja(TextBox1.Text, TextBox2.Text, saldo)
         TextBox1.Text = ""
         TextBox2.Text = ""
         Hide()
