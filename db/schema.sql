@@ -1280,3 +1280,64 @@ CREATE TABLE IF NOT EXISTS `asistencias` (
   `hora` varchar(8) DEFAULT '',
   PRIMARY KEY (`id`)
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4 COLLATE=utf8mb4_general_ci;
+
+-- Tables and columns the article windows need beyond schema.sql (part cycle-articles).
+-- Suppliers (PROVEEDORES, alta_PROVEEDORES; the code is the id shown with six digits).
+CREATE TABLE IF NOT EXISTS PROVEEDORES (
+  id INT NOT NULL AUTO_INCREMENT PRIMARY KEY,
+  nombre VARCHAR(150) DEFAULT '',
+  nif VARCHAR(50) DEFAULT '',
+  direccion VARCHAR(150) DEFAULT '',
+  poblacion VARCHAR(150) DEFAULT '',
+  provincia VARCHAR(150) DEFAULT '',
+  cp VARCHAR(25) DEFAULT '',
+  telefono VARCHAR(50) DEFAULT '',
+  email VARCHAR(150) DEFAULT '',
+  observaciones VARCHAR(255) DEFAULT '',
+  pais VARCHAR(150) DEFAULT '',
+  divisa VARCHAR(150) DEFAULT '',
+  forma_de_pago VARCHAR(150) DEFAULT ''
+);
+-- The article a tag / serial number belongs to.
+ALTER TABLE TAGS_NUMEROS ADD COLUMN IF NOT EXISTS id_articulo VARCHAR(25) DEFAULT '0';
+-- A lot line: the lot article, the article in it (and cant_articulo_lote, its quantity).
+ALTER TABLE LOTES ADD COLUMN IF NOT EXISTS id_articulo_lote VARCHAR(25) DEFAULT '0';
+ALTER TABLE LOTES ADD COLUMN IF NOT EXISTS id_articulo VARCHAR(25) DEFAULT '0';
+-- Ingredients that are one size and colour of an article.
+ALTER TABLE INGREDIENTES ADD COLUMN IF NOT EXISTS id_articulo VARCHAR(25) DEFAULT '0';
+ALTER TABLE INGREDIENTES ADD COLUMN IF NOT EXISTS talla VARCHAR(150) DEFAULT '';
+ALTER TABLE INGREDIENTES ADD COLUMN IF NOT EXISTS color VARCHAR(150) DEFAULT '';
+ALTER TABLE INGREDIENTES ADD COLUMN IF NOT EXISTS codigo_de_barras VARCHAR(50) DEFAULT '';
+
+-- Sales screen (TPV) Form1 members: sessions of the tills, the TicketBAI record of each ticket,
+-- the way of payment of an invoice made from a ticket. (The article of a serial tag,
+-- TAGS_NUMEROS.id_articulo, and the sizes/colours of an article, INGREDIENTES.id_articulo/talla/
+-- color, come with schema-articles.sql.)
+CREATE TABLE IF NOT EXISTS SESIONES (
+  id INT NOT NULL AUTO_INCREMENT PRIMARY KEY,
+  TPV VARCHAR(25) DEFAULT '0',
+  local VARCHAR(25) DEFAULT '0',
+  fecha_apertura DATETIME
+);
+CREATE TABLE IF NOT EXISTS TICKETS_BAI (
+  id INT NOT NULL AUTO_INCREMENT PRIMARY KEY,
+  serie VARCHAR(50) DEFAULT '',
+  n_ticket VARCHAR(25) DEFAULT '0',
+  fichero VARCHAR(255) DEFAULT '',
+  fecha DATETIME,
+  enviado VARCHAR(25) DEFAULT '0',
+  respuesta TEXT
+);
+ALTER TABLE FACTURAS ADD COLUMN IF NOT EXISTS f_pago VARCHAR(150) DEFAULT '';
+
+-- Price board (pantalla_bolsa): the group an article is shown in and its price rules. The board
+-- moves pb_imp_vari between pbt1min and pbt1max by pbt1imp_vari when fewer than pbt1Umin or
+-- more than pbt1Umax units sold in the last pbt1T minutes; pbt1cr is its crash price.
+ALTER TABLE ARTICULOS
+  ADD COLUMN IF NOT EXISTS pb_grupo VARCHAR(25) DEFAULT '0',
+  ADD COLUMN IF NOT EXISTS pbt1min VARCHAR(25) DEFAULT '0',
+  ADD COLUMN IF NOT EXISTS pbt1max VARCHAR(25) DEFAULT '0',
+  ADD COLUMN IF NOT EXISTS pbt1Umin VARCHAR(25) DEFAULT '0',
+  ADD COLUMN IF NOT EXISTS pbt1Umax VARCHAR(25) DEFAULT '0',
+  ADD COLUMN IF NOT EXISTS pbt1T VARCHAR(25) DEFAULT '0',
+  ADD COLUMN IF NOT EXISTS pbt1imp_vari VARCHAR(25) DEFAULT '0';
