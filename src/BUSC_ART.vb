@@ -32,7 +32,7 @@ Public Class BUSC_ART
 
     Private Sub buscar()
         Dim patron As String = "%" & TextBox1.Text & "%"
-        DataGridView1.DataSource = consulta_tpv("SELECT ID, codigo, codigo_de_barras, descripcion FROM ARTICULOS WHERE descripcion LIKE @p0 OR codigo LIKE @p0 OR codigo_de_barras LIKE @p0 ORDER BY descripcion LIMIT 200", patron)
+        DataGridView1.DataSource = Form1.tabla_sql("SELECT ID, codigo, codigo_de_barras, descripcion FROM ARTICULOS WHERE descripcion LIKE @p0 OR codigo LIKE @p0 OR codigo_de_barras LIKE @p0 ORDER BY descripcion LIMIT 200", patron)
     End Sub
 
     Private Sub elegir()

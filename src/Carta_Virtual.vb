@@ -23,7 +23,7 @@ Public Class Carta_Virtual
     End Sub
 
     Private Sub Carta_Virtual_Shown(sender As Object, e As EventArgs) Handles Me.Shown
-        DataGridView1.DataSource = consulta_tpv("SELECT ID, descripcion, descripcion_alta FROM ARTICULOS WHERE mostrar_en_carta_virtual = @p0 ORDER BY descripcion", "1")
+        DataGridView1.DataSource = Form1.tabla_sql("SELECT ID, descripcion, descripcion_alta FROM ARTICULOS WHERE mostrar_en_carta_virtual = @p0 ORDER BY descripcion", "1")
     End Sub
 
     Private Sub DataGridView1_CellDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles DataGridView1.CellDoubleClick

@@ -82,7 +82,7 @@ Public Class Form1
     End Sub
 
     ''' <summary>Rows of a query, for a grid or a list. Parameters are named @p0, @p1 …</summary>
-    Private Function tabla_sql(ByVal sql As String, ByVal ParamArray valores() As Object) As DataTable
+    Friend Function tabla_sql(ByVal sql As String, ByVal ParamArray valores() As Object) As DataTable
         Dim tabla As New DataTable
         Using con As New MySqlConnection(constr), cmd As New MySqlCommand(sql, con)
             For i = 0 To valores.Length - 1

@@ -24,7 +24,7 @@ Public Class LECT_COD_BARRAS
         Dim codigo As String = Trim(TextBox1.Text)
         TextBox1.Text = ""
         If codigo = "" Then Exit Sub
-        Dim t As DataTable = consulta_tpv("SELECT ID FROM ARTICULOS WHERE codigo_de_barras = @p0 OR codigo = @p0 ORDER BY (codigo_de_barras = @p0) DESC LIMIT 1", codigo)
+        Dim t As DataTable = Form1.tabla_sql("SELECT ID FROM ARTICULOS WHERE codigo_de_barras = @p0 OR codigo = @p0 ORDER BY (codigo_de_barras = @p0) DESC LIMIT 1", codigo)
         If t.Rows.Count = 0 Then
             Form1.Msg_temp(3, "Articulo no encontrado", codigo, 2)
         Else

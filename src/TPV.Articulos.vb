@@ -14,7 +14,7 @@ Partial Public Class TPV
         Dim pagina As String = If(Npagart.Text = "", "1", Npagart.Text)
         Dim filas As DataTable
         Try
-            filas = consulta_tpv("SELECT * FROM ARTICULOS WHERE (familia = @p0 AND pagina = @p1) OR (familia2 = @p0 AND pagina2 = @p1) OR (familia3 = @p0 AND pagina3 = @p1)" &
+            filas = Form1.tabla_sql("SELECT * FROM ARTICULOS WHERE (familia = @p0 AND pagina = @p1) OR (familia2 = @p0 AND pagina2 = @p1) OR (familia3 = @p0 AND pagina3 = @p1)" &
                                  " OR (familia4 = @p0 AND pagina4 = @p1) OR (familia5 = @p0 AND pagina5 = @p1) OR (familia6 = @p0 AND pagina6 = @p1) OR (familia7 = @p0 AND pagina7 = @p1)" &
                                  " OR (familia8 = @p0 AND pagina8 = @p1) OR (familia9 = @p0 AND pagina9 = @p1) OR (familia10 = @p0 AND pagina10 = @p1)", familia, pagina)
         Catch ex As Exception
@@ -49,9 +49,9 @@ Partial Public Class TPV
     Sub comprobar_TIPO_CLIENTE()
         If codcli.Text = "" Or codcli.Text = "0" Then Exit Sub
         Try
-            Dim cliente As DataTable = consulta_tpv("SELECT TIPO_CLIENTE FROM CLIENTES WHERE ID = @p0", codcli.Text)
+            Dim cliente As DataTable = Form1.tabla_sql("SELECT TIPO_CLIENTE FROM CLIENTES WHERE ID = @p0", codcli.Text)
             If cliente.Rows.Count = 0 Then Exit Sub
-            Dim tipos As DataTable = consulta_tpv("SELECT descuento FROM TIPO_CLIENTE ORDER BY ID")
+            Dim tipos As DataTable = Form1.tabla_sql("SELECT descuento FROM TIPO_CLIENTE ORDER BY ID")
             Dim indice As Integer = CInt(Val(cliente.Rows(0)("TIPO_CLIENTE").ToString))
             If indice < 0 Or indice >= tipos.Rows.Count Then Exit Sub
             Dim descuento As Double = Val(Replace(tipos.Rows(indice)("descuento").ToString, ",", "."))

@@ -33,7 +33,7 @@ Public Class busqu_cli
 
     Private Sub buscar()
         Dim patron As String = "%" & TextBox1.Text & "%"
-        DataGridView1.DataSource = consulta_tpv("SELECT ID, nombre, apellidos, dni, telefono, n_tarjeta, puntos FROM CLIENTES WHERE nombre LIKE @p0 OR apellidos LIKE @p0 OR dni LIKE @p0 OR telefono LIKE @p0 OR n_tarjeta LIKE @p0 ORDER BY nombre, apellidos LIMIT 200", patron)
+        DataGridView1.DataSource = Form1.tabla_sql("SELECT ID, nombre, apellidos, dni, telefono, n_tarjeta, puntos FROM CLIENTES WHERE nombre LIKE @p0 OR apellidos LIKE @p0 OR dni LIKE @p0 OR telefono LIKE @p0 OR n_tarjeta LIKE @p0 ORDER BY nombre, apellidos LIMIT 200", patron)
     End Sub
 
     Private Sub elegir()
