@@ -56,4 +56,6 @@ Partial Class ASISTENCIAS
     Friend WithEvents provincia As System.Windows.Forms.Label
     Friend WithEvents f_nacimiento As System.Windows.Forms.Label
     Friend WithEvents id As System.Windows.Forms.Label
+    Friend WithEvents logo_norlevio As System.Windows.Forms.PictureBox
+    Friend WithEvents logo_norlevio_2 As System.Windows.Forms.PictureBox
 End Class

@@ -63,12 +63,12 @@ Public Class CREAR_PDF
         ' Create an empty page
         Dim page As PdfPage = document.AddPage()
 
-        Dim font As XFont = New XFont("Arial", 9, XFontStyle.Regular)
-        Dim font_info As XFont = New XFont("Arial", 7, XFontStyle.Regular)
-        Dim font_info_azul As XFont = New XFont("Arial", 7, XFontStyle.Bold)
-        Dim font_titulo As XFont = New XFont("Arial", 14, XFontStyle.Bold) 'titulo
-        Dim font_titular As XFont = New XFont("Arial", 10, XFontStyle.Bold) 'usuarios
-        Dim font_cliente As XFont = New XFont("Arial", 9, XFontStyle.Bold) 'usuarios
+        Dim font As XFont = New XFont("Arial", 9, XFontStyleEx.Regular)
+        Dim font_info As XFont = New XFont("Arial", 7, XFontStyleEx.Regular)
+        Dim font_info_azul As XFont = New XFont("Arial", 7, XFontStyleEx.Bold)
+        Dim font_titulo As XFont = New XFont("Arial", 14, XFontStyleEx.Bold) 'titulo
+        Dim font_titular As XFont = New XFont("Arial", 10, XFontStyleEx.Bold) 'usuarios
+        Dim font_cliente As XFont = New XFont("Arial", 9, XFontStyleEx.Bold) 'usuarios
         ' Letter is 612 x 792 points. The 610-wide header, the 585-wide title boxes starting at x
         ' 15, the 650 break line and the 750 footer are all sized for it.
         page.Size = PageSize.Letter
@@ -799,12 +799,12 @@ Public Class CREAR_PDF
         ' Create an empty page
         Dim page As PdfPage = document.AddPage()
 
-        Dim font As XFont = New XFont("Arial", 9, XFontStyle.Regular)
-        Dim font_info As XFont = New XFont("Arial", 7, XFontStyle.Regular)
-        Dim font_info_azul As XFont = New XFont("Arial", 7, XFontStyle.Bold)
-        Dim font_titulo As XFont = New XFont("Arial", 14, XFontStyle.Bold) 'titulo
-        Dim font_titular As XFont = New XFont("Arial", 10, XFontStyle.Bold) 'usuarios
-        Dim font_cliente As XFont = New XFont("Arial", 9, XFontStyle.Bold) 'usuarios
+        Dim font As XFont = New XFont("Arial", 9, XFontStyleEx.Regular)
+        Dim font_info As XFont = New XFont("Arial", 7, XFontStyleEx.Regular)
+        Dim font_info_azul As XFont = New XFont("Arial", 7, XFontStyleEx.Bold)
+        Dim font_titulo As XFont = New XFont("Arial", 14, XFontStyleEx.Bold) 'titulo
+        Dim font_titular As XFont = New XFont("Arial", 10, XFontStyleEx.Bold) 'usuarios
+        Dim font_cliente As XFont = New XFont("Arial", 9, XFontStyleEx.Bold) 'usuarios
         page.Size = PageSize.Letter
         page.Orientation = PageOrientation.Portrait
 
@@ -926,12 +926,12 @@ Public Class CREAR_PDF
         ' Create an empty page
         Dim page As PdfPage = document.AddPage()
 
-        Dim font As XFont = New XFont("Arial", 9, XFontStyle.Regular)
-        Dim font_info As XFont = New XFont("Arial", 7, XFontStyle.Regular)
-        Dim font_info_azul As XFont = New XFont("Arial", 7, XFontStyle.Bold)
-        Dim font_titulo As XFont = New XFont("Arial", 14, XFontStyle.Bold) 'titulo
-        Dim font_titular As XFont = New XFont("Arial", 10, XFontStyle.Bold) 'usuarios
-        Dim font_cliente As XFont = New XFont("Arial", 9, XFontStyle.Bold) 'usuarios
+        Dim font As XFont = New XFont("Arial", 9, XFontStyleEx.Regular)
+        Dim font_info As XFont = New XFont("Arial", 7, XFontStyleEx.Regular)
+        Dim font_info_azul As XFont = New XFont("Arial", 7, XFontStyleEx.Bold)
+        Dim font_titulo As XFont = New XFont("Arial", 14, XFontStyleEx.Bold) 'titulo
+        Dim font_titular As XFont = New XFont("Arial", 10, XFontStyleEx.Bold) 'usuarios
+        Dim font_cliente As XFont = New XFont("Arial", 9, XFontStyleEx.Bold) 'usuarios
         page.Size = PageSize.Letter
         page.Orientation = PageOrientation.Portrait
 
@@ -1632,7 +1632,7 @@ Public Class CREAR_PDF
         ' The same text and font are used both to measure and to build the path, so the centring
         ' offset matches the drawn outline.
         Dim TextoMarcaAgua As String = Texto
-        Dim FuenteMarcaAgua As XFont = New XFont("Times", 75, XFontStyle.Italic)
+        Dim FuenteMarcaAgua As XFont = New XFont("Times", 75, XFontStyleEx.Italic)
 
         Dim doc As PdfDocument = PdfReader.Open(FileName)
 
@@ -1671,7 +1671,7 @@ Public Class CREAR_PDF
             ' The text becomes an outline path at size 75, the same as FuenteMarcaAgua. Only its
             ' contour is stroked; it is never filled.
             gp.AddString(TextoMarcaAgua, FuenteMarcaAgua.FontFamily,
-            XFontStyle.Italic, 75, New XPoint((page_als_Überlagerung.Width.Centimeter - sz.Width) / 2, (page_als_Überlagerung.Height.Centimeter - sz.Height) / 2), XStringFormat.Default)
+            XFontStyleEx.Italic, 75, New XPoint((page_als_Überlagerung.Width.Centimeter - sz.Width) / 2, (page_als_Überlagerung.Height.Centimeter - sz.Height) / 2), XStringFormat.Default)
 
             ' Complete contour with a semitransparent pen
             Dim pen As XPen = New XPen(XColor.FromArgb(128, 255, 150, 150), 2)

@@ -1,0 +1,215 @@
+Imports System.Reflection
+
+''' <summary>
+''' The rest of listclie (customer record): the window had no layout of its own, so its controls
+''' are made here in the plainest form (one tab per TabPage, the other controls in order on the
+''' first one); reset_datos, llenar_vendedores, the "Guardar" button (guar) that stores the
+''' record in CLIENTES, and the listing tab (dates, shop and till).
+''' </summary>
+Partial Public Class listclie
+
+    Public Sub New()
+        crear_controles()
+    End Sub
+
+    Private Sub crear_controles()
+        Text = "Ficha de cliente"
+        Size = New Size(1000, 720)
+        Dim tipos = GetType(listclie).GetProperties(BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic Or BindingFlags.DeclaredOnly)
+        Dim hechos As New List(Of Object)
+        For Each p In tipos
+            If p.GetSetMethod(True) Is Nothing OrElse p.GetIndexParameters().Length > 0 Then Continue For
+            If Not GetType(System.ComponentModel.Component).IsAssignableFrom(p.PropertyType) Then Continue For
+            If p.PropertyType.GetConstructor(Type.EmptyTypes) Is Nothing Then Continue For
+            Dim c = Activator.CreateInstance(p.PropertyType)
+            If TypeOf c Is Control Then CType(c, Control).Name = p.Name
+            p.SetValue(Me, c)
+            hechos.Add(c)
+        Next
+        Dim pagina1 As New FlowLayoutPanel With {.Dock = DockStyle.Fill, .AutoScroll = True}
+        TabControl1.Dock = DockStyle.Fill
+        Controls.Add(TabControl1)
+        For Each t In hechos.OfType(Of TabPage)()
+            t.Text = t.Name
+            TabControl1.TabPages.Add(t)
+        Next
+        TabPage1.Controls.Add(pagina1)
+        For Each c In hechos.OfType(Of Control)()
+            If TypeOf c Is TabPage OrElse c Is TabControl1 Then Continue For
+            If TypeOf c Is ButtonBase AndAlso c.Text = "" Then c.Text = c.Name
+            If TypeOf c Is DataGridView Then c.Size = New Size(900, 200)
+            If TypeOf c Is MonthCalendar OrElse TypeOf c Is Panel Then c.Visible = False
+            pagina1.Controls.Add(c)
+        Next
+        tip_doc_dni.Items.AddRange({"Seleccione documento", "DNI", "Pasaporte", "Permiso de conducir", "Carta de identidad", "Permiso de residencia", "NIE", "CIF"})
+        tip_resi.Items.AddRange({"No residente", "Residente", "Residente temporal"})
+        tarifa.Items.AddRange({"Por Defecto", "Tarifa 1", "Tarifa 2", "Tarifa 3", "Tarifa 4", "Tarifa 5", "Tarifa 6", "Tarifa 7", "Tarifa 8", "Tarifa 9"})
+        TIPO_dto_fam.Items.AddRange({"Sin descuento", "Familia numerosa general", "Familia numerosa especial"})
+        tipo_doc.Items.AddRange({"Seleccione documento", "DNI", "Pasaporte", "Permiso de residencia", "Otro"})
+        Try
+            Using con As New MySql.Data.MySqlClient.MySqlConnection(Form1.constr), cmd As New MySql.Data.MySqlClient.MySqlCommand("SELECT descripcion FROM TIPO_CLIENTE ORDER BY ID", con)
+                con.Open()
+                Using r = cmd.ExecuteReader()
+                    While r.Read()
+                        Tcli.Items.Add(r.GetString(0))
+                    End While
+                End Using
+            End Using
+        Catch
+        End Try
+    End Sub
+
+    ''' <summary>Empties the record before another customer is loaded.</summary>
+    Public Sub reset_datos()
+        limpiar(Me)
+        Huella_FIR = ""
+        nom_hoja_alta_s3 = ""
+        PictureBox1.Image = Nothing
+        cambios_realizados = False
+    End Sub
+
+    Private Sub limpiar(padre As Control)
+        For Each c As Control In padre.Controls
+            If TypeOf c Is TextBoxBase AndAlso c IsNot que AndAlso c IsNot fechalistados1 AndAlso c IsNot fechalistados2 Then c.Text = ""
+            If TypeOf c Is CheckBox Then CType(c, CheckBox).Checked = False
+            If TypeOf c Is RadioButton Then CType(c, RadioButton).Checked = False
+            limpiar(c)
+        Next
+    End Sub
+
+    ''' <summary>Sellers (CAMAREROS) for the listing tab.</summary>
+    Public Sub llenar_vendedores()
+        vendedor.Items.Clear()
+        vendedor.Items.Add("Todos")
+        Using con As New MySql.Data.MySqlClient.MySqlConnection(Form1.constr), cmd As New MySql.Data.MySqlClient.MySqlCommand("SELECT CONCAT(nombre, ' ', apellidos) FROM CAMAREROS ORDER BY id", con)
+            con.Open()
+            Using r = cmd.ExecuteReader()
+                While r.Read()
+                    vendedor.Items.Add(r.GetString(0))
+                End While
+            End Using
+        End Using
+        vendedor.SelectedIndex = 0
+    End Sub
+
+    Private Shared Function fecha(texto As String) As Object
+        Dim d As Date
+        If Date.TryParse(texto, d) Then Return d
+        Return DBNull.Value
+    End Function
+
+    Private Shared Function marca(c As CheckBox) As String
+        Return If(c.Checked, "1", "0")
+    End Function
+
+    ''' <summary>Stores the record shown (the same columns CLIENTES.cargar_datos reads) under its code.</summary>
+    Private Sub guar_Click(sender As Object, e As EventArgs) Handles guar.Click
+        If pw1.Text <> pw2.Text And pw2.Text <> "" Then
+            MsgBox("Las contraseñas no coinciden")
+            Exit Sub
+        End If
+        Dim campos As New List(Of KeyValuePair(Of String, Object)) From {
+            New KeyValuePair(Of String, Object)("nombre", nombre.Text), New KeyValuePair(Of String, Object)("apellidos", apellidos.Text),
+            New KeyValuePair(Of String, Object)("APELLIDOS_2", apellidos2.Text), New KeyValuePair(Of String, Object)("DESC_INVITADO", desc_invi.Text),
+            New KeyValuePair(Of String, Object)("TARJETA_REGALO_CC", tarjeta_regalo_cc.Text), New KeyValuePair(Of String, Object)("COD_POSTAL", cod_postal.Text),
+            New KeyValuePair(Of String, Object)("PUEDE_USAR_DNI", marca(permi_dni)), New KeyValuePair(Of String, Object)("PUEDE_USAR_TARJETA", marca(permi_tarj)),
+            New KeyValuePair(Of String, Object)("PUEDE_USAR_HUELLA", marca(permi_huella)), New KeyValuePair(Of String, Object)("TIPO_INVITADO", Math.Max(t_i_combo.SelectedIndex, 0).ToString),
+            New KeyValuePair(Of String, Object)("ID_ASOCIADO", ID_TR_IN.Text), New KeyValuePair(Of String, Object)("TARJETA_CREDITO_TITULAR", TIT_TARJ.Text),
+            New KeyValuePair(Of String, Object)("TARJETA_CREDITO_NUMERO", N_TARJ.Text), New KeyValuePair(Of String, Object)("TARJETA_CREDITO_MES_CADUCIDAD", CAD_TARJ_M.Text),
+            New KeyValuePair(Of String, Object)("TARJETA_CREDITO_ANO_CADUCIDAD", CAD_TARJ_A.Text), New KeyValuePair(Of String, Object)("TARJETA_CREDITO_CSC", CSC_TARJ.Text),
+            New KeyValuePair(Of String, Object)("forma_de_pago", cod_fp.Text), New KeyValuePair(Of String, Object)("municipio", municipio.Text),
+            New KeyValuePair(Of String, Object)("cod_Explotacion", cod_explo.Text), New KeyValuePair(Of String, Object)("cod_identificacion", cod_inden.Text),
+            New KeyValuePair(Of String, Object)("EMAIL", email.Text), New KeyValuePair(Of String, Object)("telefono", telefono.Text),
+            New KeyValuePair(Of String, Object)("telefono_2", telefonoalta2.Text), New KeyValuePair(Of String, Object)("TIPO_CLIENTE", Math.Max(Tcli.SelectedIndex, 0).ToString),
+            New KeyValuePair(Of String, Object)("dni", DNI.Text), New KeyValuePair(Of String, Object)("FECHA_NACIMIENTO", fecha(F_NACIMIENTO.Text)),
+            New KeyValuePair(Of String, Object)("activo", marca(CheckBox1)), New KeyValuePair(Of String, Object)("saldo", If(saldo.Text = "", "0", saldo.Text)),
+            New KeyValuePair(Of String, Object)("saldo_regalo", If(saldo_regalo.Text = "", "0", saldo_regalo.Text)), New KeyValuePair(Of String, Object)("puntos", If(puntos.Text = "", "0", puntos.Text)),
+            New KeyValuePair(Of String, Object)("n_tarjeta", ntarjeta.Text), New KeyValuePair(Of String, Object)("password", pw1.Text),
+            New KeyValuePair(Of String, Object)("datos_adicionales", dat_adi.Text), New KeyValuePair(Of String, Object)("desc_banco", desc_banco.Text),
+            New KeyValuePair(Of String, Object)("iban", iban.Text), New KeyValuePair(Of String, Object)("num_entidad", entidad.Text),
+            New KeyValuePair(Of String, Object)("num_oficina", oficina.Text), New KeyValuePair(Of String, Object)("num_DC", dc.Text),
+            New KeyValuePair(Of String, Object)("N_CUENTA", ncuenta.Text), New KeyValuePair(Of String, Object)("direccion", direccion.Text),
+            New KeyValuePair(Of String, Object)("tarifa_defecto", Math.Max(tarifa.SelectedIndex, 0).ToString), New KeyValuePair(Of String, Object)("TIPO_DOC", Math.Max(tip_doc_dni.SelectedIndex, 0).ToString),
+            New KeyValuePair(Of String, Object)("MUNICIPIO_NACIMIENTO", MUNICIPIO_NACIMIENTO.Text), New KeyValuePair(Of String, Object)("PROVINCIA_NACIMIENTO", COD_PROV_NACIMIENTO.Text),
+            New KeyValuePair(Of String, Object)("NACIONALIDAD", iso_nacionalidad.Text), New KeyValuePair(Of String, Object)("PAIS_EXPEDICION", paisexpedicion.Text),
+            New KeyValuePair(Of String, Object)("F_EXPEDICION", fecha(fexpedicion.Text)), New KeyValuePair(Of String, Object)("F_CADUCIDAD", fecha(fcaducidad.Text)),
+            New KeyValuePair(Of String, Object)("TIPO_RESIDENTE", Math.Max(tip_resi.SelectedIndex, 0).ToString), New KeyValuePair(Of String, Object)("DESCUENTO_SUBVENCIONADO", Math.Max(TIPO_dto_fam.SelectedIndex, 0).ToString),
+            New KeyValuePair(Of String, Object)("ACEPTA_PUBLICIDAD", marca(AC_PB)), New KeyValuePair(Of String, Object)("ACEPTA_GESTION_CERTIFICADOS", marca(AC_GE_CE)),
+            New KeyValuePair(Of String, Object)("CODIGO_MUNICIPIO", cod_muni.Text), New KeyValuePair(Of String, Object)("NUM_TARJETA_SUBVENCION", n_tar_dt_fam.Text),
+            New KeyValuePair(Of String, Object)("F_VALIDEZ_DTO_SUBVENCIONADO", fecha(f_cad_dto_fam.Text)),
+            New KeyValuePair(Of String, Object)("SEXO", If(RadioButton1.Checked, "M", If(RadioButton2.Checked, "F", "I"))),
+            New KeyValuePair(Of String, Object)("pais", cod_pais.Text), New KeyValuePair(Of String, Object)("provincia", cod_prov.Text),
+            New KeyValuePair(Of String, Object)("n_provincia", prov.Text), New KeyValuePair(Of String, Object)("UserFIR", If(Huella_FIR, "")),
+            New KeyValuePair(Of String, Object)("ultima_modificacion", Now.Date)}
+        Dim sql = "UPDATE CLIENTES SET " & String.Join(", ", campos.Select(Function(c, i) c.Key & "=@p" & i)) & " WHERE id=@id"
+        Using con As New MySql.Data.MySqlClient.MySqlConnection(Form1.constr), cmd As New MySql.Data.MySqlClient.MySqlCommand(sql, con)
+            For i = 0 To campos.Count - 1
+                cmd.Parameters.AddWithValue("@p" & i, campos(i).Value)
+            Next
+            cmd.Parameters.AddWithValue("@id", ncod.Text)
+            con.Open()
+            cmd.ExecuteNonQuery()
+        End Using
+        cambios_realizados = False
+        CLIENTES.realizar_busqueda()
+        Hide()
+    End Sub
+
+    ' ---- Listing tab: dates, shop and till ----
+
+    Private Sub fechalistados1_Click(sender As Object, e As EventArgs) Handles fechalistados1.Click
+        MC1.Visible = True
+    End Sub
+
+    Private Sub fechalistados2_Click(sender As Object, e As EventArgs) Handles fechalistados2.Click
+        MC2.Visible = True
+    End Sub
+
+    Private Sub bloquear_tecla(sender As Object, e As KeyPressEventArgs) Handles fechalistados1.KeyPress, fechalistados2.KeyPress, usuarioslistados.KeyPress, ComboBox1.KeyPress
+        e.KeyChar = ChrW(0)
+    End Sub
+
+    Private Sub MC1_DateSelected(sender As Object, e As DateRangeEventArgs) Handles MC1.DateSelected, MC1.DateChanged
+        fechalistados1.Text = e.Start.ToString("yyyy-MM-dd")
+    End Sub
+
+    Private Sub MC2_DateSelected(sender As Object, e As DateRangeEventArgs) Handles MC2.DateSelected, MC2.DateChanged
+        fechalistados2.Text = e.Start.ToString("yyyy-MM-dd")
+    End Sub
+
+    Private Sub MC_LostFocus(sender As Object, e As EventArgs) Handles MC1.LostFocus, MC2.LostFocus
+        CType(sender, Control).Visible = False
+    End Sub
+
+    ''' <summary>The tills of the shop chosen ("all" first).</summary>
+    Private Sub ComboBox1_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ComboBox1.SelectedIndexChanged
+        usuarioslistados.Items.Clear()
+        usuarioslistados.Items.Add("Todas las TPV")
+        If ComboBox1.SelectedIndex > 0 Then
+            Using con As New MySql.Data.MySqlClient.MySqlConnection(Form1.constr), cmd As New MySql.Data.MySqlClient.MySqlCommand("SELECT t.descripcion FROM TPV t JOIN LOCALES l ON l.id=t.n_local WHERE l.descripcion=@p0 ORDER BY t.id", con)
+                cmd.Parameters.AddWithValue("@p0", ComboBox1.Text)
+                con.Open()
+                Using r = cmd.ExecuteReader()
+                    While r.Read()
+                        usuarioslistados.Items.Add(r.GetString(0))
+                    End While
+                End Using
+            End Using
+        End If
+        usuarioslistados.SelectedIndex = 0
+    End Sub
+
+    ''' <summary>Chooses the customer's picture (imagen column) from a file.</summary>
+    Private Sub imagenred_Click(sender As Object, e As EventArgs) Handles imagenred.Click
+        If OpenFileDialog1.ShowDialog() <> DialogResult.OK Then Exit Sub
+        Dim bytes = IO.File.ReadAllBytes(OpenFileDialog1.FileName)
+        Using con As New MySql.Data.MySqlClient.MySqlConnection(Form1.constr), cmd As New MySql.Data.MySqlClient.MySqlCommand("UPDATE CLIENTES SET imagen=@p0, filename=@p1 WHERE id=@p2", con)
+            cmd.Parameters.AddWithValue("@p0", bytes)
+            cmd.Parameters.AddWithValue("@p1", IO.Path.GetFileName(OpenFileDialog1.FileName))
+            cmd.Parameters.AddWithValue("@p2", ncod.Text)
+            con.Open()
+            cmd.ExecuteNonQuery()
+        End Using
+        Form1.Bytes_imagen(bytes, ncod.Text, PictureBox1)
+    End Sub
+End Class
