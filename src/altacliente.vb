@@ -107,7 +107,9 @@ Public Class altacliente
         fila("Tipo de cliente", Tcli)
         fila("Forma de pago", f_pago)
         fila("Residencia", tip_resi)
-        Label24 = fila("N. Tarjeta", ntarjeta)
+        fila("N. Tarjeta", ntarjeta)
+        Label24 = New Label With {.Text = "Huella", .AutoSize = True, .Location = New Point(640, 396)}
+        Panel_generales.Controls.Add(Label24)
         fila("Contraseña", pw1)
         fila("Repita contraseña", pw2)
         Label83 = fila("Maximo de clientes", n_max_cli)
@@ -181,6 +183,12 @@ Public Class altacliente
     Private Sub Button4_Click(sender As Object, e As EventArgs) Handles Button4.Click
         HUELLA_FIR = NSDK.NDSK_GetHuella()
         If HUELLA_FIR <> "" Then permi_huella.Checked = True
+    End Sub
+
+    Private Sub CheckBox2_CheckedChanged(sender As Object, e As EventArgs) Handles CheckBox2.CheckedChanged
+        If CheckBox2.Checked Then permi_huella.Checked = False
+        permi_huella.Enabled = Not CheckBox2.Checked
+        Button4.Enabled = Not CheckBox2.Checked
     End Sub
 
     Private Sub Button4b_Click(sender As Object, e As EventArgs) Handles Button4b.Click

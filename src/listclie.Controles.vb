@@ -212,4 +212,56 @@ Partial Public Class listclie
         End Using
         Form1.Bytes_imagen(bytes, ncod.Text, PictureBox1)
     End Sub
+
+    ''' <summary>The customer's tickets between the two dates (shop and till when chosen); totals of sales, top-ups and tickets.</summary>
+    Private Sub Button10_Click(sender As Object, e As EventArgs) Handles Button10.Click
+        Dim sql = "SELECT ID, serie, n_ticket, local, TPV, fecha, hora, tipo, f_pago, importe_total FROM TICKETS WHERE cliente=@p0 AND fecha BETWEEN @p1 AND @p2"
+        If ComboBox1.SelectedIndex > 0 Then sql &= " AND local IN (SELECT id FROM LOCALES WHERE descripcion=@p3)"
+        If usuarioslistados.SelectedIndex > 0 Then sql &= " AND TPV IN (SELECT id FROM TPV WHERE descripcion=@p4)"
+        Dim tabla As New DataTable
+        Using con As New MySql.Data.MySqlClient.MySqlConnection(Form1.constr), cmd As New MySql.Data.MySqlClient.MySqlCommand(sql & " ORDER BY fecha, hora", con)
+            cmd.Parameters.AddWithValue("@p0", ncod.Text)
+            cmd.Parameters.AddWithValue("@p1", If(fechalistados1.Text = "", "1900-01-01", fechalistados1.Text))
+            cmd.Parameters.AddWithValue("@p2", If(fechalistados2.Text = "", "9999-12-31", fechalistados2.Text))
+            cmd.Parameters.AddWithValue("@p3", ComboBox1.Text)
+            cmd.Parameters.AddWithValue("@p4", usuarioslistados.Text)
+            Using da As New MySql.Data.MySqlClient.MySqlDataAdapter(cmd)
+                da.Fill(tabla)
+            End Using
+        End Using
+        DataGrid4.DataSource = tabla
+        Dim importe = Function(f As DataRow) Val(Replace(Convert.ToString(f("importe_total")), ",", "."))
+        totv.Text = tabla.Rows.Cast(Of DataRow)().Where(Function(f) Convert.ToString(f("tipo")) <> "Recarga").Sum(importe).ToString("0.00")
+        totr.Text = tabla.Rows.Cast(Of DataRow)().Where(Function(f) Convert.ToString(f("tipo")) = "Recarga").Sum(importe).ToString("0.00")
+        totti.Text = tabla.Rows.Count.ToString
+    End Sub
+
+    ''' <summary>Takes the customer's fingerprint from the reader.</summary>
+    Private Sub Button4_Click(sender As Object, e As EventArgs) Handles Button4.Click
+        Huella_FIR = NSDK.NDSK_GetHuella()
+        If Huella_FIR <> "" Then permi_huella.Checked = True
+    End Sub
+
+    ''' <summary>"No fingerprint": the customer cannot identify by fingerprint.</summary>
+    Private Sub CheckBox2_CheckedChanged(sender As Object, e As EventArgs) Handles CheckBox2.CheckedChanged
+        If CheckBox2.Checked Then permi_huella.Checked = False
+        permi_huella.Enabled = Not CheckBox2.Checked
+        Button4.Enabled = Not CheckBox2.Checked
+    End Sub
+
+    ''' <summary>A payment form chosen by name puts its code in cod_fp.</summary>
+    Private Sub f_pago_SelectedIndexChanged(sender As Object, e As EventArgs) Handles f_pago.SelectedIndexChanged
+        If f_pago.SelectedIndex <= 0 Then Exit Sub
+        Using con As New MySql.Data.MySqlClient.MySqlConnection(Form1.constr), cmd As New MySql.Data.MySqlClient.MySqlCommand("SELECT id FROM FORMAS_DE_PAGO WHERE descripcion=@p0 ORDER BY id", con)
+            cmd.Parameters.AddWithValue("@p0", f_pago.Text)
+            con.Open()
+            Dim id = cmd.ExecuteScalar()
+            If id IsNot Nothing Then cod_fp.Text = Convert.ToString(id).PadLeft(4, "0"c)
+        End Using
+    End Sub
+
+    ''' <summary>Closes the record without storing it.</summary>
+    Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
+        Hide()
+    End Sub
 End Class
