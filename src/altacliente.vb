@@ -72,7 +72,7 @@ Public Class altacliente
         tip_doc_dni = New ComboBox With {.DropDownStyle = ComboBoxStyle.DropDownList}
         tip_doc_dni.Items.AddRange({"Seleccione documento", "DNI", "Pasaporte", "Permiso de conducir", "Carta de identidad", "Permiso de residencia", "NIE", "CIF"})
         tip_resi = New ComboBox With {.DropDownStyle = ComboBoxStyle.DropDownList}
-        tip_resi.Items.AddRange({"No residente", "Residente", "Residente temporal"})
+        tip_resi.Items.AddRange({"Sin definir", "Residente Ibiza, Mallorca o Menorca", "Residente Formentera", "Residente Formentera (otro)", "No residente"})
         pais = New ComboBox : prov = New ComboBox : municipio = New ComboBox : f_pago = New ComboBox
         t_i_combo = New ComboBox : PROV_NACIMIENTO = New ComboBox
         CheckBox2 = New CheckBox With {.Text = "Sin huella"} : CheckBox3 = New CheckBox With {.Text = "Sin tarjeta"}
@@ -153,6 +153,7 @@ Public Class altacliente
             Panel_generales.Controls.Add(b)
         Next
         p_n_n_1.Controls.Add(Button_sig1)
+        listclie.llenar_tipos_cliente(Tcli)
         Panel_EV2.Controls.Add(Button_sig_2)
     End Sub
 

@@ -42,26 +42,34 @@ Partial Public Class listclie
             pagina1.Controls.Add(c)
         Next
         tip_doc_dni.Items.AddRange({"Seleccione documento", "DNI", "Pasaporte", "Permiso de conducir", "Carta de identidad", "Permiso de residencia", "NIE", "CIF"})
-        tip_resi.Items.AddRange({"No residente", "Residente", "Residente temporal"})
+        tip_resi.Items.AddRange({"Sin definir", "Residente Ibiza, Mallorca o Menorca", "Residente Formentera", "Residente Formentera (otro)", "No residente"})
         tarifa.Items.AddRange({"Por Defecto", "Tarifa 1", "Tarifa 2", "Tarifa 3", "Tarifa 4", "Tarifa 5", "Tarifa 6", "Tarifa 7", "Tarifa 8", "Tarifa 9"})
         TIPO_dto_fam.Items.AddRange({"Sin descuento", "Familia numerosa general", "Familia numerosa especial"})
-        tipo_doc.Items.AddRange({"Seleccione documento", "DNI", "Pasaporte", "Permiso de residencia", "Otro"})
+        tipo_doc.Items.AddRange({"Seleccione documento", "DNI", "NIE", "02 Certificado de empadronamiento (UE)", "03 Certificado de empadronamiento", "Pasaporte", "Carnet de conducir", "Permiso de residencia", "04 Certificado de empadronamiento"})
+        llenar_tipos_cliente(Tcli)
+    End Sub
+
+    ''' <summary>Customer types (TIPO_CLIENTE by ID): a type's place in the list is what CLIENTES stores.</summary>
+    Public Shared Sub llenar_tipos_cliente(combo As ComboBox)
+        combo.Items.Clear()
         Try
             Using con As New MySql.Data.MySqlClient.MySqlConnection(Form1.constr), cmd As New MySql.Data.MySqlClient.MySqlCommand("SELECT descripcion FROM TIPO_CLIENTE ORDER BY ID", con)
                 con.Open()
                 Using r = cmd.ExecuteReader()
                     While r.Read()
-                        Tcli.Items.Add(r.GetString(0))
+                        combo.Items.Add(r.GetString(0))
                     End While
                 End Using
             End Using
-        Catch
+        Catch ex As Exception
+            Form1.insertar_notificacion(" Error " & ex.Message)
         End Try
     End Sub
 
     ''' <summary>Empties the record before another customer is loaded.</summary>
     Public Sub reset_datos()
         limpiar(Me)
+        llenar_tipos_cliente(Tcli)
         Huella_FIR = ""
         nom_hoja_alta_s3 = ""
         PictureBox1.Image = Nothing
