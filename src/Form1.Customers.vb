@@ -90,8 +90,9 @@ Partial Public Class Form1
         Return Convert.ToString(t.Rows(0)(1))
     End Function
 
-    ''' <summary>Loads every stored customer fingerprint into the reader's search list.</summary>
+    ''' <summary>Starts the fingerprint reader and loads every stored customer fingerprint into its search list.</summary>
     Public Sub cmdLoadDB_Click()
+        NSDK.NSDK_Ini()
         NSDK.NSDK_DelAll()
         For Each fila As DataRow In tabla_sql("SELECT id, UserFIR FROM CLIENTES WHERE UserFIR<>''").Rows
             NSDK.NSDK_AddFIR(Convert.ToString(fila(1)), CInt(fila(0)), "1")

@@ -182,7 +182,7 @@ Public Class altacliente
     End Sub
 
     Private Sub Button4_Click(sender As Object, e As EventArgs) Handles Button4.Click
-        HUELLA_FIR = NSDK.NDSK_GetHuella()
+        HUELLA_FIR = NSDK.NSDK_GetUserFIR()
         If HUELLA_FIR <> "" Then permi_huella.Checked = True
     End Sub
 

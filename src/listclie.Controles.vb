@@ -8,6 +8,9 @@ Imports System.Reflection
 ''' </summary>
 Partial Public Class listclie
 
+    ''' <summary>A fingerprint was taken in this window and is stored with the record.</summary>
+    Private huella_nueva As Boolean
+
     Public Sub New()
         crear_controles()
     End Sub
@@ -71,6 +74,7 @@ Partial Public Class listclie
         limpiar(Me)
         llenar_tipos_cliente(Tcli)
         Huella_FIR = ""
+        huella_nueva = False
         nom_hoja_alta_s3 = ""
         PictureBox1.Image = Nothing
         cambios_realizados = False
@@ -147,7 +151,7 @@ Partial Public Class listclie
             New KeyValuePair(Of String, Object)("F_VALIDEZ_DTO_SUBVENCIONADO", fecha(f_cad_dto_fam.Text)),
             New KeyValuePair(Of String, Object)("SEXO", If(RadioButton1.Checked, "M", If(RadioButton2.Checked, "F", "I"))),
             New KeyValuePair(Of String, Object)("pais", cod_pais.Text), New KeyValuePair(Of String, Object)("provincia", cod_prov.Text),
-            New KeyValuePair(Of String, Object)("n_provincia", prov.Text), New KeyValuePair(Of String, Object)("UserFIR", If(Huella_FIR, "")),
+            New KeyValuePair(Of String, Object)("n_provincia", prov.Text),
             New KeyValuePair(Of String, Object)("ultima_modificacion", Now.Date)}
         Dim sql = "UPDATE CLIENTES SET " & String.Join(", ", campos.Select(Function(c, i) c.Key & "=@p" & i)) & " WHERE id=@id"
         Using con As New MySql.Data.MySqlClient.MySqlConnection(Form1.constr), cmd As New MySql.Data.MySqlClient.MySqlCommand(sql, con)
@@ -157,7 +161,17 @@ Partial Public Class listclie
             cmd.Parameters.AddWithValue("@id", ncod.Text)
             con.Open()
             cmd.ExecuteNonQuery()
+            If huella_nueva Then
+                cmd.CommandText = "UPDATE CLIENTES SET UserFIR=@p0 WHERE id=@id"
+                cmd.Parameters("@p0").Value = Huella_FIR
+                cmd.ExecuteNonQuery()
+            End If
         End Using
+        If huella_nueva Then
+            NSDK.NSDK_DelUser(CInt(ncod.Text))
+            NSDK.NSDK_AddFIR(Huella_FIR, CInt(ncod.Text))
+            huella_nueva = False
+        End If
         cambios_realizados = False
         CLIENTES.realizar_busqueda()
         Hide()
@@ -246,8 +260,11 @@ Partial Public Class listclie
 
     ''' <summary>Takes the customer's fingerprint from the reader.</summary>
     Private Sub Button4_Click(sender As Object, e As EventArgs) Handles Button4.Click
-        Huella_FIR = NSDK.NDSK_GetHuella()
-        If Huella_FIR <> "" Then permi_huella.Checked = True
+        Dim huella = NSDK.NSDK_GetUserFIR()
+        If huella = "" Then Exit Sub
+        Huella_FIR = huella
+        huella_nueva = True
+        permi_huella.Checked = True
     End Sub
 
     ''' <summary>"No fingerprint": the customer cannot identify by fingerprint.</summary>
