@@ -498,4 +498,25 @@ Partial Public Class Form1
             insertar_notificacion(" Error " & ex.Message)
         End Try
     End Sub
+
+    ' ---- Menu ----
+
+    ''' <summary>Adds "Clientes" to the main menu: the windows of this part that no other window opens.</summary>
+    Public Sub menu_customers()
+        Dim menu As New ToolStripMenuItem("Clientes") With {.Name = "ClientesToolStripMenuItem"}
+        menu.DropDownItems.Add("Clientes", Nothing, Sub()
+                                                        showgridbus_list_clie("", "0")
+                                                        CLIENTES.Show()
+                                                    End Sub)
+        menu.DropDownItems.Add("Asistencias", Nothing, Sub() ASISTENCIAS.Show())
+        menu.DropDownItems.Add("Hostal", Nothing, Sub() hostal_inicio.Show())
+        menu.DropDownItems.Add("Articulos vendidos", Nothing, Sub()
+                                                                  llenar_lista(art_vend.ComboBox1, "Todos los locales", "SELECT descripcion FROM LOCALES ORDER BY id")
+                                                                  art_vend.ComboBox1.SelectedIndex = 0
+                                                                  art_vend.fechalistados1.Text = Now.ToString("yyyy-MM-dd")
+                                                                  art_vend.fechalistados2.Text = Now.ToString("yyyy-MM-dd")
+                                                                  art_vend.Show()
+                                                              End Sub)
+        MenuStrip1.Items.Add(menu)
+    End Sub
 End Class
