@@ -8,10 +8,14 @@ Imports MySql.Data.MySqlClient
 Partial Public Class Form1
 
     Private dbCon7_ As MySqlConnection
-    ''' <summary>Connection CLIENTES opens to read one customer (made on first use).</summary>
+    Private dbCon7_constr As String
+    ''' <summary>Connection CLIENTES opens to read one customer (made anew when the settings change).</summary>
     Public ReadOnly Property dbCon7 As MySqlConnection
         Get
-            If dbCon7_ Is Nothing Then dbCon7_ = New MySqlConnection(constr)
+            If dbCon7_ Is Nothing OrElse dbCon7_constr <> constr Then
+                dbCon7_ = New MySqlConnection(constr)
+                dbCon7_constr = constr
+            End If
             Return dbCon7_
         End Get
     End Property

@@ -220,8 +220,21 @@ Public Class altacliente
             Exit Sub
         End If
         guardar_cliente()
+        If Form1.modo_rellenar_dat_fact Then rellenar_factura()
         If impr_hoja.Checked Then CREAR_PDF.CREAR()
         Hide()
+    End Sub
+
+    ''' <summary>Opened from an invoice (Form1.modo_rellenar_dat_fact): the new customer becomes the invoice's customer.</summary>
+    Private Sub rellenar_factura()
+        For Each f As Object In Application.OpenForms.Cast(Of Form)().Where(Function(v) TypeOf v Is alta_FACTURAS_A_CLIENTES_TPV OrElse TypeOf v Is crear_factura).ToList()
+            f.ID_CLI.Text = ncod.Text
+            f.N_CLI.Text = nombrealta.Text
+            f.APE_CLI.Text = Trim(apellidosalta.Text & " " & apellidosalta2.Text)
+            f.DNI_CLI.Text = DNI.Text
+            f.DIRECC_CLI.Text = direccion.Text
+            f.tel_cli.Text = telefonoalta.Text
+        Next
     End Sub
 
     Private Shared Function fecha(texto As String) As Object
