@@ -83,7 +83,7 @@ Public Class altacliente
         AC_GE_CE = New CheckBox With {.Text = "Acepta gestion de certificados"}
         AC_PB = New CheckBox With {.Text = "Acepta publicidad"}
         RadioButton1 = New RadioButton With {.Text = "Hombre"} : RadioButton2 = New RadioButton With {.Text = "Mujer"}
-        n_max_cli = New Label With {.Text = "Ilimitado"}
+        n_max_cli = New Label With {.Text = If(My.Settings.idioma = "2", "Illimité", If(My.Settings.idioma = "3", "Unlimited", "Ilimitado"))}
         result_sara = New Label With {.Text = "Sin comprobar"}
         Label_EVO_RESI = New Label : Label83 = New Label : Label42 = New Label : Label43 = New Label
         Label15 = fila("Codigo", ncod)
