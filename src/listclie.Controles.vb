@@ -285,6 +285,29 @@ Partial Public Class listclie
         End Using
     End Sub
 
+    ''' <summary>
+    ''' Reads an identity document from the document reader (opciones' second port): what arrives goes
+    ''' to DATA_RECI and Timer1 puts it in the record; Button15 is enabled again when it ends.
+    ''' </summary>
+    Private Sub Button15_Click(sender As Object, e As EventArgs) Handles Button15.Click
+        Try
+            sppuerto2.Close()
+            sppuerto2.BaudRate = 9600
+            sppuerto2.PortName = opciones.cmbPort2.Text
+            sppuerto2.Open()
+        Catch ex As Exception
+            MsgBox(ex.Message, vbCritical)
+            Exit Sub
+        End Try
+        Button15.Enabled = False
+        Timer1.Enabled = True
+    End Sub
+
+    Private Sub sppuerto2_DataReceived(sender As Object, e As IO.Ports.SerialDataReceivedEventArgs) Handles sppuerto2.DataReceived
+        Dim datos = sppuerto2.ReadExisting()
+        DATA_RECI(datos)
+    End Sub
+
     ''' <summary>Closes the record without storing it.</summary>
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
         Hide()
