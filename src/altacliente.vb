@@ -4,7 +4,9 @@ Imports System.IO.Ports
 ''' New customer. CLIENTES, alta_articulo, crear_factura and alta_FACTURAS_A_CLIENTES_TPV fill it
 ''' (code from Form1.ultcli, date, lists) and show it; hostal_inicio fills the fields and calls
 ''' guardar_cliente without showing it. "Guardar" stores the customer in CLIENTES; with impr_hoja
-''' checked the sign-up sheet (CREAR_PDF.CREAR) is made. Button5 prints the customer card.
+''' checked the sign-up sheet (CREAR_PDF.CREAR) is made. Button5 prints the customer card, Button4
+''' takes the fingerprint, Button4b captures the identity document with the webcam; with the card
+''' reader on (conectar_pcr, Timer2) a card read goes to ntarjeta.
 ''' </summary>
 Public Class altacliente
     Inherits System.Windows.Forms.Form
@@ -145,7 +147,7 @@ Public Class altacliente
         guar = New Button With {.Text = "Guardar"}
         Button5 = New Button With {.Text = "Imprimir tarjeta", .Enabled = False}
         Button4 = New Button With {.Text = "Tomar huella"}
-        Button4b = New Button With {.Text = "Leer tarjeta"}
+        Button4b = New Button With {.Text = "Capturar documento"}
         Button_sig1 = New Button With {.Text = "Siguiente"} : Button_sig_2 = New Button With {.Text = "Siguiente", .Visible = False}
         Dim x = 460
         For Each b In {guar, Button5, Button4, Button4b}
@@ -193,8 +195,13 @@ Public Class altacliente
     End Sub
 
     Private Sub Button4b_Click(sender As Object, e As EventArgs) Handles Button4b.Click
-        conectar_pcr()
-        Timer2.Enabled = True
+        If DNI.Text = "" Then
+            MsgBox("Primero introduzca el numero de documento de identidad")
+            Exit Sub
+        End If
+        Captura_WebCam.DNI = DNI.Text
+        Captura_WebCam.picCapture.Visible = True
+        Captura_WebCam.Show()
     End Sub
 
     Private Sub Button5_Click(sender As Object, e As EventArgs) Handles Button5.Click
