@@ -230,6 +230,16 @@ Public Class altacliente
         If Form1.modo_rellenar_dat_fact Then rellenar_factura()
         If impr_hoja.Checked Then CREAR_PDF.CREAR()
         Hide()
+        vaciar(Panel_generales)
+        HUELLA_FIR = ""
+    End Sub
+
+    ''' <summary>Empties the entry fields for the next customer.</summary>
+    Private Sub vaciar(padre As Control)
+        For Each c As Control In padre.Controls
+            If TypeOf c Is TextBox Then c.Text = ""
+            vaciar(c)
+        Next
     End Sub
 
     ''' <summary>Opened from an invoice (Form1.modo_rellenar_dat_fact): the new customer becomes the invoice's customer.</summary>
