@@ -44,11 +44,6 @@ Partial Public Class Form1
         End Get
     End Property
 
-    Private Function valor_sql(ByVal sql As String, ByVal ParamArray valores() As Object) As String
-        Dim t = tabla_sql(sql, valores)
-        If t.Rows.Count = 0 Then Return ""
-        Return Convert.ToString(t.Rows(0)(0))
-    End Function
 
     Private Sub llenar_lista(ByVal combo As ComboBox, ByVal primero As String, ByVal sql As String, ByVal ParamArray valores() As Object)
         combo.Items.Clear()

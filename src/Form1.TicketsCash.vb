@@ -31,11 +31,6 @@ Partial Public Class Form1
         Return Application.OpenForms.OfType(Of T)().FirstOrDefault()
     End Function
 
-    ''' <summary>First value of a query, or "" when there is no row.</summary>
-    Private Function valor_sql(ByVal sql As String, ByVal ParamArray valores() As Object) As String
-        Dim t = tabla_sql(sql, valores)
-        Return If(t.Rows.Count = 0, "", t.Rows(0)(0).ToString)
-    End Function
 
     ''' <summary>An amount as the program writes it ("12,50"), 0 when empty.</summary>
     Private Function num_tc(ByVal texto As String) As Double

@@ -106,6 +106,12 @@ Public Class Form1
         End Using
     End Function
 
+    ''' <summary>The first value of a query's first row, as text ("" when there is no row).</summary>
+    Private Function valor_sql(ByVal sql As String, ByVal ParamArray valores() As Object) As String
+        Dim t = tabla_sql(sql, valores)
+        Return If(t.Rows.Count = 0, "", Convert.ToString(t.Rows(0)(0)))
+    End Function
+
     ''' <summary>The next free id of a table (its largest id plus one).</summary>
     Private Function siguiente_codigo(ByVal tabla As String) As String
         Return Convert.ToString(tabla_sql("SELECT IFNULL(MAX(id), 0) + 1 FROM `" & tabla & "`").Rows(0)(0))
