@@ -558,4 +558,15 @@ Partial Public Class Form1
         Return enviar_ticketbai_tpv(My.Settings.url_tbai_araba, nombre, ticket, sesion)
     End Function
 
+
+    ''' <summary>Menu "Venta": the sales screen of this station's till and the virtual menu card.</summary>
+    Public Sub menu_tpv()
+        Dim menu As New ToolStripMenuItem("Venta") With {.Name = "menu_tpv"}
+        menu.DropDownItems.Add("TPV", Nothing, Sub()
+                                                   inicializar_TPVp()
+                                                   TPV.Show()
+                                               End Sub)
+        menu.DropDownItems.Add("Carta virtual", Nothing, Sub() Carta_Virtual.Show())
+        MenuStrip1.Items.Add(menu)
+    End Sub
 End Class

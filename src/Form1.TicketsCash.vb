@@ -476,4 +476,13 @@ Partial Public Class Form1
         TPV.totfact.Text = valor_sql("SELECT COUNT(*) FROM FACTURAS WHERE sesion = @p0 AND local = @p1 AND TPV = @p2", sesion, local_arq, tpv_arq)
     End Sub
 
+
+    ''' <summary>Menu "Tickets y arqueos": the windows of this part that no other window opens.</summary>
+    Public Sub menu_tickets_cash()
+        Dim menu As New ToolStripMenuItem("Tickets y arqueos") With {.Name = "menu_tickets_cash"}
+        menu.DropDownItems.Add("Tickets de venta", Nothing, Sub() TICKETS_ventas_de_CLIENTES.Show())
+        menu.DropDownItems.Add("Arqueos", Nothing, Sub() ARQUEOS.Show())
+        menu.DropDownItems.Add("Crear factura", Nothing, Sub() crear_factura.Show())
+        MenuStrip1.Items.Add(menu)
+    End Sub
 End Class

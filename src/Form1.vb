@@ -56,6 +56,13 @@ Public Class Form1
         menu_tills_cash()
         menu_tables_devices_misc()
         menu_families_stock()
+        menu_tpv()
+        menu_customers()
+        menu_articles()
+        menu_tickets_cash()
+        menu_orders_options()
+        menu_documents()
+        menu_after_rest()
         Show()
     End Sub
 
