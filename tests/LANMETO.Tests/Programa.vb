@@ -22,6 +22,8 @@ Public Module Programa
 
     Private Sub Arrancar()
         If hilo IsNot Nothing Then Exit Sub
+        ' The program runs in its own folder, where it finds the files it reads by relative name.
+        IO.Directory.SetCurrentDirectory(AppDomain.CurrentDomain.BaseDirectory)
         Globalization.CultureInfo.DefaultThreadCurrentCulture = New Globalization.CultureInfo("es-ES")
         hilo = New Thread(Sub()
                               Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("es-ES")
