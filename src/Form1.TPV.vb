@@ -559,11 +559,16 @@ Partial Public Class Form1
     End Function
 
 
-    ''' <summary>Menu "Venta": the sales screen of this station's till and the virtual menu card.</summary>
+    ''' <summary>
+    ''' Menu "Venta": the sales screen of this station's till (its open session and next ticket
+    ''' number, which name the ticket's line table) and the virtual menu card.
+    ''' </summary>
     Public Sub menu_tpv()
         Dim menu As New ToolStripMenuItem("Venta") With {.Name = "menu_tpv"}
         menu.DropDownItems.Add("TPV", Nothing, Sub()
                                                    inicializar_TPVp()
+                                                   iniciar_tpv_venta_sin_mostrar()
+                                                   TPV.Nticket.Text = ultticket()
                                                    TPV.Show()
                                                End Sub)
         menu.DropDownItems.Add("Carta virtual", Nothing, Sub() Carta_Virtual.Show())

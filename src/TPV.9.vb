@@ -217,7 +217,7 @@ inicio:
 
 
         DataGridView1.DataSource = ds.Tables(0).DefaultView
-        DataGridView1.Columns(0).Width = 1
+        DataGridView1.Columns(0).Width = 5
         DataGridView1.Columns(1).Width = 142 'articulo
         DataGridView1.Columns(2).Width = 40
         DataGridView1.Columns(3).Width = 43
@@ -228,7 +228,7 @@ inicio:
         DataGridView1.Columns(6).Visible = False
 
         display_Secundario.DataGridView1.DataSource = ds.Tables(0).DefaultView
-        display_Secundario.DataGridView1.Columns(0).Width = 1
+        display_Secundario.DataGridView1.Columns(0).Width = 5
         display_Secundario.DataGridView1.Columns(1).Width = 280 'articulo
         display_Secundario.DataGridView1.Columns(2).Width = 80
         display_Secundario.DataGridView1.Columns(3).Width = 85

@@ -1,0 +1,68 @@
+Imports System.IO
+
+''' <summary>Part cycle-TPV: the sales screen opened from Venta → TPV and the windows it opens.</summary>
+<Collection("programa")>
+Public Class Venta
+    Const PDFS As String = "/var/spool/cups-pdf/out"
+
+    ''' <summary>Clicks without waiting: for clicks that open a modal window.</summary>
+    Private Shared Sub Posponer(clic As Action)
+        Ui(Sub() F.Form1.BeginInvoke(clic))
+    End Sub
+
+    Private Shared Sub EsperarA(condicion As Func(Of Boolean), Optional que As String = "la ventana no llegó a mostrarse")
+        For i = 1 To 100
+            If Ui(condicion) Then Exit Sub
+            Esperar(100)
+        Next
+        Assert.True(False, que)
+    End Sub
+
+    ''' <summary>A click as the user does it (a window a dialog has just left stays disabled under Mono).</summary>
+    Private Shared Sub Clic(boton As ButtonBase)
+        GetType(ButtonBase).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(boton, {EventArgs.Empty})
+    End Sub
+
+    ''' <summary>Seller, family and article of the tests; the sales screen opened and the seller identified.</summary>
+    Private Shared Sub AbrirTPV()
+        Ejecutar("DELETE FROM CAMAREROS WHERE id = 9701")
+        Ejecutar("INSERT INTO CAMAREROS (id, nombre, n_tarjeta, activo) VALUES (9701, 'VendedorVT', '970155', '1')")
+        Ejecutar("DELETE FROM FAMILIAS WHERE id = 9701")
+        Ejecutar("INSERT INTO FAMILIAS (id, descripcion, pagina, posicion, iva, usa_sub_fam) VALUES (9701, 'FamVT', '1', '7', '1', '0')")
+        Ejecutar("DELETE FROM ARTICULOS WHERE descripcion LIKE 'ArtVT%'")
+        Ejecutar("INSERT INTO ARTICULOS (codigo, descripcion, familia, pagina, posicion, pc1, ps1, pc2, ps2, pc3, ps3) VALUES ('VT1', 'ArtVT Cafe', '9701', '1', '2', '2.42', '2.00', '2.42', '2.00', '2.42', '2.00')")
+        If Not Ui(Function() F.TPV.Visible) Then
+            Posponer(Sub() CType(F.Form1.MenuStrip1.Items("menu_tpv"), ToolStripMenuItem).DropDownItems(0).PerformClick())
+            EsperarA(Function() F.entrdat.Visible)
+            Ui(Sub()
+                   F.entrdat.TextBox1.Text = "970155"
+                   F.entrdat.Button1.PerformClick()
+               End Sub)
+            EsperarA(Function() F.TPV.Visible)
+        End If
+        Assert.Equal("VendedorVT", Ui(Function() F.TPV.Nvend.Text))
+    End Sub
+
+    Private Shared Function Articulo() As String
+        Return Valor("SELECT ID FROM ARTICULOS WHERE codigo = 'VT1'").ToString
+    End Function
+
+    <Fact>
+    Sub Venta_al_contado_cerrada_e_impresa()
+        AbrirTPV()
+        Dim antes = If(Directory.Exists(PDFS), Directory.GetFiles(PDFS).Length, 0)
+        Ui(Sub()
+               Clic(F.TPV.fam7)
+               Assert.Equal(Articulo(), F.TPV.idart2.Text)
+               Clic(F.TPV.art2)
+               Clic(F.TPV.art2)
+           End Sub)
+        Assert.Equal(1, Ui(Function() F.TPV.DataGridView1.RowCount))
+        Dim nticket = Ui(Function() F.TPV.Nticket.Text)
+        Ui(Sub() Clic(F.TPV.BUTTONCR))
+        Esperar(2000)
+        Assert.Equal("4,84", Valor("SELECT importe_total FROM TICKETS WHERE n_ticket = @p0", nticket).ToString)
+        Assert.Equal(1L, Valor("SELECT COUNT(*) FROM L_TICKETS WHERE n_ticket = @p0", nticket))
+        Assert.True(Directory.GetFiles(PDFS).Length > antes)
+    End Sub
+End Class
