@@ -56,7 +56,7 @@ Partial Public Class TPV
             Form1.introducir_puntos(codcli.Text, total.Text)
         End If
 
-        If imprimir_Ticket_Aut.Text = "1" And no_imprimir_Este_ticket.Text = "0" Then
+        If My.Settings.impr_ticket_auto = "1" And no_imprimir_Este_ticket.Text = "0" Then
 
             imprimir_ticket()
         End If

@@ -23,6 +23,27 @@ Public Class Venta
         GetType(ButtonBase).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(boton, {EventArgs.Empty})
     End Sub
 
+    ''' <summary>Does a step that ends asking for the seller (entrdat) and answers with the test seller's card.</summary>
+    Private Shared Sub Identificar(paso As Action)
+        Dim hecho = False
+        Dim fallo As Exception = Nothing
+        Posponer(Sub()
+                     Try
+                         paso()
+                     Catch ex As Exception
+                         fallo = ex
+                     End Try
+                     hecho = True
+                 End Sub)
+        EsperarA(Function() F.entrdat.Visible OrElse hecho)
+        If fallo IsNot Nothing Then Throw New Exception(fallo.ToString)
+        Ui(Sub()
+               F.entrdat.TextBox1.Text = "970155"
+               F.entrdat.Button1.PerformClick()
+           End Sub)
+        EsperarA(Function() hecho, "el paso no terminó")
+    End Sub
+
     ''' <summary>Seller, family and article of the tests; the sales screen opened and the seller identified.</summary>
     Private Shared Sub AbrirTPV()
         Ejecutar("DELETE FROM CAMAREROS WHERE id = 9701")
@@ -30,39 +51,50 @@ Public Class Venta
         Ejecutar("DELETE FROM FAMILIAS WHERE id = 9701")
         Ejecutar("INSERT INTO FAMILIAS (id, descripcion, pagina, posicion, iva, usa_sub_fam) VALUES (9701, 'FamVT', '1', '7', '1', '0')")
         Ejecutar("DELETE FROM ARTICULOS WHERE descripcion LIKE 'ArtVT%'")
-        Ejecutar("INSERT INTO ARTICULOS (codigo, descripcion, familia, pagina, posicion, pc1, ps1, pc2, ps2, pc3, ps3) VALUES ('VT1', 'ArtVT Cafe', '9701', '1', '2', '2.42', '2.00', '2.42', '2.00', '2.42', '2.00')")
+        Ejecutar("INSERT INTO ARTICULOS (codigo, descripcion, familia, pagina, posicion, pc1, ps1, pc2, ps2, pc3, ps3) VALUES ('VT1', 'ArtVT Cafe', '9701', '1', '2', '2,42', '2,00', '2,42', '2,00', '2,42', '2,00')")
         If Not Ui(Function() F.TPV.Visible) Then
-            Posponer(Sub() CType(F.Form1.MenuStrip1.Items("menu_tpv"), ToolStripMenuItem).DropDownItems(0).PerformClick())
-            EsperarA(Function() F.entrdat.Visible)
-            Ui(Sub()
-                   F.entrdat.TextBox1.Text = "970155"
-                   F.entrdat.Button1.PerformClick()
-               End Sub)
-            EsperarA(Function() F.TPV.Visible)
+            Identificar(Sub() CType(F.Form1.MenuStrip1.Items("menu_tpv"), ToolStripMenuItem).DropDownItems(0).PerformClick())
         End If
         Assert.Equal("VendedorVT", Ui(Function() F.TPV.Nvend.Text))
+        ' Lines left by an earlier run under the same ticket number.
+        Ejecutar("DROP TABLE IF EXISTS `" & Ui(Function() "temp_linea_" & F.TPV.Ntpv.Text & "_" & F.TPV.Nsesion.Text & "_" & F.TPV.Nticket.Text) & "`")
+        Ui(Sub() F.TPV.actualizar_ticket())
     End Sub
 
     Private Shared Function Articulo() As String
         Return Valor("SELECT ID FROM ARTICULOS WHERE codigo = 'VT1'").ToString
     End Function
 
+    Private Shared Function UltimoPdf(antes As Integer) As String
+        Esperar(3000)
+        Dim ficheros = Directory.GetFiles(PDFS)
+        Assert.True(ficheros.Length > antes, "no se imprimió nada")
+        Dim pdf = ficheros.OrderBy(Function(x) File.GetLastWriteTime(x)).Last()
+        Dim p = Process.Start(New ProcessStartInfo("pdftotext", "-layout """ & pdf & """ -") With {.UseShellExecute = False, .RedirectStandardOutput = True})
+        Return p.StandardOutput.ReadToEnd()
+    End Function
+
     <Fact>
     Sub Venta_al_contado_cerrada_e_impresa()
         AbrirTPV()
-        Dim antes = If(Directory.Exists(PDFS), Directory.GetFiles(PDFS).Length, 0)
+        Dim antes = Directory.GetFiles(PDFS).Length
         Ui(Sub()
                Clic(F.TPV.fam7)
                Assert.Equal(Articulo(), F.TPV.idart2.Text)
                Clic(F.TPV.art2)
                Clic(F.TPV.art2)
            End Sub)
-        Assert.Equal(1, Ui(Function() F.TPV.DataGridView1.RowCount))
+        Assert.Equal("4,84", Ui(Function() F.TPV.total.Text))
         Dim nticket = Ui(Function() F.TPV.Nticket.Text)
-        Ui(Sub() Clic(F.TPV.BUTTONCR))
-        Esperar(2000)
+        Ui(Sub() LANMETO.My.MySettings.Default.impr_ticket_auto = "1")
+        ' Closing asks again who sells the next ticket.
+        Identificar(Sub() Clic(F.TPV.BUTTONCR))
+        Assert.NotEqual(nticket, Ui(Function() F.TPV.Nticket.Text))
         Assert.Equal("4,84", Valor("SELECT importe_total FROM TICKETS WHERE n_ticket = @p0", nticket).ToString)
-        Assert.Equal(1L, Valor("SELECT COUNT(*) FROM L_TICKETS WHERE n_ticket = @p0", nticket))
-        Assert.True(Directory.GetFiles(PDFS).Length > antes)
+        Assert.Equal("Contado", Valor("SELECT f_pago FROM TICKETS WHERE n_ticket = @p0", nticket).ToString)
+        Assert.Equal(2L, Valor("SELECT COUNT(*) FROM L_TICKETS WHERE n_ticket = @p0 AND Desc_art = 'ArtVT Cafe'", nticket))
+        Dim texto = UltimoPdf(antes)
+        Assert.Contains("ArtVT Cafe", texto)
+        Assert.Contains("4,84", texto)
     End Sub
 End Class
