@@ -1,0 +1,44 @@
+Imports System.Reflection
+
+''' <summary>
+''' The start of the options window: the designer's first parts, which make the controls and call
+''' the rest, are not in the sources. The controls the window declares are made here, the
+''' designer's remaining parts (3 to 5) set them up and place them, and what those leave without a
+''' parent goes on the window: the pages on its tab control, the other controls below it.
+''' </summary>
+Partial Class opciones
+
+    Public Sub New()
+        Text = "Opciones"
+        Size = New Size(1000, 720)
+        AutoScroll = True
+        Dim hechos As New List(Of Control)
+        For Each p In GetType(opciones).GetProperties(BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic Or BindingFlags.DeclaredOnly)
+            If p.GetSetMethod(True) Is Nothing OrElse p.GetIndexParameters().Length > 0 Then Continue For
+            If Not GetType(System.ComponentModel.Component).IsAssignableFrom(p.PropertyType) Then Continue For
+            If p.PropertyType.GetConstructor(Type.EmptyTypes) Is Nothing OrElse p.GetValue(Me) IsNot Nothing Then Continue For
+            Dim c = Activator.CreateInstance(p.PropertyType)
+            If TypeOf c Is Control Then
+                CType(c, Control).Name = p.Name
+                hechos.Add(CType(c, Control))
+            End If
+            p.SetValue(Me, c)
+        Next
+        InitializeComponentPart3()
+        InitializeComponentPart4()
+        InitializeComponentPart5()
+        TabControl1.Dock = DockStyle.Fill
+        Dim sueltos As New FlowLayoutPanel With {.Dock = DockStyle.Bottom, .Height = 220, .AutoScroll = True}
+        For Each c In hechos
+            If c.Parent IsNot Nothing OrElse c Is TabControl1 Then Continue For
+            If TypeOf c Is TabPage Then
+                If c.Text = "" Then c.Text = c.Name
+                TabControl1.TabPages.Add(CType(c, TabPage))
+            Else
+                sueltos.Controls.Add(c)
+            End If
+        Next
+        If TabControl1.Parent Is Nothing Then Controls.Add(TabControl1)
+        Controls.Add(sueltos)
+    End Sub
+End Class
