@@ -25,6 +25,7 @@ Public Class CREAR_PDF
         Return New String("*"c, digitos.Length - 4) & digitos.Substring(digitos.Length - 4)
     End Function
     Public Sub CREAR()
+        FuentesPdf.Usar()
         ' Store and terminal text plus the current time down to the millisecond. It is used both
         ' for the temporary PDF path and for the signature image name.
         Dim nom_pdf As String = TPV.Nlocal.Text & TPV.Ntpv.Text & Now.Day & Now.Month & Now.Year & Now.Hour & Now.Minute & Now.Second & Now.Millisecond
@@ -790,6 +791,7 @@ Public Class CREAR_PDF
     ''' path on both altacliente and listclie.
     ''' </summary>
     Public Sub CREAR_dni_pdf(imagen_1 As String, imagen_2 As String)
+        FuentesPdf.Usar()
         Dim nom_pdf As String = TPV.Nlocal.Text & TPV.Ntpv.Text & Now.Day & Now.Month & Now.Year & Now.Hour & Now.Minute & Now.Second & Now.Millisecond
 
 
@@ -896,6 +898,7 @@ Public Class CREAR_PDF
     ''' dependant loop.
     ''' </summary>
     Public Sub CREAR_re()
+        FuentesPdf.Usar()
         Dim numpag As Integer
 
         If My.Settings.usar_firma = True Then

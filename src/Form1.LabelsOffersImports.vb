@@ -241,7 +241,7 @@ Partial Public Class Form1
     Public Sub llenarCLIENTES_nuevo()
         Dim ventana As Object = Ventana_abierta("CLIENTES")
         If ventana Is Nothing Then Exit Sub
-        ventana.DataGrid4.DataSource = tabla_sql("SELECT id, n_tarjeta, nombre, apellidos, APELLIDOS_2, telefono, EMAIL, direccion, fechaalta, saldo, puntos, dni, activo FROM CLIENTES ORDER BY id")
+        CType(ventana, CLIENTES).DataGrid4.DataSource = tabla_sql("SELECT id, n_tarjeta, nombre, apellidos, APELLIDOS_2, telefono, EMAIL, direccion, fechaalta, saldo, puntos, dni, activo FROM CLIENTES ORDER BY id")
     End Sub
 
     ''' <summary>Customer types into the customer import's Tcli: a type's place in the list is what the import stores.</summary>

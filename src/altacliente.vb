@@ -222,6 +222,10 @@ Public Class altacliente
             MsgBox("Las contraseñas no coinciden")
             Exit Sub
         End If
+        If documento_erroneo() Then
+            MsgBox(If(tip_doc_dni.SelectedIndex = 7, "CIF ERRONEO", "DNI ERRONEO"))
+            Exit Sub
+        End If
         If DNI.Text <> "" AndAlso Form1.ex_dni_cli(DNI.Text) > 0 Then
             MsgBox("Ya existe otro usuario con ese numero de documento")
             Exit Sub
@@ -233,6 +237,17 @@ Public Class altacliente
         vaciar(Panel_generales)
         HUELLA_FIR = ""
     End Sub
+
+    ''' <summary>As listclie.validate_dni: a DNI/NIE whose last letter is not its check letter, or a malformed CIF.</summary>
+    Private Function documento_erroneo() As Boolean
+        Try
+            If tip_doc_dni.SelectedIndex = 7 Then Return Not LETRA_DNI.validar_CIF(DNI.Text)
+            If tip_doc_dni.SelectedIndex <> 1 AndAlso tip_doc_dni.SelectedIndex <> 6 Then Return False
+            Return LETRA_DNI.GetDcNif(Mid(DNI.Text, 1, Len(DNI.Text) - 1)) <> Mid(DNI.Text, Len(DNI.Text), 1)
+        Catch
+            Return False
+        End Try
+    End Function
 
     ''' <summary>Empties the entry fields for the next customer.</summary>
     Private Sub vaciar(padre As Control)

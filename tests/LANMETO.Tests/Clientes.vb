@@ -1,0 +1,214 @@
+''' <summary>
+''' Part customers: the customer list, a new customer (altacliente), the customer record (listclie),
+''' deleting, the articles sold (art_vend), and the sign-up sheet PDF.
+''' </summary>
+<Collection("programa")>
+Public Class Clientes
+
+    ''' <summary>Clicks an item of Form1's "Clientes" menu.</summary>
+    Private Sub Menu(texto As String)
+        Ui(Sub()
+               Dim m = CType(F.Form1.MenuStrip1.Items("ClientesToolStripMenuItem"), ToolStripMenuItem)
+               m.DropDownItems.Cast(Of ToolStripItem).First(Function(i) i.Text = texto).PerformClick()
+           End Sub)
+    End Sub
+
+    Private Sub EsperarA(condicion As Func(Of Boolean), Optional que As String = "la ventana no llegó a mostrarse")
+        For i = 1 To 100
+            If Ui(condicion) Then Exit Sub
+            Esperar(100)
+        Next
+        Assert.True(False, que)
+    End Sub
+
+    ''' <summary>Opens a modal window with a posted click, drives it and waits until ShowDialog returned.</summary>
+    Private Sub Dialogo(clic As Action, abierto As Func(Of Boolean), manejar As Action)
+        Dim cerrado = False
+        Ui(Sub() F.Form1.BeginInvoke(Sub()
+                                         clic()
+                                         cerrado = True
+                                     End Sub))
+        EsperarA(abierto)
+        manejar()
+        EsperarA(Function() cerrado, "el diálogo no terminó")
+        Esperar(300)
+    End Sub
+
+    Private Function NMensajes() As Integer
+        SyncLock Mensajes
+            Return Mensajes.Count
+        End SyncLock
+    End Function
+
+    Private Function UltimoMensaje() As String
+        SyncLock Mensajes
+            Return If(Mensajes.Count = 0, "", Mensajes(Mensajes.Count - 1))
+        End SyncLock
+    End Function
+
+    ''' <summary>Removes this file's customers and inserts the given ones (id, name, card).</summary>
+    Private Sub Preparar(ParamArray clientes As Object()())
+        Ui(Sub()
+               If F.altacliente.Visible Then F.altacliente.Hide()
+               If F.listclie.Visible Then F.listclie.Hide()
+           End Sub)
+        Ejecutar("DELETE FROM ASISTENCIAS WHERE id_cliente IN (SELECT id FROM CLIENTES WHERE nombre LIKE 'PruebaCli%')")
+        Ejecutar("DELETE FROM L_TICKETS WHERE Nombre_cliente LIKE 'PruebaCli%'")
+        Ejecutar("DELETE FROM CLIENTES WHERE nombre LIKE 'PruebaCli%' OR dni='88000001T'")
+        For Each c In clientes
+            Ejecutar("INSERT INTO CLIENTES (id, nombre, apellidos, dni, n_tarjeta, puntos, fechaalta) VALUES (@p0, @p1, 'Prueba', @p2, @p3, '50', CURDATE())", c(0), c(1), c(2), c(3))
+        Next
+    End Sub
+
+    ''' <summary>Opens CLIENTES from the menu, searches the text and clicks the row of that code.</summary>
+    Private Sub Elegir(texto As String, codigo As Integer)
+        Menu("Clientes")
+        Ui(Sub() F.CLIENTES.que.Text = texto)
+        Ui(Sub()
+               Dim g = F.CLIENTES.DataGrid4
+               Dim fila = g.Rows.Cast(Of DataGridViewRow).First(Function(r) CInt(r.Cells(0).Value) = codigo)
+               g.CurrentCell = fila.Cells(0)
+               GetType(DataGridView).GetMethod("OnCellClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(g, {New DataGridViewCellEventArgs(0, fila.Index)})
+           End Sub)
+    End Sub
+
+    <Fact>
+    Sub Lista_de_clientes_y_busqueda()
+        Preparar(New Object() {88001, "PruebaCli Ana", "", ""}, New Object() {88002, "PruebaCli Luis", "", ""})
+        Menu("Clientes")
+        Assert.True(Ui(Function() F.CLIENTES.Visible))
+        Ui(Sub() F.CLIENTES.que.Text = "PruebaCli Lu")
+        Dim nombres = Ui(Function() F.CLIENTES.DataGrid4.Rows.Cast(Of DataGridViewRow).Where(Function(r) Not r.IsNewRow).Select(Function(r) CStr(r.Cells("nombre").Value)).ToList())
+        Assert.Equal({"PruebaCli Luis"}, nombres)
+    End Sub
+
+    <Fact>
+    Sub Alta_de_cliente()
+        Preparar()
+        Menu("Clientes")
+        Dim codigo = ""
+        Dialogo(Sub() F.CLIENTES.Añadir.PerformClick(), Function() F.altacliente.Visible,
+                Sub()
+                    Ui(Sub()
+                           codigo = F.altacliente.ncod.Text
+                           F.altacliente.nombrealta.Text = "PruebaCli Nueva"
+                           F.altacliente.apellidosalta.Text = "Alta"
+                           F.altacliente.tip_doc_dni.SelectedIndex = 1
+                           F.altacliente.DNI.Text = "88000001T"
+                           F.altacliente.telefonoalta.Text = "600111222"
+                           F.altacliente.guar.PerformClick()
+                       End Sub)
+                End Sub)
+        Assert.Equal("PruebaCli Nueva", Valor("SELECT nombre FROM CLIENTES WHERE id=@p0", codigo))
+        Assert.Equal("88000001T", Valor("SELECT dni FROM CLIENTES WHERE id=@p0", codigo))
+        Assert.Equal("600111222", Valor("SELECT telefono FROM CLIENTES WHERE id=@p0", codigo))
+    End Sub
+
+    <Fact>
+    Sub Ficha_de_cliente_modificar()
+        Preparar(New Object() {88003, "PruebaCli Marta", "", ""})
+        Elegir("PruebaCli Marta", 88003)
+        Dialogo(Sub() F.CLIENTES.Modificar.PerformClick(), Function() F.listclie.Visible AndAlso F.listclie.nombre.Text = "PruebaCli Marta",
+                Sub()
+                    Ui(Sub()
+                           F.listclie.telefono.Text = "971000111"
+                           F.listclie.nombre.Text = "PruebaCli Marta Ruiz"
+                           F.listclie.guar.PerformClick()
+                       End Sub)
+                End Sub)
+        Assert.Equal("PruebaCli Marta Ruiz", Valor("SELECT nombre FROM CLIENTES WHERE id=88003"))
+        Assert.Equal("971000111", Valor("SELECT telefono FROM CLIENTES WHERE id=88003"))
+        Assert.Equal("50", Valor("SELECT puntos FROM CLIENTES WHERE id=88003"))
+    End Sub
+
+    <Fact>
+    Sub Eliminar_cliente()
+        Preparar(New Object() {88004, "PruebaCli Borrar", "", ""})
+        Elegir("PruebaCli Borrar", 88004)
+        ContestarSi = True
+        Try
+            Ui(Sub() F.CLIENTES.Eliminar.PerformClick())
+        Finally
+            ContestarSi = False
+        End Try
+        Assert.Equal(0L, CLng(Valor("SELECT COUNT(*) FROM CLIENTES WHERE id=88004")))
+    End Sub
+
+    <Fact>
+    Sub Articulos_vendidos_por_cliente()
+        Preparar(New Object() {88005, "PruebaCli Venta", "", ""})
+        Ejecutar("INSERT INTO L_TICKETS (n_ticket, local, TPV, cod_art, Desc_art, num_art, Cod_cliente, Nombre_cliente, fecha, total_importe) VALUES ('1', '1', '1', '88', 'Cafe prueba', '3', '88005', 'PruebaCli Venta', CURDATE(), '4.50')")
+        Menu("Articulos vendidos")
+        Assert.True(Ui(Function() F.art_vend.Visible))
+        Ui(Sub() F.art_vend.Button1.PerformClick())
+        Assert.Contains("3", Ui(Function() F.art_vend.DataGrid4.Rows.Cast(Of DataGridViewRow).Where(Function(r) Not r.IsNewRow AndAlso CStr(r.Cells(0).Value) = "88").Select(Function(r) Convert.ToString(r.Cells(2).Value)).ToList()))
+        Ui(Sub() F.art_vend.Button2.PerformClick())
+        Esperar(600)
+        Dim filas = Ui(Function() F.art_vend.DataGrid4.Rows.Cast(Of DataGridViewRow).Where(Function(r) Not r.IsNewRow AndAlso CStr(r.Cells(0).Value) = "88005").Select(Function(r) CStr(r.Cells(3).Value) & "|" & Convert.ToString(r.Cells(4).Value)).ToList())
+        Assert.Equal({"Cafe prueba|3"}, filas)
+    End Sub
+
+    <Fact>
+    Sub Alta_rechaza_letra_de_dni_erronea()
+        Preparar()
+        Menu("Clientes")
+        Dim codigo = ""
+        Dim n = NMensajes()
+        Dialogo(Sub() F.CLIENTES.Añadir.PerformClick(), Function() F.altacliente.Visible,
+                Sub()
+                    Ui(Sub()
+                           codigo = F.altacliente.ncod.Text
+                           F.altacliente.nombrealta.Text = "PruebaCli Letra"
+                           F.altacliente.tip_doc_dni.SelectedIndex = 1
+                           F.altacliente.DNI.Text = "12345678A"
+                           F.altacliente.guar.PerformClick()
+                       End Sub)
+                    Esperar(600)
+                    Assert.Contains("DNI ERRONEO", UltimoMensaje())
+                    Ui(Sub() F.altacliente.Hide())
+                End Sub)
+        Assert.Equal(0L, CLng(Valor("SELECT COUNT(*) FROM CLIENTES WHERE id=@p0", codigo)))
+    End Sub
+
+    <Fact>
+    Sub Alta_rechaza_nombre_vacio()
+        Preparar()
+        Menu("Clientes")
+        Dim codigo = ""
+        Dialogo(Sub() F.CLIENTES.Añadir.PerformClick(), Function() F.altacliente.Visible,
+                Sub()
+                    Ui(Sub()
+                           codigo = F.altacliente.ncod.Text
+                           F.altacliente.nombrealta.Text = ""
+                           F.altacliente.apellidosalta.Text = "PruebaCli"
+                           F.altacliente.guar.PerformClick()
+                       End Sub)
+                    Esperar(600)
+                    Assert.Contains("Introduzca el nombre", UltimoMensaje())
+                    Assert.True(Ui(Function() F.altacliente.Visible))
+                    Ui(Sub() F.altacliente.Hide())
+                End Sub)
+        Assert.Equal(0L, CLng(Valor("SELECT COUNT(*) FROM CLIENTES WHERE id=@p0", codigo)))
+    End Sub
+
+    <Fact>
+    Sub Hoja_de_alta_en_pdf()
+        Preparar()
+        Dim antes = IO.Directory.GetFiles(AppDomain.CurrentDomain.BaseDirectory, "*alta*.pdf").ToList()
+        Menu("Clientes")
+        Dialogo(Sub() F.CLIENTES.Añadir.PerformClick(), Function() F.altacliente.Visible,
+                Sub()
+                    Ui(Sub()
+                           F.altacliente.nombrealta.Text = "PruebaCli Hoja"
+                           F.altacliente.apellidosalta.Text = "Pdf"
+                           F.altacliente.impr_hoja.Checked = True
+                           F.altacliente.guar.PerformClick()
+                       End Sub)
+                End Sub)
+        Ui(Sub() F.altacliente.impr_hoja.Checked = False)
+        Dim nuevo = IO.Directory.GetFiles(AppDomain.CurrentDomain.BaseDirectory, "*alta*.pdf").Except(antes).Single()
+        Dim texto = IO.File.ReadAllText(nuevo, Text.Encoding.GetEncoding(28591))
+        Assert.StartsWith("%PDF", texto)
+        Assert.Equal(1L, CLng(Valor("SELECT COUNT(*) FROM CLIENTES WHERE nombre='PruebaCli Hoja'")))
+    End Sub
+End Class
