@@ -44,6 +44,9 @@ Partial Public Class listclie
             If TypeOf c Is MonthCalendar OrElse TypeOf c Is Panel Then c.Visible = False
             pagina1.Controls.Add(c)
         Next
+        ' "Guardar" stays in sight whichever tab is open.
+        guar.Dock = DockStyle.Bottom
+        Controls.Add(guar)
         tip_doc_dni.Items.AddRange({"Seleccione documento", "DNI", "Pasaporte", "Permiso de conducir", "Carta de identidad", "Permiso de residencia", "NIE", "CIF"})
         tip_resi.Items.AddRange({"Sin definir", "Residente Ibiza, Mallorca o Menorca", "Residente Formentera", "Residente Formentera (otro)", "No residente"})
         tarifa.Items.AddRange({"Por Defecto", "Tarifa 1", "Tarifa 2", "Tarifa 3", "Tarifa 4", "Tarifa 5", "Tarifa 6", "Tarifa 7", "Tarifa 8", "Tarifa 9"})

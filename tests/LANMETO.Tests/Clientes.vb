@@ -96,6 +96,7 @@ Public Class Clientes
                            F.altacliente.tip_doc_dni.SelectedIndex = 1
                            F.altacliente.DNI.Text = "88000001T"
                            F.altacliente.telefonoalta.Text = "600111222"
+                           F.altacliente.impr_hoja.Checked = False
                            F.altacliente.guar.PerformClick()
                        End Sub)
                 End Sub)
@@ -198,17 +199,25 @@ Public Class Clientes
         Menu("Clientes")
         Dialogo(Sub() F.CLIENTES.Añadir.PerformClick(), Function() F.altacliente.Visible,
                 Sub()
-                    Ui(Sub()
-                           F.altacliente.nombrealta.Text = "PruebaCli Hoja"
-                           F.altacliente.apellidosalta.Text = "Pdf"
-                           F.altacliente.impr_hoja.Checked = True
-                           F.altacliente.guar.PerformClick()
-                       End Sub)
+                    Try
+                        Ui(Sub()
+                               F.altacliente.nombrealta.Text = "PruebaCli Hoja"
+                               F.altacliente.apellidosalta.Text = "Pdf"
+                               F.altacliente.impr_hoja.Checked = True
+                               F.altacliente.guar.PerformClick()
+                           End Sub)
+                    Catch ex As Exception When TypeOf ex.InnerException Is ComponentModel.Win32Exception
+                        ' The sheet is saved under its Windows name, which Mono can't hand to a viewer.
+                        Ui(Sub() F.altacliente.Hide())
+                    End Try
                 End Sub)
         Ui(Sub() F.altacliente.impr_hoja.Checked = False)
         Dim nuevo = IO.Directory.GetFiles(AppDomain.CurrentDomain.BaseDirectory, "*alta*.pdf").Except(antes).Single()
-        Dim texto = IO.File.ReadAllText(nuevo, Text.Encoding.GetEncoding(28591))
-        Assert.StartsWith("%PDF", texto)
+        Assert.StartsWith("%PDF", IO.File.ReadAllText(nuevo, Text.Encoding.GetEncoding(28591)))
+        Dim p = Process.Start(New ProcessStartInfo("pdftotext", """" & nuevo & """ -") With {.UseShellExecute = False, .RedirectStandardOutput = True})
+        Dim texto = p.StandardOutput.ReadToEnd()
+        p.WaitForExit()
+        Assert.Contains("Nombre: PruebaCli Hoja", texto)
         Assert.Equal(1L, CLng(Valor("SELECT COUNT(*) FROM CLIENTES WHERE nombre='PruebaCli Hoja'")))
     End Sub
 End Class
