@@ -74,7 +74,7 @@ Public Class Clientes
 
     <Fact>
     Sub Lista_de_clientes_y_busqueda()
-        Preparar(New Object() {88001, "PruebaCli Ana", "", ""}, New Object() {88002, "PruebaCli Luis", "", ""})
+        Preparar(New Object() {7701, "PruebaCli Ana", "", ""}, New Object() {7702, "PruebaCli Luis", "", ""})
         Menu("Clientes")
         Assert.True(Ui(Function() F.CLIENTES.Visible))
         Ui(Sub() F.CLIENTES.que.Text = "PruebaCli Lu")
@@ -107,8 +107,8 @@ Public Class Clientes
 
     <Fact>
     Sub Ficha_de_cliente_modificar()
-        Preparar(New Object() {88003, "PruebaCli Marta", "", ""})
-        Elegir("PruebaCli Marta", 88003)
+        Preparar(New Object() {7703, "PruebaCli Marta", "", ""})
+        Elegir("PruebaCli Marta", 7703)
         Dialogo(Sub() F.CLIENTES.Modificar.PerformClick(), Function() F.listclie.Visible AndAlso F.listclie.nombre.Text = "PruebaCli Marta",
                 Sub()
                     Ui(Sub()
@@ -117,35 +117,53 @@ Public Class Clientes
                            F.listclie.guar.PerformClick()
                        End Sub)
                 End Sub)
-        Assert.Equal("PruebaCli Marta Ruiz", Valor("SELECT nombre FROM CLIENTES WHERE id=88003"))
-        Assert.Equal("971000111", Valor("SELECT telefono FROM CLIENTES WHERE id=88003"))
-        Assert.Equal("50", Valor("SELECT puntos FROM CLIENTES WHERE id=88003"))
+        Assert.Equal("PruebaCli Marta Ruiz", Valor("SELECT nombre FROM CLIENTES WHERE id=7703"))
+        Assert.Equal("971000111", Valor("SELECT telefono FROM CLIENTES WHERE id=7703"))
+        Assert.Equal("50", Valor("SELECT puntos FROM CLIENTES WHERE id=7703"))
+    End Sub
+
+    <Fact>
+    Sub Ficha_de_cliente_por_doble_clic()
+        Preparar(New Object() {7707, "PruebaCli Pedro", "", ""})
+        Elegir("PruebaCli Pedro", 7707)
+        Ui(Sub()
+               Dim g = F.CLIENTES.DataGrid4
+               GetType(DataGridView).GetMethod("OnCellDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(g, {New DataGridViewCellEventArgs(0, g.CurrentCell.RowIndex)})
+           End Sub)
+        Assert.True(Ui(Function() F.listclie.Visible))
+        Assert.Equal("PruebaCli Pedro", Ui(Function() F.listclie.nombre.Text))
+        Ui(Sub()
+               F.listclie.email.Text = "pedro@example.org"
+               F.listclie.guar.PerformClick()
+           End Sub)
+        Assert.False(Ui(Function() F.listclie.Visible))
+        Assert.Equal("pedro@example.org", Valor("SELECT EMAIL FROM CLIENTES WHERE id=7707"))
     End Sub
 
     <Fact>
     Sub Eliminar_cliente()
-        Preparar(New Object() {88004, "PruebaCli Borrar", "", ""})
-        Elegir("PruebaCli Borrar", 88004)
+        Preparar(New Object() {7704, "PruebaCli Borrar", "", ""})
+        Elegir("PruebaCli Borrar", 7704)
         ContestarSi = True
         Try
             Ui(Sub() F.CLIENTES.Eliminar.PerformClick())
         Finally
             ContestarSi = False
         End Try
-        Assert.Equal(0L, CLng(Valor("SELECT COUNT(*) FROM CLIENTES WHERE id=88004")))
+        Assert.Equal(0L, CLng(Valor("SELECT COUNT(*) FROM CLIENTES WHERE id=7704")))
     End Sub
 
     <Fact>
     Sub Articulos_vendidos_por_cliente()
-        Preparar(New Object() {88005, "PruebaCli Venta", "", ""})
-        Ejecutar("INSERT INTO L_TICKETS (n_ticket, local, TPV, cod_art, Desc_art, num_art, Cod_cliente, Nombre_cliente, fecha, total_importe) VALUES ('1', '1', '1', '88', 'Cafe prueba', '3', '88005', 'PruebaCli Venta', CURDATE(), '4.50')")
+        Preparar(New Object() {7705, "PruebaCli Venta", "", ""})
+        Ejecutar("INSERT INTO L_TICKETS (n_ticket, local, TPV, cod_art, Desc_art, num_art, Cod_cliente, Nombre_cliente, fecha, total_importe) VALUES ('1', '1', '1', '88', 'Cafe prueba', '3', '7705', 'PruebaCli Venta', CURDATE(), '4.50')")
         Menu("Articulos vendidos")
         Assert.True(Ui(Function() F.art_vend.Visible))
         Ui(Sub() F.art_vend.Button1.PerformClick())
         Assert.Contains("3", Ui(Function() F.art_vend.DataGrid4.Rows.Cast(Of DataGridViewRow).Where(Function(r) Not r.IsNewRow AndAlso CStr(r.Cells(0).Value) = "88").Select(Function(r) Convert.ToString(r.Cells(2).Value)).ToList()))
         Ui(Sub() F.art_vend.Button2.PerformClick())
         Esperar(600)
-        Dim filas = Ui(Function() F.art_vend.DataGrid4.Rows.Cast(Of DataGridViewRow).Where(Function(r) Not r.IsNewRow AndAlso CStr(r.Cells(0).Value) = "88005").Select(Function(r) CStr(r.Cells(3).Value) & "|" & Convert.ToString(r.Cells(4).Value)).ToList())
+        Dim filas = Ui(Function() F.art_vend.DataGrid4.Rows.Cast(Of DataGridViewRow).Where(Function(r) Not r.IsNewRow AndAlso CStr(r.Cells(0).Value) = "7705").Select(Function(r) CStr(r.Cells(3).Value) & "|" & Convert.ToString(r.Cells(4).Value)).ToList())
         Assert.Equal({"Cafe prueba|3"}, filas)
     End Sub
 
