@@ -1,6 +1,6 @@
 ''' <summary>
 ''' Part customers: the customer list, a new customer (altacliente), the customer record (listclie),
-''' deleting, the articles sold (art_vend), and the sign-up sheet PDF.
+''' deleting, the articles sold (art_vend), attendance (ASISTENCIAS) and the sign-up sheet PDF.
 ''' </summary>
 <Collection("programa")>
 Public Class Clientes
@@ -165,6 +165,20 @@ Public Class Clientes
         Esperar(600)
         Dim filas = Ui(Function() F.art_vend.DataGrid4.Rows.Cast(Of DataGridViewRow).Where(Function(r) Not r.IsNewRow AndAlso CStr(r.Cells(0).Value) = "7705").Select(Function(r) CStr(r.Cells(3).Value) & "|" & Convert.ToString(r.Cells(4).Value)).ToList())
         Assert.Equal({"Cafe prueba|3"}, filas)
+    End Sub
+
+    <Fact>
+    Sub Asistencia_con_tarjeta()
+        Preparar(New Object() {7706, "PruebaCli Socio", "", "TARJ7706"})
+        Menu("Asistencias")
+        Assert.True(Ui(Function() F.ASISTENCIAS.Visible))
+        Ui(Sub()
+               F.ASISTENCIAS.n_tarj.Text = "TARJ7706"
+               F.ASISTENCIAS.Button16.PerformClick()
+           End Sub)
+        Assert.Equal("PruebaCli Socio", Ui(Function() F.ASISTENCIAS.nombre.Text))
+        Assert.Equal(1L, CLng(Valor("SELECT COUNT(*) FROM ASISTENCIAS WHERE id_cliente='7706' AND fecha=CURDATE()")))
+        Ui(Sub() F.ASISTENCIAS.Button1.PerformClick())
     End Sub
 
     <Fact>
