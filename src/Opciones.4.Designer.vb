@@ -5,13 +5,13 @@ Partial Class opciones
     Friend WithEvents text_necesita As System.Windows.Forms.TextBox
     Friend WithEvents Label14 As System.Windows.Forms.Label
     Friend WithEvents Label12 As System.Windows.Forms.Label
-    Friend WithEvents t_ocultar_Asis As New System.Windows.Forms.TextBox With {.Text = "30"}
+    Friend WithEvents t_ocultar_Asis As System.Windows.Forms.TextBox
     Friend WithEvents h_hasta_invi As System.Windows.Forms.TextBox
     Friend WithEvents Label13 As System.Windows.Forms.Label
     Friend WithEvents h_desde_invi As System.Windows.Forms.TextBox
-    Friend WithEvents CheckBox28 As New System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox28 As System.Windows.Forms.CheckBox
     Friend WithEvents CheckBox29 As System.Windows.Forms.CheckBox
-    Friend WithEvents CheckBox30 As New System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox30 As System.Windows.Forms.CheckBox
     Friend WithEvents GroupBox16 As System.Windows.Forms.GroupBox
     Friend WithEvents Button23 As System.Windows.Forms.Button
     Friend WithEvents TA8 As System.Windows.Forms.TextBox
