@@ -305,6 +305,8 @@ Partial Public Class Form1
                                               recargar.Show()
                                           End Sub)
         item("Recargas gratuitas", Sub() recargas_gratuitas.Show())
+        ' The ferry-ticket choice: v_e_1 (Más → Venta de billetes) sends the sale to the operator's web page and opens no window.
+        item("Selección de billete", Sub() v_e_2.Show())
         MenuStrip1.Items.Add(menu)
     End Sub
 End Class

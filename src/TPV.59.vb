@@ -533,6 +533,10 @@ Partial Public Class TPV
         End Select
 
     End Sub
+    ''' <summary>The "Abrir Cajon" button opens the drawer by hand.</summary>
+    Private Sub Button13_Click(sender As Object, e As EventArgs) Handles Button13.Click
+        abrir_cajon()
+    End Sub
     Private Sub prt_PrintPage_abrir_empon(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs)
         Dim myFont As New Font("control", 10, FontStyle.Regular)
         Dim char_esc As String = Chr(27)

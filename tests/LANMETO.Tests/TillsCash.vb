@@ -13,6 +13,22 @@ Public Class TillsCash
            End Sub)
     End Sub
 
+    ''' <summary>Clicks an item of a menu of Form1 by the menu's name.</summary>
+    Private Sub MenuDe(menu As String, texto As String)
+        Ui(Sub()
+               Dim m = CType(F.Form1.MenuStrip1.Items(menu), ToolStripMenuItem)
+               m.DropDownItems.Cast(Of ToolStripItem).First(Function(i) i.Text = texto).PerformClick()
+           End Sub)
+    End Sub
+
+    ''' <summary>Answers the seller identification prompt (entrdat) with a card number.</summary>
+    Private Sub Identificarse(tarjeta As String)
+        Ui(Sub()
+               F.entrdat.TextBox1.Text = tarjeta
+               F.entrdat.Button1.PerformClick()
+           End Sub)
+    End Sub
+
     ''' <summary>Clicks without waiting: for buttons that open a modal dialog.</summary>
     Private Sub ClicSinEsperar(clic As Action)
         Ui(Sub() F.Form1.BeginInvoke(clic))
@@ -193,6 +209,52 @@ Public Class TillsCash
     End Sub
 
     <Fact>
+    Sub Abrir_cajon_desde_el_TPV_queda_registrado_y_listado()
+        Ejecutar("REPLACE INTO CAMAREROS (id,nombre,apellidos,telefono,email,fechaalta,usuario,password,n_tarjeta,filename,activo,encargado,gestion,codigo,direccion,dtpva_m_mesas,dtpva_m_mod_lin,dtpva_m_recargar,dtpva_m_varios,poblacion) " &
+                 "VALUES (9311,'PruebaTC Eva','Sanz','600','e@b.c','2024-01-01','eva','1','TC9311','','1','0','0','','','0','0','0','0','')")
+        Ejecutar("DELETE FROM APERTURA_DE_CAJON WHERE id_vendedor='9311'")
+        Dim antes = Ui(Function() LANMETO.My.Settings.guardar_Aperturas_cajon)
+        Try
+            ' Options: "Registrar Aperturas de Cajon".
+            Ui(Sub()
+                   CType(F.Form1.MenuStrip1.Items("OpcionesToolStripMenuItem"), ToolStripMenuItem).PerformClick()
+                   F.opciones.CheckBox23.Checked = True
+                   F.opciones.Hide()
+               End Sub)
+            ' Venta → TPV: the sales screen asks first who sells; an unknown card is asked again.
+            Dialogo(Sub() MenuDe("menu_tpv", "TPV"), Function() F.entrdat.Visible,
+                    Sub()
+                        Identificarse("TC0000")
+                        EsperarA(Function() F.entrdat.Visible AndAlso F.entrdat.Label1.Text.EndsWith("Incorrecta"))
+                        Identificarse("TC9311")
+                    End Sub)
+            EsperarA(Function() F.TPV.Visible)
+            Assert.Equal("PruebaTC Eva", Ui(Function() F.TPV.Nvend.Text))
+            ' "Abrir Cajon": the opening is recorded, then the seller is asked again.
+            Dialogo(Sub() F.TPV.Button13.PerformClick(), Function() F.entrdat.Visible, Sub() Identificarse("TC9311"))
+            Dim tpv = Ui(Function() F.TPV.Ntpv.Text)
+            Assert.Equal(tpv & "|PruebaTC Eva|" & Format(Today, "yyyy/MM/dd"),
+                         Valor("SELECT CONCAT_WS('|', TPV, vendedor, fecha) FROM APERTURA_DE_CAJON WHERE id_vendedor='9311'"))
+            Ui(Sub() F.TPV.Hide())
+            ' TPV y caja → Aperturas de cajón lists it.
+            Menu("Aperturas de cajón")
+            Ui(Sub()
+                   F.aperturas_cajon.ComboBox1.SelectedIndex = 0
+                   F.aperturas_cajon.fechalistados1.Text = Format(Today, "yyyy/MM/dd")
+                   F.aperturas_cajon.fechalistados2.Text = Format(Today, "yyyy/MM/dd")
+                   F.aperturas_cajon.Button1.PerformClick()
+               End Sub)
+            Dim filas = Ui(Function() F.aperturas_cajon.DataGrid4.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells("vendedor").Value.ToString).ToList())
+            Assert.Contains("PruebaTC Eva", filas)
+        Finally
+            Ui(Sub()
+                   LANMETO.My.Settings.guardar_Aperturas_cajon = antes
+                   LANMETO.My.Settings.Save()
+               End Sub)
+        End Try
+    End Sub
+
+    <Fact>
     Sub Conteo_de_monedas_pasa_el_importe_a_la_caja()
         Menu("Conteo de monedas y billetes")
         Dim n4 = NMensajes()
@@ -221,33 +283,23 @@ Public Class TillsCash
         Ejecutar("DELETE FROM VALES WHERE TPV='9803'")
         Ejecutar("INSERT INTO VALES (n_vale,local,TPV,sesion,vendedor,cliente,fecha,importe_total,usado,anulado,ilimitado) VALUES " &
                  "('TC1','1','9803','1','7','0','2024-05-02','10','0','0','0'), ('TC2','1','9803','1','7','0','2024-05-03','20','0','0','0'), ('TC3','1','9803','1','7','0','2024-05-03','30','1','0','0')")
-        ' The voucher list (Listado_VALES) joins the build in a later part: a window of that name
-        ' with its grid stands for it here.
-        Dim lista = Ui(Function()
-                           Dim f As New Form With {.Name = "Listado_VALES"}
-                           f.Controls.Add(New DataGridView With {.Name = "DataGrid4", .AllowUserToAddRows = False})
-                           f.Show()
-                           Return f
-                       End Function)
-        Try
-            Ui(Sub()
-                   F.Form1.llenarLOCALES()
-                   F.Filtro_busqueda_VALES.Show()
-                   F.Filtro_busqueda_VALES.ComboBox1.SelectedIndex = Indice(Function() F.Filtro_busqueda_VALES.ComboBox1, "1")
-               End Sub)
-            Dim i = Indice(Function() F.Filtro_busqueda_VALES.usuarioslistados, "9803")
-            Ui(Sub()
-                   F.Filtro_busqueda_VALES.usuarioslistados.SelectedIndex = i
-                   F.Filtro_busqueda_VALES.fechalistados1.Text = "2024-05-01"
-                   F.Filtro_busqueda_VALES.fechalistados2.Text = "2024-05-31"
-                   F.Filtro_busqueda_VALES.Button1.PerformClick()
-               End Sub)
-            Dim vales = Ui(Function() CType(lista.Controls("DataGrid4"), DataGridView).Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells("n_vale").Value.ToString).ToList())
-            Assert.Equal({"TC1", "TC2"}, vales)
-            Assert.False(Ui(Function() F.Filtro_busqueda_VALES.Visible))
-        Finally
-            Ui(Sub() lista.Close())
-        End Try
+        ' Más → Listado de vales; its filter button opens the filter as a dialog.
+        MenuDe("menu_after_rest", "Listado de vales")
+        Dialogo(Sub() F.Listado_VALES.Button5.PerformClick(), Function() F.Filtro_busqueda_VALES.Visible,
+                Sub()
+                    Ui(Sub() F.Filtro_busqueda_VALES.ComboBox1.SelectedIndex = Indice(Function() F.Filtro_busqueda_VALES.ComboBox1, "1"))
+                    Dim i = Indice(Function() F.Filtro_busqueda_VALES.usuarioslistados, "9803")
+                    Ui(Sub()
+                           F.Filtro_busqueda_VALES.usuarioslistados.SelectedIndex = i
+                           F.Filtro_busqueda_VALES.fechalistados1.Text = "2024-05-01"
+                           F.Filtro_busqueda_VALES.fechalistados2.Text = "2024-05-31"
+                           F.Filtro_busqueda_VALES.Button1.PerformClick()
+                       End Sub)
+                End Sub)
+        Dim vales = Ui(Function() F.Listado_VALES.DataGrid4.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells("n_vale").Value.ToString).ToList())
+        Assert.Equal({"TC1", "TC2"}, vales)
+        Assert.False(Ui(Function() F.Filtro_busqueda_VALES.Visible))
+        Ui(Sub() F.Listado_VALES.Hide())
     End Sub
 
     <Fact>
@@ -339,26 +391,32 @@ Public Class TillsCash
     Sub Listvend_guarda_el_vendedor()
         Ejecutar("REPLACE INTO CAMAREROS (id,nombre,apellidos,telefono,email,fechaalta,usuario,password,n_tarjeta,filename,activo,encargado,gestion,codigo,direccion,dtpva_m_mesas,dtpva_m_mod_lin,dtpva_m_recargar,dtpva_m_varios,poblacion) " &
                  "VALUES (9301,'Ana','Gil','600','a@b.c','2024-01-01','ana','1','','','1','0','0','','','0','0','0','0','')")
+        ' Más → Vendedores: a click on the seller's row, then "Modificar" opens listvend as a dialog.
+        MenuDe("menu_after_rest", "Vendedores")
         Ui(Sub()
-               F.listvend.Show()
-               F.listvend.cargar_datos("9301")
+               Dim fila = F.vendedores.DataGrid4.Rows.Cast(Of DataGridViewRow).First(Function(r) r.Cells(0).Value.ToString = "9301").Index
+               GetType(DataGridView).GetMethod("OnCellClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(F.vendedores.DataGrid4, {New DataGridViewCellEventArgs(1, fila)})
            End Sub)
-        Assert.Equal("Ana", Ui(Function() F.listvend.nombre.Text))
-        Ui(Sub()
-               F.listvend.nombre.Text = "Ana María"
-               F.listvend.ntarjeta.Text = "%1234_"
-               F.listvend.CheckBox2.Checked = True
-               F.listvend.guar.PerformClick()
-           End Sub)
+        Dialogo(Sub() F.vendedores.Button2.PerformClick(), Function() F.listvend.Visible AndAlso F.listvend.nombre.Text = "Ana",
+                Sub()
+                    Ui(Sub()
+                           F.listvend.nombre.Text = "Ana María"
+                           F.listvend.ntarjeta.Text = "%1234_"
+                           F.listvend.CheckBox2.Checked = True
+                           F.listvend.guar.PerformClick()
+                       End Sub)
+                End Sub)
         Assert.Equal("Ana María|1234|1", Valor("SELECT CONCAT_WS('|', nombre, n_tarjeta, encargado) FROM CAMAREROS WHERE id=9301"))
         Assert.False(Ui(Function() F.listvend.Visible))
+        Assert.Contains("Ana María", Ui(Function() F.vendedores.DataGrid4.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells(1).Value.ToString).ToList()))
+        Ui(Sub() F.vendedores.Hide())
     End Sub
 
     <Fact>
     Sub Ventanas_sin_codigo_abren_y_cierran()
         Menu("Facturas recibidas")
         Menu("Factura de cliente (gestión)")
-        Ui(Sub() F.v_e_2.Show())
+        Menu("Selección de billete")
         Assert.True(Ui(Function() F.Facturas_recibidas.Visible AndAlso F.alta_Factura_cliente_gestion.Visible AndAlso F.v_e_2.Visible))
         Ui(Sub()
                F.Facturas_recibidas.Close()
