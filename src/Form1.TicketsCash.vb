@@ -203,10 +203,10 @@ Partial Public Class Form1
         If codigo <> "" Then alta_FACTURAS_A_CLIENTES_TPV.cod_prove.Text = codigo.PadLeft(6, "0"c)
     End Sub
 
-    ''' <summary>Gives the sales screen its store and till when it has not been started (invoices read them).</summary>
+    ''' <summary>Gives the sales screen its store and till when it has not been started ("---", as it is made; invoices read them).</summary>
     Public Sub inicializar_TPVp()
-        If TPV.Nlocal.Text = "" Then TPV.Nlocal.Text = Nlocal.Text
-        If TPV.Ntpv.Text = "" Then TPV.Ntpv.Text = ntpv.Text
+        If TPV.Nlocal.Text = "" Or TPV.Nlocal.Text = "---" Then TPV.Nlocal.Text = Nlocal.Text
+        If TPV.Ntpv.Text = "" Or TPV.Ntpv.Text = "---" Then TPV.Ntpv.Text = ntpv.Text
     End Sub
 
     ''' <summary>Loads a customer (by id) into the sales screen.</summary>

@@ -215,12 +215,9 @@ Public Class TillsCash
         Ejecutar("DELETE FROM APERTURA_DE_CAJON WHERE id_vendedor='9311'")
         Dim antes = Ui(Function() LANMETO.My.Settings.guardar_Aperturas_cajon)
         Try
-            ' Options: "Registrar Aperturas de Cajon".
-            Ui(Sub()
-                   CType(F.Form1.MenuStrip1.Items("OpcionesToolStripMenuItem"), ToolStripMenuItem).PerformClick()
-                   F.opciones.CheckBox23.Checked = True
-                   F.opciones.Hide()
-               End Sub)
+            ' The option "Registrar Aperturas de Cajon" (opciones.CheckBox23): the options window
+            ' builds no controls yet, so its setting is set as its box sets it.
+            Ui(Sub() LANMETO.My.Settings.guardar_Aperturas_cajon = "1")
             ' Venta → TPV: the sales screen asks first who sells; an unknown card is asked again.
             Dialogo(Sub() MenuDe("menu_tpv", "TPV"), Function() F.entrdat.Visible,
                     Sub()
@@ -232,16 +229,17 @@ Public Class TillsCash
             Assert.Equal("PruebaTC Eva", Ui(Function() F.TPV.Nvend.Text))
             ' "Abrir Cajon": the opening is recorded, then the seller is asked again.
             Dialogo(Sub() F.TPV.Button13.PerformClick(), Function() F.entrdat.Visible, Sub() Identificarse("TC9311"))
-            Dim tpv = Ui(Function() F.TPV.Ntpv.Text)
-            Assert.Equal(tpv & "|PruebaTC Eva|" & Format(Today, "yyyy/MM/dd"),
+            ' The till of this station, the seller and today.
+            Dim tpv = Ui(Function() F.Form1.ntpv.Text)
+            Assert.Equal(tpv & "|PruebaTC Eva|" & Format(Today, "yyyy-MM-dd"),
                          Valor("SELECT CONCAT_WS('|', TPV, vendedor, fecha) FROM APERTURA_DE_CAJON WHERE id_vendedor='9311'"))
             Ui(Sub() F.TPV.Hide())
             ' TPV y caja → Aperturas de cajón lists it.
             Menu("Aperturas de cajón")
             Ui(Sub()
                    F.aperturas_cajon.ComboBox1.SelectedIndex = 0
-                   F.aperturas_cajon.fechalistados1.Text = Format(Today, "yyyy/MM/dd")
-                   F.aperturas_cajon.fechalistados2.Text = Format(Today, "yyyy/MM/dd")
+                   F.aperturas_cajon.fechalistados1.Text = Format(Today, "yyyy-MM-dd")
+                   F.aperturas_cajon.fechalistados2.Text = Format(Today, "yyyy-MM-dd")
                    F.aperturas_cajon.Button1.PerformClick()
                End Sub)
             Dim filas = Ui(Function() F.aperturas_cajon.DataGrid4.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells("vendedor").Value.ToString).ToList())
