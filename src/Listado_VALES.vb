@@ -2,7 +2,7 @@ Public Class Listado_VALES
 
     Private Sub Listado_VALES_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
     End Sub
-    Private Sub Button5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button5.Click
+    Private Sub Button5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button5.Click, FiltroToolStripMenuItem.Click, FiltroDeBusquedaToolStripMenuItem.Click
         Form1.llenarLOCALES()
         Filtro_busqueda_VALES.ShowDialog()
     End Sub

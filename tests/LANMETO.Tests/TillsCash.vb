@@ -281,9 +281,9 @@ Public Class TillsCash
         Ejecutar("DELETE FROM VALES WHERE TPV='9803'")
         Ejecutar("INSERT INTO VALES (n_vale,local,TPV,sesion,vendedor,cliente,fecha,importe_total,usado,anulado,ilimitado) VALUES " &
                  "('TC1','1','9803','1','7','0','2024-05-02','10','0','0','0'), ('TC2','1','9803','1','7','0','2024-05-03','20','0','0','0'), ('TC3','1','9803','1','7','0','2024-05-03','30','1','0','0')")
-        ' Más → Listado de vales; its filter button opens the filter as a dialog.
+        ' Más → Listado de vales; its menu "Filtro de Busqueda" opens the filter as a dialog.
         MenuDe("menu_after_rest", "Listado de vales")
-        Dialogo(Sub() F.Listado_VALES.Button5.PerformClick(), Function() F.Filtro_busqueda_VALES.Visible,
+        Dialogo(Sub() F.Listado_VALES.FiltroToolStripMenuItem.PerformClick(), Function() F.Filtro_busqueda_VALES.Visible,
                 Sub()
                     Ui(Sub() F.Filtro_busqueda_VALES.ComboBox1.SelectedIndex = Indice(Function() F.Filtro_busqueda_VALES.ComboBox1, "1"))
                     Dim i = Indice(Function() F.Filtro_busqueda_VALES.usuarioslistados, "9803")
@@ -389,13 +389,13 @@ Public Class TillsCash
     Sub Listvend_guarda_el_vendedor()
         Ejecutar("REPLACE INTO CAMAREROS (id,nombre,apellidos,telefono,email,fechaalta,usuario,password,n_tarjeta,filename,activo,encargado,gestion,codigo,direccion,dtpva_m_mesas,dtpva_m_mod_lin,dtpva_m_recargar,dtpva_m_varios,poblacion) " &
                  "VALUES (9301,'Ana','Gil','600','a@b.c','2024-01-01','ana','1','','','1','0','0','','','0','0','0','0','')")
-        ' Más → Vendedores: a click on the seller's row, then "Modificar" opens listvend as a dialog.
+        ' Más → Vendedores: a click on the seller's row, then its menu "Modificar" opens listvend as a dialog.
         MenuDe("menu_after_rest", "Vendedores")
         Ui(Sub()
                Dim fila = F.vendedores.DataGrid4.Rows.Cast(Of DataGridViewRow).First(Function(r) r.Cells(0).Value.ToString = "9301").Index
                GetType(DataGridView).GetMethod("OnCellClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(F.vendedores.DataGrid4, {New DataGridViewCellEventArgs(1, fila)})
            End Sub)
-        Dialogo(Sub() F.vendedores.Button2.PerformClick(), Function() F.listvend.Visible AndAlso F.listvend.nombre.Text = "Ana",
+        Dialogo(Sub() F.vendedores.Modificar.PerformClick(), Function() F.listvend.Visible AndAlso F.listvend.nombre.Text = "Ana",
                 Sub()
                     Ui(Sub()
                            F.listvend.nombre.Text = "Ana María"
