@@ -24,7 +24,7 @@ Partial Public Class TPV
         Dim ancho_papel As Integer
         ' Paper width is used only to centre images. Column positions below are fixed for each
         ' layout.
-        If My.Settings.impr_58mm = True Then
+        If My.Settings.impr_58mm = "True" Then
             ancho_papel = 200
         Else : ancho_papel = 270
         End If
@@ -233,7 +233,7 @@ Partial Public Class TPV
                     ' impr_ticket_enri picks the layout. False is the plain layout; Case
                     ' verdadero, where verdadero is always True, is the enriched one.
                     Case False
-                        If My.Settings.impr_58mm = True Then
+                        If My.Settings.impr_58mm = "True" Then
                             Xcantidad = 210
                             Xtit_importe = 270
                         Else
@@ -247,7 +247,7 @@ Partial Public Class TPV
                         ' rule to 270.
                         e.Graphics.DrawLine(Pens.Black, 5, Ypos, 160, Ypos)
                     Case verdadero
-                        If My.Settings.impr_58mm = True Then
+                        If My.Settings.impr_58mm = "True" Then
                             Xcantidad = 110
                             Xtit_importe = 155
                         Else
@@ -264,7 +264,7 @@ Partial Public Class TPV
                 'imprime cantidad
                 Select Case My.Settings.impr_ticket_enri
                     Case False
-                        If My.Settings.impr_58mm = True Then
+                        If My.Settings.impr_58mm = "True" Then
                             Xcantidad = 110
                             Xtit_importe = 155
                         Else
@@ -275,7 +275,7 @@ Partial Public Class TPV
                         e.Graphics.DrawString("Montant", MyFont_Ticket, Brushes.Black, Xtit_importe, Ypos)
                         e.Graphics.DrawLine(Pens.Black, 5, Ypos, 160, Ypos)
                     Case verdadero
-                        If My.Settings.impr_58mm = True Then
+                        If My.Settings.impr_58mm = "True" Then
                             Xcantidad = 110
                             Xtit_importe = 155
                         Else
@@ -293,7 +293,7 @@ Partial Public Class TPV
                 'imprime cantidad
                 Select Case My.Settings.impr_ticket_enri
                     Case False
-                        If My.Settings.impr_58mm = True Then
+                        If My.Settings.impr_58mm = "True" Then
                             Xcantidad = 110
                             Xtit_importe = 155
                         Else
@@ -305,7 +305,7 @@ Partial Public Class TPV
                         e.Graphics.DrawString("Amount", MyFont_Ticket, Brushes.Black, Xtit_importe, Ypos)
                         e.Graphics.DrawLine(Pens.Black, 5, Ypos, 160, Ypos)
                     Case verdadero
-                        If My.Settings.impr_58mm = True Then
+                        If My.Settings.impr_58mm = "True" Then
                             Xcantidad = 110
                             Xtit_importe = 155
                         Else
@@ -321,7 +321,7 @@ Partial Public Class TPV
                 e.Graphics.DrawString(My.Settings.TP_Articulo, MyFont_Ticket, Brushes.Black, 10, Ypos)
                 Select Case My.Settings.impr_ticket_enri
                     Case False
-                        If My.Settings.impr_58mm = True Then
+                        If My.Settings.impr_58mm = "True" Then
                             Xcantidad = 210
                             Xtit_importe = 270
                         Else
@@ -332,7 +332,7 @@ Partial Public Class TPV
                         e.Graphics.DrawString(My.Settings.TP_importe, MyFont_Ticket, Brushes.Black, Xtit_importe, Ypos)
                         e.Graphics.DrawLine(Pens.Black, 5, Ypos, 160, Ypos)
                     Case verdadero
-                        If My.Settings.impr_58mm = True Then
+                        If My.Settings.impr_58mm = "True" Then
                             Xcantidad = 110
                             Xtit_importe = 155
                         Else
@@ -417,14 +417,14 @@ Partial Public Class TPV
             End If
             Select Case My.Settings.impr_ticket_enri
                 Case False
-                    If My.Settings.impr_58mm = True Then
+                    If My.Settings.impr_58mm = "True" Then
                         Xcantidad = 230
                     Else
                         Xcantidad = 270
                     End If
                     e.Graphics.DrawString(DR3.Item("cant"), MyFont_Ticket, Brushes.Black, Xcantidad, Ypos)
                 Case verdadero
-                    If My.Settings.impr_58mm = True Then
+                    If My.Settings.impr_58mm = "True" Then
                         Xcantidad = 130
                     Else
                         Xcantidad = 175
@@ -469,7 +469,7 @@ Partial Public Class TPV
                     End Select
             End Select
             ' On 58 mm paper every amount shifts 65 px left of its wide-paper position.
-            If My.Settings.impr_58mm = True Then Ximporte = Ximporte - 65
+            If My.Settings.impr_58mm = "True" Then Ximporte = Ximporte - 65
             e.Graphics.DrawString(DR3.Item("Importe"), MyFont_Ticket, Brushes.Black, Ximporte, Ypos)
             ' Only the exact text "0" counts as no line discount. A discounted line adds
             ' imp_sin_dto minus importe to the saved total and imp_sin_dto to the base.
@@ -798,7 +798,7 @@ Partial Public Class TPV
                         Ximporte = 185
                 End Select
         End Select
-        If My.Settings.impr_58mm = True Then Ximporte = Ximporte - 65
+        If My.Settings.impr_58mm = "True" Then Ximporte = Ximporte - 65
         Select Case My.Settings.idioma
             Case "1"
                 e.Graphics.DrawString(My.Settings.TP_total_importe + ": ", TipoLetra, Brushes.Black, 10, Ypos)
@@ -875,7 +875,7 @@ Partial Public Class TPV
                             Ximporte = 185
                     End Select
             End Select
-            If My.Settings.impr_58mm = True Then Ximporte = Ximporte - 65
+            If My.Settings.impr_58mm = "True" Then Ximporte = Ximporte - 65
             Select Case My.Settings.idioma
                 Case "1"
                     If formapago2.Text = "" Then
@@ -1032,7 +1032,7 @@ Partial Public Class TPV
                             Ximporte = 185
                     End Select
             End Select
-            If My.Settings.impr_58mm = True Then Ximporte = Ximporte - 65
+            If My.Settings.impr_58mm = "True" Then Ximporte = Ximporte - 65
             Select Case My.Settings.idioma
                 Case "1"
                     e.Graphics.DrawString(My.Settings.TP_vueltas + " :", TipoLetra, Brushes.Black, 10, Ypos)
