@@ -38,6 +38,7 @@ Public Class Venta
         EsperarA(Function() F.entrdat.Visible OrElse hecho)
         If fallo IsNot Nothing Then Throw New Exception(fallo.ToString)
         Ui(Sub()
+               If Not F.entrdat.Visible Then Exit Sub
                F.entrdat.TextBox1.Text = "970155"
                F.entrdat.Button1.PerformClick()
            End Sub)
@@ -96,5 +97,55 @@ Public Class Venta
         Dim texto = UltimoPdf(antes)
         Assert.Contains("ArtVT Cafe", texto)
         Assert.Contains("4,84", texto)
+    End Sub
+
+    ''' <summary>The test article sold once on the open ticket.</summary>
+    Private Shared Sub VenderArticulo()
+        Ui(Sub()
+               Clic(F.TPV.fam7)
+               Clic(F.TPV.art2)
+           End Sub)
+    End Sub
+
+    ''' <summary>Opens a cash window from the sales screen, fills it and accepts it.</summary>
+    Private Shared Sub Caja(boton As Func(Of ButtonBase), ventana As Func(Of Form), importe As String, descripcion As String)
+        Dim hecho = False
+        Posponer(Sub()
+                     Clic(boton())
+                     hecho = True
+                 End Sub)
+        EsperarA(Function() ventana().Visible)
+        Ui(Sub()
+               Dim v As Object = ventana()
+               v.TextBox1.Text = importe
+               v.TextBox2.Text = descripcion
+               v.Button1.PerformClick()
+           End Sub)
+        EsperarA(Function() hecho, "la ventana no se cerró")
+    End Sub
+
+    <Fact>
+    Sub Ticket_aparcado()
+        AbrirTPV()
+        VenderArticulo()
+        Dim nticket = Ui(Function() F.TPV.Nticket.Text)
+        Ejecutar("DELETE FROM TICKETS_APAR WHERE ticket = @p0", nticket)
+        Identificar(Sub() Clic(F.TPV.aparcar_Ticket))
+        Assert.NotEqual(nticket, Ui(Function() F.TPV.Nticket.Text))
+        Assert.Equal("2,42", Valor("SELECT importe FROM TICKETS_APAR WHERE ticket = @p0", nticket).ToString)
+    End Sub
+
+    <Fact>
+    Sub Saldo_anadido_y_retirado_de_caja()
+        AbrirTPV()
+        Ejecutar("DELETE FROM ANOTACIONES_DE_CAJA WHERE descripcion LIKE 'CajaVT%'")
+        Caja(Function() F.TPV.Button26, Function() F.añadir_saldo_caja, "12,50", "CajaVT entrada")
+        Caja(Function() F.TPV.Button27, Function() F.descontar_saldo_caja, "2,50", "CajaVT salida")
+        Dim entrada = Valor("SELECT CONCAT(tipo_movimiento, ' ', importe, ' ', saldo_caja) FROM ANOTACIONES_DE_CAJA WHERE descripcion = 'CajaVT entrada'").ToString.Split(" "c)
+        Dim salida = Valor("SELECT CONCAT(tipo_movimiento, ' ', importe, ' ', saldo_caja) FROM ANOTACIONES_DE_CAJA WHERE descripcion = 'CajaVT salida'").ToString.Split(" "c)
+        Assert.Equal({"Entrada", "12,50"}, entrada.Take(2))
+        Assert.Equal({"Salida", "2,50"}, salida.Take(2))
+        ' The balance after the withdrawal is the one after the entry less what was taken.
+        Assert.Equal(CDbl(entrada(2)) - 2.5, CDbl(salida(2)), 2)
     End Sub
 End Class
