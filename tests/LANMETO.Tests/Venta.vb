@@ -108,19 +108,14 @@ Public Class Venta
     End Sub
 
     ''' <summary>Opens a cash window from the sales screen, fills it and accepts it.</summary>
-    Private Shared Sub Caja(boton As Func(Of ButtonBase), ventana As Func(Of Form), importe As String, descripcion As String)
+    Private Shared Sub Caja(boton As Func(Of ButtonBase), ventana As Func(Of Form), rellenar As Action)
         Dim hecho = False
         Posponer(Sub()
                      Clic(boton())
                      hecho = True
                  End Sub)
         EsperarA(Function() ventana().Visible)
-        Ui(Sub()
-               Dim v As Object = ventana()
-               v.TextBox1.Text = importe
-               v.TextBox2.Text = descripcion
-               v.Button1.PerformClick()
-           End Sub)
+        Ui(rellenar)
         EsperarA(Function() hecho, "la ventana no se cerró")
     End Sub
 
@@ -139,8 +134,16 @@ Public Class Venta
     Sub Saldo_anadido_y_retirado_de_caja()
         AbrirTPV()
         Ejecutar("DELETE FROM ANOTACIONES_DE_CAJA WHERE descripcion LIKE 'CajaVT%'")
-        Caja(Function() F.TPV.Button26, Function() F.añadir_saldo_caja, "12,50", "CajaVT entrada")
-        Caja(Function() F.TPV.Button27, Function() F.descontar_saldo_caja, "2,50", "CajaVT salida")
+        Caja(Function() F.TPV.Button26, Function() F.añadir_saldo_caja, Sub()
+                                                                              F.añadir_saldo_caja.TextBox1.Text = "12,50"
+                                                                              F.añadir_saldo_caja.TextBox2.Text = "CajaVT entrada"
+                                                                              F.añadir_saldo_caja.Button1.PerformClick()
+                                                                          End Sub)
+        Caja(Function() F.TPV.Button27, Function() F.descontar_saldo_caja, Sub()
+                                                                                F.descontar_saldo_caja.TextBox1.Text = "2,50"
+                                                                                F.descontar_saldo_caja.TextBox2.Text = "CajaVT salida"
+                                                                                F.descontar_saldo_caja.Button1.PerformClick()
+                                                                            End Sub)
         Dim entrada = Valor("SELECT CONCAT(tipo_movimiento, ' ', importe, ' ', saldo_caja) FROM ANOTACIONES_DE_CAJA WHERE descripcion = 'CajaVT entrada'").ToString.Split(" "c)
         Dim salida = Valor("SELECT CONCAT(tipo_movimiento, ' ', importe, ' ', saldo_caja) FROM ANOTACIONES_DE_CAJA WHERE descripcion = 'CajaVT salida'").ToString.Split(" "c)
         Assert.Equal({"Entrada", "12,50"}, entrada.Take(2))
