@@ -151,4 +151,51 @@ Public Class Venta
         ' The balance after the withdrawal is the one after the entry less what was taken.
         Assert.Equal(CDbl(entrada(2)) - 2.5, CDbl(salida(2)), 2)
     End Sub
+    ''' <summary>Opens a modal window with a posted step, drives it and waits until it has closed.</summary>
+    Private Shared Sub Modal(abrir As Action, ventana As Func(Of Form), manejar As Action)
+        Dim hecho = False
+        Posponer(Sub()
+                     abrir()
+                     hecho = True
+                 End Sub)
+        EsperarA(Function() ventana().Visible)
+        Ui(manejar)
+        EsperarA(Function() hecho, "la ventana no se cerró")
+    End Sub
+
+    Private Shared Function Lineas() As List(Of String)
+        Return Ui(Function() F.TPV.DataGridView1.Rows.Cast(Of DataGridViewRow).Where(Function(r) Not r.IsNewRow).
+                      Select(Function(r) r.Cells(1).Value.ToString & "|" & r.Cells(2).Value.ToString & "|" & r.Cells(3).Value.ToString).ToList())
+    End Function
+
+    <Fact>
+    Sub Linea_modificada()
+        AbrirTPV()
+        VenderArticulo()
+        Modal(Sub() GetType(DataGridView).GetMethod("OnCellContentDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).
+                  Invoke(F.TPV.DataGridView1, {New DataGridViewCellEventArgs(1, 0)}),
+              Function() F.mod_lin,
+              Sub()
+                  Assert.Equal("ArtVT Cafe", F.mod_lin.Desc.Text)
+                  F.mod_lin.cant.Text = "3"
+                  F.mod_lin.importe.Text = "7,26"
+                  F.mod_lin.Button1.PerformClick()
+              End Sub)
+        Assert.Equal({"ArtVT Cafe|3|7,26"}, Lineas())
+        Assert.Equal("7,26", Ui(Function() F.TPV.total.Text))
+    End Sub
+
+    <Fact>
+    Sub Linea_libre()
+        AbrirTPV()
+        Modal(Sub() Clic(F.TPV.Button68), Function() F.Añadir_lina_libre,
+              Sub()
+                  F.Añadir_lina_libre.desc.Text = "LibreVT"
+                  F.Añadir_lina_libre.cantidad.Text = "2"
+                  F.Añadir_lina_libre.precio.Text = "1,50"
+                  F.Añadir_lina_libre.Aceptar.PerformClick()
+              End Sub)
+        Assert.Equal({"LibreVT|2|3,00"}, Lineas())
+        Assert.Equal("3,00", Ui(Function() F.TPV.total.Text))
+    End Sub
 End Class
