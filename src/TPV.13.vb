@@ -307,9 +307,8 @@ OtherReintento:
                     Catch
                         Call Form1.Conexion()
                     End Try
-                    ' A table created here has exactly the columns of the seven-column insert in
-                    ' añadir_linea. On a new table the three wider inserts fail and that one
-                    ' succeeds.
+                    ' The table is created here with the columns of the seven-column insert in
+                    ' añadir_linea; reintento below adds the rest, so the full insert succeeds.
                     nombre_tabla = "temp_linea_" & Ntpv.Text & "_" & Nsesion.Text & "_" & Nticket.Text
                     Try
                         ' CREATE and the first ALTERs share one Try. If the table already exists,
@@ -390,6 +389,8 @@ OtherReintento:
                     Catch
                     End Try
                     Form1.dbCon.Close()
+                    ' The rest of the columns, so that the retried insert stores the full line.
+                    reintento()
                     ''crear la temporal de escanear.
                     nombre_tabla = "temp_scan_" & Ntpv.Text & "_" & Nsesion.Text & "_" & Nticket.Text
 

@@ -179,6 +179,12 @@ Partial Public Class TPV
             cmd.ExecuteNonQuery()
         Catch ex As Exception
         End Try
+        ' The columns the full line insert writes and the ticket's closing reads (lot, VAT type, base).
+        Try
+            cmd.CommandText = "ALTER TABLE `" & Form1.nbd.Text & "`.`" & sql_add & "` ADD COLUMN `lote` varchar(50) NULL DEFAULT 0, ADD COLUMN `tipo_iva` varchar(5) NULL DEFAULT 0, ADD COLUMN `importe_siva` varchar(10) NULL DEFAULT 0;"
+            cmd.ExecuteNonQuery()
+        Catch ex As Exception
+        End Try
 
         Form1.dbCon.Close()
         ' The scan table is made only when stock control is on, and it always uses dbCon, never
