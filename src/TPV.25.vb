@@ -84,6 +84,7 @@ Partial Public Class TPV
                     mod_lin.Desc.Text = (dr1("articulo"))
                     mod_lin.cant.Text = (dr1("cant"))
                     mod_lin.importe.Text = (dr1("importe"))
+                    mod_lin.t_iva.Text = dr1("iva").ToString
                 End While
                 dr1.Close()
                 dr1 = Nothing

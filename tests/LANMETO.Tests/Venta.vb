@@ -52,7 +52,7 @@ Public Class Venta
         Ejecutar("DELETE FROM FAMILIAS WHERE id = 9701")
         Ejecutar("INSERT INTO FAMILIAS (id, descripcion, pagina, posicion, iva, usa_sub_fam) VALUES (9701, 'FamVT', '1', '7', '1', '0')")
         Ejecutar("DELETE FROM ARTICULOS WHERE descripcion LIKE 'ArtVT%'")
-        Ejecutar("INSERT INTO ARTICULOS (codigo, descripcion, familia, pagina, posicion, pc1, ps1, pc2, ps2, pc3, ps3) VALUES ('VT1', 'ArtVT Cafe', '9701', '1', '2', '2,42', '2,00', '2,42', '2,00', '2,42', '2,00')")
+        Ejecutar("INSERT INTO ARTICULOS (codigo, descripcion, iva, familia, pagina, posicion, pc1, ps1, pc2, ps2, pc3, ps3) VALUES ('VT1', 'ArtVT Cafe', '1', '9701', '1', '2', '2,42', '2,00', '2,42', '2,00', '2,42', '2,00')")
         If Not Ui(Function() F.TPV.Visible) Then
             Identificar(Sub() CType(F.Form1.MenuStrip1.Items("menu_tpv"), ToolStripMenuItem).DropDownItems(0).PerformClick())
         End If
@@ -66,19 +66,23 @@ Public Class Venta
         Return Valor("SELECT ID FROM ARTICULOS WHERE codigo = 'VT1'").ToString
     End Function
 
-    Private Shared Function UltimoPdf(antes As Integer) As String
-        Esperar(3000)
-        Dim ficheros = Directory.GetFiles(PDFS)
-        Assert.True(ficheros.Length > antes, "no se imprimió nada")
-        Dim pdf = ficheros.OrderBy(Function(x) File.GetLastWriteTime(x)).Last()
-        Dim p = Process.Start(New ProcessStartInfo("pdftotext", "-layout """ & pdf & """ -") With {.UseShellExecute = False, .RedirectStandardOutput = True})
-        Return p.StandardOutput.ReadToEnd()
+    ''' <summary>The text of the PDF printed since the files in antes that holds marca (other tests print too).</summary>
+    Private Shared Function PdfNuevo(antes As String(), marca As String) As String
+        For intento = 1 To 30
+            Esperar(500)
+            For Each pdf In Directory.GetFiles(PDFS).Except(antes)
+                Dim p = Process.Start(New ProcessStartInfo("pdftotext", "-layout """ & pdf & """ -") With {.UseShellExecute = False, .RedirectStandardOutput = True})
+                Dim texto = p.StandardOutput.ReadToEnd()
+                If texto.Contains(marca) Then Return texto
+            Next
+        Next
+        Return ""
     End Function
 
     <Fact>
     Sub Venta_al_contado_cerrada_e_impresa()
         AbrirTPV()
-        Dim antes = Directory.GetFiles(PDFS).Length
+        Dim antes = Directory.GetFiles(PDFS)
         Ui(Sub()
                Clic(F.TPV.fam7)
                Assert.Equal(Articulo(), F.TPV.idart2.Text)
@@ -94,7 +98,7 @@ Public Class Venta
         Assert.Equal("4,84", Valor("SELECT importe_total FROM TICKETS WHERE n_ticket = @p0", nticket).ToString)
         Assert.Equal("Contado", Valor("SELECT f_pago FROM TICKETS WHERE n_ticket = @p0", nticket).ToString)
         Assert.Equal(2L, Valor("SELECT COUNT(*) FROM L_TICKETS WHERE n_ticket = @p0 AND Desc_art = 'ArtVT Cafe'", nticket))
-        Dim texto = UltimoPdf(antes)
+        Dim texto = PdfNuevo(antes, "ArtVT Cafe")
         Assert.Contains("ArtVT Cafe", texto)
         Assert.Contains("4,84", texto)
     End Sub
@@ -183,6 +187,23 @@ Public Class Venta
               End Sub)
         Assert.Equal({"ArtVT Cafe|3|7,26"}, Lineas())
         Assert.Equal("7,26", Ui(Function() F.TPV.total.Text))
+    End Sub
+
+    <Fact>
+    Sub Linea_modificada_conserva_su_iva()
+        AbrirTPV()
+        VenderArticulo()
+        Modal(Sub() GetType(DataGridView).GetMethod("OnCellContentDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).
+                  Invoke(F.TPV.DataGridView1, {New DataGridViewCellEventArgs(1, 0)}),
+              Function() F.mod_lin,
+              Sub()
+                  F.mod_lin.cant.Text = "3"
+                  F.mod_lin.importe.Text = "7,26"
+                  F.mod_lin.Button1.PerformClick()
+              End Sub)
+        ' 7,26 with the article's 21 % VAT has a base of 6,00, as the line had 2,00 for 2,42.
+        Dim tabla = Ui(Function() "temp_linea_" & F.TPV.Ntpv.Text & "_" & F.TPV.Nsesion.Text & "_" & F.TPV.Nticket.Text)
+        Assert.Equal(6.0, CDbl(Valor("SELECT importe_siva FROM `" & tabla & "`")), 2)
     End Sub
 
     <Fact>
