@@ -219,4 +219,17 @@ Public Class Venta
         Assert.Equal({"LibreVT|2|3,00"}, Lineas())
         Assert.Equal("3,00", Ui(Function() F.TPV.total.Text))
     End Sub
+
+    <Fact>
+    Sub Articulo_buscado()
+        AbrirTPV()
+        Modal(Sub() Clic(F.TPV.Button23), Function() F.BUSC_ART,
+              Sub()
+                  F.BUSC_ART.TextBox1.Text = "ArtVT Caf"
+                  Assert.Equal(1, F.BUSC_ART.DataGridView1.Rows.Count)
+                  GetType(DataGridView).GetMethod("OnCellDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).
+                      Invoke(F.BUSC_ART.DataGridView1, {New DataGridViewCellEventArgs(1, 0)})
+              End Sub)
+        Assert.Equal({"ArtVT Cafe|1|2,42"}, Lineas())
+    End Sub
 End Class
