@@ -232,4 +232,46 @@ Public Class Venta
               End Sub)
         Assert.Equal({"ArtVT Cafe|1|2,42"}, Lineas())
     End Sub
+    ''' <summary>In the cash window: the cash handed over, then Aceptar, which closes the ticket and asks for the seller.</summary>
+    Private Shared Sub CobrarEnMetalico(efectivo As String)
+        EsperarA(Function() F.metalico.Visible)
+        Ui(Sub()
+               F.metalico.TextBox1.Text = efectivo
+               Clic(F.metalico.Button1)
+           End Sub)
+        Identificar(Sub() Clic(F.metalico.Button31))
+        EsperarA(Function() Not F.metalico.Visible, "la ventana de cobro no se cerró")
+    End Sub
+
+    <Fact>
+    Sub Pago_en_efectivo_elegido_en_forma_de_pago()
+        AbrirTPV()
+        VenderArticulo()
+        Dim nticket = Ui(Function() F.TPV.Nticket.Text)
+        Posponer(Sub() Clic(F.TPV.tot_base_imponible))
+        EsperarA(Function() F.fpago.Visible)
+        Posponer(Sub() F.fpago.Button3.PerformClick())
+        CobrarEnMetalico("5")
+        Assert.Equal("2,42", Valor("SELECT importe_total FROM TICKETS WHERE n_ticket = @p0", nticket).ToString)
+        Assert.Equal("Contado", Valor("SELECT f_pago FROM TICKETS WHERE n_ticket = @p0", nticket).ToString)
+    End Sub
+
+    <Fact>
+    Sub Pago_fraccionado_tarjeta_y_efectivo()
+        AbrirTPV()
+        VenderArticulo()
+        VenderArticulo()
+        Dim nticket = Ui(Function() F.TPV.Nticket.Text)
+        Posponer(Sub() Clic(F.TPV.Button18))
+        EsperarA(Function() F.pago_fraccionado.Visible)
+        Ui(Sub()
+               Assert.Equal("4,84", F.pago_fraccionado.tot_compra.Text)
+               F.pago_fraccionado.TextBox1.Text = "3"
+               Assert.Equal("1,84", F.pago_fraccionado.efectivo.Text)
+           End Sub)
+        Posponer(Sub() F.pago_fraccionado.Button1.PerformClick())
+        CobrarEnMetalico("1,84")
+        Dim fila = Valor("SELECT CONCAT_WS('|', importe_total, f_pago, f_pago_2, importe_entregado_fp1, importe_entregado_fp2) FROM TICKETS WHERE n_ticket = @p0", nticket).ToString
+        Assert.Equal("4,84|Contado|TC|1,84|3", fila)
+    End Sub
 End Class
