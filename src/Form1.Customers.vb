@@ -505,6 +505,7 @@ Partial Public Class Form1
         Dim menu As New ToolStripMenuItem("Clientes") With {.Name = "ClientesToolStripMenuItem"}
         menu.DropDownItems.Add("Clientes", Nothing, Sub()
                                                         showgridbus_list_clie("", "0")
+                                                        cmdLoadDB_Click()
                                                         CLIENTES.Show()
                                                     End Sub)
         menu.DropDownItems.Add("Asistencias", Nothing, Sub() ASISTENCIAS.Show())

@@ -255,9 +255,11 @@ Partial Public Class Form1
         TPV.Nvend.Text = t.Rows(0)("nombre").ToString
     End Sub
 
-    ''' <summary>The user whose enrolled fingerprint matches (empty when none does).</summary>
+    ''' <summary>The customer whose enrolled fingerprint matches (empty when none does) goes on with the operation under way (CodeSearch).</summary>
     Public Function UserIdentify(ByVal huella As String) As String
-        Return NSDK.NDSK_IdentifyUser(huella, "5")
+        Dim id = NSDK.NDSK_IdentifyUser(huella, "5")
+        If id <> "" Then CodeSearch(id, nom_apel_usu_id(id), id)
+        Return id
     End Function
 
     ''' <summary>
@@ -564,6 +566,7 @@ Partial Public Class Form1
         Dim menu As New ToolStripMenuItem("Venta") With {.Name = "menu_tpv"}
         menu.DropDownItems.Add("TPV", Nothing, Sub()
                                                    inicializar_TPVp()
+                                                   cmdLoadDB_Click()
                                                    TPV.Show()
                                                End Sub)
         menu.DropDownItems.Add("Carta virtual", Nothing, Sub() Carta_Virtual.Show())

@@ -250,53 +250,110 @@ Public Class TablesDevicesMisc
         End Try
     End Sub
 
-    <Fact>
-    Sub La_tarjeta_de_cliente_se_lee_en_la_casilla_de_quien_la_pide()
-        Avisos()
-        Dim ventana As Form = Nothing, casilla As TextBox = Nothing
+    ''' <summary>Opens a menu item of another main menu.</summary>
+    Private Shared Sub MenuDe(raiz As String, texto As String)
+        Dim m = F.Form1.MenuStrip1.Items.OfType(Of ToolStripMenuItem).First(Function(i) i.Text = raiz)
+        m.DropDownItems.OfType(Of ToolStripMenuItem).First(Function(i) i.Text = texto).PerformClick()
+    End Sub
+
+    ''' <summary>Runs a click that opens a modal window (posted: ShowDialog would block) and waits until the window shows.</summary>
+    Private Shared Sub AbrirModal(abrir As Action, ventana As Func(Of Form))
+        Ui(Sub() F.Form1.BeginInvoke(abrir))
+        Dim fin = Now.AddSeconds(15)
+        While Not Ui(Function() ventana().Visible)
+            If Now > fin Then Throw New TimeoutException("the window did not open")
+            Threading.Thread.Sleep(50)
+        End While
+    End Sub
+
+    ''' <summary>A click as the user's (OnClick), also on a control Mono leaves disabled behind a dialog.</summary>
+    Private Shared Sub Clic(c As Control)
+        c.GetType().GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, {EventArgs.Empty})
+    End Sub
+
+    ''' <summary>CLIENTES → "new customer": altacliente filled and stored; the finger on the reader is taken first.</summary>
+    Private Shared Sub AltaCliente(nombre As String, apellidos As String, dedo As String)
+        AbrirModal(Sub() Clic(F.CLIENTES.Button1), Function() F.altacliente)
         Ui(Sub()
-               ventana = New Form() : casilla = New TextBox() : ventana.Controls.Add(casilla)
-               F.LEE_T_C.entdatos(casilla, ventana)
-               F.LEE_T_C.textbox1.Text = "%b1234567890123456^" & "Garcia Lopez/Ana".PadRight(26) & "^2712101000000?"
-               F.LEE_T_C.Button31.PerformClick()
+               F.altacliente.nombrealta.Text = nombre
+               F.altacliente.apellidosalta.Text = apellidos
+               F.altacliente.impr_hoja.Checked = False
+               If dedo IsNot Nothing Then
+                   Lector.DedoPuesto = dedo
+                   F.altacliente.Button4.PerformClick()
+               End If
+               F.altacliente.guar.PerformClick()
            End Sub)
-        Assert.Equal("1234567890123456" & "2712" & "GARCIA LOPEZ/ANA".PadRight(26), Ui(Function() casilla.Text))
-        Assert.True(Ui(Function() ventana.Visible))
+        Esperar(300)
+    End Sub
+
+    <Fact>
+    Sub La_tarjeta_de_cliente_se_lee_en_la_ficha_del_cliente()
+        Avisos()
+        Ejecutar("DELETE FROM CLIENTES WHERE apellidos='PruebaTarjeta'")
+        Ui(Sub() MenuDe("Clientes", "Clientes"))
+        AltaCliente("Ana", "PruebaTarjeta", Nothing)
+        Dim id = Valor("SELECT id FROM CLIENTES WHERE apellidos='PruebaTarjeta'").ToString
+        ' The customer opened from the list; the card reader fills the credit card fields.
+        Ui(Sub()
+               F.CLIENTES.que.Text = "PruebaTarjeta"
+               Dim fila = F.CLIENTES.DataGrid4.Rows.Cast(Of DataGridViewRow).First(Function(r) Convert.ToString(r.Cells(0).Value) = id).Index
+               GetType(DataGridView).GetMethod("OnCellClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(F.CLIENTES.DataGrid4, {New DataGridViewCellEventArgs(0, fila)})
+               F.CLIENTES.Button2.PerformClick()
+           End Sub)
+        Assert.Equal(id, Ui(Function() F.listclie.ncod.Text))
         ' A swipe that is not a card track is refused.
         Ui(Sub()
-               F.LEE_T_C.entdatos(casilla, ventana)
+               Clic(F.listclie.Button22)
                F.LEE_T_C.textbox1.Text = "12345"
                F.LEE_T_C.Button31.PerformClick()
            End Sub)
         Assert.NotEqual("", Avisos())
-        Ui(Sub() ventana.Close())
+        Assert.Equal("", Ui(Function() F.listclie.N_TARJ.Text))
+        Ui(Sub()
+               F.LEE_T_C.textbox1.Text = "%b1234567890123456^" & "Garcia Lopez/Ana".PadRight(26) & "^2712101000000?"
+               F.LEE_T_C.Button31.PerformClick()
+           End Sub)
+        Assert.Equal("1234567890123456", Ui(Function() F.listclie.N_TARJ.Text))
+        Assert.Equal("GARCIA LOPEZ/ANA", Ui(Function() F.listclie.TIT_TARJ.Text.Trim))
+        Ui(Sub() F.listclie.guar.PerformClick())
+        Assert.Equal("1234567890123456", Valor("SELECT TARJETA_CREDITO_NUMERO FROM CLIENTES WHERE id=@p0", id))
+        Assert.Equal("12", Valor("SELECT TARJETA_CREDITO_MES_CADUCIDAD FROM CLIENTES WHERE id=@p0", id))
+        Assert.Equal("27", Valor("SELECT TARJETA_CREDITO_ANO_CADUCIDAD FROM CLIENTES WHERE id=@p0", id))
     End Sub
 
     <Fact>
-    Sub Una_huella_se_registra_y_se_reconoce()
+    Sub Una_huella_se_registra_en_el_alta_y_reconoce_al_cliente_en_el_TPV()
         Avisos()
-        Ui(Sub() NSDK.NSDK_Ini())
-        Dim alta = Function(dedo As String, id As Integer) Ui(Function()
-                                                                  Lector.DedoPuesto = dedo
-                                                                  Return NSDK.NSDK_AddFIR(NSDK.NSDK_GetUserFIR(), id)
-                                                              End Function)
-        Assert.Equal(CByte(0), alta("indice-ana", 501))
-        Assert.Equal(CByte(0), alta("pulgar-luis", 502))
-        Assert.Equal(2, Ui(Function() NSDK.NSDK_GetNumDB()))
-        Dim quien = Function(dedo As String) Ui(Function()
-                                                    Lector.DedoPuesto = dedo
-                                                    Return NSDK.NDSK_IdentifyUser(NSDK.NDSK_GetHuella(), 5)
-                                                End Function)
-        Assert.Equal("502", quien("pulgar-luis"))
-        Assert.Equal("501", quien("indice-ana"))
-        Assert.Equal("", quien("desconocido"))
-        ' The same finger under another id is refused.
-        Assert.Equal(CByte(2), alta("indice-ana", 503))
-        Assert.NotEqual("", Avisos())
-        ' No finger on the reader.
-        Assert.Equal("", quien(Nothing))
-        Assert.NotEqual("", Avisos())
-        Ui(Sub() NSDK.NSDK_Fin())
+        Ejecutar("DELETE FROM CLIENTES WHERE apellidos='PruebaHuella'")
+        Ui(Sub() MenuDe("Clientes", "Clientes"))
+        AltaCliente("Ana", "PruebaHuella", "indice-ana")
+        AltaCliente("Luis", "PruebaHuella", "pulgar-luis")
+        Dim ana = Valor("SELECT id FROM CLIENTES WHERE nombre='Ana' AND apellidos='PruebaHuella'").ToString
+        Dim luis = Valor("SELECT id FROM CLIENTES WHERE nombre='Luis' AND apellidos='PruebaHuella'").ToString
+        Assert.NotEqual("", Valor("SELECT UserFIR FROM CLIENTES WHERE id=@p0", ana).ToString)
+        Assert.NotEqual(Valor("SELECT UserFIR FROM CLIENTES WHERE id=@p0", ana), Valor("SELECT UserFIR FROM CLIENTES WHERE id=@p0", luis))
+        Assert.Equal("", Avisos())
+        ' The same finger for another customer: the reader refuses it.
+        AltaCliente("Eva", "PruebaHuella", "indice-ana")
+        Assert.Contains("Huella ya registrada", Avisos())
+
+        ' The sales screen: the customer is identified by the finger on the reader.
+        Ui(Sub() MenuDe("Venta", "TPV"))
+        Dim identificar = Sub(dedo As String)
+                              Ui(Sub() Lector.DedoPuesto = dedo)
+                              AbrirModal(Sub() Clic(F.TPV.ncli), Function() F.f_ident)
+                              Ui(Sub() F.f_ident.Button1.PerformClick())
+                              Esperar(300)
+                          End Sub
+        identificar("pulgar-luis")
+        Assert.Equal(luis, Ui(Function() F.TPV.codcli.Text))
+        identificar("indice-ana")
+        Assert.Equal(ana, Ui(Function() F.TPV.codcli.Text))
+        Assert.Equal("Ana PruebaHuella", Ui(Function() F.TPV.Ncliente.Text))
+        ' An unknown finger identifies nobody.
+        identificar("desconocido")
+        Assert.Equal(ana, Ui(Function() F.TPV.codcli.Text))
     End Sub
 
     <Fact>
