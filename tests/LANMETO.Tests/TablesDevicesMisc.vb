@@ -339,7 +339,10 @@ Public Class TablesDevicesMisc
         Assert.Contains("Huella ya registrada", Avisos())
 
         ' The sales screen: the customer is identified by the finger on the reader.
-        Ui(Sub() MenuDe("Venta", "TPV"))
+        ' It asks for the seller first: left unanswered.
+        AbrirModal(Sub() MenuDe("Venta", "TPV"), Function() F.entrdat)
+        Ui(Sub() F.entrdat.Button2.PerformClick())
+        Esperar(300)
         Dim identificar = Sub(dedo As String)
                               Ui(Sub() Lector.DedoPuesto = dedo)
                               AbrirModal(Sub() Clic(F.TPV.ncli), Function() F.f_ident)
