@@ -384,55 +384,86 @@ Public Class TablesDevicesMisc
         Assert.Equal(1, trazos)
     End Sub
 
+    ''' <summary>CLIENTES: the customer with that code, chosen in the list and opened (listclie).</summary>
+    Private Shared Sub AbrirCliente(busqueda As String, id As String)
+        Ui(Sub()
+               F.CLIENTES.que.Text = busqueda
+               Dim fila = F.CLIENTES.DataGrid4.Rows.Cast(Of DataGridViewRow).First(Function(r) Convert.ToString(r.Cells(0).Value) = id).Index
+               GetType(DataGridView).GetMethod("OnCellClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(F.CLIENTES.DataGrid4, {New DataGridViewCellEventArgs(0, fila)})
+               F.CLIENTES.Button2.PerformClick()
+           End Sub)
+    End Sub
+
     <Fact>
-    Sub Un_archivo_se_sube_a_S3_y_se_descarga()
+    Sub Un_documento_del_cliente_se_sube_a_S3_se_ve_y_se_borra()
         Avisos()
         Dim carpeta = IO.Path.Combine(IO.Path.GetTempPath(), "s3-" & Guid.NewGuid().ToString("N"))
         Dim s3 As New ServidorS3("http://127.0.0.1:9200/", carpeta)
         s3.Iniciar()
+        Dim np = Ui(Function() LANMETO.My.Settings.np)
         Ui(Sub() LANMETO.My.Settings.url_s3 = "http://127.0.0.1:9200/")
         Amazon.AWSConfigs.AWSProfilesLocation = IO.Path.Combine(carpeta, "credenciales")
         Environment.SetEnvironmentVariable("AWS_ACCESS_KEY_ID", "local")
         Environment.SetEnvironmentVariable("AWS_SECRET_ACCESS_KEY", "local")
         Environment.SetEnvironmentVariable("AWS_EC2_METADATA_DISABLED", "true")
         Try
-            Dim contenidos = {"%PDF-1.4 alta uno", "%PDF-1.4 alta dos"}
-            For j = 0 To 1
-                Dim i = j
-                Dim archivo = IO.Path.Combine(IO.Path.GetTempPath(), "alta" & i & ".pdf")
-                IO.File.WriteAllText(archivo, contenidos(i))
-                Ui(Sub()
-                       UploadObject.bucketName = "mp-altas"
-                       UploadObject.filePath = archivo
-                       UploadObject.keyName = "cliente" & i & ".pdf"
-                       UploadObject.Main()
-                   End Sub)
+            Dim dni = "S3" & Now.Ticks.ToString.Substring(10)
+            Ejecutar("DELETE FROM CLIENTES WHERE apellidos='PruebaS3'")
+            Ejecutar("INSERT INTO CLIENTES (id, nombre, apellidos, dni) VALUES (@p0, 'Ana', 'PruebaS3', @p1)", Ui(Function() F.Form1.ultcli()), dni)
+            Dim id = Valor("SELECT id FROM CLIENTES WHERE apellidos='PruebaS3'").ToString
+            Ui(Sub() MenuDe("Clientes", "Clientes"))
+            AbrirCliente("PruebaS3", id)
+            Dim archivo = IO.Path.Combine(IO.Path.GetTempPath(), "dni-" & dni & ".jpg")
+            IO.File.WriteAllText(archivo, "imagen del documento " & dni)
+            Dim clave = dni & "000.jpg"
+            ' The scanned identity document: the picture chosen (as Button12 leaves it), then "add".
+            Dim anadir = Sub(expedicion As String)
+                             Ui(Sub()
+                                    LANMETO.My.Settings.np = "1"
+                                    F.listclie.tipo_doc.SelectedIndex = 1
+                                    F.listclie.check_pendiente_escaneo.Checked = False
+                                    F.listclie.f_ex_doc.Text = expedicion
+                                    F.listclie.f_cad_doc.Text = "01-01-2031"
+                                    F.listclie.RUT_DO_AD.Text = archivo
+                                    F.listclie.Label51.Text = clave
+                                    F.listclie.Button14.Enabled = True
+                                    F.listclie.Button14.PerformClick()
+                                End Sub)
+                         End Sub
+            ' Without dates: refused, nothing stored.
+            anadir("")
+            Assert.Contains("Introduzca fechas", Avisos())
+            Assert.False(IO.File.Exists(s3.Archivo("mp-dni", clave)))
+            anadir("01-01-2021")
+            Assert.Equal("imagen del documento " & dni, IO.File.ReadAllText(s3.Archivo("mp-dni", clave)))
+            Assert.Equal(clave, Valor("SELECT LINK FROM DOCUMENTOS_ESCANEADOS WHERE ID_CLIENTE=@p0", dni))
+            ' Opened from the list: fetched into the temporary folder.
+            Dim fila = Ui(Function() F.listclie.DataGridView1.Rows.Cast(Of DataGridViewRow).First(Function(r) Convert.ToString(r.Cells(7).Value) = clave).Index)
+            Dim temporal = "c:\infoLANMETO\img_temp\"
+            For Each viejo In IO.Directory.GetFiles(temporal, "*" & clave)
+                IO.File.Delete(viejo)
             Next
-            Assert.Equal(contenidos(1), IO.File.ReadAllText(s3.Archivo("mp-altas", "cliente1.pdf")))
-            ' Fetched back under the name asked for.
-            Dim destino = IO.Path.Combine("c:\infoLANMETO\img_temp\", "bajado0.pdf")
-            If IO.File.Exists(destino) Then IO.File.Delete(destino)
             Ui(Sub()
-                   GetObject.bucketName = "mp-altas"
-                   GetObject.keyName = "cliente0.pdf"
-                   GetObject.N_NAME = "bajado0.pdf"
-                   GetObject.Main()
+                   Dim grid = F.listclie.DataGridView1
+                   For Each evento In {"OnCellClick", "OnCellContentDoubleClick"}
+                       GetType(DataGridView).GetMethod(evento, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(grid, {New DataGridViewCellEventArgs(0, fila)})
+                   Next
                End Sub)
-            Assert.Equal(contenidos(0), IO.File.ReadAllText(destino))
-            ' A key that is not there: nothing is written.
-            Ui(Sub()
-                   GetObject.keyName = "no-existe.pdf"
-                   GetObject.N_NAME = "bajado9.pdf"
-                   GetObject.Main()
-               End Sub)
-            Assert.False(IO.File.Exists(IO.Path.Combine("c:\infoLANMETO\img_temp\", "bajado9.pdf")))
-            ' Deleted.
-            Ui(Sub()
-                   UploadObject.keyName = "cliente1.pdf"
-                   UploadObject.Main2()
-               End Sub)
-            Assert.False(IO.File.Exists(s3.Archivo("mp-altas", "cliente1.pdf")))
+            Dim bajado = IO.Directory.GetFiles(temporal, "*" & clave)
+            Assert.Single(bajado)
+            Assert.Equal("imagen del documento " & dni, IO.File.ReadAllText(bajado(0)))
+            ' Deleted: from the list and from the store.
+            ContestarSi = True
+            Try
+                Ui(Sub() F.listclie.bt_eli_doc.PerformClick())
+                Esperar(500)
+            Finally
+                ContestarSi = False
+            End Try
+            Assert.Equal(0L, Valor("SELECT COUNT(*) FROM DOCUMENTOS_ESCANEADOS WHERE ID_CLIENTE=@p0", dni))
+            Assert.False(IO.File.Exists(s3.Archivo("mp-dni", clave)))
         Finally
+            Ui(Sub() LANMETO.My.Settings.np = np)
             s3.Parar()
         End Try
     End Sub
