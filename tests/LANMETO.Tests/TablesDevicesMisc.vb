@@ -467,4 +467,28 @@ Public Class TablesDevicesMisc
             s3.Parar()
         End Try
     End Sub
+    <Fact>
+    Sub Los_datos_del_huesped_se_envian_firmados_al_registro()
+        Avisos()
+        Dim registro As New RegistroViajeros("http://127.0.0.1:9202/", "YOUR_SIGNATURE_SECRET")
+        registro.Iniciar()
+        Ui(Sub() LANMETO.My.Settings.url_registro_viajeros = "http://127.0.0.1:9202/")
+        Try
+            Ejecutar("DELETE FROM CLIENTES WHERE apellidos='PruebaRegistro'")
+            Dim ids As New List(Of String)
+            For Each n In {"Ana", "Luis"}
+                Dim id = Ui(Function() F.Form1.ultcli())
+                Ejecutar("INSERT INTO CLIENTES (id, nombre, apellidos, dni) VALUES (@p0, @p1, 'PruebaRegistro', @p2)", id, n, "RV" & n & Now.Ticks.ToString.Substring(12))
+                ids.Add(id)
+            Next
+            Ui(Sub() MenuDe("Clientes", "Clientes"))
+            For Each id In ids
+                AbrirCliente("PruebaRegistro", id)
+                Ui(Sub() F.listclie.Button40.PerformClick())
+                Assert.Equal("OK", Ui(Function() F.listclie.result_sara.Text))
+            Next
+        Finally
+            registro.Parar()
+        End Try
+    End Sub
 End Class
