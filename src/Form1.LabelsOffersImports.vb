@@ -229,7 +229,7 @@ Partial Public Class Form1
     ''' that window and the order/delivery line windows read its cells.
     ''' </summary>
     Public Sub llenarARTICULOS_nuevo()
-        Dim ventana As Object = Ventana_abierta("ARTICULOS")
+        Dim ventana As ARTICULOS = Ventana_abierta("ARTICULOS")
         If ventana Is Nothing Then Exit Sub
         ventana.DataGrid4.DataSource = tabla_sql("SELECT ID, descripcion, codigo, ps1, pc1, descripcion AS descripcion_2, ps_Compra, ref_compra, iva, familia, codigo_de_barras FROM ARTICULOS ORDER BY ID")
     End Sub

@@ -1,0 +1,98 @@
+<Collection("programa")>
+Public Class Articulos
+    ''' <summary>Runs a step inside the next modal window (ShowDialog blocks the click that opens it).</summary>
+    Private Shared Sub EnDialogo(paso As Action)
+        Dim t As New Windows.Forms.Timer With {.Interval = 300}
+        AddHandler t.Tick, Sub()
+                               t.Stop()
+                               paso()
+                           End Sub
+        t.Start()
+    End Sub
+
+    Private Shared Sub ClickFila(grid As DataGridView, fila As Integer)
+        GetType(DataGridView).GetMethod("OnCellClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).
+            Invoke(grid, {New DataGridViewCellEventArgs(0, fila)})
+    End Sub
+
+    ''' <summary>A click that works on a window a dialog has just left (Mono leaves it disabled).</summary>
+    Private Shared Sub Clic(boton As Object)
+        boton.GetType().GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(boton, {EventArgs.Empty})
+    End Sub
+
+    Private Shared Function Filas(grid As DataGridView, columna As Integer) As List(Of String)
+        Return grid.Rows.Cast(Of DataGridViewRow).Where(Function(r) Not r.IsNewRow).Select(Function(r) Convert.ToString(r.Cells(columna).Value)).ToList()
+    End Function
+
+    ''' <summary>Opens a modal window with a posted action and waits until it shows.</summary>
+    Private Shared Sub AbrirModal(abrir As Action, ventana As Func(Of Form))
+        Dim fallo As Exception = Nothing
+        Ui(Sub() F.Form1.BeginInvoke(New Action(Sub()
+                                                    Try
+                                                        abrir()
+                                                    Catch ex As Exception
+                                                        fallo = ex
+                                                    End Try
+                                                End Sub)))
+        Dim fin = Now.AddSeconds(10)
+        While Not Ui(Function() ventana().Visible)
+            If fallo IsNot Nothing Then Throw New Exception("opening the window failed", fallo)
+            If Now > fin Then Throw New TimeoutException("the window did not open")
+            Threading.Thread.Sleep(50)
+        End While
+    End Sub
+
+    Private Shared Function Menu(texto As String) As ToolStripMenuItem
+        Return F.Form1.MenuStrip1.Items.OfType(Of ToolStripMenuItem).First(Function(m) m.Text = "Artículos").
+            DropDownItems.OfType(Of ToolStripMenuItem).First(Function(m) m.Text = texto)
+    End Function
+
+    ''' <summary>A family of its own for these tests; returns its list text "id name".</summary>
+    Private Shared Function Familia() As String
+        Dim id = Valor("SELECT id FROM FAMILIAS WHERE descripcion='ARTTEST Fam'")
+        If id Is Nothing Then
+            Ejecutar("INSERT INTO FAMILIAS (id, descripcion) VALUES ((SELECT IFNULL(MAX(f.id),0)+1 FROM FAMILIAS f), 'ARTTEST Fam')")
+            id = Valor("SELECT id FROM FAMILIAS WHERE descripcion='ARTTEST Fam'")
+        End If
+        Return id.ToString & " ARTTEST Fam"
+    End Function
+
+    ''' <summary>Adds an article through ARTICULOS → alta_articulo, placed with posarticulo at page 2 slot 5.</summary>
+    Private Shared Function Alta(desc As String, referencia As String, precio As String) As String
+        Dim fam = Familia()
+        Dim cod As String = ""
+        Ui(Sub()
+               Menu("Artículos").PerformClick()
+               EnDialogo(Sub()
+                             cod = F.alta_articulo.cod.Text
+                             F.alta_articulo.desc.Text = desc
+                             F.alta_articulo.referencia.Text = referencia
+                             F.alta_articulo.ps1.Text = precio
+                             F.alta_articulo.fam1.SelectedItem = fam
+                             EnDialogo(Sub()
+                                           F.posarticulo.sig.PerformClick()
+                                           F.posarticulo.Controls.OfType(Of Button).First(Function(b) b.Size.Height = 86 AndAlso b.Location = New Point(12 + 103, 12 + 90)).PerformClick()
+                                           F.posarticulo.Button1.PerformClick()
+                                       End Sub)
+                             Clic(F.alta_articulo.Button6)
+                             Clic(F.alta_articulo.Button2)
+                             Clic(F.alta_articulo.Button4)
+                         End Sub)
+               Clic(F.ARTICULOS.Button1)
+           End Sub)
+        Esperar(500)
+        Return cod
+    End Function
+
+    <Fact>
+    Sub Alta_de_articulo_con_familia_y_posicion_y_lista()
+        Ejecutar("DELETE FROM ARTICULOS WHERE descripcion LIKE 'ARTTEST%'")
+        SyncLock Mensajes : Mensajes.Clear() : End SyncLock
+        Dim cod = Alta("ARTTEST Tornillo", "ARTT-1", "2,50")
+        Dim fam = Familia().Split(" "c)(0)
+        Assert.Equal("ARTTEST Tornillo|ARTT-1|2,50|" & fam & "|2|5", Valor("SELECT CONCAT_WS('|',descripcion,codigo,ps1,familia,pagina,posicion) FROM ARTICULOS WHERE ID=@p0", cod))
+        Ui(Sub() F.ARTICULOS.que.Text = "ARTTEST")
+        Ui(Sub() F.ARTICULOS.fam1.SelectedIndex = 0)
+        Assert.Contains("ARTTEST Tornillo", Ui(Function() Filas(F.ARTICULOS.DataGrid4, 1)))
+    End Sub
+End Class
