@@ -672,7 +672,7 @@ Public Class ARTICULOS
                         comando.Parameters.AddWithValue("@id", a_modificar)
                         comando.ExecuteNonQuery()
                         MsgBox("Datos Borrados.")
-                        Form1.llenarCLIENTES_nuevo()
+                        Form1.llenarARTICULOS_nuevo()
                         Form1.dbCon.Close()
                     Else
                     End If
@@ -697,7 +697,7 @@ Public Class ARTICULOS
                         comando.Parameters.AddWithValue("@id", a_modificar)
                         comando.ExecuteNonQuery()
                         MsgBox("Supprimé de données.")
-                        Form1.llenarCLIENTES_nuevo()
+                        Form1.llenarARTICULOS_nuevo()
                         Form1.dbCon.Close()
                     Else
                     End If
@@ -722,7 +722,7 @@ Public Class ARTICULOS
                         comando.Parameters.AddWithValue("@id", a_modificar)
                         comando.ExecuteNonQuery()
                         MsgBox("deleted data.")
-                        Form1.llenarCLIENTES_nuevo()
+                        Form1.llenarARTICULOS_nuevo()
                         Form1.dbCon.Close()
                     Else
                     End If
@@ -983,7 +983,7 @@ Public Class ARTICULOS
                         comando.Parameters.AddWithValue("@id", a_modificar)
                         comando.ExecuteNonQuery()
                         MsgBox("Datos Borrados.")
-                        Form1.llenarCLIENTES_nuevo()
+                        Form1.llenarARTICULOS_nuevo()
                         Form1.dbCon.Close()
                     Else
                     End If
@@ -1008,7 +1008,7 @@ Public Class ARTICULOS
                         comando.Parameters.AddWithValue("@id", a_modificar)
                         comando.ExecuteNonQuery()
                         MsgBox("Supprimé de données.")
-                        Form1.llenarCLIENTES_nuevo()
+                        Form1.llenarARTICULOS_nuevo()
                         Form1.dbCon.Close()
                     Else
                     End If
@@ -1033,7 +1033,7 @@ Public Class ARTICULOS
                         comando.Parameters.AddWithValue("@id", a_modificar)
                         comando.ExecuteNonQuery()
                         MsgBox("Deleted data.")
-                        Form1.llenarCLIENTES_nuevo()
+                        Form1.llenarARTICULOS_nuevo()
                         Form1.dbCon.Close()
                     Else
                     End If
@@ -1402,7 +1402,7 @@ Public Class ARTICULOS
                         comando.Parameters.AddWithValue("@id", a_modificar)
                         comando.ExecuteNonQuery()
                         MsgBox("Datos Borrados.")
-                        Form1.llenarCLIENTES_nuevo()
+                        Form1.llenarARTICULOS_nuevo()
                         Form1.dbCon.Close()
                     Else
                     End If
@@ -1427,7 +1427,7 @@ Public Class ARTICULOS
                         comando.Parameters.AddWithValue("@id", a_modificar)
                         comando.ExecuteNonQuery()
                         MsgBox("Supprimé de données.")
-                        Form1.llenarCLIENTES_nuevo()
+                        Form1.llenarARTICULOS_nuevo()
                         Form1.dbCon.Close()
                     Else
                     End If
@@ -1452,7 +1452,7 @@ Public Class ARTICULOS
                         comando.Parameters.AddWithValue("@id", a_modificar)
                         comando.ExecuteNonQuery()
                         MsgBox("Deleted data.")
-                        Form1.llenarCLIENTES_nuevo()
+                        Form1.llenarARTICULOS_nuevo()
                         Form1.dbCon.Close()
                     Else
                     End If
@@ -1477,7 +1477,7 @@ Public Class ARTICULOS
                         comando.Parameters.AddWithValue("@id", a_modificar)
                         comando.ExecuteNonQuery()
                         MsgBox("Datos Borrados.")
-                        Form1.llenarCLIENTES_nuevo()
+                        Form1.llenarARTICULOS_nuevo()
                         Form1.dbCon.Close()
                     Else
                     End If

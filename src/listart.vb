@@ -403,6 +403,11 @@ Public Class listart
         poner_campos()
     End Sub
 
+    ''' <summary>The field of that name (the controls here have no Name for Controls.Find).</summary>
+    Private Function campo(ByVal nombre As String) As Control
+        Return CType(GetType(listart).GetProperty(nombre, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(Me), Control)
+    End Function
+
     ''' <summary>Loads the article's fields (listart.Articles.vb, built with the article windows).</summary>
     Partial Private Sub cargar_articulo()
     End Sub
@@ -442,19 +447,19 @@ Public Class listart
             {"copa", If(CheckBox4.Checked, "1", "0")}, {"mostrar_en_carta_virtual", If(mostrar_en_carta.Checked, "1", "0")}}
         For i = 1 To 10
             Dim s = If(i = 1, "", CStr(i))
-            Dim familia = Controls.Find("fam" & i, True)(0).Text.Trim
+            Dim familia = campo("fam" & i).Text.Trim
             v("familia" & s) = If(familia.Contains(" "), familia.Substring(0, familia.IndexOf(" ")), familia)
-            v("pagina" & s) = Controls.Find(If(i = 1, "PAG", "pag" & i), True)(0).Text
-            v("posicion" & s) = Controls.Find(If(i = 1, "POS", "pos" & i), True)(0).Text
+            v("pagina" & s) = campo(If(i = 1, "PAG", "pag" & i)).Text
+            v("posicion" & s) = campo(If(i = 1, "POS", "pos" & i)).Text
         Next
         For Each prefijo In {"ps", "pc", "tps", "tpc", "cps", "cpc"}
             For i = 1 To 9
-                v(prefijo & i) = Controls.Find(prefijo & i, True)(0).Text
+                v(prefijo & i) = campo(prefijo & i).Text
             Next
         Next
         For i = 1 To 17
-            v("ingpos" & i) = CStr(Math.Max(0, CType(Controls.Find("ci" & i, True)(0), ComboBox).SelectedIndex))
-            v("ingcant" & i) = Controls.Find("c" & i, True)(0).Text
+            v("ingpos" & i) = CStr(Math.Max(0, CType(campo("ci" & i), ComboBox).SelectedIndex))
+            v("ingcant" & i) = campo("c" & i).Text
         Next
         Dim columnas = v.Keys.ToList()
         Using con As New MySqlConnection(Form1.constr), cmd As New MySqlCommand("UPDATE ARTICULOS SET " & String.Join(", ", columnas.Select(Function(c, i) "`" & c & "`=@p" & i)) & " WHERE ID=@id", con)

@@ -95,4 +95,49 @@ Public Class Articulos
         Ui(Sub() F.ARTICULOS.fam1.SelectedIndex = 0)
         Assert.Contains("ARTTEST Tornillo", Ui(Function() Filas(F.ARTICULOS.DataGrid4, 1)))
     End Sub
+
+    ''' <summary>Selects the article's row in ARTICULOS as a click does.</summary>
+    Private Shared Sub Elegir(cod As String)
+        Ui(Sub()
+               F.ARTICULOS.que.Text = "ARTTEST"
+               Dim fila = Filas(F.ARTICULOS.DataGrid4, 0).IndexOf(cod)
+               Assert.True(fila >= 0)
+               ClickFila(F.ARTICULOS.DataGrid4, fila)
+           End Sub)
+    End Sub
+
+    <Fact>
+    Sub Modificacion_de_articulo()
+        Ejecutar("DELETE FROM ARTICULOS WHERE descripcion LIKE 'ARTTEST%'")
+        Dim cod = Alta("ARTTEST Tuerca", "ARTT-2", "1,00")
+        Elegir(cod)
+        AbrirModal(Sub() Clic(F.ARTICULOS.Button2), Function() F.listart)
+        Esperar(500)
+        Assert.Equal("ARTTEST Tuerca|ARTT-2|1,00|2|5", Ui(Function() String.Join("|", F.listart.desc.Text, F.listart.referencia.Text, F.listart.ps1.Text, F.listart.PAG.Text, F.listart.POS.Text)))
+        Ui(Sub()
+               F.listart.referencia.Text = "ARTT-2B"
+               F.listart.ps1.Text = "1,25"
+               F.listart.PAG.Text = "3"
+               Clic(F.listart.Button2)
+           End Sub)
+        Esperar(300)
+        Assert.Equal("ARTTEST Tuerca|ARTT-2B|1,25|" & Familia().Split(" "c)(0) & "|3|5", Valor("SELECT CONCAT_WS('|',descripcion,codigo,ps1,familia,pagina,posicion) FROM ARTICULOS WHERE ID=@p0", cod))
+    End Sub
+
+    <Fact>
+    Sub Baja_de_articulo()
+        Ejecutar("DELETE FROM ARTICULOS WHERE descripcion LIKE 'ARTTEST%'")
+        Dim cod = Alta("ARTTEST Arandela", "ARTT-3", "0,10")
+        Elegir(cod)
+        SyncLock Mensajes : Mensajes.Clear() : End SyncLock
+        ContestarSi = True
+        Try
+            Ui(Sub() Clic(F.ARTICULOS.Button3))
+            Esperar(600)
+        Finally
+            ContestarSi = False
+        End Try
+        Assert.Equal(0L, Convert.ToInt64(Valor("SELECT COUNT(*) FROM ARTICULOS WHERE ID=@p0", cod)))
+        Assert.DoesNotContain(cod, Ui(Function() Filas(F.ARTICULOS.DataGrid4, 0)))
+    End Sub
 End Class
