@@ -140,4 +140,83 @@ Public Class Articulos
         Assert.Equal(0L, Convert.ToInt64(Valor("SELECT COUNT(*) FROM ARTICULOS WHERE ID=@p0", cod)))
         Assert.DoesNotContain(cod, Ui(Function() Filas(F.ARTICULOS.DataGrid4, 0)))
     End Sub
+
+    ''' <summary>The entry box that follows the label of that text (windows whose boxes are kept by column name).</summary>
+    Private Shared Function Caja(ventana As Form, etiqueta As String) As Control
+        Dim i = ventana.Controls.Cast(Of Control).ToList().FindIndex(Function(c) TypeOf c Is Label AndAlso c.Text = etiqueta)
+        Return ventana.Controls(i + 1)
+    End Function
+
+    <Fact>
+    Sub Ingredientes_alta_y_modificacion()
+        Ejecutar("DELETE FROM INGREDIENTES WHERE descripcion LIKE 'ARTTEST%'")
+        ' The entry goes back to the second size and colour after a save: the shop has at least two.
+        For Each t In {"TALLAS", "COLORES"}
+            For Each d In {"ARTTEST -", "ARTTEST Otro"}
+                If Valor("SELECT COUNT(*) FROM " & t & " WHERE descripcion=@p0", d).ToString = "0" Then Ejecutar("INSERT INTO " & t & " (descripcion) VALUES (@p0)", d)
+            Next
+        Next
+        Dim cod As String = ""
+        Ui(Sub()
+               Menu("Ingredientes").PerformClick()
+               EnDialogo(Sub()
+                             cod = F.altaINGREDIENTES.cod.Text
+                             F.altaINGREDIENTES.desc.Text = "ARTTEST Harina"
+                             F.altaINGREDIENTES.Ncod.Text = "ARTT-H"
+                             F.altaINGREDIENTES.ps1.Text = "3,20"
+                             F.altaINGREDIENTES.stock.Text = "12"
+                             Clic(F.altaINGREDIENTES.Button2)
+                             Clic(F.altaINGREDIENTES.Button4)
+                         End Sub)
+               Clic(F.INGREDIENTES.Button1)
+           End Sub)
+        Esperar(500)
+        Assert.Equal("ARTTEST Harina|ARTT-H|3,20|12", Valor("SELECT CONCAT_WS('|',descripcion,codigo,ps1,STOCK) FROM INGREDIENTES WHERE id=@p0", cod))
+        Ui(Sub() F.INGREDIENTES.que.Text = "ARTTEST")
+        Dim fila = Ui(Function() Filas(F.INGREDIENTES.DataGrid4, 0).IndexOf(cod))
+        Assert.True(fila >= 0)
+        Ui(Sub() ClickFila(F.INGREDIENTES.DataGrid4, fila))
+        AbrirModal(Sub() Clic(F.INGREDIENTES.Button2), Function() F.Listingre)
+        Esperar(400)
+        Assert.Equal("ARTTEST Harina", Ui(Function() Caja(F.Listingre, "descripcion").Text))
+        Ui(Sub()
+               Caja(F.Listingre, "descripcion").Text = "ARTTEST Harina integral"
+               Caja(F.Listingre, "STOCK").Text = "15"
+               Clic(F.Listingre.Button1)
+           End Sub)
+        Esperar(300)
+        Assert.Equal("ARTTEST Harina integral|15", Valor("SELECT CONCAT_WS('|',descripcion,STOCK) FROM INGREDIENTES WHERE id=@p0", cod))
+        Assert.Contains("ARTTEST Harina integral", Ui(Function() Filas(F.INGREDIENTES.DataGrid4, 1)))
+    End Sub
+
+    <Fact>
+    Sub Proveedores_alta_y_modificacion()
+        Ejecutar("DELETE FROM PROVEEDORES WHERE nombre LIKE 'ARTTEST%'")
+        Dim cod As String = ""
+        Ui(Sub()
+               Menu("Proveedores").PerformClick()
+               EnDialogo(Sub()
+                             cod = F.alta_PROVEEDORES.cod_provee.Text
+                             Caja(F.alta_PROVEEDORES, "Nombre").Text = "ARTTEST Suministros"
+                             Caja(F.alta_PROVEEDORES, "Nif").Text = "B00000001"
+                             Clic(F.alta_PROVEEDORES.Button1)
+                         End Sub)
+               Clic(F.PROVEEDORES.Button1)
+           End Sub)
+        Esperar(500)
+        Assert.Equal("ARTTEST Suministros|B00000001", Valor("SELECT CONCAT_WS('|',nombre,nif) FROM PROVEEDORES WHERE id=@p0", Val(cod)))
+        Ui(Sub() F.PROVEEDORES.que.Text = "ARTTEST")
+        Dim fila = Ui(Function() Filas(F.PROVEEDORES.DataGrid4, 1).IndexOf("ARTTEST Suministros"))
+        Assert.True(fila >= 0)
+        Ui(Sub() ClickFila(F.PROVEEDORES.DataGrid4, fila))
+        AbrirModal(Sub() Clic(F.PROVEEDORES.Button2), Function() F.alta_PROVEEDORES)
+        Esperar(400)
+        Assert.Equal("ARTTEST Suministros", Ui(Function() Caja(F.alta_PROVEEDORES, "Nombre").Text))
+        Ui(Sub()
+               Caja(F.alta_PROVEEDORES, "Telefono").Text = "600000001"
+               Clic(F.alta_PROVEEDORES.Button1)
+           End Sub)
+        Esperar(300)
+        Assert.Equal("ARTTEST Suministros|600000001", Valor("SELECT CONCAT_WS('|',nombre,telefono) FROM PROVEEDORES WHERE id=@p0", Val(cod)))
+    End Sub
 End Class
