@@ -58,7 +58,7 @@ Public Class Articulos
     End Function
 
     ''' <summary>Adds an article through ARTICULOS → alta_articulo, placed with posarticulo at page 2 slot 5.</summary>
-    Private Shared Function Alta(desc As String, referencia As String, precio As String) As String
+    Private Shared Function Alta(desc As String, referencia As String, precio As String, Optional iva As Integer = -1) As String
         Dim fam = Familia()
         Dim cod As String = ""
         Ui(Sub()
@@ -69,6 +69,7 @@ Public Class Articulos
                              F.alta_articulo.referencia.Text = referencia
                              F.alta_articulo.ps1.Text = precio
                              F.alta_articulo.fam1.SelectedItem = fam
+                             If iva >= 0 Then F.alta_articulo.iva.SelectedIndex = iva
                              EnDialogo(Sub()
                                            F.posarticulo.sig.PerformClick()
                                            F.posarticulo.Controls.OfType(Of Button).First(Function(b) b.Size.Height = 86 AndAlso b.Location = New Point(12 + 103, 12 + 90)).PerformClick()
@@ -218,5 +219,29 @@ Public Class Articulos
            End Sub)
         Esperar(300)
         Assert.Equal("ARTTEST Suministros|600000001", Valor("SELECT CONCAT_WS('|',nombre,telefono) FROM PROVEEDORES WHERE id=@p0", Val(cod)))
+    End Sub
+
+    <Fact>
+    Sub Incremento_de_precio_por_tipo_de_iva()
+        Ejecutar("DELETE FROM ARTICULOS WHERE descripcion LIKE 'ARTTEST%'")
+        ' VAT position 4 (22 %), which no other test's articles have.
+        Dim cod = Alta("ARTTEST Clavo", "ARTT-4", "10,00", 4)
+        Dim otro = Alta("ARTTEST Grapa", "ARTT-5", "10,00", 1)
+        SyncLock Mensajes : Mensajes.Clear() : End SyncLock
+        Ui(Sub()
+               EnDialogo(Sub()
+                             F.Incremento_de_precio.RadioButton1.Checked = True
+                             F.Incremento_de_precio.RadioButton3.Checked = True
+                             F.Incremento_de_precio.ComboBox1.SelectedIndex = 4
+                             F.Incremento_de_precio.a_incrementar.Text = "5"
+                             Clic(F.Incremento_de_precio.Button1)
+                             Clic(F.Incremento_de_precio.Button2)
+                         End Sub)
+               Clic(F.ARTICULOS.Button8)
+           End Sub)
+        Esperar(600)
+        Assert.Contains(Mensajes, Function(m) m.Contains("Proceso Finalizado"))
+        Assert.Equal("10,50|12,81", Valor("SELECT CONCAT_WS('|',ps1,pc1) FROM ARTICULOS WHERE ID=@p0", cod))
+        Assert.Equal("10,00", Valor("SELECT ps1 FROM ARTICULOS WHERE ID=@p0", otro))
     End Sub
 End Class
