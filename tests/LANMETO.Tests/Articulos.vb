@@ -244,4 +244,28 @@ Public Class Articulos
         Assert.Equal("10,50|12,81", Valor("SELECT CONCAT_WS('|',ps1,pc1) FROM ARTICULOS WHERE ID=@p0", cod))
         Assert.Equal("10,00", Valor("SELECT ps1 FROM ARTICULOS WHERE ID=@p0", otro))
     End Sub
+
+    <Fact>
+    Sub Anadir_stock_a_un_ingrediente()
+        Ejecutar("DELETE FROM ARTICULOS WHERE descripcion LIKE 'ARTTEST%'")
+        Ejecutar("DELETE FROM INGREDIENTES WHERE descripcion LIKE 'ARTTEST%'")
+        Ejecutar("DELETE FROM INCREMENTOS_DE_STOCK WHERE nombre_ingrediente LIKE 'ARTTEST%'")
+        Ejecutar("INSERT INTO INGREDIENTES (id, descripcion, STOCK, id_articulo) VALUES ((SELECT IFNULL(MAX(i.id),0)+1 FROM INGREDIENTES i), 'ARTTEST Sal', '4', '0')")
+        Dim ing = Valor("SELECT id FROM INGREDIENTES WHERE descripcion='ARTTEST Sal'").ToString
+        Alta("ARTTEST Sal", "ARTT-6", "1,00")
+        Ui(Sub()
+               Menu("Añadir stock").PerformClick()
+               F.añadir_estock_ref_desc.TextBox2.Text = "ARTTEST Sal"
+               ClickFila(F.añadir_estock_ref_desc.DataGrid1, 0)
+               GetType(DataGridView).GetMethod("OnCellClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).
+                   Invoke(F.añadir_estock_ref_desc.DataGridView1, {New DataGridViewCellEventArgs(0, Filas(F.añadir_estock_ref_desc.DataGridView1, 0).IndexOf(ing))})
+               F.añadir_estock_ref_desc.cantidad.Text = "6"
+               F.añadir_estock_ref_desc.albaran.Text = "ALB-ARTT"
+               F.añadir_estock_ref_desc.Button2.PerformClick()
+           End Sub)
+        Esperar(300)
+        Assert.Equal("10", Valor("SELECT STOCK FROM INGREDIENTES WHERE id=@p0", ing).ToString)
+        Assert.Equal("ALB-ARTT|6", Valor("SELECT CONCAT_WS('|',albaran,cantidad_incrementada_ingrediente) FROM INCREMENTOS_DE_STOCK WHERE id_ingrediente=@p0", ing))
+        Ui(Sub() F.añadir_estock_ref_desc.Button1.PerformClick())
+    End Sub
 End Class
