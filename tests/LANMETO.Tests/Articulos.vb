@@ -268,4 +268,45 @@ Public Class Articulos
         Assert.Equal("ALB-ARTT|6", Valor("SELECT CONCAT_WS('|',albaran,cantidad_incrementada_ingrediente) FROM INCREMENTOS_DE_STOCK WHERE id_ingrediente=@p0", ing))
         Ui(Sub() F.añadir_estock_ref_desc.Button1.PerformClick())
     End Sub
+
+    ''' <summary>The texts of the self-closing messages (Form1.Msg_temp) open now.</summary>
+    Private Shared Function Avisos() As String
+        Return String.Join(" ", Application.OpenForms.Cast(Of Form).Where(Function(v) v.Name = "Msg_temp").Select(Function(v) v.Controls(0).Text))
+    End Function
+
+    <Fact>
+    Sub Tags_y_numeros_de_serie_del_articulo()
+        Ejecutar("DELETE FROM ARTICULOS WHERE descripcion LIKE 'ARTTEST%'")
+        Ejecutar("DELETE FROM TAGS_NUMEROS WHERE N_TAG_Serie LIKE 'ARTT-SN%'")
+        Dim cod As String = ""
+        Dim aviso As String = ""
+        Ui(Sub()
+               Menu("Artículos").PerformClick()
+               EnDialogo(Sub()
+                             With F.alta_articulo
+                                 cod = .cod.Text
+                                 .CheckBox6.Checked = True
+                                 .RadioButton4.Checked = True
+                                 For Each n In {"ARTT-SN1", "ARTT-SN2", "ARTT-SN1"}
+                                     .tag_n.Text = n
+                                     Clic(.Button23)
+                                 Next
+                                 aviso = Avisos()
+                                 ' The second is marked as sold from the tag grid.
+                                 ClickFila(.DataGrid1, Filas(.DataGrid1, 1).IndexOf("ARTT-SN2"))
+                                 .RadioButton1.Checked = True
+                                 Clic(.Button21)
+                                 .desc.Text = "ARTTEST Móvil"
+                                 .referencia.Text = "ARTT-7"
+                                 Clic(.Button2)
+                                 Clic(.Button4)
+                             End With
+                         End Sub)
+               Clic(F.ARTICULOS.Button1)
+           End Sub)
+        Esperar(500)
+        Assert.Contains("ya esta introducido", aviso)
+        Assert.Equal("ARTT-SN1|0,ARTT-SN2|1", Valor("SELECT GROUP_CONCAT(CONCAT_WS('|',N_TAG_Serie,Vendido) ORDER BY ID) FROM TAGS_NUMEROS WHERE id_articulo=@p0", cod))
+        Assert.Equal("ARTTEST Móvil", Valor("SELECT descripcion FROM ARTICULOS WHERE ID=@p0", cod))
+    End Sub
 End Class
