@@ -309,4 +309,25 @@ Public Class Articulos
         Assert.Equal("ARTT-SN1|0,ARTT-SN2|1", Valor("SELECT GROUP_CONCAT(CONCAT_WS('|',N_TAG_Serie,Vendido) ORDER BY ID) FROM TAGS_NUMEROS WHERE id_articulo=@p0", cod))
         Assert.Equal("ARTTEST Móvil", Valor("SELECT descripcion FROM ARTICULOS WHERE ID=@p0", cod))
     End Sub
+
+    <Fact>
+    Sub Alta_rechaza_referencia_repetida()
+        Ejecutar("DELETE FROM ARTICULOS WHERE descripcion LIKE 'ARTTEST%'")
+        Alta("ARTTEST Broca", "ARTT-8", "4,00")
+        Dim aviso As String = ""
+        Ui(Sub()
+               Menu("Artículos").PerformClick()
+               EnDialogo(Sub()
+                             F.alta_articulo.desc.Text = "ARTTEST Broca 2"
+                             F.alta_articulo.referencia.Text = "ARTT-8"
+                             Clic(F.alta_articulo.Button2)
+                             aviso = Avisos()
+                             Clic(F.alta_articulo.Button4)
+                         End Sub)
+               Clic(F.ARTICULOS.Button1)
+           End Sub)
+        Esperar(400)
+        Assert.Contains("Ya existe un Articulo con esa Referencia", aviso)
+        Assert.Equal(1L, Convert.ToInt64(Valor("SELECT COUNT(*) FROM ARTICULOS WHERE codigo='ARTT-8'")))
+    End Sub
 End Class
