@@ -79,7 +79,7 @@ Public Class Articulos
                              Clic(F.alta_articulo.Button2)
                              Clic(F.alta_articulo.Button4)
                          End Sub)
-               Clic(F.ARTICULOS.Button1)
+               Clic(F.ARTICULOS.ToolStripMenuItem1)
            End Sub)
         Esperar(500)
         Return cod
@@ -112,7 +112,7 @@ Public Class Articulos
         Ejecutar("DELETE FROM ARTICULOS WHERE descripcion LIKE 'ARTTEST%'")
         Dim cod = Alta("ARTTEST Tuerca", "ARTT-2", "1,00")
         Elegir(cod)
-        AbrirModal(Sub() Clic(F.ARTICULOS.Button2), Function() F.listart)
+        AbrirModal(Sub() Clic(F.ARTICULOS.ToolStripMenuItem2), Function() F.listart)
         Esperar(500)
         Assert.Equal("ARTTEST Tuerca|ARTT-2|1,00|2|5", Ui(Function() String.Join("|", F.listart.desc.Text, F.listart.referencia.Text, F.listart.ps1.Text, F.listart.PAG.Text, F.listart.POS.Text)))
         Ui(Sub()
@@ -133,7 +133,7 @@ Public Class Articulos
         SyncLock Mensajes : Mensajes.Clear() : End SyncLock
         ContestarSi = True
         Try
-            Ui(Sub() Clic(F.ARTICULOS.Button3))
+            Ui(Sub() Clic(F.ARTICULOS.EliminarToolStripMenuItem))
             Esperar(600)
         Finally
             ContestarSi = False
@@ -237,7 +237,7 @@ Public Class Articulos
                              Clic(F.Incremento_de_precio.Button1)
                              Clic(F.Incremento_de_precio.Button2)
                          End Sub)
-               Clic(F.ARTICULOS.Button8)
+               Clic(F.ARTICULOS.IncrementarPreciosToolStripMenuItem)
            End Sub)
         Esperar(600)
         Assert.Contains(Mensajes, Function(m) m.Contains("Proceso Finalizado"))
@@ -302,7 +302,7 @@ Public Class Articulos
                                  Clic(.Button4)
                              End With
                          End Sub)
-               Clic(F.ARTICULOS.Button1)
+               Clic(F.ARTICULOS.ToolStripMenuItem1)
            End Sub)
         Esperar(500)
         Assert.Contains("ya esta introducido", aviso)
@@ -324,7 +324,7 @@ Public Class Articulos
                              aviso = Avisos()
                              Clic(F.alta_articulo.Button4)
                          End Sub)
-               Clic(F.ARTICULOS.Button1)
+               Clic(F.ARTICULOS.ToolStripMenuItem1)
            End Sub)
         Esperar(400)
         Assert.Contains("Ya existe un Articulo con esa Referencia", aviso)
