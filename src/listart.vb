@@ -10,7 +10,7 @@ Public Class listart
     Inherits Form
 
     Friend WithEvents cod As New TextBox With {.Location = New Point(110, 12), .Size = New Size(80, 20), .ReadOnly = True}
-    Friend WithEvents desc As New TextBox With {.Location = New Point(110, 40), .Size = New Size(300, 20), .ReadOnly = True}
+    Friend WithEvents desc As New TextBox With {.Location = New Point(110, 40), .Size = New Size(300, 20)}
     Friend WithEvents iva As New ComboBox With {.Location = New Point(110, 68), .Size = New Size(60, 21), .DropDownStyle = ComboBoxStyle.DropDownList}
     Friend WithEvents subfam As New ComboBox With {.Location = New Point(250, 68), .Size = New Size(160, 21)}
     Friend WithEvents RadioButton12 As New RadioButton With {.Location = New Point(700, 70), .Size = New Size(160, 20), .Text = "Solo con stock"}

@@ -116,13 +116,14 @@ Public Class Articulos
         Esperar(500)
         Assert.Equal("ARTTEST Tuerca|ARTT-2|1,00|2|5", Ui(Function() String.Join("|", F.listart.desc.Text, F.listart.referencia.Text, F.listart.ps1.Text, F.listart.PAG.Text, F.listart.POS.Text)))
         Ui(Sub()
+               F.listart.desc.Text = "ARTTEST Tuerca M6"
                F.listart.referencia.Text = "ARTT-2B"
                F.listart.ps1.Text = "1,25"
                F.listart.PAG.Text = "3"
                Clic(F.listart.Button2)
            End Sub)
         Esperar(300)
-        Assert.Equal("ARTTEST Tuerca|ARTT-2B|1,25|" & Familia().Split(" "c)(0) & "|3|5", Valor("SELECT CONCAT_WS('|',descripcion,codigo,ps1,familia,pagina,posicion) FROM ARTICULOS WHERE ID=@p0", cod))
+        Assert.Equal("ARTTEST Tuerca M6|ARTT-2B|1,25|" & Familia().Split(" "c)(0) & "|3|5", Valor("SELECT CONCAT_WS('|',descripcion,codigo,ps1,familia,pagina,posicion) FROM ARTICULOS WHERE ID=@p0", cod))
     End Sub
 
     <Fact>
