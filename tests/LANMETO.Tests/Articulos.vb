@@ -220,6 +220,22 @@ Public Class Articulos
            End Sub)
         Esperar(300)
         Assert.Equal("ARTTEST Suministros|600000001", Valor("SELECT CONCAT_WS('|',nombre,telefono) FROM PROVEEDORES WHERE id=@p0", Val(cod)))
+        ' A new article takes the supplier from its list: its code (six digits) is stored.
+        Ejecutar("DELETE FROM ARTICULOS WHERE descripcion LIKE 'ARTTEST%'")
+        Dim art As String = ""
+        Ui(Sub()
+               Menu("Artículos").PerformClick()
+               EnDialogo(Sub()
+                             art = F.alta_articulo.cod.Text
+                             F.alta_articulo.desc.Text = "ARTTEST Taco"
+                             F.alta_articulo.prove.SelectedItem = "ARTTEST Suministros"
+                             Clic(F.alta_articulo.Button2)
+                             Clic(F.alta_articulo.Button4)
+                         End Sub)
+               Clic(F.ARTICULOS.ToolStripMenuItem1)
+           End Sub)
+        Esperar(400)
+        Assert.Equal(cod.PadLeft(6, "0"c), Valor("SELECT proveedor FROM ARTICULOS WHERE ID=@p0", art))
     End Sub
 
     <Fact>
