@@ -347,4 +347,33 @@ Public Class Articulos
         Assert.Contains("Ya existe un Articulo con esa Referencia", aviso)
         Assert.Equal(1L, Convert.ToInt64(Valor("SELECT COUNT(*) FROM ARTICULOS WHERE codigo='ARTT-8'")))
     End Sub
+
+    <Fact>
+    Sub Alta_de_articulo_lote_con_sus_articulos()
+        Ejecutar("DELETE FROM ARTICULOS WHERE descripcion LIKE 'ARTTEST%'")
+        Ejecutar("DELETE FROM LOTES WHERE id_articulo_lote NOT IN (SELECT CAST(ID AS CHAR) FROM ARTICULOS)")
+        Dim pieza = Alta("ARTTEST Bisagra", "ARTT-9", "1,50")
+        Dim lote As String = ""
+        Ui(Sub()
+               Menu("Artículos").PerformClick()
+               EnDialogo(Sub()
+                             lote = F.alta_articulo.cod.Text
+                             F.alta_articulo.desc.Text = "ARTTEST Lote bisagras"
+                             F.alta_articulo.CheckBox9.Checked = True
+                             EnDialogo(Sub()
+                                           F.Busc_Art_lote.que.Text = "ARTTEST Bisagra"
+                                           F.Busc_Art_lote.cantidad.Text = "4"
+                                           F.Busc_Art_lote.Button1.PerformClick()
+                                       End Sub)
+                             Clic(F.alta_articulo.Button24)
+                             Assert.Equal({"ARTTEST Bisagra"}, Filas(F.alta_articulo.DataGrid4, 2))
+                             Clic(F.alta_articulo.Button2)
+                             Clic(F.alta_articulo.Button4)
+                         End Sub)
+               Clic(F.ARTICULOS.ToolStripMenuItem1)
+           End Sub)
+        Esperar(400)
+        Assert.Equal(pieza & "|4", Valor("SELECT CONCAT_WS('|',id_articulo,cant_articulo_lote) FROM LOTES WHERE id_articulo_lote=@p0", lote))
+        Assert.Equal("1", Valor("SELECT lote FROM ARTICULOS WHERE ID=@p0", lote))
+    End Sub
 End Class
