@@ -1,0 +1,379 @@
+<Collection("programa")>
+Public Class Articulos
+    ''' <summary>Runs a step inside the next modal window (ShowDialog blocks the click that opens it).</summary>
+    Private Shared Sub EnDialogo(paso As Action)
+        Dim t As New Windows.Forms.Timer With {.Interval = 300}
+        AddHandler t.Tick, Sub()
+                               t.Stop()
+                               paso()
+                           End Sub
+        t.Start()
+    End Sub
+
+    Private Shared Sub ClickFila(grid As DataGridView, fila As Integer)
+        GetType(DataGridView).GetMethod("OnCellClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).
+            Invoke(grid, {New DataGridViewCellEventArgs(0, fila)})
+    End Sub
+
+    ''' <summary>A click that works on a window a dialog has just left (Mono leaves it disabled).</summary>
+    Private Shared Sub Clic(boton As Object)
+        boton.GetType().GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(boton, {EventArgs.Empty})
+    End Sub
+
+    Private Shared Function Filas(grid As DataGridView, columna As Integer) As List(Of String)
+        Return grid.Rows.Cast(Of DataGridViewRow).Where(Function(r) Not r.IsNewRow).Select(Function(r) Convert.ToString(r.Cells(columna).Value)).ToList()
+    End Function
+
+    ''' <summary>Opens a modal window with a posted action and waits until it shows.</summary>
+    Private Shared Sub AbrirModal(abrir As Action, ventana As Func(Of Form))
+        Dim fallo As Exception = Nothing
+        Ui(Sub() F.Form1.BeginInvoke(New Action(Sub()
+                                                    Try
+                                                        abrir()
+                                                    Catch ex As Exception
+                                                        fallo = ex
+                                                    End Try
+                                                End Sub)))
+        Dim fin = Now.AddSeconds(10)
+        While Not Ui(Function() ventana().Visible)
+            If fallo IsNot Nothing Then Throw New Exception("opening the window failed", fallo)
+            If Now > fin Then Throw New TimeoutException("the window did not open")
+            Threading.Thread.Sleep(50)
+        End While
+    End Sub
+
+    Private Shared Function Menu(texto As String) As ToolStripMenuItem
+        Return F.Form1.MenuStrip1.Items.OfType(Of ToolStripMenuItem).First(Function(m) m.Text = "Artículos").
+            DropDownItems.OfType(Of ToolStripMenuItem).First(Function(m) m.Text = texto)
+    End Function
+
+    ''' <summary>A family of its own for these tests; returns its list text "id name".</summary>
+    Private Shared Function Familia() As String
+        Dim id = Valor("SELECT id FROM FAMILIAS WHERE descripcion='ARTTEST Fam'")
+        If id Is Nothing Then
+            Ejecutar("INSERT INTO FAMILIAS (id, descripcion) VALUES ((SELECT IFNULL(MAX(f.id),0)+1 FROM FAMILIAS f), 'ARTTEST Fam')")
+            id = Valor("SELECT id FROM FAMILIAS WHERE descripcion='ARTTEST Fam'")
+        End If
+        Return id.ToString & " ARTTEST Fam"
+    End Function
+
+    ''' <summary>Adds an article through ARTICULOS → alta_articulo, placed with posarticulo at page 2 slot 5.</summary>
+    Private Shared Function Alta(desc As String, referencia As String, precio As String, Optional iva As Integer = -1) As String
+        Dim fam = Familia()
+        Dim cod As String = ""
+        Ui(Sub()
+               Menu("Artículos").PerformClick()
+               EnDialogo(Sub()
+                             cod = F.alta_articulo.cod.Text
+                             F.alta_articulo.desc.Text = desc
+                             F.alta_articulo.referencia.Text = referencia
+                             F.alta_articulo.ps1.Text = precio
+                             F.alta_articulo.fam1.SelectedItem = fam
+                             If iva >= 0 Then F.alta_articulo.iva.SelectedIndex = iva
+                             EnDialogo(Sub()
+                                           F.posarticulo.sig.PerformClick()
+                                           F.posarticulo.Controls.OfType(Of Button).First(Function(b) b.Size.Height = 86 AndAlso b.Location = New Point(12 + 103, 12 + 90)).PerformClick()
+                                           F.posarticulo.Button1.PerformClick()
+                                       End Sub)
+                             Clic(F.alta_articulo.Button6)
+                             Clic(F.alta_articulo.Button2)
+                             Clic(F.alta_articulo.Button4)
+                         End Sub)
+               Clic(F.ARTICULOS.ToolStripMenuItem1)
+           End Sub)
+        Esperar(500)
+        Return cod
+    End Function
+
+    <Fact>
+    Sub Alta_de_articulo_con_familia_y_posicion_y_lista()
+        Ejecutar("DELETE FROM ARTICULOS WHERE descripcion LIKE 'ARTTEST%'")
+        SyncLock Mensajes : Mensajes.Clear() : End SyncLock
+        Dim cod = Alta("ARTTEST Tornillo", "ARTT-1", "2,50")
+        Dim fam = Familia().Split(" "c)(0)
+        Assert.Equal("ARTTEST Tornillo|ARTT-1|2,50|" & fam & "|2|5", Valor("SELECT CONCAT_WS('|',descripcion,codigo,ps1,familia,pagina,posicion) FROM ARTICULOS WHERE ID=@p0", cod))
+        Ui(Sub() F.ARTICULOS.que.Text = "ARTTEST")
+        Ui(Sub() F.ARTICULOS.fam1.SelectedIndex = 0)
+        Assert.Contains("ARTTEST Tornillo", Ui(Function() Filas(F.ARTICULOS.DataGrid4, 1)))
+    End Sub
+
+    ''' <summary>Selects the article's row in ARTICULOS as a click does.</summary>
+    Private Shared Sub Elegir(cod As String)
+        Ui(Sub()
+               F.ARTICULOS.que.Text = "ARTTEST"
+               Dim fila = Filas(F.ARTICULOS.DataGrid4, 0).IndexOf(cod)
+               Assert.True(fila >= 0)
+               ClickFila(F.ARTICULOS.DataGrid4, fila)
+           End Sub)
+    End Sub
+
+    <Fact>
+    Sub Modificacion_de_articulo()
+        Ejecutar("DELETE FROM ARTICULOS WHERE descripcion LIKE 'ARTTEST%'")
+        Dim cod = Alta("ARTTEST Tuerca", "ARTT-2", "1,00")
+        Elegir(cod)
+        AbrirModal(Sub() Clic(F.ARTICULOS.ToolStripMenuItem2), Function() F.listart)
+        Esperar(500)
+        Assert.Equal("ARTTEST Tuerca|ARTT-2|1,00|2|5", Ui(Function() String.Join("|", F.listart.desc.Text, F.listart.referencia.Text, F.listart.ps1.Text, F.listart.PAG.Text, F.listart.POS.Text)))
+        Ui(Sub()
+               F.listart.desc.Text = "ARTTEST Tuerca M6"
+               F.listart.referencia.Text = "ARTT-2B"
+               F.listart.ps1.Text = "1,25"
+               F.listart.PAG.Text = "3"
+               Clic(F.listart.Button2)
+           End Sub)
+        Esperar(300)
+        Assert.Equal("ARTTEST Tuerca M6|ARTT-2B|1,25|" & Familia().Split(" "c)(0) & "|3|5", Valor("SELECT CONCAT_WS('|',descripcion,codigo,ps1,familia,pagina,posicion) FROM ARTICULOS WHERE ID=@p0", cod))
+    End Sub
+
+    <Fact>
+    Sub Baja_de_articulo()
+        Ejecutar("DELETE FROM ARTICULOS WHERE descripcion LIKE 'ARTTEST%'")
+        Dim cod = Alta("ARTTEST Arandela", "ARTT-3", "0,10")
+        Elegir(cod)
+        SyncLock Mensajes : Mensajes.Clear() : End SyncLock
+        ContestarSi = True
+        Try
+            Ui(Sub() Clic(F.ARTICULOS.EliminarToolStripMenuItem))
+            Esperar(600)
+        Finally
+            ContestarSi = False
+        End Try
+        Assert.Equal(0L, Convert.ToInt64(Valor("SELECT COUNT(*) FROM ARTICULOS WHERE ID=@p0", cod)))
+        Assert.DoesNotContain(cod, Ui(Function() Filas(F.ARTICULOS.DataGrid4, 0)))
+    End Sub
+
+    ''' <summary>The entry box that follows the label of that text (windows whose boxes are kept by column name).</summary>
+    Private Shared Function Caja(ventana As Form, etiqueta As String) As Control
+        Dim i = ventana.Controls.Cast(Of Control).ToList().FindIndex(Function(c) TypeOf c Is Label AndAlso c.Text = etiqueta)
+        Return ventana.Controls(i + 1)
+    End Function
+
+    <Fact>
+    Sub Ingredientes_alta_y_modificacion()
+        Ejecutar("DELETE FROM INGREDIENTES WHERE descripcion LIKE 'ARTTEST%'")
+        ' The entry goes back to the second size and colour after a save: the shop has at least two.
+        For Each t In {"TALLAS", "COLORES"}
+            For Each d In {"ARTTEST -", "ARTTEST Otro"}
+                If Valor("SELECT COUNT(*) FROM " & t & " WHERE descripcion=@p0", d).ToString = "0" Then Ejecutar("INSERT INTO " & t & " (descripcion) VALUES (@p0)", d)
+            Next
+        Next
+        Dim cod As String = ""
+        Ui(Sub()
+               Menu("Ingredientes").PerformClick()
+               EnDialogo(Sub()
+                             cod = F.altaINGREDIENTES.cod.Text
+                             F.altaINGREDIENTES.desc.Text = "ARTTEST Harina"
+                             F.altaINGREDIENTES.Ncod.Text = "ARTT-H"
+                             F.altaINGREDIENTES.ps1.Text = "3,20"
+                             F.altaINGREDIENTES.stock.Text = "12"
+                             Clic(F.altaINGREDIENTES.Button2)
+                             Clic(F.altaINGREDIENTES.Button4)
+                         End Sub)
+               Clic(F.INGREDIENTES.Button1)
+           End Sub)
+        Esperar(500)
+        Assert.Equal("ARTTEST Harina|ARTT-H|3,20|12", Valor("SELECT CONCAT_WS('|',descripcion,codigo,ps1,STOCK) FROM INGREDIENTES WHERE id=@p0", cod))
+        Ui(Sub() F.INGREDIENTES.que.Text = "ARTTEST")
+        Dim fila = Ui(Function() Filas(F.INGREDIENTES.DataGrid4, 0).IndexOf(cod))
+        Assert.True(fila >= 0)
+        Ui(Sub() ClickFila(F.INGREDIENTES.DataGrid4, fila))
+        AbrirModal(Sub() Clic(F.INGREDIENTES.Button2), Function() F.Listingre)
+        Esperar(400)
+        Assert.Equal("ARTTEST Harina", Ui(Function() Caja(F.Listingre, "descripcion").Text))
+        Ui(Sub()
+               Caja(F.Listingre, "descripcion").Text = "ARTTEST Harina integral"
+               Caja(F.Listingre, "STOCK").Text = "15"
+               Clic(F.Listingre.Button1)
+           End Sub)
+        Esperar(300)
+        Assert.Equal("ARTTEST Harina integral|15", Valor("SELECT CONCAT_WS('|',descripcion,STOCK) FROM INGREDIENTES WHERE id=@p0", cod))
+        Assert.Contains("ARTTEST Harina integral", Ui(Function() Filas(F.INGREDIENTES.DataGrid4, 1)))
+    End Sub
+
+    <Fact>
+    Sub Proveedores_alta_y_modificacion()
+        Ejecutar("DELETE FROM PROVEEDORES WHERE nombre LIKE 'ARTTEST%'")
+        Dim cod As String = ""
+        Ui(Sub()
+               Menu("Proveedores").PerformClick()
+               EnDialogo(Sub()
+                             cod = F.alta_PROVEEDORES.cod_provee.Text
+                             Caja(F.alta_PROVEEDORES, "Nombre").Text = "ARTTEST Suministros"
+                             Caja(F.alta_PROVEEDORES, "Nif").Text = "B00000001"
+                             Clic(F.alta_PROVEEDORES.Button1)
+                         End Sub)
+               Clic(F.PROVEEDORES.Button1)
+           End Sub)
+        Esperar(500)
+        Assert.Equal("ARTTEST Suministros|B00000001", Valor("SELECT CONCAT_WS('|',nombre,nif) FROM PROVEEDORES WHERE id=@p0", Val(cod)))
+        Ui(Sub() F.PROVEEDORES.que.Text = "ARTTEST")
+        Dim fila = Ui(Function() Filas(F.PROVEEDORES.DataGrid4, 1).IndexOf("ARTTEST Suministros"))
+        Assert.True(fila >= 0)
+        Ui(Sub() ClickFila(F.PROVEEDORES.DataGrid4, fila))
+        AbrirModal(Sub() Clic(F.PROVEEDORES.Button2), Function() F.alta_PROVEEDORES)
+        Esperar(400)
+        Assert.Equal("ARTTEST Suministros", Ui(Function() Caja(F.alta_PROVEEDORES, "Nombre").Text))
+        Ui(Sub()
+               Caja(F.alta_PROVEEDORES, "Telefono").Text = "600000001"
+               Clic(F.alta_PROVEEDORES.Button1)
+           End Sub)
+        Esperar(300)
+        Assert.Equal("ARTTEST Suministros|600000001", Valor("SELECT CONCAT_WS('|',nombre,telefono) FROM PROVEEDORES WHERE id=@p0", Val(cod)))
+        ' A new article takes the supplier from its list: its code (six digits) is stored.
+        Ejecutar("DELETE FROM ARTICULOS WHERE descripcion LIKE 'ARTTEST%'")
+        Dim art As String = ""
+        Ui(Sub()
+               Menu("Artículos").PerformClick()
+               EnDialogo(Sub()
+                             art = F.alta_articulo.cod.Text
+                             F.alta_articulo.desc.Text = "ARTTEST Taco"
+                             F.alta_articulo.prove.SelectedItem = "ARTTEST Suministros"
+                             Clic(F.alta_articulo.Button2)
+                             Clic(F.alta_articulo.Button4)
+                         End Sub)
+               Clic(F.ARTICULOS.ToolStripMenuItem1)
+           End Sub)
+        Esperar(400)
+        Assert.Equal(cod.PadLeft(6, "0"c), Valor("SELECT proveedor FROM ARTICULOS WHERE ID=@p0", art))
+    End Sub
+
+    <Fact>
+    Sub Incremento_de_precio_por_tipo_de_iva()
+        Ejecutar("DELETE FROM ARTICULOS WHERE descripcion LIKE 'ARTTEST%'")
+        ' VAT position 4 (22 %), which no other test's articles have.
+        Dim cod = Alta("ARTTEST Clavo", "ARTT-4", "10,00", 4)
+        Dim otro = Alta("ARTTEST Grapa", "ARTT-5", "10,00", 1)
+        SyncLock Mensajes : Mensajes.Clear() : End SyncLock
+        Ui(Sub()
+               EnDialogo(Sub()
+                             F.Incremento_de_precio.RadioButton1.Checked = True
+                             F.Incremento_de_precio.RadioButton3.Checked = True
+                             F.Incremento_de_precio.ComboBox1.SelectedIndex = 4
+                             F.Incremento_de_precio.a_incrementar.Text = "5"
+                             Clic(F.Incremento_de_precio.Button1)
+                             Clic(F.Incremento_de_precio.Button2)
+                         End Sub)
+               Clic(F.ARTICULOS.IncrementarPreciosToolStripMenuItem)
+           End Sub)
+        Esperar(600)
+        Assert.Contains(Mensajes, Function(m) m.Contains("Proceso Finalizado"))
+        Assert.Equal("10,50|12,81", Valor("SELECT CONCAT_WS('|',ps1,pc1) FROM ARTICULOS WHERE ID=@p0", cod))
+        Assert.Equal("10,00", Valor("SELECT ps1 FROM ARTICULOS WHERE ID=@p0", otro))
+    End Sub
+
+    <Fact>
+    Sub Anadir_stock_a_un_ingrediente()
+        Ejecutar("DELETE FROM ARTICULOS WHERE descripcion LIKE 'ARTTEST%'")
+        Ejecutar("DELETE FROM INGREDIENTES WHERE descripcion LIKE 'ARTTEST%'")
+        Ejecutar("DELETE FROM INCREMENTOS_DE_STOCK WHERE nombre_ingrediente LIKE 'ARTTEST%'")
+        Ejecutar("INSERT INTO INGREDIENTES (id, descripcion, STOCK, id_articulo) VALUES ((SELECT IFNULL(MAX(i.id),0)+1 FROM INGREDIENTES i), 'ARTTEST Sal', '4', '0')")
+        Dim ing = Valor("SELECT id FROM INGREDIENTES WHERE descripcion='ARTTEST Sal'").ToString
+        Alta("ARTTEST Sal", "ARTT-6", "1,00")
+        Ui(Sub()
+               Menu("Añadir stock").PerformClick()
+               F.añadir_estock_ref_desc.TextBox2.Text = "ARTTEST Sal"
+               ClickFila(F.añadir_estock_ref_desc.DataGrid1, 0)
+               GetType(DataGridView).GetMethod("OnCellClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).
+                   Invoke(F.añadir_estock_ref_desc.DataGridView1, {New DataGridViewCellEventArgs(0, Filas(F.añadir_estock_ref_desc.DataGridView1, 0).IndexOf(ing))})
+               F.añadir_estock_ref_desc.cantidad.Text = "6"
+               F.añadir_estock_ref_desc.albaran.Text = "ALB-ARTT"
+               F.añadir_estock_ref_desc.Button2.PerformClick()
+           End Sub)
+        Esperar(300)
+        Assert.Equal("10", Valor("SELECT STOCK FROM INGREDIENTES WHERE id=@p0", ing).ToString)
+        Assert.Equal("ALB-ARTT|6", Valor("SELECT CONCAT_WS('|',albaran,cantidad_incrementada_ingrediente) FROM INCREMENTOS_DE_STOCK WHERE id_ingrediente=@p0", ing))
+        Ui(Sub() F.añadir_estock_ref_desc.Button1.PerformClick())
+    End Sub
+
+    ''' <summary>The texts of the self-closing messages (Form1.Msg_temp) open now.</summary>
+    Private Shared Function Avisos() As String
+        Return String.Join(" ", Application.OpenForms.Cast(Of Form).Where(Function(v) v.Name = "Msg_temp").Select(Function(v) v.Controls(0).Text))
+    End Function
+
+    <Fact>
+    Sub Tags_y_numeros_de_serie_del_articulo()
+        Ejecutar("DELETE FROM ARTICULOS WHERE descripcion LIKE 'ARTTEST%'")
+        Ejecutar("DELETE FROM TAGS_NUMEROS WHERE N_TAG_Serie LIKE 'ARTT-SN%'")
+        Dim cod As String = ""
+        Dim aviso As String = ""
+        Ui(Sub()
+               Menu("Artículos").PerformClick()
+               EnDialogo(Sub()
+                             With F.alta_articulo
+                                 cod = .cod.Text
+                                 .CheckBox6.Checked = True
+                                 .RadioButton4.Checked = True
+                                 For Each n In {"ARTT-SN1", "ARTT-SN2", "ARTT-SN1"}
+                                     .tag_n.Text = n
+                                     Clic(.Button23)
+                                 Next
+                                 aviso = Avisos()
+                                 ' The second is marked as sold from the tag grid.
+                                 ClickFila(.DataGrid1, Filas(.DataGrid1, 1).IndexOf("ARTT-SN2"))
+                                 .RadioButton1.Checked = True
+                                 Clic(.Button21)
+                                 .desc.Text = "ARTTEST Móvil"
+                                 .referencia.Text = "ARTT-7"
+                                 Clic(.Button2)
+                                 Clic(.Button4)
+                             End With
+                         End Sub)
+               Clic(F.ARTICULOS.ToolStripMenuItem1)
+           End Sub)
+        Esperar(500)
+        Assert.Contains("ya esta introducido", aviso)
+        Assert.Equal("ARTT-SN1|0,ARTT-SN2|1", Valor("SELECT GROUP_CONCAT(CONCAT_WS('|',N_TAG_Serie,Vendido) ORDER BY ID) FROM TAGS_NUMEROS WHERE id_articulo=@p0", cod))
+        Assert.Equal("ARTTEST Móvil", Valor("SELECT descripcion FROM ARTICULOS WHERE ID=@p0", cod))
+    End Sub
+
+    <Fact>
+    Sub Alta_rechaza_referencia_repetida()
+        Ejecutar("DELETE FROM ARTICULOS WHERE descripcion LIKE 'ARTTEST%'")
+        Alta("ARTTEST Broca", "ARTT-8", "4,00")
+        Dim aviso As String = ""
+        Ui(Sub()
+               Menu("Artículos").PerformClick()
+               EnDialogo(Sub()
+                             F.alta_articulo.desc.Text = "ARTTEST Broca 2"
+                             F.alta_articulo.referencia.Text = "ARTT-8"
+                             Clic(F.alta_articulo.Button2)
+                             aviso = Avisos()
+                             Clic(F.alta_articulo.Button4)
+                         End Sub)
+               Clic(F.ARTICULOS.ToolStripMenuItem1)
+           End Sub)
+        Esperar(400)
+        Assert.Contains("Ya existe un Articulo con esa Referencia", aviso)
+        Assert.Equal(1L, Convert.ToInt64(Valor("SELECT COUNT(*) FROM ARTICULOS WHERE codigo='ARTT-8'")))
+    End Sub
+
+    <Fact>
+    Sub Alta_de_articulo_lote_con_sus_articulos()
+        Ejecutar("DELETE FROM ARTICULOS WHERE descripcion LIKE 'ARTTEST%'")
+        Ejecutar("DELETE FROM LOTES WHERE id_articulo_lote NOT IN (SELECT CAST(ID AS CHAR) FROM ARTICULOS)")
+        Dim pieza = Alta("ARTTEST Bisagra", "ARTT-9", "1,50")
+        Dim lote As String = ""
+        Ui(Sub()
+               Menu("Artículos").PerformClick()
+               EnDialogo(Sub()
+                             lote = F.alta_articulo.cod.Text
+                             F.alta_articulo.desc.Text = "ARTTEST Lote bisagras"
+                             F.alta_articulo.CheckBox9.Checked = True
+                             EnDialogo(Sub()
+                                           F.Busc_Art_lote.que.Text = "ARTTEST Bisagra"
+                                           F.Busc_Art_lote.cantidad.Text = "4"
+                                           F.Busc_Art_lote.Button1.PerformClick()
+                                       End Sub)
+                             Clic(F.alta_articulo.Button24)
+                             Assert.Equal({"ARTTEST Bisagra"}, Filas(F.alta_articulo.DataGrid4, 2))
+                             Clic(F.alta_articulo.Button2)
+                             Clic(F.alta_articulo.Button4)
+                         End Sub)
+               Clic(F.ARTICULOS.ToolStripMenuItem1)
+           End Sub)
+        Esperar(400)
+        Assert.Equal(pieza & "|4", Valor("SELECT CONCAT_WS('|',id_articulo,cant_articulo_lote) FROM LOTES WHERE id_articulo_lote=@p0", lote))
+        Assert.Equal("1", Valor("SELECT lote FROM ARTICULOS WHERE ID=@p0", lote))
+    End Sub
+End Class
