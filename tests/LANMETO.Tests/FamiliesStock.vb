@@ -230,6 +230,26 @@ Public Class FamiliesStock
         Ui(Sub() F.SUBFAMILIAS.Button4.PerformClick())
     End Sub
 
+    ''' <summary>
+    ''' Venta → TPV as the user opens it: the seller identification prompt (entrdat) comes first and
+    ''' takes the card number of a seller of CAMAREROS. A sales screen left from a test is closed first.
+    ''' </summary>
+    Private Shared Sub AbrirTPV()
+        Ejecutar("DELETE FROM CAMAREROS WHERE nombre = 'FSTEST Vendedor'")
+        Ejecutar("INSERT INTO CAMAREROS (nombre, n_tarjeta) VALUES ('FSTEST Vendedor', 'FS7788')")
+        Ui(Sub()
+               If Application.OpenForms.OfType(Of LANMETO.TPV).Any() Then F.TPV.Close()
+               EnDialogo(Sub()
+                             F.entrdat.TextBox1.Text = "FS7788"
+                             F.entrdat.Button1.PerformClick()
+                         End Sub)
+               F.Form1.MenuStrip1.Items.OfType(Of ToolStripMenuItem).First(Function(m) m.Text = "Venta").
+                   DropDownItems.OfType(Of ToolStripMenuItem).First(Function(m) m.Text = "TPV").PerformClick()
+           End Sub)
+        Esperar(500)
+        Assert.Equal("FSTEST Vendedor", Ui(Function() F.TPV.Nvend.Text))
+    End Sub
+
     <Fact>
     Sub Consulta_de_stock_y_su_listado_impreso()
         Ejecutar("DELETE FROM INGREDIENTES WHERE descripcion LIKE 'FSTEST%'")
@@ -239,9 +259,11 @@ Public Class FamiliesStock
             Ejecutar("INSERT INTO INGREDIENTES (id, codigo, descripcion, STOCK, STOCK_minimo) VALUES (@p0, '', @p1, @p2, '5')", fila.Item1, fila.Item2, fila.Item3)
         Next
         Ejecutar("INSERT INTO ARTICULOS (ID, descripcion, codigo, codigo_de_barras, mr) VALUES (@p0, 'FSTEST tuerca', 'FS1', '8400000999991', '1')", id1 + 1)
+        ' Venta → TPV, the seller identified; the sales screen's "Consultar Stock" opens the query.
+        AbrirTPV()
+        AbrirModal(Sub() Clic(F.TPV.Button63), Function() F.cons_stock)
         ' By description, then by the article's barcode.
         Dim porDescripcion = Ui(Function()
-                                    F.cons_stock.Show()
                                     F.cons_stock.que.Text = "FSTEST"
                                     F.cons_stock.Button22.PerformClick()
                                     Return Filas(F.cons_stock.DataGrid5, "Descripcion")
@@ -259,6 +281,10 @@ Public Class FamiliesStock
         Dim pdf = ImprimirPdf(Ui(Function() F.cons_stock.Button2))
         Assert.Contains("Listado de STOCK", pdf)
         Assert.Contains("FSTEST tuerca", pdf)
+        Ui(Sub() F.cons_stock.Button4.PerformClick())
+        Esperar(300)
+        Assert.False(Ui(Function() F.cons_stock.Visible))
+        Ui(Sub() F.TPV.Close())
         ' M.R. stock from the menu, printed too.
         Dim mr = Ui(Function()
                         Menu("Consulta de stock M.R.").PerformClick()
