@@ -564,6 +564,10 @@ Partial Public Class Form1
         Dim menu As New ToolStripMenuItem("Venta") With {.Name = "menu_tpv"}
         menu.DropDownItems.Add("TPV", Nothing, Sub()
                                                    inicializar_TPVp()
+                                                   ' The till's open session (opened when it has none) and the next ticket, as a closed ticket leaves them.
+                                                   If Not tiene_sesion_Abierta(TPV.Ntpv.Text) Then abrir_sesion(TPV.Ntpv.Text)
+                                                   If tiene_sesion_Abierta(TPV.Ntpv.Text) Then TPV.Nsesion.Text = n_d_sesion
+                                                   If TPV.Nticket.Text.Trim("-"c) = "" Then TPV.Nticket.Text = ultticket()
                                                    TPV.Show()
                                                End Sub)
         menu.DropDownItems.Add("Carta virtual", Nothing, Sub() Carta_Virtual.Show())

@@ -205,8 +205,8 @@ Partial Public Class Form1
 
     ''' <summary>Gives the sales screen its store and till when it has not been started (invoices read them).</summary>
     Public Sub inicializar_TPVp()
-        If TPV.Nlocal.Text = "" Then TPV.Nlocal.Text = Nlocal.Text
-        If TPV.Ntpv.Text = "" Then TPV.Ntpv.Text = ntpv.Text
+        If TPV.Nlocal.Text.Trim("-"c) = "" Then TPV.Nlocal.Text = Nlocal.Text
+        If TPV.Ntpv.Text.Trim("-"c) = "" Then TPV.Ntpv.Text = ntpv.Text
     End Sub
 
     ''' <summary>Loads a customer (by id) into the sales screen.</summary>

@@ -429,9 +429,9 @@ Partial Public Class TPV
 
         With Select_tratamiento
             .DataGrid4.DataSource = ds.Tables(0).DefaultView
-            ' Column 0 is the ID, kept with width 1 so it stays hidden. The widths follow the
-            ' order of the SELECT list.
-            .DataGrid4.Columns(0).Width = 1
+            ' Column 0 is the ID, kept at the least width a column takes (5) so it stays hidden
+            ' (Mono refuses a smaller one). The widths follow the order of the SELECT list.
+            .DataGrid4.Columns(0).Width = 5
             .DataGrid4.Columns(1).Width = 60
             .DataGrid4.Columns(2).Width = 60
             .DataGrid4.Columns(3).Width = 140

@@ -191,7 +191,7 @@ inicio:
 
         If My.Settings.usar_skin_hostal = True Then
             hostal_inicio.DataGridView1.DataSource = ds.Tables(0).DefaultView
-            hostal_inicio.DataGridView1.Columns(0).Width = 1
+            hostal_inicio.DataGridView1.Columns(0).Width = 5
             hostal_inicio.DataGridView1.Columns(1).Width = 142 'articulo
             hostal_inicio.DataGridView1.Columns(2).Width = 40
             hostal_inicio.DataGridView1.Columns(3).Width = 43
@@ -200,15 +200,15 @@ inicio:
             hostal_inicio.DataGridView1.Columns(5).Visible = False
             hostal_inicio.DataGridView1.Columns(6).Visible = False
             Try
-                hostal_inicio.DataGridView1.Columns(4).Width = 1
+                hostal_inicio.DataGridView1.Columns(4).Width = 5
             Catch
             End Try
             Try
-                hostal_inicio.DataGridView1.Columns(5).Width = 1
+                hostal_inicio.DataGridView1.Columns(5).Width = 5
             Catch
             End Try
             Try
-                hostal_inicio.DataGridView1.Columns(6).Width = 1
+                hostal_inicio.DataGridView1.Columns(6).Width = 5
             Catch
             End Try
             hostal_inicio.total.Text = "0,00"
@@ -216,8 +216,9 @@ inicio:
 
 
 
+        ' Hidden columns take 5, the least width a column takes (Mono refuses a smaller one).
         DataGridView1.DataSource = ds.Tables(0).DefaultView
-        DataGridView1.Columns(0).Width = 1
+        DataGridView1.Columns(0).Width = 5
         DataGridView1.Columns(1).Width = 142 'articulo
         DataGridView1.Columns(2).Width = 40
         DataGridView1.Columns(3).Width = 43
@@ -228,7 +229,7 @@ inicio:
         DataGridView1.Columns(6).Visible = False
 
         display_Secundario.DataGridView1.DataSource = ds.Tables(0).DefaultView
-        display_Secundario.DataGridView1.Columns(0).Width = 1
+        display_Secundario.DataGridView1.Columns(0).Width = 5
         display_Secundario.DataGridView1.Columns(1).Width = 280 'articulo
         display_Secundario.DataGridView1.Columns(2).Width = 80
         display_Secundario.DataGridView1.Columns(3).Width = 85
@@ -239,29 +240,29 @@ inicio:
 
 
         Try
-            DataGridView1.Columns(4).Width = 1
+            DataGridView1.Columns(4).Width = 5
         Catch
         End Try
         Try
-            DataGridView1.Columns(5).Width = 1
-        Catch
-        End Try
-
-        Try
-            DataGridView1.Columns(6).Width = 1
-        Catch
-        End Try
-        Try
-            display_Secundario.DataGridView1.Columns(4).Width = 1
-        Catch
-        End Try
-        Try
-            display_Secundario.DataGridView1.Columns(5).Width = 1
+            DataGridView1.Columns(5).Width = 5
         Catch
         End Try
 
         Try
-            display_Secundario.DataGridView1.Columns(6).Width = 1
+            DataGridView1.Columns(6).Width = 5
+        Catch
+        End Try
+        Try
+            display_Secundario.DataGridView1.Columns(4).Width = 5
+        Catch
+        End Try
+        Try
+            display_Secundario.DataGridView1.Columns(5).Width = 5
+        Catch
+        End Try
+
+        Try
+            display_Secundario.DataGridView1.Columns(6).Width = 5
         Catch
         End Try
 

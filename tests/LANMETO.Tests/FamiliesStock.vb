@@ -233,8 +233,12 @@ Public Class FamiliesStock
     ''' <summary>
     ''' Venta → TPV as the user opens it: the seller identification prompt (entrdat) comes first and
     ''' takes the card number of a seller of CAMAREROS. A sales screen left from a test is closed first.
+    ''' This station sells at till 1 (as "Seleccionar TPV de este puesto" leaves it) unless one is set.
     ''' </summary>
     Private Shared Sub AbrirTPV()
+        Ui(Sub()
+               If F.Form1.ntpv.Text.Trim("-"c) = "" Then F.Form1.ntpv.Text = "1"
+           End Sub)
         Ejecutar("DELETE FROM CAMAREROS WHERE nombre = 'FSTEST Vendedor'")
         Ejecutar("INSERT INTO CAMAREROS (nombre, n_tarjeta) VALUES ('FSTEST Vendedor', 'FS7788')")
         Ui(Sub()
@@ -406,14 +410,21 @@ Public Class FamiliesStock
     <Fact>
     Sub Tratamientos_alta_lista_y_eleccion()
         Ejecutar("DELETE FROM ARTICULOS WHERE descripcion = 'FSTEST antiparasitario'")
+        Ejecutar("DELETE FROM FAMILIAS WHERE descripcion = 'FSTEST Veterinaria'")
+        Dim fam = Valor("SELECT IFNULL(MAX(id),0)+1 FROM FAMILIAS").ToString
+        ' The family on button 6 of page 8 of the sales screen, the article on its button 2.
+        Ejecutar("INSERT INTO FAMILIAS (id, descripcion, iva, pagina, posicion) VALUES (@p0, 'FSTEST Veterinaria', '2', '8', '6')", fam)
         Dim id = Valor("SELECT IFNULL(MAX(ID),0)+1 FROM ARTICULOS").ToString
-        Ejecutar("INSERT INTO ARTICULOS (ID, descripcion, iva, veterinaria) VALUES (@p0, 'FSTEST antiparasitario', '2', '1')", id)
+        Ejecutar("INSERT INTO ARTICULOS (ID, descripcion, iva, veterinaria, familia, pagina, posicion, pc1, ps1) VALUES (@p0, 'FSTEST antiparasitario', '2', '1', @p1, '1', '2', '10', '9,62')", id, fam)
         Ejecutar("DELETE FROM TRATAMIENTOS WHERE id_articulo=@p0", id)
+        ' Artículos → the article's row → Modificar: listart loads it and lists its treatments.
         Ui(Sub()
-               F.listart.cod.Text = id
-               F.listart.Timer1.Enabled = True
-               F.listart.Show()
+               F.Form1.MenuStrip1.Items.OfType(Of ToolStripMenuItem).First(Function(m) m.Text = "Artículos").
+                   DropDownItems.OfType(Of ToolStripMenuItem).First(Function(m) m.Text = "Artículos").PerformClick()
+               F.ARTICULOS.que.Text = "FSTEST antiparasitario"
+               ClickFila(F.ARTICULOS.DataGrid4, Filas(F.ARTICULOS.DataGrid4, F.ARTICULOS.DataGrid4.Columns(0).Name).IndexOf(id))
            End Sub)
+        AbrirModal(Sub() Clic(F.ARTICULOS.Button2), Function() F.listart)
         Esperar(800)
         Assert.Equal("FSTEST antiparasitario", Ui(Function() F.listart.desc.Text))
         Assert.Equal("4", Ui(Function() F.listart.iva.Text))
@@ -431,21 +442,28 @@ Public Class FamiliesStock
         Next
         Assert.Equal({"Perro", "Vaca"}, Ui(Function() Filas(F.listart.DataGrid1, "especie")))
         Assert.Equal(2L, Valor("SELECT COUNT(*) FROM TRATAMIENTOS WHERE id_articulo=@p0", id))
-        ' Choosing one at the sale: the grid as the sales screen fills it, a row clicked.
+        Ui(Sub() F.listart.Button4.PerformClick())
+        Esperar(300)
+        ' The sale: Venta → TPV, family page 8, the family, the article: the treatments to choose from.
+        AbrirTPV()
+        Ui(Sub()
+               For i = 1 To 7
+                   F.TPV.sig.PerformClick()
+               Next
+               F.TPV.fam6.PerformClick()
+           End Sub)
+        Assert.Equal("FSTEST antiparasitario", Ui(Function() F.TPV.art2.Text))
+        AbrirModal(Sub() Clic(F.TPV.art2), Function() F.Select_tratamiento)
         Dim elegido = Ui(Function()
-                             Dim tabla As New DataTable
-                             Using con As New MySqlConnection(F.Form1.constr), cmd As New MySqlCommand("SELECT ID,carne_huevos,leche,Especie,tratamiento FROM TRATAMIENTOS where (id_articulo =@id_que);", con)
-                                 cmd.Parameters.AddWithValue("@id_que", id)
-                                 Call New MySqlDataAdapter(cmd).Fill(tabla)
-                             End Using
-                             F.Select_tratamiento.DataGrid4.DataSource = tabla
-                             F.Select_tratamiento.Show()
                              ClickFila(F.Select_tratamiento.DataGrid4, 1)
                              Return {F.Select_tratamiento.t_e_c_h.Text, F.Select_tratamiento.t_e_l.Text, F.Select_tratamiento.especie.Text, F.Select_tratamiento.p_tratamiento.Text, F.Select_tratamiento.Button1.Enabled.ToString}
                          End Function)
         Assert.Equal({"14", "7", "Vaca", "5 ml", "True"}, elegido)
         Ui(Sub() F.Select_tratamiento.Button1.PerformClick())
+        Esperar(500)
         Assert.False(Ui(Function() F.Select_tratamiento.Visible))
+        Assert.Contains("FSTEST antiparasitario", Ui(Function() String.Join("|", F.TPV.DataGridView1.Rows.Cast(Of DataGridViewRow).SelectMany(Function(r) r.Cells.Cast(Of DataGridViewCell)).Select(Function(c) Convert.ToString(c.Value)))))
+        Ui(Sub() F.TPV.Close())
     End Sub
 
     <Fact>
