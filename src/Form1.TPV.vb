@@ -564,10 +564,12 @@ Partial Public Class Form1
         Dim menu As New ToolStripMenuItem("Venta") With {.Name = "menu_tpv"}
         menu.DropDownItems.Add("TPV", Nothing, Sub()
                                                    inicializar_TPVp()
-                                                   ' The till's open session (opened when it has none) and the next ticket, as a closed ticket leaves them.
-                                                   If Not tiene_sesion_Abierta(TPV.Ntpv.Text) Then abrir_sesion(TPV.Ntpv.Text)
-                                                   If tiene_sesion_Abierta(TPV.Ntpv.Text) Then TPV.Nsesion.Text = n_d_sesion
-                                                   If TPV.Nticket.Text.Trim("-"c) = "" Then TPV.Nticket.Text = ultticket()
+                                                   ' The station's till: its open session (opened when it has none) and the next ticket, as a closed ticket leaves them.
+                                                   If TPV.Ntpv.Text.Trim("-"c) <> "" Then
+                                                       If Not tiene_sesion_Abierta(TPV.Ntpv.Text) Then abrir_sesion(TPV.Ntpv.Text)
+                                                       If tiene_sesion_Abierta(TPV.Ntpv.Text) Then TPV.Nsesion.Text = n_d_sesion
+                                                       If TPV.Nticket.Text.Trim("-"c) = "" Then TPV.Nticket.Text = ultticket()
+                                                   End If
                                                    TPV.Show()
                                                End Sub)
         menu.DropDownItems.Add("Carta virtual", Nothing, Sub() Carta_Virtual.Show())
