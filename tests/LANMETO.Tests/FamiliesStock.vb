@@ -462,7 +462,17 @@ Public Class FamiliesStock
         Ui(Sub() F.Select_tratamiento.Button1.PerformClick())
         Esperar(500)
         Assert.False(Ui(Function() F.Select_tratamiento.Visible))
+        ' The article is a line of the ticket (its table of lines), then the ticket is emptied again.
         Assert.Contains("FSTEST antiparasitario", Ui(Function() String.Join("|", F.TPV.DataGridView1.Rows.Cast(Of DataGridViewRow).SelectMany(Function(r) r.Cells.Cast(Of DataGridViewCell)).Select(Function(c) Convert.ToString(c.Value)))))
+        Dim lineas = Ui(Function() "temp_linea_" & F.TPV.Ntpv.Text & "_" & F.TPV.Nsesion.Text & "_" & F.TPV.Nticket.Text)
+        Assert.Equal(1L, CLng(Valor("SELECT COUNT(*) FROM `" & lineas & "` WHERE Cod_Articulo=@p0", id)))
+        ContestarSi = True
+        Try
+            Ui(Sub() F.TPV.Button64.PerformClick())
+        Finally
+            ContestarSi = False
+        End Try
+        Assert.Equal(0L, CLng(Valor("SELECT COUNT(*) FROM `" & lineas & "`")))
         Ui(Sub() F.TPV.Close())
     End Sub
 
