@@ -491,4 +491,47 @@ Public Class TablesDevicesMisc
             registro.Parar()
         End Try
     End Sub
+    <Fact>
+    Sub La_hoja_de_alta_del_cliente_se_sube_a_S3()
+        Avisos()
+        Dim carpeta = IO.Path.Combine(IO.Path.GetTempPath(), "s3-" & Guid.NewGuid().ToString("N"))
+        Dim s3 As New ServidorS3("http://127.0.0.1:9200/", carpeta)
+        s3.Iniciar()
+        Dim np = Ui(Function() LANMETO.My.Settings.np)
+        Ui(Sub()
+               LANMETO.My.Settings.url_s3 = "http://127.0.0.1:9200/"
+               LANMETO.My.Settings.np = "1"
+           End Sub)
+        Amazon.AWSConfigs.AWSProfilesLocation = IO.Path.Combine(carpeta, "credenciales")
+        Environment.SetEnvironmentVariable("AWS_ACCESS_KEY_ID", "local")
+        Environment.SetEnvironmentVariable("AWS_SECRET_ACCESS_KEY", "local")
+        Environment.SetEnvironmentVariable("AWS_EC2_METADATA_DISABLED", "true")
+        Try
+            Ejecutar("DELETE FROM CLIENTES WHERE apellidos='PruebaHoja'")
+            Dim dni = "HA" & Now.Ticks.ToString.Substring(10)
+            Ui(Sub() MenuDe("Clientes", "Clientes"))
+            AbrirModal(Sub() Clic(F.CLIENTES.Button1), Function() F.altacliente)
+            Try
+                Ui(Sub()
+                       F.altacliente.nombrealta.Text = "Ana"
+                       F.altacliente.apellidosalta.Text = "PruebaHoja"
+                       F.altacliente.DNI.Text = dni
+                       F.altacliente.impr_hoja.Checked = True
+                       F.altacliente.guar.PerformClick()
+                   End Sub)
+            Catch ex As Exception When TypeOf ex.InnerException Is ComponentModel.Win32Exception
+                ' The sheet is saved under its Windows name, which Mono can't hand to a viewer.
+                Ui(Sub() F.altacliente.Hide())
+            End Try
+            Esperar(300)
+            Ui(Sub() F.altacliente.impr_hoja.Checked = False)
+            Assert.Equal(1L, Valor("SELECT COUNT(*) FROM CLIENTES WHERE dni=@p0", dni))
+            Dim clave = Ui(Function() F.altacliente.nom_hoja_alta_s3) & ".pdf"
+            Assert.Contains(dni, clave)
+            Assert.StartsWith("%PDF", IO.File.ReadAllText(s3.Archivo("mp-altas", clave)))
+        Finally
+            Ui(Sub() LANMETO.My.Settings.np = np)
+            s3.Parar()
+        End Try
+    End Sub
 End Class
