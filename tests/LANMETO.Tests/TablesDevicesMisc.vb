@@ -520,8 +520,12 @@ Public Class TablesDevicesMisc
                        F.altacliente.guar.PerformClick()
                    End Sub)
             Catch ex As Exception When TypeOf ex.InnerException Is ComponentModel.Win32Exception
-                ' The sheet is saved under its Windows name, which Mono can't hand to a viewer.
-                Ui(Sub() F.altacliente.Hide())
+                ' The sheet is saved under its Windows name, which Mono can't hand to a viewer: the
+                ' rest of the click (hide, empty the entry) is done here.
+                Ui(Sub()
+                       F.altacliente.DNI.Text = ""
+                       F.altacliente.Hide()
+                   End Sub)
             End Try
             Esperar(300)
             Ui(Sub() F.altacliente.impr_hoja.Checked = False)
