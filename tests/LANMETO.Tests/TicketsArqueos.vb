@@ -1,0 +1,120 @@
+Imports System.IO
+
+''' <summary>
+''' Part tickets-cash: ticket lists and their filter, a ticket's change (Modtick), cash counts,
+''' invoices made from a customer and lines, vouchers by amount and by ticket.
+''' </summary>
+<Collection("programa")>
+Public Class TicketsArqueos
+    Private Const PDFS As String = "/var/spool/cups-pdf/out"
+
+    Private Shared Function Menu(texto As String) As ToolStripMenuItem
+        Return CType(F.Form1.MenuStrip1.Items("menu_tickets_cash"), ToolStripMenuItem).DropDownItems.OfType(Of ToolStripMenuItem).First(Function(m) m.Text = texto)
+    End Function
+
+    Private Shared Sub AbrirModal(abrir As Action, ventana As Func(Of Form))
+        Dim fallo As Exception = Nothing
+        Ui(Sub() F.Form1.BeginInvoke(New Action(Sub()
+                                                    Try
+                                                        abrir()
+                                                    Catch ex As Exception
+                                                        fallo = ex
+                                                    End Try
+                                                End Sub)))
+        Dim fin = Now.AddSeconds(10)
+        While Not Ui(Function() ventana().Visible)
+            If fallo IsNot Nothing Then Throw New Exception("opening the window failed", fallo)
+            If Now > fin Then Throw New TimeoutException("the window did not open")
+            Threading.Thread.Sleep(50)
+        End While
+    End Sub
+
+    Private Shared Function Filas(grid As DataGridView, columna As String) As List(Of String)
+        Return grid.Rows.Cast(Of DataGridViewRow).Where(Function(r) Not r.IsNewRow).Select(Function(r) Convert.ToString(r.Cells(columna).Value)).ToList()
+    End Function
+
+    Private Shared Sub Evento(grid As DataGridView, metodo As String, columna As Integer, fila As Integer)
+        GetType(DataGridView).GetMethod(metodo, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(grid, {New DataGridViewCellEventArgs(columna, fila)})
+    End Sub
+
+    ''' <summary>Store 1, a customer, and two tickets (one cancelled) with a line each, on days nobody else uses.</summary>
+    Private Shared Sub Tickets()
+        Ejecutar("INSERT INTO LOCALES (id, descripcion) VALUES (1, 'Local uno') ON DUPLICATE KEY UPDATE id = id")
+        Ejecutar("DELETE FROM L_TICKETS WHERE n_ticket IN ('97001', '97002')")
+        Ejecutar("DELETE FROM TICKETS WHERE n_ticket IN ('97001', '97002')")
+        Ejecutar("INSERT INTO TICKETS (n_ticket, local, TPV, sesion, vendedor, cliente, nombre_cliente, f_pago, fecha, hora, importe_entregado_fp1, importe_total, Importe_base_Total, tipo, anulado) VALUES " &
+                 "('97001', '1', '1', '9701', '0', '0', '', 'Contado', '2031-03-02', '10:00:00', '12,10', '12,10', '10,00', 'Venta', '0'), " &
+                 "('97002', '1', '1', '9701', '0', '0', '', 'Tarjeta', '2031-03-03', '11:00:00', '5,00', '5,00', '4,13', 'Venta', '1')")
+        Ejecutar("INSERT INTO L_TICKETS (n_ticket, local, TPV, cod_art, Desc_art, num_art, fecha, hora, precio_SIVA, Precio_CIVA, total_importe, tipo_iva) VALUES " &
+                 "('97001', '1', '1', 'TC1', 'Cafe prueba', '2', '2031-03-02', '10:00:00', '5,00', '6,05', '12,10', '1'), " &
+                 "('97002', '1', '1', 'TC1', 'Cafe prueba', '1', '2031-03-03', '11:00:00', '4,13', '5,00', '5,00', '1')")
+    End Sub
+
+    <Fact>
+    Sub Tickets_se_listan_por_filtro()
+        Tickets()
+        Ui(Sub() Menu("Tickets de venta").PerformClick())
+        AbrirModal(Sub() F.TICKETS_ventas_de_CLIENTES.Button5.PerformClick(), Function() F.Filtro_busqueda_ALBARANES_TICKETS_de_CLIENTES)
+        Ui(Sub()
+               With F.Filtro_busqueda_ALBARANES_TICKETS_de_CLIENTES
+                   .fechalistados1.Text = "2031-03-01" : .fechalistados2.Text = "2031-03-31"
+                   .Button1.PerformClick()
+               End With
+           End Sub)
+        Esperar(300)
+        Assert.Equal({"97001"}, Ui(Function() Filas(F.TICKETS_ventas_de_CLIENTES.DataGrid4, "n_ticket")))
+        AbrirModal(Sub() F.TICKETS_ventas_de_CLIENTES.Button5.PerformClick(), Function() F.Filtro_busqueda_ALBARANES_TICKETS_de_CLIENTES)
+        Ui(Sub()
+               With F.Filtro_busqueda_ALBARANES_TICKETS_de_CLIENTES
+                   .CheckBox1.Checked = True
+                   .Button1.PerformClick()
+               End With
+           End Sub)
+        Esperar(300)
+        Assert.Equal({"97001", "97002"}, Ui(Function() Filas(F.TICKETS_ventas_de_CLIENTES.DataGrid4, "n_ticket")))
+    End Sub
+
+    ''' <summary>Lists the tickets of the test days in TICKETS_ventas_de_CLIENTES, cancelled ones too.</summary>
+    Private Shared Sub Listar()
+        Ui(Sub() Menu("Tickets de venta").PerformClick())
+        AbrirModal(Sub() F.TICKETS_ventas_de_CLIENTES.Button5.PerformClick(), Function() F.Filtro_busqueda_ALBARANES_TICKETS_de_CLIENTES)
+        Ui(Sub()
+               With F.Filtro_busqueda_ALBARANES_TICKETS_de_CLIENTES
+                   .fechalistados1.Text = "2031-03-01" : .fechalistados2.Text = "2031-03-31" : .CheckBox1.Checked = True
+                   .Button1.PerformClick()
+               End With
+           End Sub)
+        Esperar(300)
+    End Sub
+
+    <Fact>
+    Sub Modtick_cambia_una_linea_y_el_total()
+        Tickets()
+        Listar()
+        AbrirModal(Sub() Evento(F.TICKETS_ventas_de_CLIENTES.DataGrid4, "OnCellDoubleClick", 1, 0), Function() F.Modtick)
+        Assert.Equal({"TC1"}, Ui(Function() Filas(F.Modtick.DataGridView1, "cod_art")))
+        AbrirModal(Sub() Evento(F.Modtick.DataGridView1, "OnCellClick", 1, 0), Function() F.Mod_lin_2)
+        Ui(Sub()
+               With F.Mod_lin_2
+                   Assert.Equal("21", .iva.Text)
+                   .cant.Text = "3" : .importe.Text = "18,15"
+                   .Button3.PerformClick()
+                   Assert.Equal("15,00", .importe_siva.Text)
+                   .Button1.PerformClick()
+               End With
+           End Sub)
+        Esperar(300)
+        Assert.Equal("3|18,15|15,00", Valor("SELECT CONCAT(num_art, '|', total_importe, '|', precio_SIVA) FROM L_TICKETS WHERE n_ticket = '97001'"))
+        Ui(Sub()
+               With F.Modtick
+                   .Button3.PerformClick()
+                   Assert.Equal("18,15", .imp_tot.Text)
+                   .fpago.SelectedItem = "Tarjeta Fidelizacion"
+                   .Button2.PerformClick()
+                   .Button1.PerformClick()
+               End With
+           End Sub)
+        Esperar(300)
+        Assert.Equal("18,15|Tarjeta Fidelizacion", Valor("SELECT CONCAT(importe_total, '|', f_pago) FROM TICKETS WHERE n_ticket = '97001'"))
+    End Sub
+End Class
