@@ -117,4 +117,58 @@ Public Class TicketsArqueos
         Esperar(300)
         Assert.Equal("18,15|Tarjeta Fidelizacion", Valor("SELECT CONCAT(importe_total, '|', f_pago) FROM TICKETS WHERE n_ticket = '97001'"))
     End Sub
+
+    ''' <summary>Runs a print step and returns the text of a new PDF holding that text (other runs print too), or "".</summary>
+    Private Shared Function ImprimirPdf(paso As Action, esperado As String) As String
+        Directory.CreateDirectory(PDFS)
+        Dim antes = Directory.GetFiles(PDFS).ToList()
+        Ui(Sub()
+               LANMETO.My.Settings.impresora_facturas = "PDF"
+               paso()
+           End Sub)
+        Dim fin = Now.AddSeconds(40)
+        Do
+            Threading.Thread.Sleep(500)
+            For Each nuevo In Directory.GetFiles(PDFS, "*.pdf").Except(antes).ToList()
+                Threading.Thread.Sleep(1000)
+                Dim p = Process.Start(New ProcessStartInfo("pdftotext", "-layout """ & nuevo & """ -") With {.UseShellExecute = False, .RedirectStandardOutput = True})
+                Dim texto = p.StandardOutput.ReadToEnd()
+                p.WaitForExit()
+                If texto.Contains(esperado) Then Return texto
+                antes.Add(nuevo)
+            Next
+        Loop While Now < fin
+        Return ""
+    End Function
+
+    ''' <summary>Two cash counts of store 1 on days nobody else uses, one made by hand (no tickets).</summary>
+    Private Shared Function Arqueos() As List(Of String)
+        Ejecutar("INSERT INTO LOCALES (id, descripcion) VALUES (1, 'Local uno') ON DUPLICATE KEY UPDATE id = id")
+        Ejecutar("DELETE FROM ARQUEOS WHERE fecha_arqueo BETWEEN '2031-04-01' AND '2031-04-30'")
+        Ejecutar("INSERT INTO ARQUEOS (empleado, fecha_arqueo, id_arq_manual, local, Numero_de_TICKETS, sesion, total_Ventas, total_ventas_contado, total_ventas_tarjeta, TPV) VALUES " &
+                 "('0', '2031-04-02', '0', '1', '0', '9711', '77,70', '50,50', '27,20', '1'), ('0', '2031-04-03', '0', '1', '0', '9712', '10,00', '10,00', '0', '1')")
+        Return {Valor("SELECT MIN(id) FROM ARQUEOS WHERE sesion = '9711'"), Valor("SELECT MIN(id) FROM ARQUEOS WHERE sesion = '9712'")}.Select(Function(x) x.ToString).ToList()
+    End Function
+
+    <Fact>
+    Sub Arqueos_se_filtran_imprimen_y_reimprimen()
+        Dim ids = Arqueos()
+        Ui(Sub() Menu("Arqueos").PerformClick())
+        AbrirModal(Sub() F.ARQUEOS.Button5.PerformClick(), Function() F.Filtro_Busqueda_ARQUEOS)
+        Ui(Sub()
+               With F.Filtro_Busqueda_ARQUEOS
+                   .fechalistados1.Text = "2031-04-01" : .fechalistados2.Text = "2031-04-30"
+                   .Button1.PerformClick()
+               End With
+           End Sub)
+        Esperar(300)
+        Assert.Equal(ids, Ui(Function() Filas(F.ARQUEOS.DataGrid4, "id")))
+        Assert.Contains("9712", ImprimirPdf(Sub() F.ARQUEOS.Button7.PerformClick(), "9712"))
+        AbrirModal(Sub() F.ARQUEOS.Button8.PerformClick(), Function() F.seleccion_impresion_ARQUEOS)
+        Dim texto = ImprimirPdf(Sub()
+                                    F.seleccion_impresion_ARQUEOS.id_Arq.Text = ids(0)
+                                    F.seleccion_impresion_ARQUEOS.Button4.PerformClick()
+                                End Sub, "50,50")
+        Assert.Contains("27,20", texto)
+    End Sub
 End Class
