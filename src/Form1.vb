@@ -133,6 +133,8 @@ Public Class Form1
                     If r.GetInt32(0) >= 0 And r.GetInt32(0) <= 7 Then tipo_iva_indice(r.GetInt32(0)) = r("tipo").ToString
                 End While
             End Using
+            ' The options' VAT list: item n is the rate of VAT type n (the invoices read items 1 to 4).
+            opciones.iva.Items.Clear() : opciones.iva.Items.AddRange(tipo_iva_indice.Select(Function(t) If(t, "0")).ToArray())
             cmd = New MySqlCommand("SELECT descripcion FROM LOCALES WHERE id=@id", con)
             cmd.Parameters.AddWithValue("@id", Nlocal.Text)
             Local.Text = If(cmd.ExecuteScalar(), "").ToString

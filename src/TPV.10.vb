@@ -81,11 +81,11 @@ Partial Public Class TPV
         ' The indexes used below (3 importe, 5 iva, 6 importe_siva) follow the SELECT column
         ' order. Changing the query breaks them. A width of 1 keeps ID and GRUPO out of sight.
         alta_FACTURAS_A_CLIENTES_TPV.DataGridView1.DataSource = dbDataSetLT.Tables(0).DefaultView
-        alta_FACTURAS_A_CLIENTES_TPV.DataGridView1.Columns(0).Width = 1
+        alta_FACTURAS_A_CLIENTES_TPV.DataGridView1.Columns(0).Width = 5
         alta_FACTURAS_A_CLIENTES_TPV.DataGridView1.Columns(1).Width = 355
         alta_FACTURAS_A_CLIENTES_TPV.DataGridView1.Columns(2).Width = 132
         alta_FACTURAS_A_CLIENTES_TPV.DataGridView1.Columns(3).Width = 145
-        alta_FACTURAS_A_CLIENTES_TPV.DataGridView1.Columns(4).Width = 1
+        alta_FACTURAS_A_CLIENTES_TPV.DataGridView1.Columns(4).Width = 5
         alta_FACTURAS_A_CLIENTES_TPV.DataGridView1.Columns(5).Width = 20
         alta_FACTURAS_A_CLIENTES_TPV.DataGridView1.Columns(6).Width = 145
         alta_FACTURAS_A_CLIENTES_TPV.DataGridView1.Columns(7).Width = 45
@@ -233,7 +233,7 @@ Partial Public Class TPV
 
 
         alta_FACTURAS_A_CLIENTES_TPV.DataGridView1.DataSource = dbDataSetLT.Tables(0).DefaultView
-        alta_FACTURAS_A_CLIENTES_TPV.DataGridView1.Columns(0).Width = 1
+        alta_FACTURAS_A_CLIENTES_TPV.DataGridView1.Columns(0).Width = 5
         alta_FACTURAS_A_CLIENTES_TPV.DataGridView1.Columns(1).Width = 60
         alta_FACTURAS_A_CLIENTES_TPV.DataGridView1.Columns(2).Width = 220
         alta_FACTURAS_A_CLIENTES_TPV.DataGridView1.Columns(3).Width = 60

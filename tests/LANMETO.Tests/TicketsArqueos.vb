@@ -37,17 +37,19 @@ Public Class TicketsArqueos
         GetType(DataGridView).GetMethod(metodo, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(grid, {New DataGridViewCellEventArgs(columna, fila)})
     End Sub
 
-    ''' <summary>Store 1, a customer, and two tickets (one cancelled) with a line each, on days nobody else uses.</summary>
+    ''' <summary>Store 1 and three tickets (one cancelled, one of a customer) with a line each, on days nobody else uses.</summary>
     Private Shared Sub Tickets()
         Ejecutar("INSERT INTO LOCALES (id, descripcion) VALUES (1, 'Local uno') ON DUPLICATE KEY UPDATE id = id")
-        Ejecutar("DELETE FROM L_TICKETS WHERE n_ticket IN ('97001', '97002')")
-        Ejecutar("DELETE FROM TICKETS WHERE n_ticket IN ('97001', '97002')")
+        Ejecutar("DELETE FROM L_TICKETS WHERE n_ticket IN ('97001', '97002', '97003')")
+        Ejecutar("DELETE FROM TICKETS WHERE n_ticket IN ('97001', '97002', '97003')")
         Ejecutar("INSERT INTO TICKETS (n_ticket, local, TPV, sesion, vendedor, cliente, nombre_cliente, f_pago, fecha, hora, importe_entregado_fp1, importe_total, Importe_base_Total, tipo, anulado) VALUES " &
                  "('97001', '1', '1', '9701', '0', '0', '', 'Contado', '2031-03-02', '10:00:00', '12,10', '12,10', '10,00', 'Venta', '0'), " &
-                 "('97002', '1', '1', '9701', '0', '0', '', 'Tarjeta', '2031-03-03', '11:00:00', '5,00', '5,00', '4,13', 'Venta', '1')")
+                 "('97002', '1', '1', '9701', '0', '0', '', 'Tarjeta', '2031-03-03', '11:00:00', '5,00', '5,00', '4,13', 'Venta', '1'), " &
+                 "('97003', '1', '1', '9701', '0', '970011', 'Rosa Prueba', 'Contado', '2031-03-04', '12:00:00', '12,10', '12,10', '10,00', 'Venta', '0')")
         Ejecutar("INSERT INTO L_TICKETS (n_ticket, local, TPV, cod_art, Desc_art, num_art, fecha, hora, precio_SIVA, Precio_CIVA, total_importe, tipo_iva) VALUES " &
                  "('97001', '1', '1', 'TC1', 'Cafe prueba', '2', '2031-03-02', '10:00:00', '5,00', '6,05', '12,10', '1'), " &
-                 "('97002', '1', '1', 'TC1', 'Cafe prueba', '1', '2031-03-03', '11:00:00', '4,13', '5,00', '5,00', '1')")
+                 "('97002', '1', '1', 'TC1', 'Cafe prueba', '1', '2031-03-03', '11:00:00', '4,13', '5,00', '5,00', '1'), " &
+                 "('97003', '1', '1', 'TC1', 'Cafe prueba', '2', '2031-03-04', '12:00:00', '5,00', '6,05', '12,10', '1')")
     End Sub
 
     <Fact>
@@ -57,12 +59,12 @@ Public Class TicketsArqueos
         AbrirModal(Sub() F.TICKETS_ventas_de_CLIENTES.Button5.PerformClick(), Function() F.Filtro_busqueda_ALBARANES_TICKETS_de_CLIENTES)
         Ui(Sub()
                With F.Filtro_busqueda_ALBARANES_TICKETS_de_CLIENTES
-                   .fechalistados1.Text = "2031-03-01" : .fechalistados2.Text = "2031-03-31"
+                   .fechalistados1.Text = "2031-03-01" : .fechalistados2.Text = "2031-03-31" : .CheckBox1.Checked = False
                    .Button1.PerformClick()
                End With
            End Sub)
         Esperar(300)
-        Assert.Equal({"97001"}, Ui(Function() Filas(F.TICKETS_ventas_de_CLIENTES.DataGrid4, "n_ticket")))
+        Assert.Equal({"97001", "97003"}, Ui(Function() Filas(F.TICKETS_ventas_de_CLIENTES.DataGrid4, "n_ticket")))
         AbrirModal(Sub() F.TICKETS_ventas_de_CLIENTES.Button5.PerformClick(), Function() F.Filtro_busqueda_ALBARANES_TICKETS_de_CLIENTES)
         Ui(Sub()
                With F.Filtro_busqueda_ALBARANES_TICKETS_de_CLIENTES
@@ -71,7 +73,7 @@ Public Class TicketsArqueos
                End With
            End Sub)
         Esperar(300)
-        Assert.Equal({"97001", "97002"}, Ui(Function() Filas(F.TICKETS_ventas_de_CLIENTES.DataGrid4, "n_ticket")))
+        Assert.Equal({"97001", "97002", "97003"}, Ui(Function() Filas(F.TICKETS_ventas_de_CLIENTES.DataGrid4, "n_ticket")))
     End Sub
 
     ''' <summary>Lists the tickets of the test days in TICKETS_ventas_de_CLIENTES, cancelled ones too.</summary>
@@ -169,6 +171,43 @@ Public Class TicketsArqueos
                                     F.seleccion_impresion_ARQUEOS.id_Arq.Text = ids(0)
                                     F.seleccion_impresion_ARQUEOS.Button4.PerformClick()
                                 End Sub, "50,50")
+        Ui(Sub() F.seleccion_impresion_ARQUEOS.Close())
         Assert.Contains("27,20", texto)
+    End Sub
+
+    Private Shared Sub Cliente()
+        Ejecutar("DELETE FROM CLIENTES WHERE id = 970011")
+        Ejecutar("INSERT INTO CLIENTES (id, nombre, apellidos, dni, direccion, telefono, saldo, saldo_regalo) VALUES (970011, 'Rosa', 'Prueba', '12345678Z', 'Calle Uno 1', '600000001', '0', '0')")
+    End Sub
+
+    <Fact>
+    Sub Factura_de_cliente_con_las_lineas_de_un_ticket()
+        Tickets()
+        Cliente()
+        Ejecutar("DELETE FROM FACTURAS WHERE n_cliente = '970011'")
+        Listar()
+        ContestarSi = True
+        Try
+            AbrirModal(Sub()
+                           With F.TICKETS_ventas_de_CLIENTES.DataGrid4
+                               .ClearSelection()
+                               .Item(1, 2).Selected = True
+                           End With
+                           F.TICKETS_ventas_de_CLIENTES.Button10.PerformClick()
+                       End Sub, Function() F.alta_FACTURAS_A_CLIENTES_TPV)
+        Finally
+            ContestarSi = False
+        End Try
+        Ui(Sub()
+               With F.alta_FACTURAS_A_CLIENTES_TPV
+                   Assert.Equal({"TC1"}, Filas(.DataGridView1, "cod_art"))
+                   Assert.Equal("Rosa", .N_CLI.Text)
+                   Assert.Equal("12,10", .total.Text)
+                   .Button9.PerformClick()
+                   .Button8.PerformClick()
+               End With
+           End Sub)
+        Esperar(300)
+        Assert.Equal("Rosa Prueba|12,10|Abierta", Valor("SELECT CONCAT(cliente, '|', importe, '|', estado) FROM FACTURAS WHERE n_cliente = '970011'"))
     End Sub
 End Class
