@@ -210,4 +210,74 @@ Public Class TicketsArqueos
         Esperar(300)
         Assert.Equal("Rosa Prueba|12,10|Abierta", Valor("SELECT CONCAT(cliente, '|', importe, '|', estado) FROM FACTURAS WHERE n_cliente = '970011'"))
     End Sub
+
+    Private Shared Sub EsperarA(condicion As Func(Of Boolean), Optional que As String = "la ventana no llegó a mostrarse")
+        For i = 1 To 100
+            If Ui(condicion) Then Exit Sub
+            Esperar(100)
+        Next
+        Assert.True(False, que)
+    End Sub
+
+    ''' <summary>Venta → TPV: the sales screen asks who sells (a seller's card) and opens.</summary>
+    Private Shared Sub AbrirTPV()
+        Ejecutar("REPLACE INTO CAMAREROS (id,nombre,apellidos,telefono,email,fechaalta,usuario,password,n_tarjeta,filename,activo,encargado,gestion,codigo,direccion,dtpva_m_mesas,dtpva_m_mod_lin,dtpva_m_recargar,dtpva_m_varios,poblacion) " &
+                 "VALUES (9321,'PruebaTA Tomas','Gil','600','t@b.c','2024-01-01','tomas','1','TA9321','','1','0','0','','','0','0','0','0','')")
+        If Ui(Function() F.TPV.Visible) Then Exit Sub
+        AbrirModal(Sub() CType(F.Form1.MenuStrip1.Items("menu_tpv"), ToolStripMenuItem).DropDownItems.Cast(Of ToolStripItem).First(Function(i) i.Text = "TPV").PerformClick(),
+                   Function() F.entrdat)
+        Ui(Sub()
+               F.entrdat.TextBox1.Text = "TA9321"
+               F.entrdat.Button1.PerformClick()
+           End Sub)
+        EsperarA(Function() F.TPV.Visible)
+    End Sub
+
+    <Fact>
+    Sub Vale_por_importe_desde_el_TPV()
+        AbrirTPV()
+        Dim n = CStr(Valor("SELECT IFNULL(MAX(CAST(n_vale AS UNSIGNED)), 0) + 1 FROM VALES"))
+        AbrirModal(Sub() F.TPV.Button30.PerformClick(), Function() F.VALES)
+        Ui(Sub() F.VALES.Button1.PerformClick())
+        Assert.Equal(n, Ui(Function() F.Vale_x_importe.n_vale.Text))
+        Dim texto = ImprimirPdf(Sub()
+                                    With F.Vale_x_importe
+                                        .importe_vale.Text = "15" : .fechalistados2.Text = "2031-05-01"
+                                        .Button3.PerformClick()
+                                    End With
+                                End Sub, "15,00")
+        Assert.Contains("15,00", texto)
+        Assert.False(Ui(Function() F.VALES.Visible Or F.Vale_x_importe.Visible))
+        Assert.Equal("15|2031-05-01|0", Valor("SELECT CONCAT_WS('|', importe_total, fecha, usado) FROM VALES WHERE n_vale = @p0", n))
+    End Sub
+
+    <Fact>
+    Sub Vale_por_ticket_con_las_lineas_elegidas()
+        Tickets()
+        AbrirTPV()
+        Dim n = CStr(Valor("SELECT IFNULL(MAX(CAST(n_vale AS UNSIGNED)), 0) + 1 FROM VALES"))
+        AbrirModal(Sub() F.TPV.Button30.PerformClick(), Function() F.VALES)
+        ' The option "days a ticket voucher is valid" (opciones.d_val): the options window builds
+        ' no controls yet, so its setting is set as its box sets it.
+        Dim antes = Ui(Function() LANMETO.My.Settings.d_val_t_def)
+        Ui(Sub()
+               LANMETO.My.Settings.d_val_t_def = "30"
+               F.VALES.Button5.PerformClick()
+               LANMETO.My.Settings.d_val_t_def = antes
+           End Sub)
+        Assert.Equal(Format(Today.AddDays(30), "yyyy-MM-dd"), Ui(Function() F.vale_X_ticket.fechalistados2.Text))
+        Ui(Sub()
+               With F.vale_X_ticket
+                   Assert.Equal(n, .n_vale.Text)
+                   ' The ticket's bar code: store, till, session, one figure, ticket number.
+                   .n_cb_ticket.Text = "101970100097001"
+                   Assert.Equal("12,10", .imp_tot.Text)
+                   Assert.Equal(1, .DataGrid4.RowCount)
+                   .DataGrid4.Rows(0).Cells("Seleccion").Value = True
+               End With
+           End Sub)
+        Dim texto = ImprimirPdf(Sub() F.vale_X_ticket.Button3.PerformClick(), "12,10")
+        Assert.Contains("12,10", texto)
+        Assert.Equal("12,1|0", Valor("SELECT CONCAT_WS('|', importe_total, usado) FROM VALES WHERE n_vale = @p0", n))
+    End Sub
 End Class
