@@ -280,4 +280,32 @@ Public Class TicketsArqueos
         Assert.Contains("12,10", texto)
         Assert.Equal("12,1|0", Valor("SELECT CONCAT_WS('|', importe_total, usado) FROM VALES WHERE n_vale = @p0", n))
     End Sub
+
+    <Fact>
+    Sub Ultimos_tickets_del_TPV_y_borrado_de_uno()
+        AbrirTPV()
+        Dim puesto = Ui(Function() {F.TPV.Nlocal.Text, F.TPV.Ntpv.Text, F.TPV.Nsesion.Text})
+        Ejecutar("DELETE FROM L_TICKETS WHERE n_ticket = '97011'")
+        Ejecutar("DELETE FROM TICKETS WHERE n_ticket = '97011'")
+        Ejecutar("INSERT INTO TICKETS (n_ticket, local, TPV, sesion, f_pago, fecha, hora, importe_total, tipo, anulado) VALUES ('97011', @p0, @p1, @p2, 'Contado', '2031-03-05', '10:00:00', '3,00', 'Venta', '0')", puesto(0), puesto(1), puesto(2))
+        Ejecutar("INSERT INTO L_TICKETS (n_ticket, local, TPV, cod_art, Desc_art, num_art, total_importe) VALUES ('97011', @p0, @p1, 'TC1', 'Cafe prueba', '1', '3,00')", puesto(0), puesto(1))
+        AbrirModal(Sub() F.TPV.Button16.PerformClick(), Function() F.ultitick)
+        Assert.Contains("97011", Ui(Function() Filas(F.ultitick.DataGrid4, "Ticket")))
+        ContestarSi = True
+        Try
+            Ui(Sub()
+                   Evento(F.ultitick.DataGrid4, "OnCellClick", 0, Filas(F.ultitick.DataGrid4, "Ticket").IndexOf("97011"))
+                   Assert.Equal("97011", F.ultitick.id_t.Text)
+                   Assert.True(F.ultitick.Button4.Enabled)
+                   F.Form1.BeginInvoke(New Action(Sub() F.ultitick.Button4.PerformClick()))
+               End Sub)
+            EsperarA(Function() CLng(Valor("SELECT COUNT(*) FROM TICKETS WHERE n_ticket = '97011'")) = 0, "no se borró")
+            Esperar(300)
+        Finally
+            ContestarSi = False
+        End Try
+        Assert.Equal(0L, Valor("SELECT COUNT(*) FROM L_TICKETS WHERE n_ticket = '97011'"))
+        Assert.DoesNotContain("97011", Ui(Function() Filas(F.ultitick.DataGrid4, "Ticket")))
+        Ui(Sub() F.ultitick.Button2.PerformClick())
+    End Sub
 End Class
