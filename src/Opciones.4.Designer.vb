@@ -63,6 +63,6 @@ Partial Class opciones
     Friend WithEvents Button27 As System.Windows.Forms.Button
     Friend WithEvents CheckBox40 As System.Windows.Forms.CheckBox
     Friend WithEvents Button28 As System.Windows.Forms.Button
-    Friend WithEvents iva As New System.Windows.Forms.ComboBox
+    Friend WithEvents iva As System.Windows.Forms.ComboBox
 
 End Class
