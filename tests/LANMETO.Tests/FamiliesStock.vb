@@ -230,6 +230,30 @@ Public Class FamiliesStock
         Ui(Sub() F.SUBFAMILIAS.Button4.PerformClick())
     End Sub
 
+    ''' <summary>
+    ''' Venta → TPV as the user opens it: the seller identification prompt (entrdat) comes first and
+    ''' takes the card number of a seller of CAMAREROS. A sales screen left from a test is closed first.
+    ''' This station sells at till 1 (as "Seleccionar TPV de este puesto" leaves it) unless one is set.
+    ''' </summary>
+    Private Shared Sub AbrirTPV()
+        Ui(Sub()
+               If F.Form1.ntpv.Text.Trim("-"c) = "" Then F.Form1.ntpv.Text = "1"
+           End Sub)
+        Ejecutar("DELETE FROM CAMAREROS WHERE nombre = 'FSTEST Vendedor'")
+        Ejecutar("INSERT INTO CAMAREROS (nombre, n_tarjeta) VALUES ('FSTEST Vendedor', 'FS7788')")
+        Ui(Sub()
+               If Application.OpenForms.OfType(Of LANMETO.TPV).Any() Then F.TPV.Close()
+               EnDialogo(Sub()
+                             F.entrdat.TextBox1.Text = "FS7788"
+                             F.entrdat.Button1.PerformClick()
+                         End Sub)
+               F.Form1.MenuStrip1.Items.OfType(Of ToolStripMenuItem).First(Function(m) m.Text = "Venta").
+                   DropDownItems.OfType(Of ToolStripMenuItem).First(Function(m) m.Text = "TPV").PerformClick()
+           End Sub)
+        Esperar(500)
+        Assert.Equal("FSTEST Vendedor", Ui(Function() F.TPV.Nvend.Text))
+    End Sub
+
     <Fact>
     Sub Consulta_de_stock_y_su_listado_impreso()
         Ejecutar("DELETE FROM INGREDIENTES WHERE descripcion LIKE 'FSTEST%'")
@@ -239,9 +263,11 @@ Public Class FamiliesStock
             Ejecutar("INSERT INTO INGREDIENTES (id, codigo, descripcion, STOCK, STOCK_minimo) VALUES (@p0, '', @p1, @p2, '5')", fila.Item1, fila.Item2, fila.Item3)
         Next
         Ejecutar("INSERT INTO ARTICULOS (ID, descripcion, codigo, codigo_de_barras, mr) VALUES (@p0, 'FSTEST tuerca', 'FS1', '8400000999991', '1')", id1 + 1)
+        ' Venta → TPV, the seller identified; the sales screen's "Consultar Stock" opens the query.
+        AbrirTPV()
+        AbrirModal(Sub() Clic(F.TPV.Button63), Function() F.cons_stock)
         ' By description, then by the article's barcode.
         Dim porDescripcion = Ui(Function()
-                                    F.cons_stock.Show()
                                     F.cons_stock.que.Text = "FSTEST"
                                     F.cons_stock.Button22.PerformClick()
                                     Return Filas(F.cons_stock.DataGrid5, "Descripcion")
@@ -259,6 +285,10 @@ Public Class FamiliesStock
         Dim pdf = ImprimirPdf(Ui(Function() F.cons_stock.Button2))
         Assert.Contains("Listado de STOCK", pdf)
         Assert.Contains("FSTEST tuerca", pdf)
+        Ui(Sub() F.cons_stock.Button4.PerformClick())
+        Esperar(300)
+        Assert.False(Ui(Function() F.cons_stock.Visible))
+        Ui(Sub() F.TPV.Close())
         ' M.R. stock from the menu, printed too.
         Dim mr = Ui(Function()
                         Menu("Consulta de stock M.R.").PerformClick()
@@ -380,14 +410,21 @@ Public Class FamiliesStock
     <Fact>
     Sub Tratamientos_alta_lista_y_eleccion()
         Ejecutar("DELETE FROM ARTICULOS WHERE descripcion = 'FSTEST antiparasitario'")
+        Ejecutar("DELETE FROM FAMILIAS WHERE descripcion = 'FSTEST Veterinaria'")
+        Dim fam = Valor("SELECT IFNULL(MAX(id),0)+1 FROM FAMILIAS").ToString
+        ' The family on button 6 of page 8 of the sales screen, the article on its button 2.
+        Ejecutar("INSERT INTO FAMILIAS (id, descripcion, iva, pagina, posicion) VALUES (@p0, 'FSTEST Veterinaria', '2', '8', '6')", fam)
         Dim id = Valor("SELECT IFNULL(MAX(ID),0)+1 FROM ARTICULOS").ToString
-        Ejecutar("INSERT INTO ARTICULOS (ID, descripcion, iva, veterinaria) VALUES (@p0, 'FSTEST antiparasitario', '2', '1')", id)
+        Ejecutar("INSERT INTO ARTICULOS (ID, descripcion, iva, veterinaria, familia, pagina, posicion, pc1, ps1) VALUES (@p0, 'FSTEST antiparasitario', '2', '1', @p1, '1', '2', '10', '9,62')", id, fam)
         Ejecutar("DELETE FROM TRATAMIENTOS WHERE id_articulo=@p0", id)
+        ' Artículos → the article's row → Modificar: listart loads it and lists its treatments.
         Ui(Sub()
-               F.listart.cod.Text = id
-               F.listart.Timer1.Enabled = True
-               F.listart.Show()
+               F.Form1.MenuStrip1.Items.OfType(Of ToolStripMenuItem).First(Function(m) m.Text = "Artículos").
+                   DropDownItems.OfType(Of ToolStripMenuItem).First(Function(m) m.Text = "Artículos").PerformClick()
+               F.ARTICULOS.que.Text = "FSTEST antiparasitario"
+               ClickFila(F.ARTICULOS.DataGrid4, Filas(F.ARTICULOS.DataGrid4, F.ARTICULOS.DataGrid4.Columns(0).Name).IndexOf(id))
            End Sub)
+        AbrirModal(Sub() Clic(F.ARTICULOS.Button2), Function() F.listart)
         Esperar(800)
         Assert.Equal("FSTEST antiparasitario", Ui(Function() F.listart.desc.Text))
         Assert.Equal("4", Ui(Function() F.listart.iva.Text))
@@ -405,21 +442,38 @@ Public Class FamiliesStock
         Next
         Assert.Equal({"Perro", "Vaca"}, Ui(Function() Filas(F.listart.DataGrid1, "especie")))
         Assert.Equal(2L, Valor("SELECT COUNT(*) FROM TRATAMIENTOS WHERE id_articulo=@p0", id))
-        ' Choosing one at the sale: the grid as the sales screen fills it, a row clicked.
+        Ui(Sub() F.listart.Button4.PerformClick())
+        Esperar(300)
+        ' The sale: Venta → TPV, family page 8, the family, the article: the treatments to choose from.
+        AbrirTPV()
+        Ui(Sub()
+               For i = 1 To 7
+                   F.TPV.sig.PerformClick()
+               Next
+               F.TPV.fam6.PerformClick()
+           End Sub)
+        Assert.Equal("FSTEST antiparasitario", Ui(Function() F.TPV.art2.Text))
+        AbrirModal(Sub() Clic(F.TPV.art2), Function() F.Select_tratamiento)
         Dim elegido = Ui(Function()
-                             Dim tabla As New DataTable
-                             Using con As New MySqlConnection(F.Form1.constr), cmd As New MySqlCommand("SELECT ID,carne_huevos,leche,Especie,tratamiento FROM TRATAMIENTOS where (id_articulo =@id_que);", con)
-                                 cmd.Parameters.AddWithValue("@id_que", id)
-                                 Call New MySqlDataAdapter(cmd).Fill(tabla)
-                             End Using
-                             F.Select_tratamiento.DataGrid4.DataSource = tabla
-                             F.Select_tratamiento.Show()
                              ClickFila(F.Select_tratamiento.DataGrid4, 1)
                              Return {F.Select_tratamiento.t_e_c_h.Text, F.Select_tratamiento.t_e_l.Text, F.Select_tratamiento.especie.Text, F.Select_tratamiento.p_tratamiento.Text, F.Select_tratamiento.Button1.Enabled.ToString}
                          End Function)
         Assert.Equal({"14", "7", "Vaca", "5 ml", "True"}, elegido)
         Ui(Sub() F.Select_tratamiento.Button1.PerformClick())
+        Esperar(500)
         Assert.False(Ui(Function() F.Select_tratamiento.Visible))
+        ' The article is a line of the ticket (its table of lines), then the ticket is emptied again.
+        Assert.Contains("FSTEST antiparasitario", Ui(Function() String.Join("|", F.TPV.DataGridView1.Rows.Cast(Of DataGridViewRow).SelectMany(Function(r) r.Cells.Cast(Of DataGridViewCell)).Select(Function(c) Convert.ToString(c.Value)))))
+        Dim lineas = Ui(Function() "temp_linea_" & F.TPV.Ntpv.Text & "_" & F.TPV.Nsesion.Text & "_" & F.TPV.Nticket.Text)
+        Assert.Equal(1L, CLng(Valor("SELECT COUNT(*) FROM `" & lineas & "` WHERE Cod_Articulo=@p0", id)))
+        ContestarSi = True
+        Try
+            Ui(Sub() F.TPV.Button64.PerformClick())
+        Finally
+            ContestarSi = False
+        End Try
+        Assert.Equal(0L, CLng(Valor("SELECT COUNT(*) FROM `" & lineas & "`")))
+        Ui(Sub() F.TPV.Close())
     End Sub
 
     <Fact>

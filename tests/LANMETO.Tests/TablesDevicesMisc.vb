@@ -250,53 +250,113 @@ Public Class TablesDevicesMisc
         End Try
     End Sub
 
-    <Fact>
-    Sub La_tarjeta_de_cliente_se_lee_en_la_casilla_de_quien_la_pide()
-        Avisos()
-        Dim ventana As Form = Nothing, casilla As TextBox = Nothing
+    ''' <summary>Opens a menu item of another main menu.</summary>
+    Private Shared Sub MenuDe(raiz As String, texto As String)
+        Dim m = F.Form1.MenuStrip1.Items.OfType(Of ToolStripMenuItem).First(Function(i) i.Text = raiz)
+        m.DropDownItems.OfType(Of ToolStripMenuItem).First(Function(i) i.Text = texto).PerformClick()
+    End Sub
+
+    ''' <summary>Runs a click that opens a modal window (posted: ShowDialog would block) and waits until the window shows.</summary>
+    Private Shared Sub AbrirModal(abrir As Action, ventana As Func(Of Form))
+        Ui(Sub() F.Form1.BeginInvoke(abrir))
+        Dim fin = Now.AddSeconds(15)
+        While Not Ui(Function() ventana().Visible)
+            If Now > fin Then Throw New TimeoutException("the window did not open")
+            Threading.Thread.Sleep(50)
+        End While
+    End Sub
+
+    ''' <summary>A click as the user's (OnClick), also on a control Mono leaves disabled behind a dialog.</summary>
+    Private Shared Sub Clic(c As Control)
+        c.GetType().GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, {EventArgs.Empty})
+    End Sub
+
+    ''' <summary>CLIENTES → "new customer": altacliente filled and stored; the finger on the reader is taken first.</summary>
+    Private Shared Sub AltaCliente(nombre As String, apellidos As String, dedo As String)
+        AbrirModal(Sub() Clic(F.CLIENTES.Button1), Function() F.altacliente)
         Ui(Sub()
-               ventana = New Form() : casilla = New TextBox() : ventana.Controls.Add(casilla)
-               F.LEE_T_C.entdatos(casilla, ventana)
-               F.LEE_T_C.textbox1.Text = "%b1234567890123456^" & "Garcia Lopez/Ana".PadRight(26) & "^2712101000000?"
-               F.LEE_T_C.Button31.PerformClick()
+               F.altacliente.nombrealta.Text = nombre
+               F.altacliente.apellidosalta.Text = apellidos
+               F.altacliente.impr_hoja.Checked = False
+               If dedo IsNot Nothing Then
+                   Lector.DedoPuesto = dedo
+                   F.altacliente.Button4.PerformClick()
+               End If
+               F.altacliente.guar.PerformClick()
            End Sub)
-        Assert.Equal("1234567890123456" & "2712" & "GARCIA LOPEZ/ANA".PadRight(26), Ui(Function() casilla.Text))
-        Assert.True(Ui(Function() ventana.Visible))
+        Esperar(300)
+    End Sub
+
+    <Fact>
+    Sub La_tarjeta_de_cliente_se_lee_en_la_ficha_del_cliente()
+        Avisos()
+        Ejecutar("DELETE FROM CLIENTES WHERE apellidos='PruebaTarjeta'")
+        Ui(Sub() MenuDe("Clientes", "Clientes"))
+        AltaCliente("Ana", "PruebaTarjeta", Nothing)
+        Dim id = Valor("SELECT id FROM CLIENTES WHERE apellidos='PruebaTarjeta'").ToString
+        ' The customer opened from the list; the card reader fills the credit card fields.
+        Ui(Sub()
+               F.CLIENTES.que.Text = "PruebaTarjeta"
+               Dim fila = F.CLIENTES.DataGrid4.Rows.Cast(Of DataGridViewRow).First(Function(r) Convert.ToString(r.Cells(0).Value) = id).Index
+               GetType(DataGridView).GetMethod("OnCellClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(F.CLIENTES.DataGrid4, {New DataGridViewCellEventArgs(0, fila)})
+               F.CLIENTES.Button2.PerformClick()
+           End Sub)
+        Assert.Equal(id, Ui(Function() F.listclie.ncod.Text))
         ' A swipe that is not a card track is refused.
         Ui(Sub()
-               F.LEE_T_C.entdatos(casilla, ventana)
+               Clic(F.listclie.Button22)
                F.LEE_T_C.textbox1.Text = "12345"
                F.LEE_T_C.Button31.PerformClick()
            End Sub)
         Assert.NotEqual("", Avisos())
-        Ui(Sub() ventana.Close())
+        Assert.Equal("", Ui(Function() F.listclie.N_TARJ.Text))
+        Ui(Sub()
+               F.LEE_T_C.textbox1.Text = "%b1234567890123456^" & "Garcia Lopez/Ana".PadRight(26) & "^2712101000000?"
+               F.LEE_T_C.Button31.PerformClick()
+           End Sub)
+        Assert.Equal("1234567890123456", Ui(Function() F.listclie.N_TARJ.Text))
+        Assert.Equal("GARCIA LOPEZ/ANA", Ui(Function() F.listclie.TIT_TARJ.Text.Trim))
+        Ui(Sub() F.listclie.guar.PerformClick())
+        Assert.Equal("1234567890123456", Valor("SELECT TARJETA_CREDITO_NUMERO FROM CLIENTES WHERE id=@p0", id))
+        Assert.Equal("12", Valor("SELECT TARJETA_CREDITO_MES_CADUCIDAD FROM CLIENTES WHERE id=@p0", id))
+        Assert.Equal("27", Valor("SELECT TARJETA_CREDITO_ANO_CADUCIDAD FROM CLIENTES WHERE id=@p0", id))
     End Sub
 
     <Fact>
-    Sub Una_huella_se_registra_y_se_reconoce()
+    Sub Una_huella_se_registra_en_el_alta_y_reconoce_al_cliente_en_el_TPV()
         Avisos()
-        Ui(Sub() NSDK.NSDK_Ini())
-        Dim alta = Function(dedo As String, id As Integer) Ui(Function()
-                                                                  Lector.DedoPuesto = dedo
-                                                                  Return NSDK.NSDK_AddFIR(NSDK.NSDK_GetUserFIR(), id)
-                                                              End Function)
-        Assert.Equal(CByte(0), alta("indice-ana", 501))
-        Assert.Equal(CByte(0), alta("pulgar-luis", 502))
-        Assert.Equal(2, Ui(Function() NSDK.NSDK_GetNumDB()))
-        Dim quien = Function(dedo As String) Ui(Function()
-                                                    Lector.DedoPuesto = dedo
-                                                    Return NSDK.NDSK_IdentifyUser(NSDK.NDSK_GetHuella(), 5)
-                                                End Function)
-        Assert.Equal("502", quien("pulgar-luis"))
-        Assert.Equal("501", quien("indice-ana"))
-        Assert.Equal("", quien("desconocido"))
-        ' The same finger under another id is refused.
-        Assert.Equal(CByte(2), alta("indice-ana", 503))
-        Assert.NotEqual("", Avisos())
-        ' No finger on the reader.
-        Assert.Equal("", quien(Nothing))
-        Assert.NotEqual("", Avisos())
-        Ui(Sub() NSDK.NSDK_Fin())
+        Ejecutar("DELETE FROM CLIENTES WHERE apellidos='PruebaHuella'")
+        Ui(Sub() MenuDe("Clientes", "Clientes"))
+        AltaCliente("Ana", "PruebaHuella", "indice-ana")
+        AltaCliente("Luis", "PruebaHuella", "pulgar-luis")
+        Dim ana = Valor("SELECT id FROM CLIENTES WHERE nombre='Ana' AND apellidos='PruebaHuella'").ToString
+        Dim luis = Valor("SELECT id FROM CLIENTES WHERE nombre='Luis' AND apellidos='PruebaHuella'").ToString
+        Assert.NotEqual("", Valor("SELECT UserFIR FROM CLIENTES WHERE id=@p0", ana).ToString)
+        Assert.NotEqual(Valor("SELECT UserFIR FROM CLIENTES WHERE id=@p0", ana), Valor("SELECT UserFIR FROM CLIENTES WHERE id=@p0", luis))
+        Assert.Equal("", Avisos())
+        ' The same finger for another customer: the reader refuses it.
+        AltaCliente("Eva", "PruebaHuella", "indice-ana")
+        Assert.Contains("Huella ya registrada", Avisos())
+
+        ' The sales screen: the customer is identified by the finger on the reader.
+        ' It asks for the seller first: left unanswered.
+        AbrirModal(Sub() MenuDe("Venta", "TPV"), Function() F.entrdat)
+        Ui(Sub() F.entrdat.Button2.PerformClick())
+        Esperar(300)
+        Dim identificar = Sub(dedo As String)
+                              Ui(Sub() Lector.DedoPuesto = dedo)
+                              AbrirModal(Sub() Clic(F.TPV.ncli), Function() F.f_ident)
+                              Ui(Sub() F.f_ident.Button1.PerformClick())
+                              Esperar(300)
+                          End Sub
+        identificar("pulgar-luis")
+        Assert.Equal(luis, Ui(Function() F.TPV.codcli.Text))
+        identificar("indice-ana")
+        Assert.Equal(ana, Ui(Function() F.TPV.codcli.Text))
+        Assert.Equal("Ana PruebaHuella", Ui(Function() F.TPV.Ncliente.Text))
+        ' An unknown finger identifies nobody.
+        identificar("desconocido")
+        Assert.Equal(ana, Ui(Function() F.TPV.codcli.Text))
     End Sub
 
     <Fact>
@@ -324,55 +384,157 @@ Public Class TablesDevicesMisc
         Assert.Equal(1, trazos)
     End Sub
 
+    ''' <summary>CLIENTES: the customer with that code, chosen in the list and opened (listclie).</summary>
+    Private Shared Sub AbrirCliente(busqueda As String, id As String)
+        Ui(Sub()
+               F.CLIENTES.que.Text = busqueda
+               Dim fila = F.CLIENTES.DataGrid4.Rows.Cast(Of DataGridViewRow).First(Function(r) Convert.ToString(r.Cells(0).Value) = id).Index
+               GetType(DataGridView).GetMethod("OnCellClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(F.CLIENTES.DataGrid4, {New DataGridViewCellEventArgs(0, fila)})
+               F.CLIENTES.Button2.PerformClick()
+           End Sub)
+    End Sub
+
     <Fact>
-    Sub Un_archivo_se_sube_a_S3_y_se_descarga()
+    Sub Un_documento_del_cliente_se_sube_a_S3_se_ve_y_se_borra()
         Avisos()
         Dim carpeta = IO.Path.Combine(IO.Path.GetTempPath(), "s3-" & Guid.NewGuid().ToString("N"))
         Dim s3 As New ServidorS3("http://127.0.0.1:9200/", carpeta)
         s3.Iniciar()
+        Dim np = Ui(Function() LANMETO.My.Settings.np)
         Ui(Sub() LANMETO.My.Settings.url_s3 = "http://127.0.0.1:9200/")
         Amazon.AWSConfigs.AWSProfilesLocation = IO.Path.Combine(carpeta, "credenciales")
         Environment.SetEnvironmentVariable("AWS_ACCESS_KEY_ID", "local")
         Environment.SetEnvironmentVariable("AWS_SECRET_ACCESS_KEY", "local")
         Environment.SetEnvironmentVariable("AWS_EC2_METADATA_DISABLED", "true")
         Try
-            Dim contenidos = {"%PDF-1.4 alta uno", "%PDF-1.4 alta dos"}
-            For j = 0 To 1
-                Dim i = j
-                Dim archivo = IO.Path.Combine(IO.Path.GetTempPath(), "alta" & i & ".pdf")
-                IO.File.WriteAllText(archivo, contenidos(i))
-                Ui(Sub()
-                       UploadObject.bucketName = "mp-altas"
-                       UploadObject.filePath = archivo
-                       UploadObject.keyName = "cliente" & i & ".pdf"
-                       UploadObject.Main()
-                   End Sub)
+            Dim dni = "S3" & Now.Ticks.ToString.Substring(10)
+            Ejecutar("DELETE FROM CLIENTES WHERE apellidos='PruebaS3'")
+            Ejecutar("INSERT INTO CLIENTES (id, nombre, apellidos, dni) VALUES (@p0, 'Ana', 'PruebaS3', @p1)", Ui(Function() F.Form1.ultcli()), dni)
+            Dim id = Valor("SELECT id FROM CLIENTES WHERE apellidos='PruebaS3'").ToString
+            Ui(Sub() MenuDe("Clientes", "Clientes"))
+            AbrirCliente("PruebaS3", id)
+            Dim archivo = IO.Path.Combine(IO.Path.GetTempPath(), "dni-" & dni & ".jpg")
+            IO.File.WriteAllText(archivo, "imagen del documento " & dni)
+            Dim clave = dni & "000.jpg"
+            ' The scanned identity document: the picture chosen (as Button12 leaves it), then "add".
+            Dim anadir = Sub(expedicion As String)
+                             Ui(Sub()
+                                    LANMETO.My.Settings.np = "1"
+                                    F.listclie.tipo_doc.SelectedIndex = 1
+                                    F.listclie.check_pendiente_escaneo.Checked = False
+                                    F.listclie.f_ex_doc.Text = expedicion
+                                    F.listclie.f_cad_doc.Text = "01-01-2031"
+                                    F.listclie.RUT_DO_AD.Text = archivo
+                                    F.listclie.Label51.Text = clave
+                                    F.listclie.Button14.Enabled = True
+                                    F.listclie.Button14.PerformClick()
+                                End Sub)
+                         End Sub
+            ' Without dates: refused, nothing stored.
+            anadir("")
+            Assert.Contains("Introduzca fechas", Avisos())
+            Assert.False(IO.File.Exists(s3.Archivo("mp-dni", clave)))
+            anadir("01-01-2021")
+            Assert.Equal("imagen del documento " & dni, IO.File.ReadAllText(s3.Archivo("mp-dni", clave)))
+            Assert.Equal(clave, Valor("SELECT LINK FROM DOCUMENTOS_ESCANEADOS WHERE ID_CLIENTE=@p0", dni))
+            ' Opened from the list: fetched into the temporary folder.
+            Dim fila = Ui(Function() F.listclie.DataGridView1.Rows.Cast(Of DataGridViewRow).First(Function(r) Convert.ToString(r.Cells(7).Value) = clave).Index)
+            Dim temporal = "c:\infoLANMETO\img_temp\"
+            For Each viejo In IO.Directory.GetFiles(temporal, "*" & clave)
+                IO.File.Delete(viejo)
             Next
-            Assert.Equal(contenidos(1), IO.File.ReadAllText(s3.Archivo("mp-altas", "cliente1.pdf")))
-            ' Fetched back under the name asked for.
-            Dim destino = IO.Path.Combine("c:\infoLANMETO\img_temp\", "bajado0.pdf")
-            If IO.File.Exists(destino) Then IO.File.Delete(destino)
             Ui(Sub()
-                   GetObject.bucketName = "mp-altas"
-                   GetObject.keyName = "cliente0.pdf"
-                   GetObject.N_NAME = "bajado0.pdf"
-                   GetObject.Main()
+                   Dim grid = F.listclie.DataGridView1
+                   For Each evento In {"OnCellClick", "OnCellContentDoubleClick"}
+                       GetType(DataGridView).GetMethod(evento, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(grid, {New DataGridViewCellEventArgs(0, fila)})
+                   Next
                End Sub)
-            Assert.Equal(contenidos(0), IO.File.ReadAllText(destino))
-            ' A key that is not there: nothing is written.
-            Ui(Sub()
-                   GetObject.keyName = "no-existe.pdf"
-                   GetObject.N_NAME = "bajado9.pdf"
-                   GetObject.Main()
-               End Sub)
-            Assert.False(IO.File.Exists(IO.Path.Combine("c:\infoLANMETO\img_temp\", "bajado9.pdf")))
-            ' Deleted.
-            Ui(Sub()
-                   UploadObject.keyName = "cliente1.pdf"
-                   UploadObject.Main2()
-               End Sub)
-            Assert.False(IO.File.Exists(s3.Archivo("mp-altas", "cliente1.pdf")))
+            Dim bajado = IO.Directory.GetFiles(temporal, "*" & clave)
+            Assert.Single(bajado)
+            Assert.Equal("imagen del documento " & dni, IO.File.ReadAllText(bajado(0)))
+            ' Deleted: from the list and from the store.
+            ContestarSi = True
+            Try
+                Ui(Sub() F.listclie.bt_eli_doc.PerformClick())
+                Esperar(500)
+            Finally
+                ContestarSi = False
+            End Try
+            Assert.Equal(0L, Valor("SELECT COUNT(*) FROM DOCUMENTOS_ESCANEADOS WHERE ID_CLIENTE=@p0", dni))
+            Assert.False(IO.File.Exists(s3.Archivo("mp-dni", clave)))
         Finally
+            Ui(Sub() LANMETO.My.Settings.np = np)
+            s3.Parar()
+        End Try
+    End Sub
+    <Fact>
+    Sub Los_datos_del_huesped_se_envian_firmados_al_registro()
+        Avisos()
+        Dim registro As New RegistroViajeros("http://127.0.0.1:9202/", "YOUR_SIGNATURE_SECRET")
+        registro.Iniciar()
+        Ui(Sub() LANMETO.My.Settings.url_registro_viajeros = "http://127.0.0.1:9202/")
+        Try
+            Ejecutar("DELETE FROM CLIENTES WHERE apellidos='PruebaRegistro'")
+            Dim ids As New List(Of String)
+            For Each n In {"Ana", "Luis"}
+                Dim id = Ui(Function() F.Form1.ultcli())
+                Ejecutar("INSERT INTO CLIENTES (id, nombre, apellidos, dni) VALUES (@p0, @p1, 'PruebaRegistro', @p2)", id, n, "RV" & n & Now.Ticks.ToString.Substring(12))
+                ids.Add(id)
+            Next
+            Ui(Sub() MenuDe("Clientes", "Clientes"))
+            For Each id In ids
+                AbrirCliente("PruebaRegistro", id)
+                Ui(Sub() F.listclie.Button40.PerformClick())
+                Assert.Equal("OK", Ui(Function() F.listclie.result_sara.Text))
+            Next
+        Finally
+            registro.Parar()
+        End Try
+    End Sub
+    <Fact>
+    Sub La_hoja_de_alta_del_cliente_se_sube_a_S3()
+        Avisos()
+        Dim carpeta = IO.Path.Combine(IO.Path.GetTempPath(), "s3-" & Guid.NewGuid().ToString("N"))
+        Dim s3 As New ServidorS3("http://127.0.0.1:9200/", carpeta)
+        s3.Iniciar()
+        Dim np = Ui(Function() LANMETO.My.Settings.np)
+        Ui(Sub()
+               LANMETO.My.Settings.url_s3 = "http://127.0.0.1:9200/"
+               LANMETO.My.Settings.np = "1"
+           End Sub)
+        Amazon.AWSConfigs.AWSProfilesLocation = IO.Path.Combine(carpeta, "credenciales")
+        Environment.SetEnvironmentVariable("AWS_ACCESS_KEY_ID", "local")
+        Environment.SetEnvironmentVariable("AWS_SECRET_ACCESS_KEY", "local")
+        Environment.SetEnvironmentVariable("AWS_EC2_METADATA_DISABLED", "true")
+        Try
+            Ejecutar("DELETE FROM CLIENTES WHERE apellidos='PruebaHoja'")
+            Dim dni = "HA" & Now.Ticks.ToString.Substring(10)
+            Ui(Sub() MenuDe("Clientes", "Clientes"))
+            AbrirModal(Sub() Clic(F.CLIENTES.Button1), Function() F.altacliente)
+            Try
+                Ui(Sub()
+                       F.altacliente.nombrealta.Text = "Ana"
+                       F.altacliente.apellidosalta.Text = "PruebaHoja"
+                       F.altacliente.DNI.Text = dni
+                       F.altacliente.impr_hoja.Checked = True
+                       F.altacliente.guar.PerformClick()
+                   End Sub)
+            Catch ex As Exception When TypeOf ex.InnerException Is ComponentModel.Win32Exception
+                ' The sheet is saved under its Windows name, which Mono can't hand to a viewer: the
+                ' rest of the click (hide, empty the entry) is done here.
+                Ui(Sub()
+                       F.altacliente.DNI.Text = ""
+                       F.altacliente.Hide()
+                   End Sub)
+            End Try
+            Esperar(300)
+            Ui(Sub() F.altacliente.impr_hoja.Checked = False)
+            Assert.Equal(1L, Valor("SELECT COUNT(*) FROM CLIENTES WHERE dni=@p0", dni))
+            Dim clave = Ui(Function() F.altacliente.nom_hoja_alta_s3) & ".pdf"
+            Assert.Contains(dni, clave)
+            Assert.StartsWith("%PDF", IO.File.ReadAllText(s3.Archivo("mp-altas", clave)))
+        Finally
+            Ui(Sub() LANMETO.My.Settings.np = np)
             s3.Parar()
         End Try
     End Sub

@@ -1,0 +1,311 @@
+Imports System.IO
+
+''' <summary>
+''' Part tickets-cash: ticket lists and their filter, a ticket's change (Modtick), cash counts,
+''' invoices made from a customer and lines, vouchers by amount and by ticket.
+''' </summary>
+<Collection("programa")>
+Public Class TicketsArqueos
+    Private Const PDFS As String = "/var/spool/cups-pdf/out"
+
+    Private Shared Function Menu(texto As String) As ToolStripMenuItem
+        Return CType(F.Form1.MenuStrip1.Items("menu_tickets_cash"), ToolStripMenuItem).DropDownItems.OfType(Of ToolStripMenuItem).First(Function(m) m.Text = texto)
+    End Function
+
+    Private Shared Sub AbrirModal(abrir As Action, ventana As Func(Of Form))
+        Dim fallo As Exception = Nothing
+        Ui(Sub() F.Form1.BeginInvoke(New Action(Sub()
+                                                    Try
+                                                        abrir()
+                                                    Catch ex As Exception
+                                                        fallo = ex
+                                                    End Try
+                                                End Sub)))
+        Dim fin = Now.AddSeconds(10)
+        While Not Ui(Function() ventana().Visible)
+            If fallo IsNot Nothing Then Throw New Exception("opening the window failed", fallo)
+            If Now > fin Then Throw New TimeoutException("the window did not open")
+            Threading.Thread.Sleep(50)
+        End While
+    End Sub
+
+    Private Shared Function Filas(grid As DataGridView, columna As String) As List(Of String)
+        Return grid.Rows.Cast(Of DataGridViewRow).Where(Function(r) Not r.IsNewRow).Select(Function(r) Convert.ToString(r.Cells(columna).Value)).ToList()
+    End Function
+
+    Private Shared Sub Evento(grid As DataGridView, metodo As String, columna As Integer, fila As Integer)
+        GetType(DataGridView).GetMethod(metodo, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(grid, {New DataGridViewCellEventArgs(columna, fila)})
+    End Sub
+
+    ''' <summary>Store 1 and three tickets (one cancelled, one of a customer) with a line each, on days nobody else uses.</summary>
+    Private Shared Sub Tickets()
+        Ejecutar("INSERT INTO LOCALES (id, descripcion) VALUES (1, 'Local uno') ON DUPLICATE KEY UPDATE id = id")
+        Ejecutar("DELETE FROM L_TICKETS WHERE n_ticket IN ('97001', '97002', '97003')")
+        Ejecutar("DELETE FROM TICKETS WHERE n_ticket IN ('97001', '97002', '97003')")
+        Ejecutar("INSERT INTO TICKETS (n_ticket, local, TPV, sesion, vendedor, cliente, nombre_cliente, f_pago, fecha, hora, importe_entregado_fp1, importe_total, Importe_base_Total, tipo, anulado) VALUES " &
+                 "('97001', '1', '1', '9701', '0', '0', '', 'Contado', '2031-03-02', '10:00:00', '12,10', '12,10', '10,00', 'Venta', '0'), " &
+                 "('97002', '1', '1', '9701', '0', '0', '', 'Tarjeta', '2031-03-03', '11:00:00', '5,00', '5,00', '4,13', 'Venta', '1'), " &
+                 "('97003', '1', '1', '9701', '0', '970011', 'Rosa Prueba', 'Contado', '2031-03-04', '12:00:00', '12,10', '12,10', '10,00', 'Venta', '0')")
+        Ejecutar("INSERT INTO L_TICKETS (n_ticket, local, TPV, cod_art, Desc_art, num_art, fecha, hora, precio_SIVA, Precio_CIVA, total_importe, tipo_iva) VALUES " &
+                 "('97001', '1', '1', 'TC1', 'Cafe prueba', '2', '2031-03-02', '10:00:00', '5,00', '6,05', '12,10', '1'), " &
+                 "('97002', '1', '1', 'TC1', 'Cafe prueba', '1', '2031-03-03', '11:00:00', '4,13', '5,00', '5,00', '1'), " &
+                 "('97003', '1', '1', 'TC1', 'Cafe prueba', '2', '2031-03-04', '12:00:00', '5,00', '6,05', '12,10', '1')")
+    End Sub
+
+    <Fact>
+    Sub Tickets_se_listan_por_filtro()
+        Tickets()
+        Ui(Sub() Menu("Tickets de venta").PerformClick())
+        AbrirModal(Sub() F.TICKETS_ventas_de_CLIENTES.Button5.PerformClick(), Function() F.Filtro_busqueda_ALBARANES_TICKETS_de_CLIENTES)
+        Ui(Sub()
+               With F.Filtro_busqueda_ALBARANES_TICKETS_de_CLIENTES
+                   .fechalistados1.Text = "2031-03-01" : .fechalistados2.Text = "2031-03-31" : .CheckBox1.Checked = False
+                   .Button1.PerformClick()
+               End With
+           End Sub)
+        Esperar(300)
+        Assert.Equal({"97001", "97003"}, Ui(Function() Filas(F.TICKETS_ventas_de_CLIENTES.DataGrid4, "n_ticket")))
+        AbrirModal(Sub() F.TICKETS_ventas_de_CLIENTES.Button5.PerformClick(), Function() F.Filtro_busqueda_ALBARANES_TICKETS_de_CLIENTES)
+        Ui(Sub()
+               With F.Filtro_busqueda_ALBARANES_TICKETS_de_CLIENTES
+                   .CheckBox1.Checked = True
+                   .Button1.PerformClick()
+               End With
+           End Sub)
+        Esperar(300)
+        Assert.Equal({"97001", "97002", "97003"}, Ui(Function() Filas(F.TICKETS_ventas_de_CLIENTES.DataGrid4, "n_ticket")))
+    End Sub
+
+    ''' <summary>Lists the tickets of the test days in TICKETS_ventas_de_CLIENTES, cancelled ones too.</summary>
+    Private Shared Sub Listar()
+        Ui(Sub() Menu("Tickets de venta").PerformClick())
+        AbrirModal(Sub() F.TICKETS_ventas_de_CLIENTES.Button5.PerformClick(), Function() F.Filtro_busqueda_ALBARANES_TICKETS_de_CLIENTES)
+        Ui(Sub()
+               With F.Filtro_busqueda_ALBARANES_TICKETS_de_CLIENTES
+                   .fechalistados1.Text = "2031-03-01" : .fechalistados2.Text = "2031-03-31" : .CheckBox1.Checked = True
+                   .Button1.PerformClick()
+               End With
+           End Sub)
+        Esperar(300)
+    End Sub
+
+    <Fact>
+    Sub Modtick_cambia_una_linea_y_el_total()
+        Tickets()
+        Listar()
+        AbrirModal(Sub() Evento(F.TICKETS_ventas_de_CLIENTES.DataGrid4, "OnCellDoubleClick", 1, 0), Function() F.Modtick)
+        Assert.Equal({"TC1"}, Ui(Function() Filas(F.Modtick.DataGridView1, "cod_art")))
+        AbrirModal(Sub() Evento(F.Modtick.DataGridView1, "OnCellClick", 1, 0), Function() F.Mod_lin_2)
+        Ui(Sub()
+               With F.Mod_lin_2
+                   Assert.Equal("21", .iva.Text)
+                   .cant.Text = "3" : .importe.Text = "18,15"
+                   .Button3.PerformClick()
+                   Assert.Equal("15,00", .importe_siva.Text)
+                   .Button1.PerformClick()
+               End With
+           End Sub)
+        Esperar(300)
+        Assert.Equal("3|18,15|15,00", Valor("SELECT CONCAT(num_art, '|', total_importe, '|', precio_SIVA) FROM L_TICKETS WHERE n_ticket = '97001'"))
+        Ui(Sub()
+               With F.Modtick
+                   .Button3.PerformClick()
+                   Assert.Equal("18,15", .imp_tot.Text)
+                   .fpago.SelectedItem = "Tarjeta Fidelizacion"
+                   .Button2.PerformClick()
+                   .Button1.PerformClick()
+               End With
+           End Sub)
+        Esperar(300)
+        Assert.Equal("18,15|Tarjeta Fidelizacion", Valor("SELECT CONCAT(importe_total, '|', f_pago) FROM TICKETS WHERE n_ticket = '97001'"))
+    End Sub
+
+    ''' <summary>Runs a print step and returns the text of a new PDF holding that text (other runs print too), or "".</summary>
+    Private Shared Function ImprimirPdf(paso As Action, esperado As String) As String
+        Directory.CreateDirectory(PDFS)
+        Dim antes = Directory.GetFiles(PDFS).ToList()
+        Ui(Sub()
+               LANMETO.My.Settings.impresora_facturas = "PDF"
+               paso()
+           End Sub)
+        Dim fin = Now.AddSeconds(40)
+        Do
+            Threading.Thread.Sleep(500)
+            For Each nuevo In Directory.GetFiles(PDFS, "*.pdf").Except(antes).ToList()
+                Threading.Thread.Sleep(1000)
+                Dim p = Process.Start(New ProcessStartInfo("pdftotext", "-layout """ & nuevo & """ -") With {.UseShellExecute = False, .RedirectStandardOutput = True})
+                Dim texto = p.StandardOutput.ReadToEnd()
+                p.WaitForExit()
+                If texto.Contains(esperado) Then Return texto
+                antes.Add(nuevo)
+            Next
+        Loop While Now < fin
+        Return ""
+    End Function
+
+    ''' <summary>Two cash counts of store 1 on days nobody else uses, one made by hand (no tickets).</summary>
+    Private Shared Function Arqueos() As List(Of String)
+        Ejecutar("INSERT INTO LOCALES (id, descripcion) VALUES (1, 'Local uno') ON DUPLICATE KEY UPDATE id = id")
+        Ejecutar("DELETE FROM ARQUEOS WHERE fecha_arqueo BETWEEN '2031-04-01' AND '2031-04-30'")
+        Ejecutar("INSERT INTO ARQUEOS (empleado, fecha_arqueo, id_arq_manual, local, Numero_de_TICKETS, sesion, total_Ventas, total_ventas_contado, total_ventas_tarjeta, TPV) VALUES " &
+                 "('0', '2031-04-02', '0', '1', '0', '9711', '77,70', '50,50', '27,20', '1'), ('0', '2031-04-03', '0', '1', '0', '9712', '10,00', '10,00', '0', '1')")
+        Return {Valor("SELECT MIN(id) FROM ARQUEOS WHERE sesion = '9711'"), Valor("SELECT MIN(id) FROM ARQUEOS WHERE sesion = '9712'")}.Select(Function(x) x.ToString).ToList()
+    End Function
+
+    <Fact>
+    Sub Arqueos_se_filtran_imprimen_y_reimprimen()
+        Dim ids = Arqueos()
+        Ui(Sub() Menu("Arqueos").PerformClick())
+        AbrirModal(Sub() F.ARQUEOS.Button5.PerformClick(), Function() F.Filtro_Busqueda_ARQUEOS)
+        Ui(Sub()
+               With F.Filtro_Busqueda_ARQUEOS
+                   .fechalistados1.Text = "2031-04-01" : .fechalistados2.Text = "2031-04-30"
+                   .Button1.PerformClick()
+               End With
+           End Sub)
+        Esperar(300)
+        Assert.Equal(ids, Ui(Function() Filas(F.ARQUEOS.DataGrid4, "id")))
+        Assert.Contains("9712", ImprimirPdf(Sub() F.ARQUEOS.Button7.PerformClick(), "9712"))
+        AbrirModal(Sub() F.ARQUEOS.Button8.PerformClick(), Function() F.seleccion_impresion_ARQUEOS)
+        Dim texto = ImprimirPdf(Sub()
+                                    F.seleccion_impresion_ARQUEOS.id_Arq.Text = ids(0)
+                                    F.seleccion_impresion_ARQUEOS.Button4.PerformClick()
+                                End Sub, "50,50")
+        Ui(Sub() F.seleccion_impresion_ARQUEOS.Close())
+        Assert.Contains("27,20", texto)
+    End Sub
+
+    Private Shared Sub Cliente()
+        Ejecutar("DELETE FROM CLIENTES WHERE id = 970011")
+        Ejecutar("INSERT INTO CLIENTES (id, nombre, apellidos, dni, direccion, telefono, saldo, saldo_regalo) VALUES (970011, 'Rosa', 'Prueba', '12345678Z', 'Calle Uno 1', '600000001', '0', '0')")
+    End Sub
+
+    <Fact>
+    Sub Factura_de_cliente_con_las_lineas_de_un_ticket()
+        Tickets()
+        Cliente()
+        Ejecutar("DELETE FROM FACTURAS WHERE n_cliente = '970011'")
+        Listar()
+        ContestarSi = True
+        Try
+            AbrirModal(Sub()
+                           With F.TICKETS_ventas_de_CLIENTES.DataGrid4
+                               .ClearSelection()
+                               .Item(1, 2).Selected = True
+                           End With
+                           F.TICKETS_ventas_de_CLIENTES.Button10.PerformClick()
+                       End Sub, Function() F.alta_FACTURAS_A_CLIENTES_TPV)
+        Finally
+            ContestarSi = False
+        End Try
+        Ui(Sub()
+               With F.alta_FACTURAS_A_CLIENTES_TPV
+                   Assert.Equal({"TC1"}, Filas(.DataGridView1, "cod_art"))
+                   Assert.Equal("Rosa", .N_CLI.Text)
+                   Assert.Equal("12,10", .total.Text)
+                   .Button9.PerformClick()
+                   .Button8.PerformClick()
+               End With
+           End Sub)
+        Esperar(300)
+        Assert.Equal("Rosa Prueba|12,10|Abierta", Valor("SELECT CONCAT(cliente, '|', importe, '|', estado) FROM FACTURAS WHERE n_cliente = '970011'"))
+    End Sub
+
+    Private Shared Sub EsperarA(condicion As Func(Of Boolean), Optional que As String = "la ventana no llegó a mostrarse")
+        For i = 1 To 100
+            If Ui(condicion) Then Exit Sub
+            Esperar(100)
+        Next
+        Assert.True(False, que)
+    End Sub
+
+    ''' <summary>Venta → TPV: the sales screen asks who sells (a seller's card) and opens.</summary>
+    Private Shared Sub AbrirTPV()
+        Ejecutar("REPLACE INTO CAMAREROS (id,nombre,apellidos,telefono,email,fechaalta,usuario,password,n_tarjeta,filename,activo,encargado,gestion,codigo,direccion,dtpva_m_mesas,dtpva_m_mod_lin,dtpva_m_recargar,dtpva_m_varios,poblacion) " &
+                 "VALUES (9321,'PruebaTA Tomas','Gil','600','t@b.c','2024-01-01','tomas','1','TA9321','','1','0','0','','','0','0','0','0','')")
+        If Ui(Function() F.TPV.Visible) Then Exit Sub
+        AbrirModal(Sub() CType(F.Form1.MenuStrip1.Items("menu_tpv"), ToolStripMenuItem).DropDownItems.Cast(Of ToolStripItem).First(Function(i) i.Text = "TPV").PerformClick(),
+                   Function() F.entrdat)
+        Ui(Sub()
+               F.entrdat.TextBox1.Text = "TA9321"
+               F.entrdat.Button1.PerformClick()
+           End Sub)
+        EsperarA(Function() F.TPV.Visible)
+    End Sub
+
+    <Fact>
+    Sub Vale_por_importe_desde_el_TPV()
+        AbrirTPV()
+        Dim n = CStr(Valor("SELECT IFNULL(MAX(CAST(n_vale AS UNSIGNED)), 0) + 1 FROM VALES"))
+        AbrirModal(Sub() F.TPV.Button30.PerformClick(), Function() F.VALES)
+        Ui(Sub() F.VALES.Button1.PerformClick())
+        Assert.Equal(n, Ui(Function() F.Vale_x_importe.n_vale.Text))
+        Dim texto = ImprimirPdf(Sub()
+                                    With F.Vale_x_importe
+                                        .importe_vale.Text = "15" : .fechalistados2.Text = "2031-05-01"
+                                        .Button3.PerformClick()
+                                    End With
+                                End Sub, "15,00")
+        Assert.Contains("15,00", texto)
+        Assert.False(Ui(Function() F.VALES.Visible Or F.Vale_x_importe.Visible))
+        Assert.Equal("15|2031-05-01|0", Valor("SELECT CONCAT_WS('|', importe_total, fecha, usado) FROM VALES WHERE n_vale = @p0", n))
+    End Sub
+
+    <Fact>
+    Sub Vale_por_ticket_con_las_lineas_elegidas()
+        Tickets()
+        AbrirTPV()
+        Dim n = CStr(Valor("SELECT IFNULL(MAX(CAST(n_vale AS UNSIGNED)), 0) + 1 FROM VALES"))
+        AbrirModal(Sub() F.TPV.Button30.PerformClick(), Function() F.VALES)
+        ' The option "days a ticket voucher is valid" (opciones.d_val): the options window builds
+        ' no controls yet, so its setting is set as its box sets it.
+        Dim antes = Ui(Function() LANMETO.My.Settings.d_val_t_def)
+        Ui(Sub()
+               LANMETO.My.Settings.d_val_t_def = "30"
+               F.VALES.Button5.PerformClick()
+               LANMETO.My.Settings.d_val_t_def = antes
+           End Sub)
+        Assert.Equal(Format(Today.AddDays(30), "yyyy-MM-dd"), Ui(Function() F.vale_X_ticket.fechalistados2.Text))
+        Ui(Sub()
+               With F.vale_X_ticket
+                   Assert.Equal(n, .n_vale.Text)
+                   ' The ticket's bar code: store, till, session, one figure, ticket number.
+                   .n_cb_ticket.Text = "101970100097001"
+                   Assert.Equal("12,10", .imp_tot.Text)
+                   Assert.Equal(1, .DataGrid4.RowCount)
+                   .DataGrid4.Rows(0).Cells("Seleccion").Value = True
+               End With
+           End Sub)
+        Dim texto = ImprimirPdf(Sub() F.vale_X_ticket.Button3.PerformClick(), "12,10")
+        Assert.Contains("12,10", texto)
+        Assert.Equal("12,1|0", Valor("SELECT CONCAT_WS('|', importe_total, usado) FROM VALES WHERE n_vale = @p0", n))
+    End Sub
+
+    <Fact>
+    Sub Ultimos_tickets_del_TPV_y_borrado_de_uno()
+        AbrirTPV()
+        Dim puesto = Ui(Function() {F.TPV.Nlocal.Text, F.TPV.Ntpv.Text, F.TPV.Nsesion.Text})
+        Ejecutar("DELETE FROM L_TICKETS WHERE n_ticket = '97011'")
+        Ejecutar("DELETE FROM TICKETS WHERE n_ticket = '97011'")
+        Ejecutar("INSERT INTO TICKETS (n_ticket, local, TPV, sesion, f_pago, fecha, hora, importe_total, tipo, anulado) VALUES ('97011', @p0, @p1, @p2, 'Contado', '2031-03-05', '10:00:00', '3,00', 'Venta', '0')", puesto(0), puesto(1), puesto(2))
+        Ejecutar("INSERT INTO L_TICKETS (n_ticket, local, TPV, cod_art, Desc_art, num_art, total_importe) VALUES ('97011', @p0, @p1, 'TC1', 'Cafe prueba', '1', '3,00')", puesto(0), puesto(1))
+        AbrirModal(Sub() F.TPV.Button16.PerformClick(), Function() F.ultitick)
+        Assert.Contains("97011", Ui(Function() Filas(F.ultitick.DataGrid4, "Ticket")))
+        ContestarSi = True
+        Try
+            Ui(Sub()
+                   Evento(F.ultitick.DataGrid4, "OnCellClick", 0, Filas(F.ultitick.DataGrid4, "Ticket").IndexOf("97011"))
+                   Assert.Equal("97011", F.ultitick.id_t.Text)
+                   Assert.True(F.ultitick.Button4.Enabled)
+                   F.Form1.BeginInvoke(New Action(Sub() F.ultitick.Button4.PerformClick()))
+               End Sub)
+            EsperarA(Function() CLng(Valor("SELECT COUNT(*) FROM TICKETS WHERE n_ticket = '97011'")) = 0, "no se borró")
+            Esperar(300)
+        Finally
+            ContestarSi = False
+        End Try
+        Assert.Equal(0L, Valor("SELECT COUNT(*) FROM L_TICKETS WHERE n_ticket = '97011'"))
+        Assert.DoesNotContain("97011", Ui(Function() Filas(F.ultitick.DataGrid4, "Ticket")))
+        Ui(Sub() F.ultitick.Button2.PerformClick())
+    End Sub
+End Class
