@@ -98,6 +98,9 @@ Public Class Venta
         Assert.Equal("4,84", Valor("SELECT importe_total FROM TICKETS WHERE n_ticket = @p0", nticket).ToString)
         Assert.Equal("Contado", Valor("SELECT f_pago FROM TICKETS WHERE n_ticket = @p0", nticket).ToString)
         Assert.Equal(2L, Valor("SELECT COUNT(*) FROM L_TICKETS WHERE n_ticket = @p0 AND Desc_art = 'ArtVT Cafe'", nticket))
+        ' Both lines keep their base at the article's 21 % (the first one too, made with the line table).
+        Assert.Equal("2,00|2,00", Valor("SELECT GROUP_CONCAT(precio_SIVA SEPARATOR '|') FROM L_TICKETS WHERE n_ticket = @p0", nticket).ToString)
+        Assert.Equal(4.0, CDbl(Valor("SELECT Importe_base_Total FROM TICKETS WHERE n_ticket = @p0", nticket)), 2)
         Dim texto = PdfNuevo(antes, "ArtVT Cafe")
         Assert.Contains("ArtVT Cafe", texto)
         Assert.Contains("4,84", texto)
