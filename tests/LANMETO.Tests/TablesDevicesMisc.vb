@@ -340,6 +340,7 @@ Public Class TablesDevicesMisc
 
         ' The sales screen: the customer is identified by the finger on the reader.
         ' It asks for the seller first: left unanswered.
+        Ui(Sub() If Application.OpenForms.OfType(Of LANMETO.TPV).Any() Then F.TPV.Close())
         AbrirModal(Sub() MenuDe("Venta", "TPV"), Function() F.entrdat)
         Ui(Sub() F.entrdat.Button2.PerformClick())
         Esperar(300)

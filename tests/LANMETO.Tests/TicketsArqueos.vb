@@ -223,7 +223,7 @@ Public Class TicketsArqueos
     Private Shared Sub AbrirTPV()
         Ejecutar("REPLACE INTO CAMAREROS (id,nombre,apellidos,telefono,email,fechaalta,usuario,password,n_tarjeta,filename,activo,encargado,gestion,codigo,direccion,dtpva_m_mesas,dtpva_m_mod_lin,dtpva_m_recargar,dtpva_m_varios,poblacion) " &
                  "VALUES (9321,'PruebaTA Tomas','Gil','600','t@b.c','2024-01-01','tomas','1','TA9321','','1','0','0','','','0','0','0','0','')")
-        If Ui(Function() F.TPV.Visible) Then Exit Sub
+        Ui(Sub() If Application.OpenForms.OfType(Of LANMETO.TPV).Any() Then F.TPV.Close())
         AbrirModal(Sub() CType(F.Form1.MenuStrip1.Items("menu_tpv"), ToolStripMenuItem).DropDownItems.Cast(Of ToolStripItem).First(Function(i) i.Text = "TPV").PerformClick(),
                    Function() F.entrdat)
         Ui(Sub()

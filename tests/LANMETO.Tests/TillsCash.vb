@@ -219,6 +219,7 @@ Public Class TillsCash
             ' builds no controls yet, so its setting is set as its box sets it.
             Ui(Sub() LANMETO.My.Settings.guardar_Aperturas_cajon = "1")
             ' Venta → TPV: the sales screen asks first who sells; an unknown card is asked again.
+            Ui(Sub() If Application.OpenForms.OfType(Of LANMETO.TPV).Any() Then F.TPV.Close())
             Dialogo(Sub() MenuDe("menu_tpv", "TPV"), Function() F.entrdat.Visible,
                     Sub()
                         Identificarse("TC0000")

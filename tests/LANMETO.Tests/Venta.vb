@@ -53,9 +53,9 @@ Public Class Venta
         Ejecutar("INSERT INTO FAMILIAS (id, descripcion, pagina, posicion, iva, usa_sub_fam) VALUES (9701, 'FamVT', '1', '7', '1', '0')")
         Ejecutar("DELETE FROM ARTICULOS WHERE descripcion LIKE 'ArtVT%'")
         Ejecutar("INSERT INTO ARTICULOS (codigo, descripcion, iva, familia, pagina, posicion, pc1, ps1, pc2, ps2, pc3, ps3) VALUES ('VT1', 'ArtVT Cafe', '1', '9701', '1', '2', '2,42', '2,00', '2,42', '2,00', '2,42', '2,00')")
-        If Not Ui(Function() F.TPV.Visible) Then
-            Identificar(Sub() CType(F.Form1.MenuStrip1.Items("menu_tpv"), ToolStripMenuItem).DropDownItems(0).PerformClick())
-        End If
+        ' Another test may have left the sales screen open with its own seller: it is opened anew.
+        Ui(Sub() If Application.OpenForms.OfType(Of LANMETO.TPV).Any() Then F.TPV.Close())
+        Identificar(Sub() CType(F.Form1.MenuStrip1.Items("menu_tpv"), ToolStripMenuItem).DropDownItems(0).PerformClick())
         Assert.Equal("VendedorVT", Ui(Function() F.TPV.Nvend.Text))
         ' Lines left by an earlier run under the same ticket number.
         Ejecutar("DROP TABLE IF EXISTS `" & Ui(Function() "temp_linea_" & F.TPV.Ntpv.Text & "_" & F.TPV.Nsesion.Text & "_" & F.TPV.Nticket.Text) & "`")
