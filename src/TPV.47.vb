@@ -513,6 +513,9 @@ Partial Public Class TPV
         End Try
 
         Ypos += 15
+        If dto.Text = "--" Then
+            dto.Text = "0"
+        End If
         ' ndto is raised to dto when dto is larger, but only while ndto is already non-zero. The
         ' value is written back to the form control, so it stays after printing.
         If CDbl(dto.Text) > CDbl(ndto.Text) And ndto.Text <> "0" Then
