@@ -52,6 +52,11 @@ Partial Public Class Form1
         Return CallByName(My.Forms, nombre, CallType.Get)
     End Function
 
+    ''' <summary>A control of a window by its name (the windows' controls are Friend: late binding can't reach them).</summary>
+    Private Function doc_c(ByVal ventana As Object, ByVal nombre As String) As Object
+        Return CType(ventana, Form).Controls.Find(nombre, True)(0)
+    End Function
+
     ''' <summary>
     ''' The window that asked: among the visible open windows with these names, the only one, or
     ''' the one whose control shows the text (or the same number); else the default instance of
@@ -105,40 +110,40 @@ Partial Public Class Form1
     Private Sub doc_busqu_div(ByVal ventana As Object, ByVal codigo As String)
         Dim t = tabla_sql("SELECT descripcion, simbolo FROM DIVISAS WHERE id=@p0", codigo)
         If t.Rows.Count = 0 Then
-            doc_mostrar(ventana.div, "Seleccione Divisa")
+            doc_mostrar(doc_c(ventana, "div"), "Seleccione Divisa")
             Exit Sub
         End If
-        doc_mostrar(ventana.div, Convert.ToString(t.Rows(0)(0)))
+        doc_mostrar(doc_c(ventana, "div"), Convert.ToString(t.Rows(0)(0)))
         Dim simbolo = CType(ventana, Form).Controls.Find("simbolo_divisa", True)
         If simbolo.Length > 0 Then simbolo(0).Text = Convert.ToString(t.Rows(0)(1))
     End Sub
 
     Private Sub doc_busqu_div_nombre(ByVal ventana As Object, ByVal nombre As String)
         Dim codigo = doc_valor("SELECT id FROM DIVISAS WHERE descripcion=@p0 ORDER BY id", nombre)
-        If codigo IsNot Nothing Then ventana.COD_DIV.Text = doc_ceros(codigo, 4)
+        If codigo IsNot Nothing Then doc_c(ventana, "COD_DIV").Text = doc_ceros(codigo, 4)
     End Sub
 
     Private Sub doc_busqu_f_p(ByVal ventana As Object, ByVal codigo As String)
-        doc_mostrar(ventana.F_PAGO, If(doc_valor("SELECT descripcion FROM FORMAS_DE_PAGO WHERE id=@p0", codigo), "Seleccione Forma de Pago"))
+        doc_mostrar(doc_c(ventana, "F_PAGO"), If(doc_valor("SELECT descripcion FROM FORMAS_DE_PAGO WHERE id=@p0", codigo), "Seleccione Forma de Pago"))
     End Sub
 
     Private Sub doc_busqu_f_p_nombre(ByVal ventana As Object, ByVal nombre As String)
         Dim codigo = doc_valor("SELECT id FROM FORMAS_DE_PAGO WHERE descripcion=@p0 ORDER BY id", nombre)
-        If codigo IsNot Nothing Then ventana.COD_F_PAGO.Text = doc_ceros(codigo, 4)
+        If codigo IsNot Nothing Then doc_c(ventana, "COD_F_PAGO").Text = doc_ceros(codigo, 4)
     End Sub
 
     Private Sub doc_busqu_local(ByVal ventana As Object, ByVal codigo As String)
-        doc_mostrar(ventana.loc, If(doc_valor("SELECT descripcion FROM LOCALES WHERE id=@p0", codigo), "Seleccione Local"))
+        doc_mostrar(doc_c(ventana, "loc"), If(doc_valor("SELECT descripcion FROM LOCALES WHERE id=@p0", codigo), "Seleccione Local"))
     End Sub
 
     Private Sub doc_busqu_local_nombre(ByVal ventana As Object, ByVal nombre As String)
         Dim codigo = doc_valor("SELECT id FROM LOCALES WHERE descripcion=@p0 ORDER BY id", nombre)
-        If codigo IsNot Nothing Then ventana.cod_loc.Text = doc_ceros(codigo, 4)
+        If codigo IsNot Nothing Then doc_c(ventana, "cod_loc").Text = doc_ceros(codigo, 4)
     End Sub
 
     ''' <summary>Shows the name of the customer of that code in the window's customer list.</summary>
     Private Sub doc_busqu_cliente(ByVal ventana As Object, ByVal codigo As String)
-        doc_mostrar(ventana.prove, If(doc_valor("SELECT TRIM(CONCAT(IFNULL(nombre,''), ' ', IFNULL(apellidos,''))) FROM CLIENTES WHERE id=@p0", Val(codigo)), "Seleccione Cliente"))
+        doc_mostrar(doc_c(ventana, "prove"), If(doc_valor("SELECT TRIM(CONCAT(IFNULL(nombre,''), ' ', IFNULL(apellidos,''))) FROM CLIENTES WHERE id=@p0", Val(codigo)), "Seleccione Cliente"))
     End Sub
 
     ''' <summary>An amount as the windows write it (comma or point as decimal mark).</summary>
@@ -154,7 +159,7 @@ Partial Public Class Form1
 
     Private Function doc_tasa(ByVal posicion As Object) As Double
         If doc_tasas Is Nothing Then
-            doc_tasas = CType(doc_form("linea_de_pedido_de_CLIENTES"), Object).iva.Items.Cast(Of Object)().Select(Function(o) Convert.ToString(o)).ToArray()
+            doc_tasas = CType(doc_c(doc_form("linea_de_pedido_de_CLIENTES"), "iva"), ComboBox).Items.Cast(Of Object)().Select(Function(o) Convert.ToString(o)).ToArray()
         End If
         Dim i = CInt(Val(Convert.ToString(posicion)))
         If i < 0 OrElse i >= doc_tasas.Length Then Return 0
@@ -167,15 +172,15 @@ Partial Public Class Form1
     ''' </summary>
     Private Sub doc_lineas(ByVal ventana As Object, ByVal sql As String, ByVal ParamArray valores() As Object)
         Dim t = tabla_sql(sql, valores)
-        ventana.DataGrid4.DataSource = t
+        doc_c(ventana, "DataGrid4").DataSource = t
         Dim sin_iva, con_iva As Double
         For Each fila As DataRow In t.Rows
             Dim importe = doc_importe(fila("total_linea"))
             sin_iva += importe
             con_iva += importe * (1 + doc_tasa(fila("tipo_iva")) / 100)
         Next
-        ventana.total_sin.Text = poner_ceros_importes(Math.Round(sin_iva, 2))
-        ventana.total_con.Text = poner_ceros_importes(Math.Round(con_iva, 2))
+        doc_c(ventana, "total_sin").Text = poner_ceros_importes(Math.Round(sin_iva, 2))
+        doc_c(ventana, "total_con").Text = poner_ceros_importes(Math.Round(con_iva, 2))
     End Sub
 
     Private Const doc_sql_lineas_pedido_cli As String = "SELECT id, descripcion_articulo, referencia, cantidad, precio_compra_unidad, descuento_linea, total_linea, tipo_iva, articulo_enviado, comentarios_articulo FROM LINEAS_PEDIDOS_DE_CLIENTES WHERE codigo_pedido=@p0 AND serie_pedido=@p1 ORDER BY id"
@@ -189,11 +194,11 @@ Partial Public Class Form1
             Exit Sub
         End If
         Dim fila = t.Rows(0)
-        If columna = "codigo" Then ventana.articulo.Text = Convert.ToString(fila("descripcion")) Else ventana.referencia_articulo.Text = Convert.ToString(fila("codigo"))
-        ventana.precio_unidad.Text = poner_ceros_importes(doc_importe(fila(3)))
+        If columna = "codigo" Then doc_c(ventana, "articulo").Text = Convert.ToString(fila("descripcion")) Else doc_c(ventana, "referencia_articulo").Text = Convert.ToString(fila("codigo"))
+        doc_c(ventana, "precio_unidad").Text = poner_ceros_importes(doc_importe(fila(3)))
         Dim iva = CInt(Val(Convert.ToString(fila("iva"))))
-        If iva >= 0 AndAlso iva < ventana.iva.Items.Count Then ventana.iva.SelectedIndex = iva
-        ventana.id.Text = Convert.ToString(fila("ID"))
+        If iva >= 0 AndAlso iva < doc_c(ventana, "iva").Items.Count Then doc_c(ventana, "iva").SelectedIndex = iva
+        doc_c(ventana, "id").Text = Convert.ToString(fila("ID"))
     End Sub
 
     ' ---- Customer orders ----
@@ -204,7 +209,7 @@ Partial Public Class Form1
 
     ''' <summary>Lists the customer orders: 0 series (a number: the window reads it with Str), 1 number, 5 sent, 6 delivery note, 7 invoice, as PEDIDOS_DE_CLIENTES reads them.</summary>
     Public Sub llenar_PEDIDOS_DE_CLIENTES()
-        doc_form("PEDIDOS_DE_CLIENTES").DataGrid4.DataSource = tabla_sql("SELECT CAST(serie_pedido AS UNSIGNED) AS serie_pedido, numero_pedido, cliente, fecha, importe, enviado, Albaran, Factura, codigo_cliente FROM PEDIDOS_DE_CLIENTES ORDER BY CAST(serie_pedido AS UNSIGNED), CAST(numero_pedido AS UNSIGNED)")
+        doc_c(doc_form("PEDIDOS_DE_CLIENTES"), "DataGrid4").DataSource = tabla_sql("SELECT CAST(serie_pedido AS UNSIGNED) AS serie_pedido, numero_pedido, cliente, fecha, importe, enviado, Albaran, Factura, codigo_cliente FROM PEDIDOS_DE_CLIENTES ORDER BY CAST(serie_pedido AS UNSIGNED), CAST(numero_pedido AS UNSIGNED)")
     End Sub
 
     ''' <summary>Lines of a new customer order (its number and series).</summary>
@@ -265,7 +270,7 @@ Partial Public Class Form1
 
     ''' <summary>Lists the customer delivery notes: 1 series, 2 number, 6 sent, 7 invoice, as ALBARANES_DE_CLIENTES reads them.</summary>
     Public Sub llenar_ALBARANES_DE_CLIENTES()
-        doc_form("ALBARANES_DE_CLIENTES").DataGrid4.DataSource = tabla_sql("SELECT pedido, CAST(serie_albaran AS UNSIGNED) AS serie_albaran, numero_albaran, cliente, Fecha, Importe, Enviado, Factura, codigo_cliente FROM ALBARANES_DE_CLIENTES ORDER BY CAST(serie_albaran AS UNSIGNED), CAST(numero_albaran AS UNSIGNED)")
+        doc_c(doc_form("ALBARANES_DE_CLIENTES"), "DataGrid4").DataSource = tabla_sql("SELECT pedido, CAST(serie_albaran AS UNSIGNED) AS serie_albaran, numero_albaran, cliente, Fecha, Importe, Enviado, Factura, codigo_cliente FROM ALBARANES_DE_CLIENTES ORDER BY CAST(serie_albaran AS UNSIGNED), CAST(numero_albaran AS UNSIGNED)")
     End Sub
 
     Public Sub llenar_lineas_albaran_de_CLIENTES(ByVal albaran As String, ByVal serie As Object)
@@ -330,12 +335,12 @@ Partial Public Class Form1
 
     ''' <summary>Fills the supplier list (0 code, 1 name) of the PROVEEDORES window.</summary>
     Public Sub llenar_Proveedores()
-        doc_form("PROVEEDORES").DataGrid4.DataSource = tabla_sql("SELECT id, nombre FROM PROVEEDORES ORDER BY id")
+        doc_c(doc_form("PROVEEDORES"), "DataGrid4").DataSource = tabla_sql("SELECT id, nombre FROM PROVEEDORES ORDER BY id")
     End Sub
 
     ''' <summary>The article list of the supplier order line window.</summary>
     Public Sub llenar_ARTICULOS_alta_linea_pedido_prove()
-        doc_llenar_lista(doc_form("Linea_de_Pedido_a_PROVEEDORES").articulo, "Seleccione Articulo", "SELECT descripcion FROM ARTICULOS ORDER BY ID")
+        doc_llenar_lista(doc_c(doc_form("Linea_de_Pedido_a_PROVEEDORES"), "articulo"), "Seleccione Articulo", "SELECT descripcion FROM ARTICULOS ORDER BY ID")
     End Sub
 
 End Class

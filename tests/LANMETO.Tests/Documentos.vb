@@ -1,0 +1,103 @@
+''' <summary>
+''' Part orders-documents-options: customer and supplier orders and delivery notes ("Pedidos y
+''' albaranes") and the options window.
+''' </summary>
+<Collection("programa")>
+Public Class Documentos
+
+    Private Sub Menu(texto As String)
+        Ui(Sub()
+               Dim m = CType(F.Form1.MenuStrip1.Items("PedidosYAlbaranesToolStripMenuItem"), ToolStripMenuItem)
+               m.DropDownItems.Cast(Of ToolStripItem).First(Function(i) i.Text = texto).PerformClick()
+           End Sub)
+    End Sub
+
+    Private Sub EsperarA(condicion As Func(Of Boolean), Optional que As String = "la ventana no llegó a mostrarse")
+        For i = 1 To 100
+            If Ui(condicion) Then Exit Sub
+            Esperar(100)
+        Next
+        Assert.True(False, que)
+    End Sub
+
+    ''' <summary>Opens a modal window with a posted click, drives it, and waits until ShowDialog returns.</summary>
+    Private Sub Dialogo(clic As Action, abierto As Func(Of Boolean), manejar As Action)
+        Dim cerrado = False
+        Ui(Sub() F.Form1.BeginInvoke(Sub()
+                                         clic()
+                                         cerrado = True
+                                     End Sub))
+        EsperarA(abierto)
+        manejar()
+        EsperarA(Function() cerrado, "el diálogo no terminó")
+        Esperar(300)
+    End Sub
+
+    Private Sub Datos()
+        Ejecutar("INSERT INTO CLIENTES (id, nombre, apellidos) VALUES (9301, 'DocCli', 'Prueba') ON DUPLICATE KEY UPDATE nombre = 'DocCli', apellidos = 'Prueba'")
+        Ejecutar("INSERT INTO PROVEEDORES (id, nombre) VALUES (9301, 'DocProve') ON DUPLICATE KEY UPDATE nombre = 'DocProve'")
+        Ejecutar("INSERT INTO FORMAS_DE_PAGO (id, descripcion) VALUES (9301, 'DocContado') ON DUPLICATE KEY UPDATE descripcion = 'DocContado'")
+        Ejecutar("INSERT INTO DIVISAS (id, descripcion, simbolo) VALUES (1, 'MD Dolar', 'US$') ON DUPLICATE KEY UPDATE id = id")
+        Ejecutar("DELETE FROM ARTICULOS WHERE codigo IN ('DOC1', 'DOC2')")
+        Ejecutar("INSERT INTO ARTICULOS (codigo, descripcion, ps1, ps_Compra, iva) VALUES ('DOC1', 'DocArt uno', '2,00', '1,00', 1), ('DOC2', 'DocArt dos', '3,00', '1,50', 1)")
+    End Sub
+
+    ''' <summary>In an open line window: an article by reference, a quantity, Guardar.</summary>
+    Private Sub Linea(ventana As Func(Of Form), referencia As String, cantidad As String)
+        Ui(Sub()
+               Dim v = ventana()
+               Dim c = Function(n As String) v.Controls.Find(n, True)(0)
+               c("referencia_articulo").Text = referencia
+               CType(c("Button2"), Button).PerformClick()
+               c("cantidad").Text = cantidad
+               CType(c("Button9"), Button).PerformClick()
+           End Sub)
+    End Sub
+
+    Private Function Filas(rejilla As Func(Of DataGridView)) As Integer
+        Return Ui(Function() rejilla().Rows.Cast(Of DataGridViewRow).Count(Function(x) Not x.IsNewRow))
+    End Function
+
+    <Fact>
+    Sub Pedido_de_cliente_alta_modificacion_y_lista()
+        Datos()
+        Ejecutar("DELETE FROM LINEAS_PEDIDOS_DE_CLIENTES WHERE descripcion_articulo LIKE 'DocArt%'")
+        Ejecutar("DELETE FROM PEDIDOS_DE_CLIENTES WHERE codigo_cliente = '9301'")
+        Menu("Pedidos de clientes")
+        Assert.True(Ui(Function() F.PEDIDOS_DE_CLIENTES.Visible))
+        Dim numero = ""
+        Dialogo(Sub() F.PEDIDOS_DE_CLIENTES.Button1.PerformClick(), Function() F.alta_pedido_De_clientes.Visible,
+                Sub()
+                    numero = Ui(Function() F.alta_pedido_De_clientes.cod_pedido.Text)
+                    Ui(Sub()
+                           F.alta_pedido_De_clientes.cod_prove.Text = "9301"
+                           F.alta_pedido_De_clientes.COD_F_PAGO.Text = "9301"
+                           F.alta_pedido_De_clientes.COD_DIV.Text = "0001"
+                       End Sub)
+                    For Each r In {"DOC1", "DOC2"}
+                        Dialogo(Sub() F.alta_pedido_De_clientes.Button7.PerformClick(), Function() F.linea_de_pedido_de_CLIENTES.Visible,
+                                Sub() Linea(Function() F.linea_de_pedido_de_CLIENTES, r, "2,00"))
+                    Next
+                    Assert.Equal(2, Filas(Function() F.alta_pedido_De_clientes.DataGrid4))
+                    Ui(Sub() F.alta_pedido_De_clientes.Button9.PerformClick())
+                End Sub)
+        Assert.Equal("DocCli Prueba", Valor("SELECT cliente FROM PEDIDOS_DE_CLIENTES WHERE numero_pedido = @p0", numero))
+        Assert.Equal(2L, Convert.ToInt64(Valor("SELECT COUNT(*) FROM LINEAS_PEDIDOS_DE_CLIENTES WHERE codigo_pedido = @p0", numero)))
+        ' The list shows it; a click on its row and Modificar open it with its lines.
+        Dim fila = Ui(Function() F.PEDIDOS_DE_CLIENTES.DataGrid4.Rows.Cast(Of DataGridViewRow).First(Function(x) Convert.ToString(x.Cells(1).Value) = numero).Index)
+        Dialogo(Sub()
+                    Dim g = F.PEDIDOS_DE_CLIENTES.DataGrid4
+                    g.CurrentCell = g.Rows(fila).Cells(1)
+                    g.GetType().GetMethod("OnCellClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(g, {New DataGridViewCellEventArgs(1, fila)})
+                    F.PEDIDOS_DE_CLIENTES.Button2.PerformClick()
+                End Sub, Function() F.modificar_pedido_De_clientes.Visible,
+                Sub()
+                    EsperarA(Function() F.modificar_pedido_De_clientes.cod_prove.Text = "9301", "el pedido no se cargó")
+                    Assert.Equal(2, Filas(Function() F.modificar_pedido_De_clientes.DataGrid4))
+                    Ui(Sub() F.modificar_pedido_De_clientes.observaciones.Text = "DocCambio")
+                    Ui(Sub() F.modificar_pedido_De_clientes.Button9.PerformClick())
+                End Sub)
+        Assert.Equal("DocCambio", Valor("SELECT observaciones FROM PEDIDOS_DE_CLIENTES WHERE numero_pedido = @p0", numero))
+    End Sub
+
+End Class
