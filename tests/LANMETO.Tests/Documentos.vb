@@ -100,4 +100,33 @@ Public Class Documentos
         Assert.Equal("DocCambio", Valor("SELECT observaciones FROM PEDIDOS_DE_CLIENTES WHERE numero_pedido = @p0", numero))
     End Sub
 
+    <Fact>
+    Sub Albaran_de_cliente_alta_y_lista()
+        Datos()
+        Ejecutar("DELETE FROM LINEAS_ALBARANES_DE_CLIENTES WHERE descripcion_articulo LIKE 'DocArt%'")
+        Ejecutar("DELETE FROM ALBARANES_DE_CLIENTES WHERE codigo_cliente = '9301'")
+        Menu("Albaranes de clientes")
+        Assert.True(Ui(Function() F.ALBARANES_DE_CLIENTES.Visible))
+        Dim numero = ""
+        Dialogo(Sub() F.ALBARANES_DE_CLIENTES.Button1.PerformClick(), Function() F.alta_albaran_de_clientes.Visible,
+                Sub()
+                    numero = Ui(Function() F.alta_albaran_de_clientes.cod_pedido.Text)
+                    Ui(Sub()
+                           F.alta_albaran_de_clientes.cod_prove.Text = "9301"
+                           F.alta_albaran_de_clientes.COD_F_PAGO.Text = "9301"
+                           F.alta_albaran_de_clientes.COD_DIV.Text = "0001"
+                       End Sub)
+                    For Each r In {"DOC1", "DOC2"}
+                        Dialogo(Sub() F.alta_albaran_de_clientes.Button7.PerformClick(), Function() F.linea_de_albaran_de_CLIENTES.Visible,
+                                Sub() Linea(Function() F.linea_de_albaran_de_CLIENTES, r, "3,00"))
+                    Next
+                    Assert.Equal(2, Filas(Function() F.alta_albaran_de_clientes.DataGrid4))
+                    Assert.Equal("15,00", Ui(Function() F.alta_albaran_de_clientes.total_sin.Text))
+                    Ui(Sub() F.alta_albaran_de_clientes.Button9.PerformClick())
+                End Sub)
+        Assert.Equal("DocCli Prueba", Valor("SELECT cliente FROM ALBARANES_DE_CLIENTES WHERE numero_albaran = @p0", numero))
+        Assert.Equal(2L, Convert.ToInt64(Valor("SELECT COUNT(*) FROM LINEAS_ALBARANES_DE_CLIENTES WHERE codigo_albaran = @p0", numero)))
+        Assert.True(Ui(Function() F.ALBARANES_DE_CLIENTES.DataGrid4.Rows.Cast(Of DataGridViewRow).Any(Function(x) Convert.ToString(x.Cells(2).Value) = numero AndAlso Convert.ToString(x.Cells(3).Value) = "DocCli Prueba")))
+    End Sub
+
 End Class
