@@ -129,4 +129,60 @@ Public Class Documentos
         Assert.True(Ui(Function() F.ALBARANES_DE_CLIENTES.DataGrid4.Rows.Cast(Of DataGridViewRow).Any(Function(x) Convert.ToString(x.Cells(2).Value) = numero AndAlso Convert.ToString(x.Cells(3).Value) = "DocCli Prueba")))
     End Sub
 
+    <Fact>
+    Sub Pedido_a_proveedor_alta_y_lista()
+        Datos()
+        Ejecutar("DELETE FROM LINEAS_PEDIDOS_A_PROVEEDORES WHERE descripcion_articulo LIKE 'DocArt%'")
+        Ejecutar("DELETE FROM PEDIDOS_A_PROVEEDORES WHERE codigo_proveedor = '9301'")
+        Menu("Pedidos a proveedores")
+        Assert.True(Ui(Function() F.PEDIDOS_A_PROVEEDORES.Visible))
+        Dim numero = ""
+        Dialogo(Sub() F.PEDIDOS_A_PROVEEDORES.Button1.PerformClick(), Function() F.alta_pedido_a_proveedores.Visible,
+                Sub()
+                    numero = Ui(Function() F.alta_pedido_a_proveedores.cod_pedido.Text)
+                    Ui(Sub()
+                           F.alta_pedido_a_proveedores.cod_prove.Text = "009301"
+                           F.alta_pedido_a_proveedores.COD_F_PAGO.Text = "9301"
+                           F.alta_pedido_a_proveedores.COD_DIV.Text = "0001"
+                       End Sub)
+                    For Each r In {"DOC1", "DOC2"}
+                        Dialogo(Sub() F.alta_pedido_a_proveedores.Button7.PerformClick(), Function() F.Linea_de_Pedido_a_PROVEEDORES.Visible,
+                                Sub() Linea(Function() F.Linea_de_Pedido_a_PROVEEDORES, r, "2,00"))
+                    Next
+                    Assert.Equal(2, Filas(Function() F.alta_pedido_a_proveedores.DataGrid4))
+                    Ui(Sub() F.alta_pedido_a_proveedores.Button9.PerformClick())
+                End Sub)
+        Assert.Equal("DocProve", Valor("SELECT proveedor FROM PEDIDOS_A_PROVEEDORES WHERE id = @p0", numero))
+        Assert.Equal(2L, Convert.ToInt64(Valor("SELECT COUNT(*) FROM LINEAS_PEDIDOS_A_PROVEEDORES WHERE codigo_pedido = @p0", numero)))
+        Assert.True(Ui(Function() F.PEDIDOS_A_PROVEEDORES.DataGrid4.Rows.Cast(Of DataGridViewRow).Any(Function(x) Convert.ToString(x.Cells(0).Value) = numero AndAlso Convert.ToString(x.Cells(1).Value) = "DocProve")))
+    End Sub
+
+    <Fact>
+    Sub Albaran_de_proveedor_alta_y_lista()
+        Datos()
+        Ejecutar("DELETE FROM LINEAS_ALBARANES_A_PROVEEDORES WHERE descripcion_articulo LIKE 'DocArt%'")
+        Ejecutar("DELETE FROM ALBARANES_A_PROVEEDORES WHERE codigo_proveedor = '9301'")
+        Menu("Albaranes de proveedores")
+        Assert.True(Ui(Function() F.ALBARANES_A_PROVEEDORES.Visible))
+        Dim numero = ""
+        Dialogo(Sub() F.ALBARANES_A_PROVEEDORES.Button1.PerformClick(), Function() F.alta_albaran_a_PROVEEDORES.Visible,
+                Sub()
+                    numero = Ui(Function() F.alta_albaran_a_PROVEEDORES.cod_albaran.Text)
+                    Ui(Sub()
+                           F.alta_albaran_a_PROVEEDORES.cod_prove.Text = "009301"
+                           F.alta_albaran_a_PROVEEDORES.COD_F_PAGO.Text = "9301"
+                           F.alta_albaran_a_PROVEEDORES.COD_DIV.Text = "0001"
+                       End Sub)
+                    For Each r In {"DOC1", "DOC2"}
+                        Dialogo(Sub() F.alta_albaran_a_PROVEEDORES.Button7.PerformClick(), Function() F.linea_de_Albaran_a_PROVEEDORES.Visible,
+                                Sub() Linea(Function() F.linea_de_Albaran_a_PROVEEDORES, r, "2,00"))
+                    Next
+                    Assert.Equal(2, Filas(Function() F.alta_albaran_a_PROVEEDORES.DataGrid4))
+                    Ui(Sub() F.alta_albaran_a_PROVEEDORES.Controls.Find("Button9", True)(0).Parent.Controls.OfType(Of Button).First(Function(b) b.Visible AndAlso b.Text = "Guardar").PerformClick())
+                End Sub)
+        Assert.Equal("DocProve", Valor("SELECT proveedor FROM ALBARANES_A_PROVEEDORES WHERE id = @p0", numero))
+        Assert.Equal(2L, Convert.ToInt64(Valor("SELECT COUNT(*) FROM LINEAS_ALBARANES_A_PROVEEDORES WHERE codigo_albaran = @p0", numero)))
+        Assert.True(Ui(Function() F.ALBARANES_A_PROVEEDORES.DataGrid4.Rows.Cast(Of DataGridViewRow).Any(Function(x) Convert.ToString(x.Cells(0).Value) = numero AndAlso Convert.ToString(x.Cells(1).Value) = "DocProve")))
+    End Sub
+
 End Class
