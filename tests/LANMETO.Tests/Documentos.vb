@@ -185,4 +185,22 @@ Public Class Documentos
         Assert.True(Ui(Function() F.ALBARANES_A_PROVEEDORES.DataGrid4.Rows.Cast(Of DataGridViewRow).Any(Function(x) Convert.ToString(x.Cells(0).Value) = numero AndAlso Convert.ToString(x.Cells(1).Value) = "DocProve")))
     End Sub
 
+    <Fact>
+    Sub Opciones_se_guardan()
+        Ui(Sub() CType(F.Form1.MenuStrip1.Items("OpcionesToolStripMenuItem"), ToolStripMenuItem).PerformClick())
+        Assert.True(Ui(Function() F.opciones.Visible))
+        Dim antes = Ui(Function() LANMETO.My.MySettings.Default.cajon_conectado)
+        Ui(Sub() F.opciones.Check2.Checked = (antes <> "1"))
+        Ui(Sub() LANMETO.My.MySettings.Default.Reload())
+        Assert.Equal(If(antes = "1", "0", "1"), Ui(Function() LANMETO.My.MySettings.Default.cajon_conectado))
+        Ui(Sub() F.opciones.CheckBox4.Checked = Not F.opciones.CheckBox4.Checked)
+        Dim forzar = Ui(Function() If(F.opciones.CheckBox4.Checked, "1", "0"))
+        Ui(Sub() LANMETO.My.MySettings.Default.Reload())
+        Assert.Equal(forzar, Ui(Function() LANMETO.My.MySettings.Default.forzar_forma_de_pago))
+        Ui(Sub()
+               F.opciones.Check2.Checked = (antes = "1")
+               F.opciones.Hide()
+           End Sub)
+    End Sub
+
 End Class
