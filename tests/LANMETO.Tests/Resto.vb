@@ -59,17 +59,38 @@ Public Class Resto
         Ui(Sub() F.listARQUEOS.Hide())
     End Sub
 
+    Private Sub EsperarA(condicion As Func(Of Boolean))
+        For i = 1 To 100
+            If Ui(condicion) Then Exit Sub
+            Esperar(100)
+        Next
+        Assert.True(False, "la ventana no llegó a mostrarse")
+    End Sub
+
+    ''' <summary>A posted step that opens the data-entry keypad, answered with Aceptar.</summary>
+    Private Sub ConTeclado(paso As Action)
+        Dim hecho = False
+        Ui(Sub() F.Form1.BeginInvoke(Sub()
+                                         paso()
+                                         hecho = True
+                                     End Sub))
+        EsperarA(Function() F.entrdat.Visible)
+        Ui(Sub() F.entrdat.Button1.PerformClick())
+        EsperarA(Function() hecho)
+    End Sub
+
     <Fact>
     Sub Conteo_de_monedas_y_billetes()
         Ejecutar("DELETE FROM ANOTACIONES_DE_CAJA WHERE descripcion = 'RestoConteo'")
-        Menu("Conteo de monedas y billetes (caja)")
+        ' The window's description box opens the keypad when its text changes, also when it is made.
+        ConTeclado(Sub() Menu("Conteo de monedas y billetes (caja)"))
         Assert.True(Ui(Function() F.Conteo_monedas_billetes.Visible))
         Ui(Sub()
                F.Conteo_monedas_billetes.m_1.Text = "7"
                F.Conteo_monedas_billetes.B_2.Text = "1"
                F.Conteo_monedas_billetes.Button3.PerformClick()
-               F.Conteo_monedas_billetes.desc.Text = "RestoConteo"
            End Sub)
+        ConTeclado(Sub() F.Conteo_monedas_billetes.desc.Text = "RestoConteo")
         Assert.Equal(10.07, CDbl(Ui(Function() F.Conteo_monedas_billetes.IMP_INGRE.Text)), 2)
         Ui(Sub() F.Conteo_monedas_billetes.Button2.PerformClick())
         Assert.Equal("10,07", Valor("SELECT importe FROM ANOTACIONES_DE_CAJA WHERE descripcion = 'RestoConteo'"))
