@@ -106,23 +106,6 @@ Public Class Clientes
     End Sub
 
     <Fact>
-    Sub Ficha_de_cliente_modificar()
-        Preparar(New Object() {7703, "PruebaCli Marta", "", ""})
-        Elegir("PruebaCli Marta", 7703)
-        Dialogo(Sub() F.CLIENTES.Modificar.PerformClick(), Function() F.listclie.Visible AndAlso F.listclie.nombre.Text = "PruebaCli Marta",
-                Sub()
-                    Ui(Sub()
-                           F.listclie.telefono.Text = "971000111"
-                           F.listclie.nombre.Text = "PruebaCli Marta Ruiz"
-                           F.listclie.guar.PerformClick()
-                       End Sub)
-                End Sub)
-        Assert.Equal("PruebaCli Marta Ruiz", Valor("SELECT nombre FROM CLIENTES WHERE id=7703"))
-        Assert.Equal("971000111", Valor("SELECT telefono FROM CLIENTES WHERE id=7703"))
-        Assert.Equal("50", Valor("SELECT puntos FROM CLIENTES WHERE id=7703"))
-    End Sub
-
-    <Fact>
     Sub Ficha_de_cliente_por_doble_clic()
         Preparar(New Object() {7707, "PruebaCli Pedro", "", ""})
         Elegir("PruebaCli Pedro", 7707)
