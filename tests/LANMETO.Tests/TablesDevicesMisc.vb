@@ -441,9 +441,11 @@ Public Class TablesDevicesMisc
             ' Opened from the list: fetched into the temporary folder.
             Dim fila = Ui(Function() F.listclie.DataGridView1.Rows.Cast(Of DataGridViewRow).First(Function(r) Convert.ToString(r.Cells(7).Value) = clave).Index)
             Dim temporal = "c:\infoLANMETO\img_temp\"
-            For Each viejo In IO.Directory.GetFiles(temporal, "*" & clave)
-                IO.File.Delete(viejo)
-            Next
+            If IO.Directory.Exists(temporal) Then
+                For Each viejo In IO.Directory.GetFiles(temporal, "*" & clave)
+                    IO.File.Delete(viejo)
+                Next
+            End If
             Ui(Sub()
                    Dim grid = F.listclie.DataGridView1
                    For Each evento In {"OnCellClick", "OnCellContentDoubleClick"}

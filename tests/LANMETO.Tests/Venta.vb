@@ -47,6 +47,10 @@ Public Class Venta
 
     ''' <summary>Seller, family and article of the tests; the sales screen opened and the seller identified.</summary>
     Private Shared Sub AbrirTPV()
+        ' The shop's VAT type 1 (21 %), as "Datos maestros" → IVA's adds it (altaiva also puts it in Form1's list).
+        Ejecutar("INSERT IGNORE INTO TIPOS_DE_IVA (ID, tipo) VALUES (1, '21')")
+        Dim iva1 = Convert.ToString(Valor("SELECT tipo FROM TIPOS_DE_IVA WHERE ID = 1"))
+        Ui(Sub() F.Form1.tipo_iva_indice(1) = iva1)
         Ejecutar("DELETE FROM CAMAREROS WHERE id = 9701")
         Ejecutar("INSERT INTO CAMAREROS (id, nombre, n_tarjeta, activo) VALUES (9701, 'VendedorVT', '970155', '1')")
         Ejecutar("DELETE FROM FAMILIAS WHERE id = 9701")
