@@ -45,14 +45,6 @@ Partial Public Class Form1
     End Property
 
 
-    Private Sub llenar_lista(ByVal combo As ComboBox, ByVal primero As String, ByVal sql As String, ByVal ParamArray valores() As Object)
-        combo.Items.Clear()
-        If primero <> "" Then combo.Items.Add(primero)
-        For Each fila As DataRow In tabla_sql(sql, valores).Rows
-            combo.Items.Add(Convert.ToString(fila(0)))
-        Next
-    End Sub
-
     ' ---- Customer codes and checks ----
 
     Public Function ultcli() As String

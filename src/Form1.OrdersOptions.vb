@@ -74,11 +74,7 @@ Partial Public Class Form1
 
     ''' <summary>Fills a pick list: the "choose …" entry first, then the first column of the rows.</summary>
     Private Sub doc_llenar_lista(ByVal combo As ComboBox, ByVal primero As String, ByVal sql As String)
-        combo.Items.Clear()
-        combo.Items.Add(primero)
-        For Each fila As DataRow In tabla_sql(sql).Rows
-            combo.Items.Add(Convert.ToString(fila(0)))
-        Next
+        llenar_lista(combo, primero, sql)
         combo.SelectedIndex = 0
     End Sub
 

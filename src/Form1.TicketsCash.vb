@@ -38,11 +38,7 @@ Partial Public Class Form1
     End Function
 
     Private Sub llenar_combo_tc(ByVal combo As ComboBox, ByVal primera As String, ByVal sql As String)
-        combo.Items.Clear()
-        combo.Items.Add(primera)
-        For Each r As DataRow In tabla_sql(sql).Rows
-            combo.Items.Add(r(0).ToString)
-        Next
+        llenar_lista(combo, primera, sql)
         combo.SelectedIndex = 0
     End Sub
 

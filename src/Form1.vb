@@ -119,6 +119,15 @@ Public Class Form1
         Return If(t.Rows.Count = 0, "", Convert.ToString(t.Rows(0)(0)))
     End Function
 
+    ''' <summary>Fills a list with a query's first column, after a first item when one is given.</summary>
+    Private Sub llenar_lista(ByVal combo As ComboBox, ByVal primero As String, ByVal sql As String, ByVal ParamArray valores() As Object)
+        combo.Items.Clear()
+        If primero <> "" Then combo.Items.Add(primero)
+        For Each fila As DataRow In tabla_sql(sql, valores).Rows
+            combo.Items.Add(Convert.ToString(fila(0)))
+        Next
+    End Sub
+
     ''' <summary>The next free id of a table (its largest id plus one).</summary>
     Private Function siguiente_codigo(ByVal tabla As String) As String
         Return Convert.ToString(tabla_sql("SELECT IFNULL(MAX(id), 0) + 1 FROM `" & tabla & "`").Rows(0)(0))
