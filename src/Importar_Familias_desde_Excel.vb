@@ -40,9 +40,9 @@ Public Class Importar_Familias_desde_Excel
 
         Try
 
-            Dim st As New System.Data.OleDb.OleDbConnection(cnstringEXCEL)
+            Dim st As New OleDbConnection(cnstringEXCEL)
 
-            Dim da As System.Data.OleDb.OleDbDataAdapter
+            Dim da As OleDbDataAdapter
             Dim ds As DataSet
 
             ' File.Exists also returns False for an empty path, which gives the same message as an
@@ -60,7 +60,7 @@ Public Class Importar_Familias_desde_Excel
             ' The trailing $ addresses a worksheet by name. Any "]" is removed so the name cannot
             ' close the bracket early. An empty name from a cancelled InputBox gives "[$]", which
             ' fails and lands in the catch.
-            da = New System.Data.OleDb.OleDbDataAdapter("select * from [" & Replace(vHoja, "]", "") & "$]", cnstringEXCEL)
+            da = New OleDbDataAdapter("select * from [" & Replace(vHoja, "]", "") & "$]", cnstringEXCEL)
             ds = New DataSet
             ' Fill opens and closes the connection it builds from the string.
             da.Fill(ds)

@@ -30,7 +30,7 @@ Public Class Importar_desde_Excel
 
         'Conexion al libro
         Try
-            Dim OleDbConn As New System.Data.OleDb.OleDbConnection(vConn)
+            Dim OleDbConn As New OleDbConnection(vConn)
             ' Building the connection object does not open the file, so the existence check still
             ' comes before any read. Fill opens and closes the connection itself.
             If Not IO.File.Exists(vLibro) Then
@@ -39,7 +39,7 @@ Public Class Importar_desde_Excel
             End If
             'Cargar los datos de la hoja en el datagrid
 
-            Dim dsImport As New System.Data.OleDb.OleDbDataAdapter(vCommand, vConn)
+            Dim dsImport As New OleDbDataAdapter(vCommand, vConn)
             Dim objDataSet As New DataSet()
 
 
@@ -54,14 +54,14 @@ Public Class Importar_desde_Excel
             'Para libros con Extensión (.xlsx)
             vConn = "Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & vLibro & ";Extended Properties=""Excel 8.0;HDR=YES"""
             Try
-                Dim OleDbConn2 As New System.Data.OleDb.OleDbConnection(vConn)
+                Dim OleDbConn2 As New OleDbConnection(vConn)
                 If Not IO.File.Exists(vLibro) Then
                     MsgBox("No se encontro un libro válido en la ubicación especificada.", vbExclamation)
                     Exit Sub
                 End If
                 'Cargar los datos de la hoja en el datagrid
 
-                Dim dsImport2 As New System.Data.OleDb.OleDbDataAdapter(vCommand, vConn)
+                Dim dsImport2 As New OleDbDataAdapter(vCommand, vConn)
                 Dim objDataSet2 As New DataSet()
 
                 dsImport2.Fill(objDataSet2)

@@ -30,7 +30,7 @@ Public Class Importar_ventas_excel
         ' Registros de la hoja 
         Dim recordSet As DataSet
         ' Adaptador que hara de puente entre la hoja y el dataset
-        Dim odbcA As System.Data.OleDb.OleDbDataAdapter
+        Dim odbcA As OleDbDataAdapter
         ' establece la conexion
 
         Try
@@ -41,7 +41,7 @@ Public Class Importar_ventas_excel
                 Exit Sub
             End If
             ' Construye el adaptador alojando la consulta y la conexion que utilizara
-            odbcA = New System.Data.OleDb.OleDbDataAdapter("select * from [" & hoja & "$]", cadena)
+            odbcA = New OleDbDataAdapter("select * from [" & hoja & "$]", cadena)
 
             recordSet = New DataSet
             odbcA.Fill(recordSet)
@@ -55,14 +55,14 @@ Public Class Importar_ventas_excel
             cadena = "Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & vLibro & ";Extended Properties=""Excel 8.0;HDR=YES"""
             ' Second attempt with the ACE provider, since Jet 4.0 runs only in 32-bit processes.
             Try
-                Dim conn As New OleDb.OleDbConnection(cadena)
+                Dim conn As New OleDbConnection(cadena)
 
                 If Not File.Exists(vLibro) Then
                     MsgBox("No se encontro un libro válido en la ubicación especificada.", 48)
                     Exit Sub
                 End If
                 ' Construye el adaptador alojando la consulta y la conexion que utilizara
-                odbcA = New OleDb.OleDbDataAdapter("select * from [" & hoja & "$]", cadena)
+                odbcA = New OleDbDataAdapter("select * from [" & hoja & "$]", cadena)
 
                 recordSet = New DataSet
                 odbcA.Fill(recordSet)
