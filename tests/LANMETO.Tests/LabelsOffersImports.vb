@@ -228,6 +228,7 @@ Public Class LabelsOffersImports
 
     '--------------------------------------------------------------- imports from Excel
 
+
     ''' <summary>A click as the button's own OnClick (Mono leaves a window disabled after a modal box).</summary>
     Private Shared Sub Pulsar(b As Button)
         GetType(Button).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(b, {EventArgs.Empty})
@@ -243,29 +244,92 @@ Public Class LabelsOffersImports
     End Function
 
     ''' <summary>
-    ''' Clicks "Cargar archivo Excel" (posted: it asks the sheet's name in a modal InputBox), answers
-    ''' the InputBox with its default and returns the messages shown.
+    ''' A workbook "Libro de Excel 97-2003" (.xls) with the sheet Hoja1: the header row, then the rows
+    ''' (Nothing leaves the cell empty, a Date is a date cell, a number a number cell).
     ''' </summary>
-    Private Function Cargar_hoja(boton As Func(Of Button)) As List(Of String)
-        Dim antes = Mensajes.Count
+    Private Shared Function Libro(cabecera As String(), ParamArray filas As Object()()) As String
+        Dim wb As New NPOI.HSSF.UserModel.HSSFWorkbook()
+        Dim hoja = wb.CreateSheet("Hoja1")
+        Dim fecha = wb.CreateCellStyle()
+        fecha.DataFormat = NPOI.HSSF.UserModel.HSSFDataFormat.GetBuiltinFormat("m/d/yy")
+        For r = 0 To filas.Length
+            Dim valores = If(r = 0, cabecera.Cast(Of Object).ToArray(), filas(r - 1))
+            Dim fila = hoja.CreateRow(r)
+            For c = 0 To valores.Length - 1
+                If valores(c) Is Nothing Then Continue For
+                Dim celda = fila.CreateCell(c)
+                If TypeOf valores(c) Is String Then
+                    celda.SetCellValue(CStr(valores(c)))
+                ElseIf TypeOf valores(c) Is Date Then
+                    celda.SetCellValue(CDate(valores(c)))
+                    celda.CellStyle = fecha
+                Else
+                    celda.SetCellValue(CDbl(valores(c)))
+                End If
+            Next
+        Next
+        Dim ruta = Path.Combine(Path.GetTempPath(), "libro-" & Guid.NewGuid().ToString().Substring(0, 8) & ".xls")
+        Using archivo = File.Create(ruta)
+            wb.Write(archivo)
+        End Using
+        Return ruta
+    End Function
+
+    ''' <summary>
+    ''' Clicks a button that opens a modal box (posted, so the click waits on the box as in the program),
+    ''' lets responder answer the box, and returns once the click is over.
+    ''' </summary>
+    Private Shared Sub Con_caja(boton As Func(Of Button), responder As Action(Of Form))
+        Dim hecho As New Threading.ManualResetEventSlim(False)
         Ui(Sub()
                Dim b = boton()
-               F.Form1.BeginInvoke(New Action(Sub() Pulsar(b)))
+               F.Form1.BeginInvoke(New Action(Sub()
+                                                  Try
+                                                      Pulsar(b)
+                                                  Finally
+                                                      hecho.Set()
+                                                  End Try
+                                              End Sub))
            End Sub)
-        Dim fin = Now.AddSeconds(15)
         Dim respondido = False
-        While Now < fin AndAlso Mensajes.Count = antes
+        Dim fin = Now.AddSeconds(20)
+        While Not hecho.Wait(50)
+            Assert.True(Now < fin, "the click did not end")
             If Not respondido Then
                 respondido = Ui(Function()
-                                    Dim caja = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) f.Visible AndAlso f.Modal AndAlso TypeOf f.AcceptButton Is Button AndAlso Not f.GetType().Name.Contains("MessageBox"))
+                                    Dim caja = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) f.Visible AndAlso f.Modal AndAlso f IsNot boton().FindForm() AndAlso
+                                                                                                      TypeOf f.AcceptButton Is Button AndAlso Not f.GetType().Name.Contains("MessageBox"))
                                     If caja Is Nothing Then Return False
-                                    Pulsar(CType(caja.AcceptButton, Button))
+                                    responder(caja)
                                     Return True
                                 End Function)
             End If
-            Esperar(50)
         End While
-        Assert.True(respondido, "the sheet name was not asked")
+        Assert.True(respondido, "no box was shown")
+    End Sub
+
+    Private Shared Function Controles(c As Control) As IEnumerable(Of Control)
+        Return c.Controls.Cast(Of Control).SelectMany(Function(h) {h}.Concat(Controles(h)))
+    End Function
+
+    ''' <summary>
+    ''' Loads the workbook as the user does: "Explorar" opens the file chooser, where the path is typed
+    ''' and opened; "Cargar archivo Excel" asks the sheet's name, which is typed. Returns the messages shown.
+    ''' </summary>
+    Private Shared Function Cargar(ventana As Func(Of Form), libro As String, Optional hoja As String = "Hoja1") As List(Of String)
+        Dim antes = Mensajes.Count
+        Con_caja(Function() CType(ventana().Controls.Find("Button4", True)(0), Button),
+                 Sub(caja)
+                     Controles(caja).OfType(Of ComboBox).First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = libro
+                     Pulsar(CType(caja.AcceptButton, Button))
+                 End Sub)
+        Assert.Equal(libro, Ui(Function() ventana().Controls.Find("TextBox1", True)(0).Text))
+        Con_caja(Function() CType(ventana().Controls.Find("Button1", True)(0), Button),
+                 Sub(caja)
+                     Controles(caja).OfType(Of TextBox).First().Text = hoja
+                     Pulsar(CType(caja.AcceptButton, Button))
+                 End Sub)
+        Esperar(300)
         SyncLock Mensajes
             Return Mensajes.Skip(antes).ToList()
         End SyncLock
@@ -274,21 +338,20 @@ Public Class LabelsOffersImports
     <Fact>
     Sub Importar_articulos_desde_Excel_da_de_alta_las_filas_con_descripcion()
         Dim marca = "IMPART " & Guid.NewGuid().ToString().Substring(0, 8)
+        Dim hoja = Libro({"codigo", "descripcion", "codigo_de_barras", "precio_sin_iva", "precio_con_iva"},
+                         {"IA1", marca & " uno", "7001", 1.5, 1.82},
+                         {"IA2", marca & " dos", "7002", 10, 12.1},
+                         {"IA3", Nothing, "7003", 3, 3.63}) ' no description: skipped
         Menu("Importar articulos desde Excel")
+        Assert.Empty(Cargar(Function() F.importar_art_desde_excel, hoja))
         Ui(Sub()
                Dim v = F.importar_art_desde_excel
-               ' The sheet as the OleDb read would fill the grid: first row as names, numbers as Double.
-               Dim hoja As New DataTable
-               hoja.Columns.Add("codigo") : hoja.Columns.Add("descripcion") : hoja.Columns.Add("codigo_de_barras")
-               hoja.Columns.Add("precio_sin_iva", GetType(Double)) : hoja.Columns.Add("precio_con_iva", GetType(Double))
-               hoja.Rows.Add("IA1", marca & " uno", "7001", 1.5, 1.82)
-               hoja.Rows.Add("IA2", marca & " dos", "7002", 10, 12.1)
-               hoja.Rows.Add("IA3", DBNull.Value, "7003", 3, 3.63) ' no description: skipped
-               v.datagridview1.DataSource = hoja
+               Assert.Equal("3", v.n_reg.Text)
                ' Columns linked as the user types them (Auto ID is ticked); the rest keep their defaults.
                v.I_ID1.Text = "0" : v.I_ID2.Text = "1" : v.I_ID33.Text = "2" : v.I_ID34.Text = "3" : v.I_ID43.Text = "4"
            End Sub)
         Assert.Contains(Importar(Function() F.importar_art_desde_excel.Button2), Function(t) t.Contains("Importacion finalizada"))
+        File.Delete(hoja)
         Assert.Equal(0, Ui(Function() F.importar_art_desde_excel.ListBox1.Items.Count))
         Assert.Equal(2L, CLng(Valor("SELECT COUNT(*) FROM ARTICULOS WHERE descripcion LIKE @p0", marca & "%")))
         Assert.Equal("IA1|7001|1,5|1,82|1", Valor("SELECT CONCAT_WS('|', codigo, codigo_de_barras, ps1, pc1, activo) FROM ARTICULOS WHERE descripcion=@p0", marca & " uno"))
@@ -298,16 +361,15 @@ Public Class LabelsOffersImports
     <Fact>
     Sub Importar_clientes_desde_Excel_da_de_alta_los_clientes_con_nombre()
         Dim marca = "IMPCLI " & Guid.NewGuid().ToString().Substring(0, 8)
+        Dim hoja = Libro({"nombre", "apellido1", "apellido2", "telefono", "email", "fecha_alta", "dni", "saldo"},
+                         {marca & " Ana", "Gil", "Paz", "600111222", "ana@example.org", New Date(2023, 5, 4), "11111111H", 12.5},
+                         {marca & " Luis", "Ruiz", "Sanz", "600333444", "luis@example.org", New Date(2022, 1, 31), "22222222J", 0},
+                         {Nothing, "Sin", "Nombre", "600", "x@example.org", New Date(2022, 1, 1), "33333333P", 0}) ' no name: skipped
         Menu("Importar clientes desde Excel")
+        Assert.Empty(Cargar(Function() F.Importar_desde_Excel, hoja))
         Ui(Sub()
                Dim v = F.Importar_desde_Excel
-               Dim hoja As New DataTable
-               hoja.Columns.Add("nombre") : hoja.Columns.Add("apellido1") : hoja.Columns.Add("apellido2") : hoja.Columns.Add("telefono")
-               hoja.Columns.Add("email") : hoja.Columns.Add("fecha_alta", GetType(Date)) : hoja.Columns.Add("dni") : hoja.Columns.Add("saldo", GetType(Double))
-               hoja.Rows.Add(marca & " Ana", "Gil", "Paz", "600111222", "ana@example.org", New Date(2023, 5, 4), "11111111H", 12.5)
-               hoja.Rows.Add(marca & " Luis", "Ruiz", "Sanz", "600333444", "luis@example.org", New Date(2022, 1, 31), "22222222J", 0)
-               hoja.Rows.Add(DBNull.Value, "Sin", "Nombre", "600", "x@example.org", New Date(2022, 1, 1), "33333333P", 0) ' no name: skipped
-               v.datagridview1.DataSource = hoja
+               Assert.Equal("3", v.n_reg.Text)
                v.I_NOM.Text = "0" : v.I_APEL.Text = "1" : v.I_APEL_2.Text = "2" : v.I_TEL.Text = "3" : v.I_EMAIL.Text = "4"
                v.I_F_ALTA.Text = "5" : v.I_DNI.Text = "6" : v.I_NSOC.Text = "7"
                ' Fields the sheet lacks are ticked "Vacio" / "Hoy".
@@ -317,6 +379,7 @@ Public Class LabelsOffersImports
                If v.Tcli.Items.Count > 0 Then v.Tcli.SelectedIndex = 0
            End Sub)
         Assert.Contains(Importar(Function() F.Importar_desde_Excel.Button2), Function(t) t.Contains("Importacion finalizada"))
+        File.Delete(hoja)
         Assert.Equal(0, Ui(Function() F.Importar_desde_Excel.ListBox1.Items.Count))
         Assert.Equal(2L, CLng(Valor("SELECT COUNT(*) FROM CLIENTES WHERE nombre LIKE @p0", marca & "%")))
         Assert.Equal("Gil|Paz|600111222|11111111H|2023-05-04|12,5|1", Valor("SELECT CONCAT_WS('|', apellidos, APELLIDOS_2, telefono, dni, fechaalta, saldo, activo) FROM CLIENTES WHERE nombre=@p0", marca & " Ana"))
@@ -326,20 +389,18 @@ Public Class LabelsOffersImports
     <Fact>
     Sub Importar_familias_desde_Excel_da_de_alta_las_familias_con_su_iva()
         Dim marca = "IMPFAM " & Guid.NewGuid().ToString().Substring(0, 8)
+        Dim hoja = Libro({"id", "codigo", "descripcion", "pagina", "cobro_unico", "precio_c_iva", "precio_s_iva", "posicion", "libre1", "libre2", "grupo", "cod_barr_especial", "iva", "mostrar_en_carta"},
+                         {Nothing, "IF1", marca & " uno", 1, 0, 0, 0, 3, Nothing, Nothing, 0, Nothing, 2, 0},
+                         {Nothing, "IF2", marca & " dos", 1, 0, 0, 0, 4, Nothing, Nothing, 0, Nothing, 1, 1},
+                         {Nothing, "IF3", Nothing, 1, 0, 0, 0, 5, Nothing, Nothing, 0, Nothing, 1, 1}) ' no description: skipped
         Menu("Importar familias desde Excel")
+        Assert.Empty(Cargar(Function() F.Importar_Familias_desde_Excel, hoja))
         Ui(Sub()
-               Dim v = F.Importar_Familias_desde_Excel
-               Dim hoja As New DataTable
-               For Each n In {"id", "codigo", "descripcion", "pagina", "cobro_unico", "precio_c_iva", "precio_s_iva", "posicion", "libre1", "libre2", "grupo", "cod_barr_especial", "iva", "mostrar_en_carta"}
-                   hoja.Columns.Add(n)
-               Next
-               hoja.Rows.Add("", "IF1", marca & " uno", "1", "0", "0", "0", "3", "", "", "0", "", "2", "0")
-               hoja.Rows.Add("", "IF2", marca & " dos", "1", "0", "0", "0", "4", "", "", "0", "", "1", "1")
-               hoja.Rows.Add("", "IF3", "", "1", "0", "0", "0", "5", "", "", "0", "", "1", "1") ' no description: skipped
-               v.datagridview1.DataSource = hoja
-               v.CheckBox4.Checked = True ' columns in the order the window proposes
+               Assert.Equal("3", F.Importar_Familias_desde_Excel.n_reg.Text)
+               F.Importar_Familias_desde_Excel.CheckBox4.Checked = True ' columns in the order the window proposes
            End Sub)
         Assert.Contains(Importar(Function() F.Importar_Familias_desde_Excel.Button2), Function(t) t.Contains("Importacion finalizada"))
+        File.Delete(hoja)
         Assert.Equal(0, Ui(Function() F.Importar_Familias_desde_Excel.ListBox1.Items.Count))
         Assert.Equal(2L, CLng(Valor("SELECT COUNT(*) FROM FAMILIAS WHERE descripcion LIKE @p0", marca & "%")))
         Assert.Equal("IF1|3|2|0", Valor("SELECT CONCAT_WS('|', codigo, posicion, iva, mostrar_en_carta_virtual) FROM FAMILIAS WHERE descripcion=@p0", marca & " uno"))
@@ -347,22 +408,43 @@ Public Class LabelsOffersImports
     End Sub
 
     ''' <summary>
-    ''' Reading the workbook goes through OleDb's Jet provider. Under Mono OleDbConnection throws
-    ''' before the file is even looked for, so a missing workbook and an existing one both get the
-    ''' message with the error's details, and nothing is loaded.
+    ''' The sales import, opened from the ticket list. Its first two rows are never sent and a row
+    ''' without code ends it; the rows go to the external sales service only once a certificate is
+    ''' chosen, which nothing in the program does, so it runs through the sheet and reports the end.
     ''' </summary>
     <Fact>
-    Sub Cargar_Excel_sin_libro_legible_avisa_y_no_carga_nada()
-        Menu("Importar articulos desde Excel")
-        Dim libro = Path.Combine(Path.GetTempPath(), "articulos-" & Guid.NewGuid().ToString().Substring(0, 8) & ".xls")
-        Ui(Sub() F.importar_art_desde_excel.datagridview1.DataSource = Nothing)
-        For Each existe In {False, True}
-            If existe Then File.WriteAllText(libro, "codigo;descripcion" & vbLf & "1;Una")
-            Ui(Sub() F.importar_art_desde_excel.TextBox1.Text = libro)
-            Dim m = Cargar_hoja(Function() F.importar_art_desde_excel.Button1)
-            Assert.Contains(m, Function(t) t.Contains("No se encontro un libro válido") AndAlso t.Contains("Detalles error"))
-        Next
-        File.Delete(libro)
-        Assert.Equal(0, Ui(Function() F.importar_art_desde_excel.datagridview1.Rows.Cast(Of DataGridViewRow).Count(Function(r) Not r.IsNewRow)))
+    Sub Importar_ventas_desde_Excel_carga_la_hoja_y_la_recorre()
+        Dim hoja = Libro({"n", "codigo", "nombre", "apellidos", "cif", "fecha", "cod_servicio", "servicio", "cantidad", "precio", "descuento", "iva"},
+                         {1, "VC1", "Ana", "Gil", "11111111H", New Date(2031, 3, 2), "S1", "Corte", 1, 12.1, 0, 21},
+                         {2, Nothing, "Sin", "Codigo", "22222222J", New Date(2031, 3, 2), "S1", "Corte", 1, 12.1, 0, 21}, ' no code
+                         {3, "VC3", "Luis", "Ruiz", "33333333P", New Date(2031, 3, 3), "S2", "Tinte", 2, 30, 10, 21})
+        Ui(Sub() CType(F.Form1.MenuStrip1.Items("menu_tickets_cash"), ToolStripMenuItem).DropDownItems.OfType(Of ToolStripMenuItem).First(Function(m) m.Text = "Tickets de venta").PerformClick())
+        Ui(Sub() F.Form1.BeginInvoke(New Action(Sub() F.TICKETS_ventas_de_CLIENTES.ImportarDesdeExcelToolStripMenuItem.PerformClick())))
+        Dim fin = Now.AddSeconds(10)
+        While Not Ui(Function() F.Importar_ventas_excel.Visible)
+            Assert.True(Now < fin, "the sales import did not open")
+            Threading.Thread.Sleep(50)
+        End While
+        Assert.Empty(Cargar(Function() F.Importar_ventas_excel, hoja))
+        Assert.Equal("3", Ui(Function() F.Importar_ventas_excel.n_reg.Text))
+        Assert.Equal("VC3", Ui(Function() CStr(F.Importar_ventas_excel.datagridview1.Rows(2).Cells(1).Value)))
+        Dim ultima = CLng(Valor("SELECT IFNULL(MAX(id), 0) FROM NOTIFICACIONES"))
+        Assert.Contains(Importar(Function() F.Importar_ventas_excel.Button6), Function(t) t.Contains("Importacion finalizada"))
+        Ui(Sub() F.Importar_ventas_excel.Close())
+        File.Delete(hoja)
+        ' No row failed (a failure is noted and ends the import).
+        Assert.Equal("Importacion de ventas desde excel.", Valor("SELECT GROUP_CONCAT(notificacion) FROM NOTIFICACIONES WHERE id > @p0 AND notificacion LIKE 'Importacion de ventas%'", ultima))
+    End Sub
+
+    ''' <summary>A sheet the workbook lacks: the provider's error ends in the window's own message and nothing is loaded.</summary>
+    <Fact>
+    Sub Cargar_Excel_con_una_hoja_que_no_esta_avisa_y_no_carga_nada()
+        Dim hoja = Libro({"nombre"}, {"Uno"})
+        Menu("Importar clientes desde Excel")
+        Ui(Sub() F.Importar_desde_Excel.n_reg.Text = "0")
+        Dim m = Cargar(Function() F.Importar_desde_Excel, hoja, "Hoja9")
+        File.Delete(hoja)
+        Assert.Contains(m, Function(t) t.Contains("No se encontro un libro válido") AndAlso t.Contains("Hoja9$"))
+        Assert.Equal("0", Ui(Function() F.Importar_desde_Excel.n_reg.Text))
     End Sub
 End Class
