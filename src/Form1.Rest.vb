@@ -284,15 +284,15 @@ Partial Public Class Form1
         Return If(t.Rows.Count = 0, "", t.Rows(0)(0).ToString)
     End Function
 
-    ''' <summary>Identifies in the sales screen the customer whose card number was read.</summary>
+    ''' <summary>The customer whose card number was read goes on with the operation under way (CodeSearch), as by fingerprint.</summary>
     Public Sub identificacion_cliente_TARJETA(ByVal tarjeta As String)
         Dim t = tabla_sql("SELECT id FROM CLIENTES WHERE n_tarjeta = @p0", tarjeta.Trim)
         If t.Rows.Count = 0 Then
             Msg_temp(5, "Tarjeta no encontrada", tarjeta, 2)
             Exit Sub
         End If
-        TPV.codcli.Text = t.Rows(0)(0).ToString
-        Me.identificacion_cliente_ID_Aparcado(TPV.codcli.Text)
+        Dim id = t.Rows(0)(0).ToString
+        CodeSearch(id, nom_apel_usu_id(id), id)
     End Sub
 
     ''' <summary>Asks the booking service (GET) and shows its answer in v_e_1.TextBox2.</summary>

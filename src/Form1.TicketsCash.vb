@@ -222,9 +222,11 @@ Partial Public Class Form1
     End Sub
 
     ''' <summary>
-    ''' A customer has been identified (code, name). While an invoice is being made its customer
-    ''' data fill the invoice; otherwise the customer goes to the sales screen and the operation
-    ''' under way goes on: a sale is paid from the balance, a points exchange opens its window.
+    ''' A customer has been identified (code, name), by fingerprint, card or search. While an
+    ''' invoice is being made its customer data fill the invoice; otherwise the customer goes to the
+    ''' sales screen and the operation under way goes on: a sale is paid from the balance, a balance
+    ''' check shows it (cont_compo), a top-up opens its window (cont_rec), a points exchange gets
+    ''' its customer.
     ''' </summary>
     Public Sub CodeSearch(ByVal codigo As String, ByVal nombre As String, ByVal codigo2 As String)
         If modo_rellenar_dat_fact Then
@@ -247,9 +249,17 @@ Partial Public Class Form1
             Case "Venta"
                 TPV.finalizar_pago_huella()
             Case "ident_CANJEO"
-                TPV.cont_compo()
+                With canjeO_puntos
+                    .ids.Text = TPV.codcli.Text
+                    .socio.Text = TPV.codcli.Text
+                    .nombre.Text = TPV.ncli.Text
+                    .apellidos.Text = TPV.APEL_CLI.Text
+                    .puntos.Text = valor_sql("SELECT puntos FROM CLIENTES WHERE id = @p0", TPV.codcli.Text)
+                End With
             Case "Comprobacion"
-                Msg_temp(5, nombre, "Saldo: " & TPV.scli.Text & "  Saldo regalo: " & TPV.scli_reg.Text, 1)
+                TPV.cont_compo()
+            Case "Recarga"
+                TPV.cont_rec()
         End Select
     End Sub
 

@@ -521,5 +521,14 @@ OtherReintento:
         comsal.ShowDialog()
     End Sub
 
+    ''' <summary>The card number entered by ident_tarj identifies the customer; ntc is emptied, so the same card can be entered again.</summary>
+    Private Sub ntc_TextChanged(sender As Object, e As EventArgs) Handles ntc.TextChanged
+        If ntc.Text = "" Then Exit Sub
+        Try
+            Form1.identificacion_cliente_TARJETA(ntc.Text)
+        Finally
+            ntc.Text = ""
+        End Try
+    End Sub
 
 End Class

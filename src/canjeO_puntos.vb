@@ -410,6 +410,8 @@ Public Class canjeO_puntos
 
 
     Private Sub tarjeta_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tarjeta.TextChanged
-       
+        ' The card entered by ident_tarj identifies the customer; with the operation ident_CANJEO,
+        ' Form1.CodeSearch fills this window.
+        If tarjeta.Text <> "" Then Form1.identificacion_cliente_TARJETA(tarjeta.Text)
     End Sub
 End Class

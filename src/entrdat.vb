@@ -31,6 +31,8 @@ Public Class entrdat
         TextBox1.Text = destino.Text
         TextBox1.PasswordChar = If(tipo = 1, "*"c, Nothing)
         TextBox1.SelectAll()
+        ' Callers make the dialog transparent (Opacity 0) while the window that follows an entry opens; it shows again for the next entry.
+        Opacity = 1
         If ShowDialog() = DialogResult.OK Then
             destino.Text = TextBox1.Text
         End If
