@@ -531,4 +531,33 @@ OtherReintento:
         End Try
     End Sub
 
+    ''' <summary>"Alta Cliente": the new-customer window, prepared as the customer list prepares it.</summary>
+    Private Sub Button11_Click(sender As Object, e As EventArgs) Handles Button11.Click
+        CLIENTES.alta_Cliente()
+    End Sub
+
+    ''' <summary>"Ver Saldo": the balance is checked by fingerprint or card (versaldo).</summary>
+    Private Sub Button8_Click_1(sender As Object, e As EventArgs) Handles Button8.Click
+        versaldo.Show()
+    End Sub
+
+    ''' <summary>
+    ''' "Invitacion": the ticket is closed as an invitation, for its total, with payment and type
+    ''' "Invitacion", which the ticket list and the cash count total as invitations. As on closing,
+    ''' an empty ticket is not closed.
+    ''' </summary>
+    Private Sub Button5_Click(sender As Object, e As EventArgs) Handles Button5.Click
+        If DataGridView1.RowCount = 0 Then Exit Sub
+        ' The cash window first: when it is made, its payment choice sets the operation to "Venta".
+        metalico.fp2.Text = ""
+        metalico.impfp1.Text = total.Text
+        metalico.impfp2.Text = "0"
+        formapago.Text = "Invitacion"
+        tipooperacion.Text = "Invitacion"
+        Cantidad.Text = total.Text
+        pasar_lineas_temporales_Afinales(True)
+        If My.Settings.controlar_stock = "1" Then pasar_scan_temporales_Afinales()
+        cerrar_ticket_me()
+    End Sub
+
 End Class

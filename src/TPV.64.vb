@@ -317,8 +317,8 @@ Partial Public Class TPV
         ASISTENCIAS.MOSTRAR()
     End Sub
 
-    Private Sub Button67_Click(sender As Object, e As EventArgs) Handles Button67.Click
-        ' Top-ups are refused while the ticket has lines.
+    Private Sub Button67_Click(sender As Object, e As EventArgs) Handles Button67.Click, Button9.Click
+        ' Top-ups (Button9 "Recargar", Button67 "Recarga Gratuita") are refused while the ticket has lines.
         If DataGridView1.RowCount > 0 Then
             Select Case My.Settings.idioma
                 Case "1"
@@ -331,8 +331,8 @@ Partial Public Class TPV
                     Form1.Msg_temp(5, "No puede recargar en mitad de una venta", "", 2)
             End Select
         Else
-            ' tipo_rec is set before tiporec opens, so the dialog sees the "gratuita" mode.
-            Form1.tipo_rec = "gratuita"
+            ' tipo_rec is set before tiporec opens, so the dialog sees the "gratuita" or normal mode.
+            Form1.tipo_rec = If(sender Is Button9, "normal", "gratuita")
             tiporec.ShowDialog()
         End If
     End Sub

@@ -1,7 +1,7 @@
 ''' <summary>
-''' Choice of top-up from the sales screen: a normal top-up of a customer card (recargarTPV) or a
-''' free one (recargas_gratuitas). Form1.tipo_rec tells which the caller asks for; it is marked as
-''' the default button.
+''' Choice of top-up from the sales screen: a normal top-up of a customer card (recargarTPV, once
+''' the customer is identified) or a free one (recargas_gratuitas). Form1.tipo_rec tells which the
+''' caller asks for; it is marked as the default button.
 ''' </summary>
 Public Class tiporec
     Inherits Form
@@ -22,9 +22,11 @@ Public Class tiporec
         AcceptButton = If(Form1.tipo_rec = "gratuita", Button2, Button1)
     End Sub
 
+    ''' <summary>The customer is identified by card; the top-up window opens with its balances (TPV.cont_rec, through Form1.CodeSearch).</summary>
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
         Hide()
-        recargarTPV.ShowDialog()
+        TPV.tipooperacion.Text = "Recarga"
+        TPV.ident_tarj()
     End Sub
 
     Private Sub Button2_Click(sender As Object, e As EventArgs) Handles Button2.Click
