@@ -6,11 +6,11 @@ Public Class Venta
     Const PDFS As String = "/var/spool/cups-pdf/out"
 
     ''' <summary>Clicks without waiting: for clicks that open a modal window.</summary>
-    Private Shared Sub Posponer(clic As Action)
+    Friend Shared Sub Posponer(clic As Action)
         Ui(Sub() F.Form1.BeginInvoke(clic))
     End Sub
 
-    Private Shared Sub EsperarA(condicion As Func(Of Boolean), Optional que As String = "la ventana no llegó a mostrarse")
+    Friend Shared Sub EsperarA(condicion As Func(Of Boolean), Optional que As String = "la ventana no llegó a mostrarse")
         For i = 1 To 100
             If Ui(condicion) Then Exit Sub
             Esperar(100)
@@ -19,12 +19,12 @@ Public Class Venta
     End Sub
 
     ''' <summary>A click as the user does it (a window a dialog has just left stays disabled under Mono).</summary>
-    Private Shared Sub Clic(boton As ButtonBase)
+    Friend Shared Sub Clic(boton As ButtonBase)
         GetType(ButtonBase).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(boton, {EventArgs.Empty})
     End Sub
 
     ''' <summary>Does a step that ends asking for the seller (entrdat) and answers with the test seller's card.</summary>
-    Private Shared Sub Identificar(paso As Action)
+    Friend Shared Sub Identificar(paso As Action)
         Dim hecho = False
         Dim fallo As Exception = Nothing
         Posponer(Sub()
@@ -46,7 +46,7 @@ Public Class Venta
     End Sub
 
     ''' <summary>Seller, family and article of the tests; the sales screen opened and the seller identified.</summary>
-    Private Shared Sub AbrirTPV()
+    Friend Shared Sub AbrirTPV()
         ' The shop's VAT type 1 (21 %), as "Datos maestros" → IVA's adds it (altaiva also puts it in Form1's list).
         Ejecutar("INSERT IGNORE INTO TIPOS_DE_IVA (ID, tipo) VALUES (1, '21')")
         Dim iva1 = Convert.ToString(Valor("SELECT tipo FROM TIPOS_DE_IVA WHERE ID = 1"))
@@ -111,7 +111,7 @@ Public Class Venta
     End Sub
 
     ''' <summary>The test article sold once on the open ticket.</summary>
-    Private Shared Sub VenderArticulo()
+    Friend Shared Sub VenderArticulo()
         Ui(Sub()
                Clic(F.TPV.fam7)
                Clic(F.TPV.art2)
