@@ -1,14 +1,15 @@
 #!/usr/bin/env python3
-"""Forwards 127.0.0.1:3306 to MariaDB on 127.0.0.1:3307 for the MySQL client library the program
-uses (MySql.Data 6.9.12). That library reads `SHOW COLLATION` when it connects to learn the charset
-of each collation id; it fails on the rows that MariaDB 10.10+ lists with a NULL Id (the uca1400
-collations), and it can't map MariaDB's charset name "utf8mb3" (system tables, SHOW WARNINGS) to an
-encoding. This proxy asks for the same list without those rows and with "utf8mb3" named "utf8", as
-older servers named it. Every other byte passes unchanged.
-Usage: python3 db/mysql-proxy.py [listen_port] [server_port]"""
+"""Forwards 127.0.0.1:3306 to MariaDB on 127.0.0.1:3307 (or the same ports of another address) for the
+MySQL client library the program uses (MySql.Data 6.9.12). That library reads `SHOW COLLATION` when
+it connects to learn the charset of each collation id; it fails on the rows that MariaDB 10.10+
+lists with a NULL Id (the uca1400 collations), and it can't map MariaDB's charset name "utf8mb3"
+(system tables, SHOW WARNINGS) to an encoding. This proxy asks for the same list without those rows
+and with "utf8mb3" named "utf8", as older servers named it. Every other byte passes unchanged.
+Usage: python3 db/mysql-proxy.py [listen_port] [server_port] [address]"""
 import asyncio, sys
 
 LISTEN, SERVER = (int(a) for a in (sys.argv[1:3] + ["3306", "3307"][len(sys.argv[1:3]):]))
+HOST = sys.argv[3] if len(sys.argv) > 3 else "127.0.0.1"
 QUERY = b"\x03SHOW COLLATION"
 NEW = (b"\x03SELECT COLLATION_NAME AS Collation, REPLACE(CHARACTER_SET_NAME, 'utf8mb3', 'utf8') AS Charset,"
        b" ID AS Id, IS_DEFAULT AS `Default`, IS_COMPILED AS Compiled, SORTLEN AS Sortlen"
@@ -43,7 +44,7 @@ async def server_to_client(reader, writer):
 
 async def handle(creader, cwriter):
     try:
-        sreader, swriter = await asyncio.open_connection("127.0.0.1", SERVER)
+        sreader, swriter = await asyncio.open_connection(HOST, SERVER)
     except OSError:
         cwriter.close()
         return
@@ -52,7 +53,7 @@ async def handle(creader, cwriter):
 
 
 async def main():
-    server = await asyncio.start_server(handle, "127.0.0.1", LISTEN)
+    server = await asyncio.start_server(handle, HOST, LISTEN)
     async with server:
         await server.serve_forever()
 

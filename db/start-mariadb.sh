@@ -9,7 +9,10 @@
 #   stopped through its init script (or mariadb-admin with debian.cnf) before ours starts.
 # - Our server listens on 127.0.0.1:3307 behind db/mysql-proxy.py on 127.0.0.1:3306; a second call
 #   finds them running and reuses them.
-# - Each call drops and recreates database lanmeto, user lanmeto / password lanmeto (all
+# - A second server (data dir $ROOT/segundo), the "local server" the backup window COPIA_SEGURIDAD
+#   copies into (setting ip_servidor_local), runs the same way on 127.0.0.2:3307 behind its proxy on
+#   127.0.0.2:3306 (the standard port).
+# - Each call drops and recreates database lanmeto on both, user lanmeto / password lanmeto (all
 #   privileges on it), and loads db/schema.sql. root gets the same password over TCP (it keeps
 #   socket login), since COPIA_SEGURIDAD and CrearBD log in as root with the configured password.
 set -euo pipefail
@@ -19,6 +22,9 @@ command -v mariadbd >/dev/null || { echo "mariadb-server is not installed"; exit
 HERE="$(cd "$(dirname "${BASH_SOURCE[0]}")" && pwd)"
 ROOT="${LANMETO_DB_ROOT:-/var/lib/lanmeto-db}"
 DB=lanmeto DB_USER=lanmeto DB_PASS=lanmeto PORT=3307 PROXY_PORT=3306
+# start_server ROOT ADDR: starts (or reuses) the server with its data under ROOT on ADDR, loads the schema.
+start_server() {
+local ROOT="$1" ADDR="$2" CNF
 CNF="$ROOT/my.cnf"
 mkdir -p "$ROOT"
 
@@ -32,7 +38,7 @@ socket = $ROOT/mysqld.sock
 pid-file = $ROOT/mysqld.pid
 log-error = $ROOT/mysqld.err
 port = $PORT
-bind-address = 127.0.0.1
+bind-address = $ADDR
 lower_case_table_names = 1
 # MySql.Data 6.9.12 asks for utf8 (utf8mb3), whose name it can't map: the session takes utf8mb4.
 skip-character-set-client-handshake
@@ -63,7 +69,7 @@ if ! ours_running; then
             || { cat "$ROOT/install.log"; exit 1; }
     fi
     chown -R mysql:mysql "$ROOT"
-    echo "Starting mariadbd on 127.0.0.1:$PORT"
+    echo "Starting mariadbd on $ADDR:$PORT"
     nohup mariadbd --defaults-file="$CNF" --user=mysql >/dev/null 2>&1 &
 fi
 
@@ -85,9 +91,13 @@ ALTER USER 'root'@'localhost' IDENTIFIED VIA mysql_native_password USING PASSWOR
 FLUSH PRIVILEGES;
 EOF
 mariadb --defaults-file="$CNF" "$DB" <"$HERE/schema.sql"
-# The program connects through db/mysql-proxy.py on 127.0.0.1:$PROXY_PORT (see its top).
-if ! (exec 3<>/dev/tcp/127.0.0.1/$PROXY_PORT) 2>/dev/null; then
-    nohup python3 "$HERE/mysql-proxy.py" "$PROXY_PORT" "$PORT" >"$ROOT/proxy.log" 2>&1 &
-    for _ in $(seq 1 20); do (exec 3<>/dev/tcp/127.0.0.1/$PROXY_PORT) 2>/dev/null && break; sleep 0.5; done
+# The program connects through db/mysql-proxy.py on $ADDR:$PROXY_PORT (see its top).
+if ! (exec 3<>/dev/tcp/$ADDR/$PROXY_PORT) 2>/dev/null; then
+    nohup python3 "$HERE/mysql-proxy.py" "$PROXY_PORT" "$PORT" "$ADDR" >"$ROOT/proxy.log" 2>&1 &
+    for _ in $(seq 1 20); do (exec 3<>/dev/tcp/$ADDR/$PROXY_PORT) 2>/dev/null && break; sleep 0.5; done
 fi
-echo "MariaDB ready: 127.0.0.1:$PROXY_PORT database $DB user $DB_USER (schema loaded)"
+}
+
+start_server "$ROOT" 127.0.0.1
+start_server "$ROOT/segundo" 127.0.0.2
+echo "MariaDB ready: 127.0.0.1:$PROXY_PORT and 127.0.0.2:$PROXY_PORT database $DB user $DB_USER (schema loaded)"

@@ -93,7 +93,7 @@ Namespace My
         
         <Global.System.Configuration.UserScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("127.0.0.1")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("127.0.0.2")>  _
         Public Property ip_servidor_local() As String
             Get
                 Return CType(Me("ip_servidor_local"),String)
