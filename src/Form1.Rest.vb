@@ -311,7 +311,7 @@ Partial Public Class Form1
         Try
             Using cliente As New Net.WebClient With {.Encoding = System.Text.Encoding.UTF8}
                 cliente.Headers(Net.HttpRequestHeader.ContentType) = "application/json"
-                v_e_1.TextBox2.Text = cliente.UploadString("https://ferry-operator.example/index.php?option=com_reservas&view=api&format=raw", texto)
+                v_e_1.TextBox2.Text = cliente.UploadString(My.Settings.url_ferry & "/index.php?option=com_reservas&view=api&format=raw", texto)
             End Using
         Catch ex As Exception
             v_e_1.TextBox2.Text = "Error: " & ex.Message

@@ -79,7 +79,7 @@ Public Class v_e_1
         ' separators. out_date must be the same yyyy-MM-dd string sent in the URL.
         Secret_key = SHA.GenerateSHA256String(out_date & num & "YOUR_API_SECRET")
         Dim url, consulta As String
-        url = "https://ferry-operator.example/index.php?option=com_reservas&view=api&format=raw&method=getSailings&route=" & Route & "&out_date=" & out_date & "&provider_id=" & num & "&sign=" & Secret_key
+        url = My.Settings.url_ferry & "/index.php?option=com_reservas&view=api&format=raw&method=getSailings&route=" & Route & "&out_date=" & out_date & "&provider_id=" & num & "&sign=" & Secret_key
         Form1.consulta_zenbera(url)
     End Sub
 
@@ -453,7 +453,7 @@ Public Class v_e_1
                 Dim objProceso As New Process
 
                 With objProceso
-                    .StartInfo.FileName = "https://www.ferry-operator.example/administrator/index.php?option=com_reservas&view=venta&layout=venta30&id_cliente=" & Form1.id_usu_dni(ELdni)
+                    .StartInfo.FileName = My.Settings.url_ferry & "/administrator/index.php?option=com_reservas&view=venta&layout=venta30&id_cliente=" & Form1.id_usu_dni(ELdni)
                     .Start()
                 End With
                 Try

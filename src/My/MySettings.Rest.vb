@@ -2,7 +2,8 @@ Namespace My
     ''' <summary>
     ''' Where the program reaches the maker's services of the licence windows: the payment page
     ''' (url_cobro; empty means the address written in the code) and the web accounts database
-    ''' (constr_licencias). Here they point at the stand-ins on this machine.
+    ''' (constr_licencias); and the ferry operator's booking service of Venta de billetes (url_ferry:
+    ''' scheme and host, the code adds the path). Here they point at the stand-ins on this machine.
     ''' </summary>
     Partial Friend NotInheritable Class MySettings
         <Global.System.Configuration.UserScopedSettingAttribute(),
@@ -24,6 +25,17 @@ Namespace My
             End Get
             Set
                 Me("constr_licencias") = Value
+            End Set
+        End Property
+
+        <Global.System.Configuration.UserScopedSettingAttribute(),
+         Global.System.Configuration.DefaultSettingValueAttribute("http://127.0.0.1:9203")>
+        Public Property url_ferry() As String
+            Get
+                Return CType(Me("url_ferry"), String)
+            End Get
+            Set
+                Me("url_ferry") = Value
             End Set
         End Property
     End Class

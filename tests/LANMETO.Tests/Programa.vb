@@ -22,6 +22,12 @@ Public Module Programa
 
     Private Sub Arrancar()
         If hilo IsNot Nothing Then Exit Sub
+        ' The server stand-ins run beside the program, started (when not running) as the README starts them.
+        Dim raiz = AppDomain.CurrentDomain.BaseDirectory
+        While Not IO.File.Exists(IO.Path.Combine(raiz, "stubs", "start-servidores.sh"))
+            raiz = IO.Path.GetDirectoryName(raiz.TrimEnd("/"c))
+        End While
+        Process.Start(New ProcessStartInfo("bash", "stubs/start-servidores.sh") With {.WorkingDirectory = raiz, .UseShellExecute = False}).WaitForExit()
         ' The program runs in its own folder, where it finds the files it reads by relative name.
         IO.Directory.SetCurrentDirectory(AppDomain.CurrentDomain.BaseDirectory)
         Globalization.CultureInfo.DefaultThreadCurrentCulture = New Globalization.CultureInfo("es-ES")

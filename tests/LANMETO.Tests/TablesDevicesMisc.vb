@@ -220,34 +220,28 @@ Public Class TablesDevicesMisc
     <Fact>
     Sub Los_datos_del_establecimiento_se_guardan_si_el_servicio_los_acepta()
         Avisos()
-        Dim servicio As New ServicioMelrotro("http://127.0.0.1:9201/", New Dictionary(Of String, String) From {{"comercio7", "clave7"}})
-        servicio.Iniciar()
         Ui(Sub() LANMETO.My.Settings.url_melrotro = "http://127.0.0.1:9201/ws")
-        Try
-            Ejecutar("DELETE FROM CONFIGURACION WHERE id IN ('id_v1c.dp','C_v1c.dp')")
-            ' A wrong password: refused, nothing kept, the window stays.
-            Ui(Sub()
-                   Menu("Datos del establecimiento")
-                   F.datos_establecimiento_melrotro.identificador.Text = "comercio7"
-                   F.datos_establecimiento_melrotro.contrasena.Text = "otra"
-                   F.datos_establecimiento_melrotro.Button1.PerformClick()
-               End Sub)
-            Assert.NotEqual("", Avisos())
-            Assert.Null(Valor("SELECT VALOR FROM CONFIGURACION WHERE id='id_v1c.dp'"))
-            Assert.True(Ui(Function() F.datos_establecimiento_melrotro.Visible))
-            ' The right one: kept encrypted in the settings and in CONFIGURACION.
-            Ui(Sub()
-                   F.datos_establecimiento_melrotro.contrasena.Text = "clave7"
-                   F.datos_establecimiento_melrotro.Button1.PerformClick()
-               End Sub)
-            Dim id = Valor("SELECT VALOR FROM CONFIGURACION WHERE id='id_v1c.dp'")
-            Assert.Equal(Ui(Function() LANMETO.My.Settings.identificador_melrotro), id)
-            Assert.Equal(New encriptador().EncriptarCadena("comercio7"), id)
-            Assert.NotEqual("clave7", Valor("SELECT VALOR FROM CONFIGURACION WHERE id='C_v1c.dp'"))
-            Assert.False(Ui(Function() F.datos_establecimiento_melrotro.Visible))
-        Finally
-            servicio.Parar()
-        End Try
+        Ejecutar("DELETE FROM CONFIGURACION WHERE id IN ('id_v1c.dp','C_v1c.dp')")
+        ' A wrong password: refused, nothing kept, the window stays.
+        Ui(Sub()
+               Menu("Datos del establecimiento")
+               F.datos_establecimiento_melrotro.identificador.Text = "comercio7"
+               F.datos_establecimiento_melrotro.contrasena.Text = "otra"
+               F.datos_establecimiento_melrotro.Button1.PerformClick()
+           End Sub)
+        Assert.NotEqual("", Avisos())
+        Assert.Null(Valor("SELECT VALOR FROM CONFIGURACION WHERE id='id_v1c.dp'"))
+        Assert.True(Ui(Function() F.datos_establecimiento_melrotro.Visible))
+        ' The right one: kept encrypted in the settings and in CONFIGURACION.
+        Ui(Sub()
+               F.datos_establecimiento_melrotro.contrasena.Text = "clave7"
+               F.datos_establecimiento_melrotro.Button1.PerformClick()
+           End Sub)
+        Dim id = Valor("SELECT VALOR FROM CONFIGURACION WHERE id='id_v1c.dp'")
+        Assert.Equal(Ui(Function() LANMETO.My.Settings.identificador_melrotro), id)
+        Assert.Equal(New encriptador().EncriptarCadena("comercio7"), id)
+        Assert.NotEqual("clave7", Valor("SELECT VALOR FROM CONFIGURACION WHERE id='C_v1c.dp'"))
+        Assert.False(Ui(Function() F.datos_establecimiento_melrotro.Visible))
     End Sub
 
     ''' <summary>Opens a menu item of another main menu.</summary>
@@ -399,8 +393,6 @@ Public Class TablesDevicesMisc
     Sub Un_documento_del_cliente_se_sube_a_S3_se_ve_y_se_borra()
         Avisos()
         Dim carpeta = IO.Path.Combine(IO.Path.GetTempPath(), "s3-" & Guid.NewGuid().ToString("N"))
-        Dim s3 As New ServidorS3("http://127.0.0.1:9200/", carpeta)
-        s3.Iniciar()
         Dim np = Ui(Function() LANMETO.My.Settings.np)
         Ui(Sub() LANMETO.My.Settings.url_s3 = "http://127.0.0.1:9200/")
         Amazon.AWSConfigs.AWSProfilesLocation = IO.Path.Combine(carpeta, "credenciales")
@@ -434,9 +426,9 @@ Public Class TablesDevicesMisc
             ' Without dates: refused, nothing stored.
             anadir("")
             Assert.Contains("Introduzca fechas", Avisos())
-            Assert.False(IO.File.Exists(s3.Archivo("mp-dni", clave)))
+            Assert.Null(ObjetoS3("mp-dni", clave))
             anadir("01-01-2021")
-            Assert.Equal("imagen del documento " & dni, IO.File.ReadAllText(s3.Archivo("mp-dni", clave)))
+            Assert.Equal("imagen del documento " & dni, ObjetoS3("mp-dni", clave))
             Assert.Equal(clave, Valor("SELECT LINK FROM DOCUMENTOS_ESCANEADOS WHERE ID_CLIENTE=@p0", dni))
             ' Opened from the list: fetched into the temporary folder.
             Dim fila = Ui(Function() F.listclie.DataGridView1.Rows.Cast(Of DataGridViewRow).First(Function(r) Convert.ToString(r.Cells(7).Value) = clave).Index)
@@ -464,42 +456,33 @@ Public Class TablesDevicesMisc
                 ContestarSi = False
             End Try
             Assert.Equal(0L, Valor("SELECT COUNT(*) FROM DOCUMENTOS_ESCANEADOS WHERE ID_CLIENTE=@p0", dni))
-            Assert.False(IO.File.Exists(s3.Archivo("mp-dni", clave)))
+            Assert.Null(ObjetoS3("mp-dni", clave))
         Finally
             Ui(Sub() LANMETO.My.Settings.np = np)
-            s3.Parar()
         End Try
     End Sub
     <Fact>
     Sub Los_datos_del_huesped_se_envian_firmados_al_registro()
         Avisos()
-        Dim registro As New RegistroViajeros("http://127.0.0.1:9202/", "YOUR_SIGNATURE_SECRET")
-        registro.Iniciar()
         Ui(Sub() LANMETO.My.Settings.url_registro_viajeros = "http://127.0.0.1:9202/")
-        Try
-            Ejecutar("DELETE FROM CLIENTES WHERE apellidos='PruebaRegistro'")
-            Dim ids As New List(Of String)
-            For Each n In {"Ana", "Luis"}
-                Dim id = Ui(Function() F.Form1.ultcli())
-                Ejecutar("INSERT INTO CLIENTES (id, nombre, apellidos, dni) VALUES (@p0, @p1, 'PruebaRegistro', @p2)", id, n, "RV" & n & Now.Ticks.ToString.Substring(12))
-                ids.Add(id)
-            Next
-            Ui(Sub() MenuDe("Clientes", "Clientes"))
-            For Each id In ids
-                AbrirCliente("PruebaRegistro", id)
-                Ui(Sub() F.listclie.Button40.PerformClick())
-                Assert.Equal("OK", Ui(Function() F.listclie.result_sara.Text))
-            Next
-        Finally
-            registro.Parar()
-        End Try
+        Ejecutar("DELETE FROM CLIENTES WHERE apellidos='PruebaRegistro'")
+        Dim ids As New List(Of String)
+        For Each n In {"Ana", "Luis"}
+            Dim id = Ui(Function() F.Form1.ultcli())
+            Ejecutar("INSERT INTO CLIENTES (id, nombre, apellidos, dni) VALUES (@p0, @p1, 'PruebaRegistro', @p2)", id, n, "RV" & n & Now.Ticks.ToString.Substring(12))
+            ids.Add(id)
+        Next
+        Ui(Sub() MenuDe("Clientes", "Clientes"))
+        For Each id In ids
+            AbrirCliente("PruebaRegistro", id)
+            Ui(Sub() F.listclie.Button40.PerformClick())
+            Assert.Equal("OK", Ui(Function() F.listclie.result_sara.Text))
+        Next
     End Sub
     <Fact>
     Sub La_hoja_de_alta_del_cliente_se_sube_a_S3()
         Avisos()
         Dim carpeta = IO.Path.Combine(IO.Path.GetTempPath(), "s3-" & Guid.NewGuid().ToString("N"))
-        Dim s3 As New ServidorS3("http://127.0.0.1:9200/", carpeta)
-        s3.Iniciar()
         Dim np = Ui(Function() LANMETO.My.Settings.np)
         Ui(Sub()
                LANMETO.My.Settings.url_s3 = "http://127.0.0.1:9200/"
@@ -535,10 +518,9 @@ Public Class TablesDevicesMisc
             Assert.Equal(1L, Valor("SELECT COUNT(*) FROM CLIENTES WHERE dni=@p0", dni))
             Dim clave = Ui(Function() F.altacliente.nom_hoja_alta_s3) & ".pdf"
             Assert.Contains(dni, clave)
-            Assert.StartsWith("%PDF", IO.File.ReadAllText(s3.Archivo("mp-altas", clave)))
+            Assert.StartsWith("%PDF", ObjetoS3("mp-altas", clave))
         Finally
             Ui(Sub() LANMETO.My.Settings.np = np)
-            s3.Parar()
         End Try
     End Sub
 End Class

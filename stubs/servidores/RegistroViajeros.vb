@@ -19,10 +19,6 @@ Public Class RegistroViajeros
         hilo.Start()
     End Sub
 
-    Public Sub Parar()
-        oyente.Stop()
-    End Sub
-
     Private Sub Atender()
         While oyente.IsListening
             Dim ctx As HttpListenerContext

@@ -20,10 +20,6 @@ Public Class HaciendaTicketBAI
         hilo.Start()
     End Sub
 
-    Public Sub Parar()
-        oyente.Stop()
-    End Sub
-
     Private Sub Atender()
         While oyente.IsListening
             Dim ctx As HttpListenerContext

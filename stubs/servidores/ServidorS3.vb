@@ -20,10 +20,6 @@ Public Class ServidorS3
         hilo.Start()
     End Sub
 
-    Public Sub Parar()
-        oyente.Stop()
-    End Sub
-
     ''' <summary>The file that holds an object, from the path /bucket/key.</summary>
     Public Function Archivo(cubo As String, clave As String) As String
         Return IO.Path.Combine(Carpeta, cubo, Uri.EscapeDataString(clave))

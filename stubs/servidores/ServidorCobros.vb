@@ -16,10 +16,6 @@ Public Class ServidorCobros
         hilo.Start()
     End Sub
 
-    Public Sub Parar()
-        oyente.Stop()
-    End Sub
-
     Private Sub Atender()
         While oyente.IsListening
             Dim ctx As HttpListenerContext
