@@ -65,17 +65,23 @@ Public Class Servidores
         ' The backup copies every seller with its alta date, which the program always gives
         ' (Form1.Guardar_camarero); sellers other tests insert by SQL may lack it.
         Ejecutar("UPDATE CAMAREROS SET fechaalta = CURDATE() WHERE fechaalta IS NULL")
+        ' The second server, as the window reaches it: root with the password of its setting. A row
+        ' only it holds goes: its tables are emptied before the copy.
+        Dim segundo = Ui(Function() "server=" & F.Form1.server2.Text & ";uid=root;password=" & F.Form1.password2.Text & ";database=" & F.Form1.nbd.Text)
+        Assert.Contains("server=127.0.0.2;", segundo)
+        Dim enSegundo = Function(sql As String)
+                            Using con As New MySqlConnection(segundo), cmd As New MySqlCommand(sql, con)
+                                cmd.Parameters.AddWithValue("@p0", nombre)
+                                con.Open()
+                                Return cmd.ExecuteScalar()
+                            End Using
+                        End Function
+        enSegundo("INSERT INTO FAMILIAS (DESCRIPCION) VALUES (CONCAT(@p0, '-antigua'))")
         Menu("Copia de seguridad")
         Ui(Sub() F.COPIA_SEGURIDAD.Button1.PerformClick())
         Assert.True(Ui(Function() F.COPIA_SEGURIDAD.Panel3.Visible))
-        ' Read on the second server, as the window reaches it: root with the password of its setting.
-        Dim segundo = Ui(Function() "server=" & F.Form1.server2.Text & ";uid=root;password=" & F.Form1.password2.Text & ";database=" & F.Form1.nbd.Text)
-        Assert.Contains("server=127.0.0.2;", segundo)
-        Using con As New MySqlConnection(segundo), cmd As New MySqlCommand("SELECT COUNT(*) FROM FAMILIAS WHERE DESCRIPCION=@p0", con)
-            cmd.Parameters.AddWithValue("@p0", nombre)
-            con.Open()
-            Assert.Equal(1L, cmd.ExecuteScalar())
-        End Using
+        Assert.Equal(1L, enSegundo("SELECT COUNT(*) FROM FAMILIAS WHERE DESCRIPCION=@p0"))
+        Assert.Equal(0L, enSegundo("SELECT COUNT(*) FROM FAMILIAS WHERE DESCRIPCION LIKE CONCAT(@p0, '%antigua')"))
         Ui(Sub() F.COPIA_SEGURIDAD.Button3.PerformClick())
     End Sub
 End Class
