@@ -328,7 +328,7 @@ Partial Public Class listclie
 
     End Sub
 
-    Private Sub prov_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub prov_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles prov.KeyPress
         ' Every typed character is replaced, so the province can only be chosen from the list.
         e.KeyChar = ""
     End Sub

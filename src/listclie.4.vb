@@ -157,7 +157,7 @@ Partial Public Class listclie
         End Try
     End Sub
 
-    Private Sub fcaducidad_Click(sender As Object, e As EventArgs)
+    Private Sub fcaducidad_Click(sender As Object, e As EventArgs) Handles fcaducidad.Click
 
         ' The calendar opens for these two fields only when np is not "1".
         If My.Settings.np <> "1" Then
@@ -211,7 +211,7 @@ Partial Public Class listclie
         MC3.Visible = False
     End Sub
 
-    Private Sub fexpedicion_Click(sender As Object, e As EventArgs)
+    Private Sub fexpedicion_Click(sender As Object, e As EventArgs) Handles fexpedicion.Click
 
         If My.Settings.np <> "1" Then
             solicitud_Calendario = "expedicion"
@@ -227,7 +227,7 @@ Partial Public Class listclie
     ''' <summary>
     ''' These two document-date fields open the calendar regardless of np.
     ''' </summary>
-    Private Sub f_ex_doc_Click(sender As Object, e As EventArgs)
+    Private Sub f_ex_doc_Click(sender As Object, e As EventArgs) Handles f_ex_doc.Click
         solicitud_Calendario = "expedicion_doc"
         MC3.Visible = True
     End Sub
@@ -236,7 +236,7 @@ Partial Public Class listclie
 
     End Sub
 
-    Private Sub f_cad_doc_Click(sender As Object, e As EventArgs)
+    Private Sub f_cad_doc_Click(sender As Object, e As EventArgs) Handles f_cad_doc.Click
         solicitud_Calendario = "caducidad_doc"
         MC3.Visible = True
     End Sub

@@ -83,7 +83,7 @@ Partial Public Class listclie
         End Try
     End Sub
 
-    Private Sub n_cod_PAISEXPEDICION_TextChanged(sender As Object, e As EventArgs)
+    Private Sub n_cod_PAISEXPEDICION_TextChanged(sender As Object, e As EventArgs) Handles n_cod_PAISEXPEDICION.TextChanged
         If My.Settings.np <> "1" Then
 
             Exit Sub
@@ -225,7 +225,7 @@ Partial Public Class listclie
     End Sub
 
 
-    Private Sub Button41_Click(sender As Object, e As EventArgs)
+    Private Sub Button41_Click(sender As Object, e As EventArgs) Handles Button41.Click
         If DNI.Text = "" Then
             MsgBox("Primero introduzca el numero de documento de identidad")
         Else

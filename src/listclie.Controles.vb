@@ -224,8 +224,8 @@ Partial Public Class listclie
         usuarioslistados.SelectedIndex = 0
     End Sub
 
-    ''' <summary>Chooses the customer's picture (imagen column) from a file.</summary>
-    Private Sub imagenred_Click(sender As Object, e As EventArgs) Handles imagenred.Click
+    ''' <summary>"Seleccionar fotografía" (Button3): chooses the customer's picture (imagen column) from a file.</summary>
+    Private Sub imagenred_Click(sender As Object, e As EventArgs) Handles imagenred.Click, Button3.Click
         If OpenFileDialog1.ShowDialog() <> DialogResult.OK Then Exit Sub
         Dim bytes = IO.File.ReadAllBytes(OpenFileDialog1.FileName)
         Using con As New MySql.Data.MySqlClient.MySqlConnection(Form1.constr), cmd As New MySql.Data.MySqlClient.MySqlCommand("UPDATE CLIENTES SET imagen=@p0, filename=@p1 WHERE id=@p2", con)
@@ -309,6 +309,61 @@ Partial Public Class listclie
     Private Sub sppuerto2_DataReceived(sender As Object, e As IO.Ports.SerialDataReceivedEventArgs) Handles sppuerto2.DataReceived
         Dim datos = sppuerto2.ReadExisting()
         DATA_RECI(datos)
+    End Sub
+
+    ''' <summary>Chooses the payment form in FORMAS_DE_PAGO, as Button2 the country; cod_fp_TextChanged shows its name.</summary>
+    Private Sub Button7_Click(sender As Object, e As EventArgs) Handles Button7.Click
+        FORMAS_DE_PAGO.reclamado_por = Me
+        Form1.llenar_formas_depago_FORMAS_DE_PAGO()
+        FORMAS_DE_PAGO.respuesta = "0000"
+        FORMAS_DE_PAGO.ShowDialog()
+        cod_fp.Text = FORMAS_DE_PAGO.respuesta
+    End Sub
+
+    ''' <summary>As nombre_ and apellidos_TextChanged: marks the document number for the guest register.</summary>
+    Private Sub DNI_TextChanged(sender As Object, e As EventArgs) Handles DNI.TextChanged
+        If DNI.Text <> "" Then
+            O_N_DOC = True
+        Else
+            O_N_DOC = False
+        End If
+        If My.Settings.np = "1" Then
+            RE_V_1()
+        End If
+    End Sub
+
+    ' ---- Keypads beside the boxes (as in listvend) ----
+
+    Private Sub PictureBox2_Click(sender As Object, e As EventArgs) Handles PictureBox2.Click
+        entrdat.entdatos(nombre, Me, 0)
+    End Sub
+
+    Private Sub PictureBox3_Click(sender As Object, e As EventArgs) Handles PictureBox3.Click
+        entrdat.entdatos(apellidos, Me, 0)
+    End Sub
+
+    Private Sub PictureBox4_Click(sender As Object, e As EventArgs) Handles PictureBox4.Click
+        entrdat.entdatos(telefono, Me, 0)
+    End Sub
+
+    Private Sub PictureBox6_Click(sender As Object, e As EventArgs) Handles PictureBox6.Click
+        entrdat.entdatos(cod_explo, Me, 0)
+    End Sub
+
+    Private Sub PictureBox7_Click(sender As Object, e As EventArgs) Handles PictureBox7.Click
+        entrdat.entdatos(cod_inden, Me, 0)
+    End Sub
+
+    Private Sub PictureBox8_Click(sender As Object, e As EventArgs) Handles PictureBox8.Click
+        entrdat.entdatos(pw1, Me, 1)
+    End Sub
+
+    Private Sub PictureBox9_Click(sender As Object, e As EventArgs) Handles PictureBox9.Click
+        entrdat.entdatos(pw2, Me, 1)
+    End Sub
+
+    Private Sub PictureBox10_Click(sender As Object, e As EventArgs) Handles PictureBox10.Click
+        entrdat.entdatos(ntarjeta, Me, 0)
     End Sub
 
     ''' <summary>Closes the record without storing it.</summary>

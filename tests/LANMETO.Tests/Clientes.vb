@@ -72,6 +72,36 @@ Public Class Clientes
            End Sub)
     End Sub
 
+    ''' <summary>A click through the control's own OnClick: a window a dialog has just left stays disabled under Mono.</summary>
+    Private Sub Clic(c As Control)
+        c.GetType().GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, {EventArgs.Empty})
+    End Sub
+
+    ''' <summary>Clientes → Clientes → the customer's record, by a double click on its row.</summary>
+    Private Sub AbrirFicha(texto As String, codigo As Integer)
+        Elegir(texto, codigo)
+        Ui(Sub()
+               Dim g = F.CLIENTES.DataGrid4
+               GetType(DataGridView).GetMethod("OnCellDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(g, {New DataGridViewCellEventArgs(0, g.CurrentCell.RowIndex)})
+           End Sub)
+        Assert.True(Ui(Function() F.listclie.Visible))
+    End Sub
+
+    ''' <summary>A small picture file of one colour (drawn on the program's thread, as the drawing library wants).</summary>
+    Private Function Imagen(nombre As String, color As Color) As String
+        ' A folder of its own: the file window looks into every entry of the folder it opens.
+        Dim ruta = IO.Path.Combine(IO.Directory.CreateDirectory(IO.Path.Combine(IO.Path.GetTempPath(), "pruebacli")).FullName, nombre)
+        Ui(Sub()
+               Using b As New Bitmap(40, 30)
+                   Using g = Graphics.FromImage(b)
+                       g.Clear(color)
+                   End Using
+                   b.Save(ruta, Imaging.ImageFormat.Jpeg)
+               End Using
+           End Sub)
+        Return ruta
+    End Function
+
     <Fact>
     Sub Lista_de_clientes_y_busqueda()
         Preparar(New Object() {7701, "PruebaCli Ana", "", ""}, New Object() {7702, "PruebaCli Luis", "", ""})
@@ -234,5 +264,185 @@ Public Class Clientes
         p.WaitForExit()
         Assert.Contains("Nombre: PruebaCli Hoja", texto)
         Assert.Equal(1L, CLng(Valor("SELECT COUNT(*) FROM CLIENTES WHERE nombre='PruebaCli Hoja'")))
+    End Sub
+
+    <Fact>
+    Sub Ficha_teclados_junto_a_las_casillas()
+        Preparar(New Object() {7711, "PruebaCli Teclado", "", ""})
+        AbrirFicha("PruebaCli Teclado", 7711)
+        Dim casillas = {Tuple.Create("PictureBox2", "nombre", "PruebaCli Tecleado"), Tuple.Create("PictureBox3", "apellidos", "Apellido"),
+                        Tuple.Create("PictureBox4", "telefono", "600222333"), Tuple.Create("PictureBox6", "cod_explo", "EX1"),
+                        Tuple.Create("PictureBox7", "cod_inden", "ID1"), Tuple.Create("PictureBox8", "pw1", "clave"),
+                        Tuple.Create("PictureBox9", "pw2", "clave"), Tuple.Create("PictureBox10", "ntarjeta", "TARJ7711")}
+        For Each c In casillas
+            Dialogo(Sub() Clic(F.listclie.Controls.Find(c.Item1, True)(0)), Function() F.entrdat.Visible,
+                    Sub() Ui(Sub()
+                                 F.entrdat.TextBox1.Text = c.Item3
+                                 F.entrdat.Button1.PerformClick()
+                             End Sub))
+            Assert.Equal(c.Item3, Ui(Function() F.listclie.Controls.Find(c.Item2, True)(0).Text))
+        Next
+        Ui(Sub() Clic(F.listclie.guar))
+        Assert.Equal("PruebaCli Tecleado|Apellido|600222333|EX1|ID1|clave|TARJ7711", Valor("SELECT CONCAT_WS('|', nombre, apellidos, telefono, cod_Explotacion, cod_identificacion, password, n_tarjeta) FROM CLIENTES WHERE id=7711"))
+    End Sub
+
+    <Fact>
+    Sub Ficha_seleccionar_fotografia()
+        Preparar(New Object() {7712, "PruebaCli Foto", "", ""})
+        Dim ruta = Imagen("pruebacli-foto.jpg", Color.Red)
+        AbrirFicha("PruebaCli Foto", 7712)
+        Dim archivo = Ui(Function() F.listclie.OpenFileDialog1)
+        Dim campo = Function(nombre As String) GetType(FileDialog).GetField(nombre, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(archivo)
+        ' The user goes to the picture's folder; Mono's file window draws its pictures' thumbnails
+        ' in the background first, and a click before they are done hangs it.
+        Ui(Sub() archivo.InitialDirectory = IO.Path.GetDirectoryName(ruta))
+        Dialogo(Sub() F.listclie.Button3.PerformClick(), Function() CType(campo("form"), Form).Visible,
+                Sub()
+                    Esperar(1000)
+                    Ui(Sub()
+                           CType(campo("fileNameComboBox"), ComboBox).Text = ruta
+                           Clic(CType(campo("openSaveButton"), Button))
+                       End Sub)
+                End Sub)
+        Assert.Equal("pruebacli-foto.jpg", Valor("SELECT filename FROM CLIENTES WHERE id=7712"))
+        Assert.NotNull(Ui(Function() F.listclie.PictureBox1.Image))
+        Assert.Equal(IO.File.ReadAllBytes(ruta), CType(Valor("SELECT imagen FROM CLIENTES WHERE id=7712"), Byte()))
+    End Sub
+
+    <Fact>
+    Sub Ficha_buscar_forma_de_pago()
+        Ejecutar("DELETE FROM FORMAS_DE_PAGO WHERE descripcion LIKE 'PruebaCli%'")
+        Ejecutar("INSERT INTO FORMAS_DE_PAGO (id, descripcion) VALUES (9711, 'PruebaCli Giro')")
+        Preparar(New Object() {7713, "PruebaCli Pago", "", ""})
+        AbrirFicha("PruebaCli Pago", 7713)
+        Dialogo(Sub() F.listclie.Button7.PerformClick(), Function() F.FORMAS_DE_PAGO.Visible,
+                Sub() Ui(Sub()
+                             Dim g = F.FORMAS_DE_PAGO.DataGrid4
+                             Dim fila = g.Rows.Cast(Of DataGridViewRow).First(Function(r) Convert.ToString(r.Cells(0).Value) = "9711")
+                             GetType(DataGridView).GetMethod("OnCellDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(g, {New DataGridViewCellEventArgs(0, fila.Index)})
+                         End Sub))
+        Assert.Equal("9711", Ui(Function() F.listclie.cod_fp.Text))
+        Assert.Equal("PruebaCli Giro", Ui(Function() F.listclie.f_pago.Text))
+        Ui(Sub() Clic(F.listclie.guar))
+        Assert.Equal("9711", Valor("SELECT forma_de_pago FROM CLIENTES WHERE id=7713"))
+    End Sub
+
+    <Fact>
+    Sub Ficha_fechas_del_documento_en_el_calendario()
+        Preparar(New Object() {7714, "PruebaCli Fechas", "", ""})
+        AbrirFicha("PruebaCli Fechas", 7714)
+        Dim elegir = Sub(casilla As String, dia As Date)
+                         Ui(Sub()
+                                Clic(F.listclie.Controls.Find(casilla, True)(0))
+                                Assert.True(F.listclie.MC3.Visible)
+                                F.listclie.MC3.SetDate(dia)
+                            End Sub)
+                     End Sub
+        elegir("fexpedicion", New Date(2021, 3, 15))
+        elegir("fcaducidad", New Date(2031, 3, 15))
+        elegir("f_ex_doc", New Date(2022, 4, 20))
+        Assert.Equal("15-03-2021", Ui(Function() F.listclie.fexpedicion.Text))
+        Assert.Equal("20-04-2022", Ui(Function() F.listclie.f_ex_doc.Text))
+        Ui(Sub() Clic(F.listclie.guar))
+        Assert.Equal("2021-03-15|2031-03-15", Valor("SELECT CONCAT_WS('|', F_EXPEDICION, F_CADUCIDAD) FROM CLIENTES WHERE id=7714"))
+    End Sub
+
+    <Fact>
+    Sub Ficha_provincia_solo_de_la_lista()
+        Preparar(New Object() {7715, "PruebaCli Provincia", "", ""})
+        AbrirFicha("PruebaCli Provincia", 7715)
+        ' Keys typed in the province box (the characters as the window system hands them over).
+        Ui(Sub()
+               Dim prov = F.listclie.prov
+               prov.Text = ""
+               For Each letra In "xyz"
+                   GetType(Control).GetMethod("WndProc", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(prov, {Message.Create(prov.Handle, &H102, New IntPtr(AscW(letra)), IntPtr.Zero)})
+               Next
+           End Sub)
+        Assert.Equal("", Ui(Function() F.listclie.prov.Text))
+    End Sub
+
+    ''' <summary>Runs a step with the guest register's marks on (np "1"), on a record already open.</summary>
+    Private Sub ConRegistro(paso As Action)
+        Dim np = Ui(Function() LANMETO.My.Settings.np)
+        Try
+            Ui(Sub() LANMETO.My.Settings.np = "1")
+            paso()
+        Finally
+            Ui(Sub() LANMETO.My.Settings.np = np)
+        End Try
+    End Sub
+
+    <Fact>
+    Sub Ficha_numero_de_documento_marcado_para_el_registro()
+        Preparar(New Object() {7716, "PruebaCli Registro", "X7716000", ""})
+        AbrirFicha("PruebaCli Registro", 7716)
+        ConRegistro(Sub()
+                        Ui(Sub() F.listclie.DNI.Text = "")
+                        Assert.False(Ui(Function() F.listclie.O_N_DOC))
+                        Assert.Equal(Color.LightCoral, Ui(Function() F.listclie.DNI.BackColor))
+                        Ui(Sub() F.listclie.DNI.Text = "X7716001")
+                        Assert.True(Ui(Function() F.listclie.O_N_DOC))
+                        Assert.Equal(Color.White, Ui(Function() F.listclie.DNI.BackColor))
+                        Ui(Sub() Clic(F.listclie.guar))
+                    End Sub)
+        Assert.Equal("X7716001", Valor("SELECT dni FROM CLIENTES WHERE id=7716"))
+    End Sub
+
+    <Fact>
+    Sub Ficha_pais_de_expedicion_por_codigo()
+        Ejecutar("DELETE FROM PAISES_LOCODE WHERE LOCODE='Q7'")
+        Ejecutar("INSERT INTO PAISES_LOCODE (LOCODE, ISO, descripcion) VALUES ('Q7', 'QQ7', 'PruebaCli Pais')")
+        Preparar(New Object() {7717, "PruebaCli Expedicion", "", ""})
+        AbrirFicha("PruebaCli Expedicion", 7717)
+        ConRegistro(Sub()
+                        Ui(Sub() F.listclie.n_cod_PAISEXPEDICION.Text = "Q7")
+                        Assert.Equal("PruebaCli Pais", Ui(Function() F.listclie.N_paisexpedicion.Text))
+                        Assert.Equal("QQ7", Ui(Function() F.listclie.paisexpedicion.Text))
+                        Ui(Sub() Clic(F.listclie.guar))
+                    End Sub)
+        Assert.Equal("QQ7", Valor("SELECT PAIS_EXPEDICION FROM CLIENTES WHERE id=7717"))
+    End Sub
+
+    <Fact>
+    Sub Ficha_combinar_imagenes_del_documento()
+        Dim carpeta = IO.Path.Combine(IO.Path.GetTempPath(), "s3-" & Guid.NewGuid().ToString("N"))
+        Dim s3 As New ServidorS3("http://127.0.0.1:9200/", carpeta)
+        s3.Iniciar()
+        Ui(Sub() LANMETO.My.Settings.url_s3 = "http://127.0.0.1:9200/")
+        Amazon.AWSConfigs.AWSProfilesLocation = IO.Path.Combine(carpeta, "credenciales")
+        Environment.SetEnvironmentVariable("AWS_ACCESS_KEY_ID", "local")
+        Environment.SetEnvironmentVariable("AWS_SECRET_ACCESS_KEY", "local")
+        Environment.SetEnvironmentVariable("AWS_EC2_METADATA_DISABLED", "true")
+        Dim dni = "CI" & Now.Ticks.ToString.Substring(10)
+        Preparar(New Object() {7718, "PruebaCli Combinar", dni, ""})
+        Dim anverso = Imagen("pruebacli-anverso.jpg", Color.Blue)
+        Dim reverso = Imagen("pruebacli-reverso.jpg", Color.Green)
+        Try
+            AbrirFicha("PruebaCli Combinar", 7718)
+            ConRegistro(Sub()
+                            Ui(Sub() F.listclie.tipo_doc.SelectedIndex = 1)
+                            Dialogo(Sub() F.listclie.Button41.PerformClick(), Function() F.combinar_imagenes.Visible,
+                                    Sub() Ui(Sub()
+                                                 F.combinar_imagenes.anverso.Text = anverso
+                                                 F.combinar_imagenes.reverso.Text = reverso
+                                                 F.combinar_imagenes.Button3.PerformClick()
+                                             End Sub))
+                            Dim clave = Ui(Function() F.listclie.Label51.Text)
+                            Assert.EndsWith(".pdf", clave)
+                            Assert.StartsWith("%PDF", IO.File.ReadAllText(s3.Archivo("mp-dni", clave)))
+                            Assert.True(Ui(Function() F.listclie.Button14.Enabled))
+                            ' Added to the customer's documents.
+                            Ui(Sub()
+                                   F.listclie.check_pendiente_escaneo.Checked = False
+                                   F.listclie.f_ex_doc.Text = "01-01-2021"
+                                   F.listclie.f_cad_doc.Text = "01-01-2031"
+                                   Clic(F.listclie.Button14)
+                               End Sub)
+                            Assert.Equal(clave, Valor("SELECT LINK FROM DOCUMENTOS_ESCANEADOS WHERE ID_CLIENTE=@p0", dni))
+                        End Sub)
+        Finally
+            s3.Parar()
+        End Try
     End Sub
 End Class
