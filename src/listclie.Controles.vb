@@ -2,9 +2,12 @@ Imports System.Reflection
 
 ''' <summary>
 ''' The rest of listclie (customer record): the window had no layout of its own, so its controls
-''' are made here in the plainest form (one tab per TabPage, the other controls in order on the
-''' first one); reset_datos, llenar_vendedores, the "Guardar" button (guar) that stores the
-''' record in CLIENTES, and the listing tab (dates, shop and till).
+''' are made here in the plainest form (one tab per TabPage, the record's TabPage1 first; the other
+''' controls in the order they are declared, listclie.Designer.vb's first, on it or on the listing
+''' tab TabPage2, each input box captioned with its name, each button with what it does, a button
+''' nothing handles not shown); reset_datos, llenar_vendedores, the "Guardar" button (guar)
+''' that stores the record in CLIENTES, the listing tab (dates, shop and till), and the keypads
+''' beside the boxes.
 ''' </summary>
 Partial Public Class listclie
 
@@ -14,6 +17,22 @@ Partial Public Class listclie
     Public Sub New()
         crear_controles()
     End Sub
+
+    ''' <summary>What each button does, as its handler does it; the field a check box or option whose name says nothing stores.</summary>
+    Private ReadOnly botones As New Dictionary(Of String, String) From {
+        {"guar", "Guardar"}, {"Button1", "Cerrar"}, {"Button2", "Buscar país"}, {"BUS_PRO", "Buscar provincia"},
+        {"Button3", "Seleccionar fotografía"}, {"Button4", "Tomar huella"}, {"Button4b", "Capturar documento con la cámara"},
+        {"Button6", "Imprimir tarjeta"}, {"Button7", "Buscar forma de pago"}, {"Button10", "Listar tickets"},
+        {"Button12", "Cargar documento desde archivo"}, {"Button14", "Añadir documento"}, {"Button15", "Leer documento de identidad"},
+        {"Button16", "Cliente anterior"}, {"Button17", "Cliente siguiente"}, {"Button18", "Ver hoja de alta"},
+        {"Button19", "Crear hoja de alta"}, {"Button22", "Leer tarjeta de crédito"}, {"bt_eli_doc", "Eliminar documento"},
+        {"Button24", "Ver autorizados"}, {"Button25", "Modificar autorizado"}, {"Button27", "Eliminar autorizado"},
+        {"Button28", "Añadir autorizado"}, {"Button29", "Buscar cliente a autorizar"}, {"Button30", "Cerrar búsqueda de autorizado"},
+        {"Button31", "Autorizar cliente elegido"}, {"Button32", "Cerrar autorizados"}, {"Button33", "Guardar autorizado"},
+        {"Button34", "Cancelar cambio de autorizado"}, {"Button37", "Tipo de invitado"}, {"Button38", "Cerrar tipo de invitado"},
+        {"Button39", "Buscar trabajador por documento"}, {"Button40", "Comprobar en el registro de viajeros"},
+        {"Button41", "Combinar imágenes del documento"},
+        {"CheckBox1", "activo"}, {"CheckBox2", "Sin huella"}, {"RadioButton1", "Hombre"}, {"RadioButton2", "Mujer"}}
 
     Private Sub crear_controles()
         Text = "Ficha de cliente"
@@ -32,17 +51,35 @@ Partial Public Class listclie
         Dim pagina1 As New FlowLayoutPanel With {.Dock = DockStyle.Fill, .AutoScroll = True}
         TabControl1.Dock = DockStyle.Fill
         Controls.Add(TabControl1)
-        For Each t In hechos.OfType(Of TabPage)()
+        For Each t In hechos.OfType(Of TabPage)().OrderBy(Function(p) p IsNot TabPage1)
             t.Text = t.Name
             TabControl1.TabPages.Add(t)
         Next
         TabPage1.Controls.Add(pagina1)
+        ' The listing tab: seller, shop, till, dates, the customer's tickets and their totals.
+        Dim pagina2 As New FlowLayoutPanel With {.Dock = DockStyle.Fill, .AutoScroll = True}
+        TabPage2.Controls.Add(pagina2)
+        Dim listado = {"vendedor", "ComboBox1", "usuarioslistados", "fechalistados1", "fechalistados2", "MC1", "MC2", "Button10", "DataGrid4", "totv", "totr", "totvh", "totvt", "totvtc", "totvc", "totti"}
         For Each c In hechos.OfType(Of Control)()
             If TypeOf c Is TabPage OrElse c Is TabControl1 Then Continue For
-            If TypeOf c Is ButtonBase AndAlso c.Text = "" Then c.Text = c.Name
+            Dim pagina = If(listado.Contains(c.Name), pagina2, pagina1)
+            If TypeOf c Is Button Then
+                c.Visible = botones.ContainsKey(c.Name)
+                c.AutoSize = True
+            End If
+            If TypeOf c Is ButtonBase Then c.Text = If(botones.ContainsKey(c.Name), botones(c.Name), c.Name)
+            If TypeOf c Is Label Then c.AutoSize = True
             If TypeOf c Is DataGridView Then c.Size = New Size(900, 200)
             If TypeOf c Is MonthCalendar OrElse TypeOf c Is Panel Then c.Visible = False
-            pagina1.Controls.Add(c)
+            If TypeOf c Is TextBoxBase OrElse TypeOf c Is ComboBox Then
+                ' The box with its caption, kept on one line.
+                Dim par As New FlowLayoutPanel With {.AutoSize = True, .WrapContents = False}
+                par.Controls.Add(New Label With {.Text = c.Name, .AutoSize = True, .Anchor = AnchorStyles.Left})
+                par.Controls.Add(c)
+                pagina.Controls.Add(par)
+            Else
+                pagina.Controls.Add(c)
+            End If
         Next
         ' "Guardar" stays in sight whichever tab is open.
         guar.Dock = DockStyle.Bottom
