@@ -315,6 +315,8 @@ Public Class Clientes
         Ejecutar("INSERT INTO FORMAS_DE_PAGO (id, descripcion) VALUES (9711, 'PruebaCli Giro')")
         Preparar(New Object() {7713, "PruebaCli Pago", "", ""})
         AbrirFicha("PruebaCli Pago", 7713)
+        ' The list of payment forms opened from the menu is closed first: it opens here as a dialog.
+        Ui(Sub() F.FORMAS_DE_PAGO.Hide())
         Dialogo(Sub() F.listclie.Button7.PerformClick(), Function() F.FORMAS_DE_PAGO.Visible,
                 Sub() Ui(Sub()
                              Dim g = F.FORMAS_DE_PAGO.DataGrid4
