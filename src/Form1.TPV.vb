@@ -127,19 +127,93 @@ Partial Public Class Form1
     End Sub
 
     ''' <summary>
-    ''' Totals of a session for the cash count preview: tickets, invoices and cash sales. Without
-    ''' tickets there is nothing to print and realizar_Arqueo_con_tickers is cleared.
+    ''' Totals of a session for its cash count and the count's preview, from its tickets by payment
+    ''' as the ticket list sums them (a card or fingerprint payment's second amount is cash, a
+    ''' second payment "TC" is credit card; top-ups are counted apart, cash or "TC", with the gift
+    ''' credit they gave), the invoices by the payment of their ticket, the regulated matter (M.R.)
+    ''' of the lines by division and the till's cash balance: every box the count prints. Without
+    ''' tickets there is nothing to count and realizar_Arqueo_con_tickers is cleared.
     ''' </summary>
     Public Sub sacar_totales_para_ver(ByVal sesion As String)
-        Dim t = tabla_sql("SELECT COUNT(*), IFNULL(SUM(CASE WHEN f_pago = 'Contado' THEN REPLACE(importe_total, ',', '.') ELSE 0 END), 0) FROM TICKETS WHERE sesion = @p0 AND anulado <> '1'", sesion)
+        Dim contado, tarjeta, huella, credito, recargas, recargas_tc, regalo_recargas, regalo_ventas, invitaciones As Double
+        Dim n As Integer
+        For Each r As DataRow In tabla_sql("SELECT * FROM TICKETS WHERE sesion = @p0 AND anulado <> '1'", sesion).Rows
+            Dim fp1 = num_tc(r("importe_entregado_fp1").ToString), fp2 = num_tc(r("importe_entregado_fp2").ToString), total = num_tc(r("importe_total").ToString)
+            Dim recarga As Boolean = r("tipo").ToString = "Recarga"
+            Select Case r("f_pago").ToString
+                Case "Contado"
+                    If recarga Then recargas += total Else contado += fp1
+                Case "Tarjeta"
+                    tarjeta += fp1 : contado += fp2
+                Case "Huella"
+                    huella += fp1 : contado += fp2
+                Case "TC"
+                    If recarga Then recargas_tc += total Else credito += fp1
+            End Select
+            If r("f_pago_2").ToString = "TC" Then credito += fp2
+            If recarga Then regalo_recargas += num_tc(r("saldo_regalo").ToString) Else regalo_ventas += num_tc(r("saldo_regalo").ToString)
+            If r("tipo").ToString = "Invitacion" Or r("f_pago").ToString = "Invitacion" Then invitaciones += total
+            n += 1
+        Next
         TPV.sesion_arqueo.Text = sesion
-        TPV.totti.Text = t.Rows(0)(0).ToString
-        TPV.totvc.Text = poner_ceros_importes(t.Rows(0)(1))
-        TPV.totfact.Text = tabla_sql("SELECT COUNT(*) FROM FACTURAS WHERE sesion = @p0", sesion).Rows(0)(0).ToString
+        TPV.totti.Text = CStr(n)
+        TPV.totvc.Text = poner_ceros_importes(contado)
+        TPV.totvt.Text = poner_ceros_importes(tarjeta)
+        TPV.totvh.Text = poner_ceros_importes(huella)
+        TPV.totc.Text = poner_ceros_importes(credito)
+        TPV.totr.Text = poner_ceros_importes(recargas)
+        TPV.totrtc.Text = poner_ceros_importes(recargas_tc)
+        TPV.totrg.Text = poner_ceros_importes(regalo_recargas)
+        TPV.tot_sal_reg.Text = poner_ceros_importes(regalo_ventas)
+        TPV.toti.Text = poner_ceros_importes(invitaciones)
+        TPV.sum_cont_rec.Text = poner_ceros_importes(contado + recargas)
+
+        ' Invoices: cash, credit card or loyalty (card or fingerprint) by the payment of their ticket.
+        Dim facturas = tabla_sql("SELECT f.importe, IFNULL(t.f_pago, '') AS f_pago FROM FACTURAS f LEFT JOIN TICKETS t ON t.n_ticket = f.ticket AND t.TPV = f.TPV WHERE f.sesion = @p0", sesion)
+        Dim n_fact(2) As Integer, imp_fact(2) As Double
+        For Each r As DataRow In facturas.Rows
+            Dim k As Integer = If(r("f_pago").ToString = "TC", 1, If(r("f_pago").ToString = "Tarjeta" Or r("f_pago").ToString = "Huella", 2, 0))
+            n_fact(k) += 1 : imp_fact(k) += num_tc(r("importe").ToString)
+        Next
+        TPV.totfact.Text = CStr(facturas.Rows.Count)
+        TPV.n_fact_c.Text = CStr(n_fact(0)) : TPV.imp_fact_cont.Text = poner_ceros_importes(imp_fact(0))
+        TPV.n_fact_TC.Text = CStr(n_fact(1)) : TPV.imp_fact_TC.Text = poner_ceros_importes(imp_fact(1))
+        TPV.n_fact_f.Text = CStr(n_fact(2)) : TPV.imp_fact_fide.Text = poner_ceros_importes(imp_fact(2))
+
+        ' Regulated matter sold (article M.R. times units), in all and by division 1.1 to 1.6.
+        Dim mr(6) As Double
+        For Each r As DataRow In tabla_sql("SELECT l.mr, l.dr, l.num_art FROM L_TICKETS l JOIN TICKETS t ON t.n_ticket = l.n_ticket AND t.TPV = l.TPV WHERE t.sesion = @p0 AND t.anulado <> '1'", sesion).Rows
+            Dim m = num_tc(r("mr").ToString) * num_tc(r("num_art").ToString)
+            mr(0) += m
+            Dim division = Array.IndexOf({"1.1", "1.2", "1.3", "1.4", "1.5", "1.6"}, r("dr").ToString)
+            If division >= 0 Then mr(division + 1) += m
+        Next
+        TPV.tmr.Text = poner_ceros_importes(mr(0))
+        TPV.t_t1.Text = poner_ceros_importes(mr(1)) : TPV.t_t2.Text = poner_ceros_importes(mr(2)) : TPV.t_t3.Text = poner_ceros_importes(mr(3))
+        TPV.t_t4.Text = poner_ceros_importes(mr(4)) : TPV.t_t5.Text = poner_ceros_importes(mr(5)) : TPV.t_t6.Text = poner_ceros_importes(mr(6))
+
+        ' The till's cash balance, which the count prints and takes off the cash counted.
+        show_anotacion_act_caja()
         If TPV.totti.Text = "0" Then
             TPV.realizar_Arqueo_con_tickers = False
             Msg_temp(5, "No hay tickets en la sesión " & sesion, "", 2)
         End If
+    End Sub
+
+    ''' <summary>
+    ''' Stores the session's cash count (ARQUEOS) with the totals sacar_totales_para_ver left on the
+    ''' sales screen, made by its seller ("id - name", as modarq lists sellers); once stored the
+    ''' session is closed (tiene_sesion_Abierta).
+    ''' </summary>
+    Public Sub guardar_arqueo(ByVal sesion As String)
+        With TPV
+            Dim recargas = num_tc(.totr.Text) + num_tc(.totrtc.Text)
+            Dim total = num_tc(.totvc.Text) + num_tc(.totvt.Text) + num_tc(.totvh.Text) + num_tc(.totc.Text) + recargas
+            ejecutar_sql("INSERT INTO ARQUEOS (local, TPV, sesion, empleado, fecha_arqueo, Numero_de_TICKETS, total_ventas_contado, Total_Ventas_Tarjeta_Credito, total_ventas_tarjeta, " &
+                         "total_ventas_huella, total_ventas_recargas, total_invitaciones, total_Ventas) VALUES (@p0, @p1, @p2, @p3, @p4, @p5, @p6, @p7, @p8, @p9, @p10, @p11, @p12)",
+                         .Nlocal.Text, .Ntpv.Text, sesion, .codcam.Text & " - " & .Nvend.Text, Now.Date, .totti.Text, .totvc.Text, .totc.Text, .totvt.Text,
+                         .totvh.Text, poner_ceros_importes(recargas), .toti.Text, poner_ceros_importes(total))
+        End With
     End Sub
 
     ' ---- Cash entries ----

@@ -232,8 +232,9 @@ Partial Public Class TPV
         btn_cerrar_Ticket()
     End Sub
 
-    Private Sub Button66_Click(sender As Object, e As EventArgs) Handles Button66.Click
-        ' The day's totals can be shown only with no open lines and no parked tickets.
+    Private Sub Button66_Click(sender As Object, e As EventArgs) Handles Button66.Click, Button3.Click
+        ' The day's totals can be shown only with no open lines and no parked tickets; the session's
+        ' cash count ("Arquear y Cerrar Sesion", Button3) is refused alike.
         If DataGridView1.RowCount > 0 Then
             Select Case My.Settings.idioma
                 Case "1"
@@ -263,7 +264,13 @@ Partial Public Class TPV
                 ' True after sacar_totales_para_ver.
                 realizar_Arqueo_con_tickers = True
                 Form1.sacar_totales_para_ver(Nsesion.Text)
-                If realizar_Arqueo_con_tickers = True Then
+                If realizar_Arqueo_con_tickers = True And sender Is Button3 Then
+                    ' The cash count is stored and printed, and the next sale opens a new session.
+                    Form1.guardar_arqueo(Nsesion.Text)
+                    Imprimir_arqueo()
+                    Form1.abrir_sesion(Ntpv.Text)
+                    If Form1.tiene_sesion_Abierta(Ntpv.Text) = True Then Nsesion.Text = Form1.n_d_sesion
+                ElseIf realizar_Arqueo_con_tickers = True Then
                     Imprimir_arqueo_ver()
                 End If
 
