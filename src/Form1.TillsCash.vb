@@ -212,8 +212,9 @@ Partial Public Class Form1
     End Function
 
     ''' <summary>
-    ''' Tops up a customer's balance: records a "Recarga" ticket paid as tipo_pago and adds the
-    ''' amount (and the gift credit of the free top-up rules) to the customer.
+    ''' Tops up a customer's balance: records a "Recarga" ticket of the till's session and the seller,
+    ''' paid as tipo_pago, and adds the amount (and the gift credit of the free top-up rules) to the
+    ''' customer.
     ''' </summary>
     Public Sub realizar_recarga(ByVal codigo As String, ByVal cliente As String, ByVal id_vendedor As String, ByVal vendedor As String, ByVal importe As String, ByVal tpv As String, ByVal local As String, ByVal tipo_pago As String)
         Dim imp As Double
@@ -230,9 +231,12 @@ Partial Public Class Form1
         Dim regalo As Double = recarga_gratuita(imp, ahora)
         Dim saldo As Double = Val(Replace(cli.Rows(0)("saldo").ToString, ",", ".")) + imp
         Dim saldo_regalo As Double = Val(Replace(cli.Rows(0)("saldo_regalo").ToString, ",", ".")) + regalo
-        ejecutar_sql("INSERT INTO TICKETS (local, TPV, vendedor, cliente, nombre_cliente, f_pago, fecha, hora, importe_entregado_fp1, importe_total, tipo, saldo_regalo) " &
-                     "VALUES (@p0, @p1, @p2, @p3, @p4, @p5, @p6, @p7, @p8, @p8, 'Recarga', @p9)",
-                     local, tpv, id_vendedor, codigo, cliente, tipo_pago, ahora.ToString("yyyy-MM-dd"), ahora.ToString("HH:mm:ss"), CStr(imp), CStr(regalo))
+        ' The till's open session (opened when it has none, as a closed sale leaves one), so that its cash count includes the top-up.
+        If Not tiene_sesion_Abierta(tpv) Then abrir_sesion(tpv)
+        Dim sesion As String = If(tiene_sesion_Abierta(tpv), n_d_sesion, "0")
+        ejecutar_sql("INSERT INTO TICKETS (local, TPV, vendedor, cliente, nombre_cliente, f_pago, fecha, hora, importe_entregado_fp1, importe_total, tipo, saldo_regalo, sesion) " &
+                     "VALUES (@p0, @p1, @p2, @p3, @p4, @p5, @p6, @p7, @p8, @p8, 'Recarga', @p9, @p10)",
+                     local, tpv, id_vendedor, codigo, cliente, tipo_pago, ahora.ToString("yyyy-MM-dd"), ahora.ToString("HH:mm:ss"), CStr(imp), CStr(regalo), sesion)
         ejecutar_sql("UPDATE CLIENTES SET saldo = @p0, saldo_regalo = @p1 WHERE id = @p2", CStr(saldo), CStr(saldo_regalo), codigo)
     End Sub
 
