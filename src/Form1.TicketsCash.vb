@@ -199,10 +199,24 @@ Partial Public Class Form1
         If codigo <> "" Then alta_FACTURAS_A_CLIENTES_TPV.cod_prove.Text = codigo.PadLeft(6, "0"c)
     End Sub
 
-    ''' <summary>Gives the sales screen its store and till when it has not been started ("---", as it is made; invoices read them).</summary>
+    ''' <summary>
+    ''' Gives the sales screen its store and till when it has not been started ("---", as it is made;
+    ''' invoices read them), the company data its prints head with, and the printers, drawer and
+    ''' logo choices of Opciones ("Imprimir en Otra" needs the kitchen printer).
+    ''' </summary>
     Public Sub inicializar_TPVp()
         If TPV.Nlocal.Text = "" Or TPV.Nlocal.Text = "---" Then TPV.Nlocal.Text = Nlocal.Text
         If TPV.Ntpv.Text = "" Or TPV.Ntpv.Text = "---" Then TPV.Ntpv.Text = ntpv.Text
+        TPV.nempresa.Text = EMPRESA.nempresa.Text : TPV.nif.Text = EMPRESA.nif.Text : TPV.direccion.Text = EMPRESA.direccion.Text : TPV.telefono.Text = EMPRESA.telefono.Text
+        TPV.impresora_facturas.Text = My.Settings.impresora_facturas
+        TPV.tipo_impresora_facturas.Text = My.Settings.tipo_impr_fact
+        TPV.tiene_impre_coci.Text = My.Settings.tiene_impre_cocina
+        TPV.n_impre_coci.Text = My.Settings.impresora_cocina
+        TPV.Button20.Enabled = TPV.tiene_impre_coci.Text = "1"
+        TPV.impri_image.Text = My.Settings.impr_imagen
+        TPV.impri_image_200.Text = My.Settings.impr_imagen_200
+        TPV.tiene_Cajon.Text = My.Settings.cajon_conectado
+        TPV.puerto_cajon.Text = My.Settings.Puerto_cajon
     End Sub
 
     ''' <summary>Loads a customer (by id) into the sales screen.</summary>
