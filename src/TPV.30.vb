@@ -661,6 +661,9 @@ Partial Public Class TPV
         Form1.dbCon2.Close()
         Form1.dbCon.Close()
         lineaTicket = lineaTicket + 15
+        If dto.Text = "--" Then
+            dto.Text = "0"
+        End If
         ' Both discount texts must be numeric, since And evaluates both CDbl calls and CDbl throws
         ' on other text. When a discount is already set, a larger dto replaces it in the ndto box
         ' itself, so printing changes the form's state. An ndto of "0" is never replaced and

@@ -565,6 +565,9 @@ Partial Public Class TPV
         x = 920
 
         x = x + 15
+        If dto.Text = "--" Then
+            dto.Text = "0"
+        End If
         ' When both fields hold a discount, the larger one is written back into ndto. This changes
         ' the form control, so the new value stays after printing. CDbl throws if either field is
         ' empty or not numeric.

@@ -657,6 +657,9 @@ Partial Public Class TPV
             'FIN COLUMNAS
             v = 620
             v = v + 15
+            If dto.Text = "--" Then
+                dto.Text = "0"
+            End If
             ' The printed discount is raised to dto when dto is larger, but only when ndto is
             ' already non-zero. A zero ndto stays 0, and then no discount line appears. This
             ' rewrites ndto.Text on the form, so the change remains after printing.

@@ -913,6 +913,9 @@ Partial Public Class TPV
             rowfin += 25
 
 
+            If dto.Text = "--" Then
+                dto.Text = "0"
+            End If
             ' The discount shown is the larger of dto and ndto, except that an ndto of "0"
             ' stays "0" and hides the discount line. The larger value is written back into
             ' ndto.Text, so it stays on the form after printing. Both texts must parse with

@@ -456,6 +456,9 @@ Partial Public Class TPV
 
         'calculnado decimales del descuento total
 
+        If dto.Text = "--" Then
+            dto.Text = "0"
+        End If
         If CDbl(dto.Text) > CDbl(ndto.Text) And ndto.Text <> "0" Then
             ' ndto takes the value of dto when dto is larger, but only while ndto is not already
             ' "0".

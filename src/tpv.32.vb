@@ -593,6 +593,9 @@ Partial Public Class TPV
         ' The totals start at a fixed y of 635, not below the last item line.
         posicion_y = 620
         posicion_y = posicion_y + 15
+        If dto.Text = "--" Then
+            dto.Text = "0"
+        End If
         '-----------subtotal y dto
         If CDbl(dto.Text) > CDbl(ndto.Text) And ndto.Text <> "0" Then
             ndto.Text = dto.Text
