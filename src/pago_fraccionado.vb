@@ -40,6 +40,9 @@ Public Class pago_fraccionado
         TPV.tipooperacion.Text = "Venta"
         metalico.fp1.Text = "Contado"
         metalico.fp2.Text = "TC"
+        ' The cash is entered as the first amount (the card part is the second), as fpago sets the window.
+        metalico.Button1.Visible = True
+        metalico.Button2.Visible = False
         metalico.impfp2.Text = Form1.poner_ceros_importes(tarjeta)
         metalico.impt.Text = tot_compra.Text
         metalico.impfp1.Text = "0"
