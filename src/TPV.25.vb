@@ -156,6 +156,8 @@ Partial Public Class TPV
 
             Me.Hide()
             entrdat.entdatos(nt, Me, 1)
+            ' Shown again after the prompt, as the menu's opener shows it after the seller prompt.
+            Me.Show()
 
         End If
     End Sub
