@@ -308,6 +308,9 @@ Partial Public Class TPV
         ' reset below always runs.
         If Form1.ex_Fact(Nticket.Text) = -1 Then
             Try
+                ' The ticket, now stored, is marked as invoiced by its invoice.
+                alta_FACTURAS_A_CLIENTES_TPV.proviene_De.Text = Nticket.Text
+                alta_FACTURAS_A_CLIENTES_TPV.asignar_TICKETS_a_Factura()
                 Form1.Modificar_F_pago_Factura(alta_FACTURAS_A_CLIENTES_TPV.n_fact.Text, formapago.Text)
             Catch
 

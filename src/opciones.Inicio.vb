@@ -40,5 +40,7 @@ Partial Class opciones
         Next
         If TabControl1.Parent Is Nothing Then Controls.Add(TabControl1)
         Controls.Add(sueltos)
+        ' The VAT list, as Form1 fills it at the start, also when the window is made again after being closed.
+        iva.Items.AddRange(Form1.tipo_iva_indice.Select(Function(t) If(t, "0")).ToArray())
     End Sub
 End Class
