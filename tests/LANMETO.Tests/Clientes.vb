@@ -409,8 +409,6 @@ Public Class Clientes
     <Fact>
     Sub Ficha_combinar_imagenes_del_documento()
         Dim carpeta = IO.Path.Combine(IO.Path.GetTempPath(), "s3-" & Guid.NewGuid().ToString("N"))
-        Dim s3 As New ServidorS3("http://127.0.0.1:9200/", carpeta)
-        s3.Iniciar()
         Ui(Sub() LANMETO.My.Settings.url_s3 = "http://127.0.0.1:9200/")
         Amazon.AWSConfigs.AWSProfilesLocation = IO.Path.Combine(carpeta, "credenciales")
         Environment.SetEnvironmentVariable("AWS_ACCESS_KEY_ID", "local")
@@ -420,31 +418,27 @@ Public Class Clientes
         Preparar(New Object() {7718, "PruebaCli Combinar", dni, ""})
         Dim anverso = Imagen("pruebacli-anverso.jpg", Color.Blue)
         Dim reverso = Imagen("pruebacli-reverso.jpg", Color.Green)
-        Try
-            AbrirFicha("PruebaCli Combinar", 7718)
-            ConRegistro(Sub()
-                            Ui(Sub() F.listclie.tipo_doc.SelectedIndex = 1)
-                            Dialogo(Sub() F.listclie.Button41.PerformClick(), Function() F.combinar_imagenes.Visible,
-                                    Sub() Ui(Sub()
-                                                 F.combinar_imagenes.anverso.Text = anverso
-                                                 F.combinar_imagenes.reverso.Text = reverso
-                                                 F.combinar_imagenes.Button3.PerformClick()
-                                             End Sub))
-                            Dim clave = Ui(Function() F.listclie.Label51.Text)
-                            Assert.EndsWith(".pdf", clave)
-                            Assert.StartsWith("%PDF", IO.File.ReadAllText(s3.Archivo("mp-dni", clave)))
-                            Assert.True(Ui(Function() F.listclie.Button14.Enabled))
-                            ' Added to the customer's documents.
-                            Ui(Sub()
-                                   F.listclie.check_pendiente_escaneo.Checked = False
-                                   F.listclie.f_ex_doc.Text = "01-01-2021"
-                                   F.listclie.f_cad_doc.Text = "01-01-2031"
-                                   Clic(F.listclie.Button14)
-                               End Sub)
-                            Assert.Equal(clave, Valor("SELECT LINK FROM DOCUMENTOS_ESCANEADOS WHERE ID_CLIENTE=@p0", dni))
-                        End Sub)
-        Finally
-            s3.Parar()
-        End Try
+        AbrirFicha("PruebaCli Combinar", 7718)
+        ConRegistro(Sub()
+                        Ui(Sub() F.listclie.tipo_doc.SelectedIndex = 1)
+                        Dialogo(Sub() F.listclie.Button41.PerformClick(), Function() F.combinar_imagenes.Visible,
+                                Sub() Ui(Sub()
+                                             F.combinar_imagenes.anverso.Text = anverso
+                                             F.combinar_imagenes.reverso.Text = reverso
+                                             F.combinar_imagenes.Button3.PerformClick()
+                                         End Sub))
+                        Dim clave = Ui(Function() F.listclie.Label51.Text)
+                        Assert.EndsWith(".pdf", clave)
+                        Assert.StartsWith("%PDF", ObjetoS3("mp-dni", clave))
+                        Assert.True(Ui(Function() F.listclie.Button14.Enabled))
+                        ' Added to the customer's documents.
+                        Ui(Sub()
+                               F.listclie.check_pendiente_escaneo.Checked = False
+                               F.listclie.f_ex_doc.Text = "01-01-2021"
+                               F.listclie.f_cad_doc.Text = "01-01-2031"
+                               Clic(F.listclie.Button14)
+                           End Sub)
+                        Assert.Equal(clave, Valor("SELECT LINK FROM DOCUMENTOS_ESCANEADOS WHERE ID_CLIENTE=@p0", dni))
+                    End Sub)
     End Sub
 End Class
