@@ -235,12 +235,15 @@ Public Class VentaArqueo
         AbrirTPV()
         Ejecutar("DELETE FROM TICKETS WHERE cliente = '971302'")
         Modal(Sub() Clic(F.TPV.Button67), Function() F.tiporec, Sub() Assert.True(F.tiporec.Button1.Enabled), cerrar:=False)
-        Modal(Sub() Clic(F.tiporec.Button1), Function() F.recargarTPV,
+        Ejecutar("UPDATE CLIENTES SET n_tarjeta = '971302' WHERE id = 971302")
+        ' The customer's card, then the top-up window with the customer's balances.
+        Modal(Sub() Clic(F.tiporec.Button1), Function() F.entrdat,
               Sub()
-                  F.recargarTPV.codigo.Text = "971302"
-                  F.recargarTPV.cliente.Text = "Pablo PruebaVA"
-                  F.recargarTPV.TextBox1.Text = "20"
+                  F.entrdat.TextBox1.Text = "971302"
+                  F.entrdat.Button1.PerformClick()
               End Sub, cerrar:=False)
+        EsperarA(Function() F.recargarTPV.Visible)
+        Ui(Sub() F.recargarTPV.TextBox1.Text = "20")
         Identificar(Sub() Clic(F.recargarTPV.Button31))
         EsperarA(Function() Not F.tiporec.Visible AndAlso Not F.recargarTPV.Visible, "la recarga no terminó")
         Assert.Equal(Ui(Function() F.TPV.Nsesion.Text & "|9713|" & F.TPV.Ntpv.Text & "|Contado|20"),
