@@ -319,6 +319,11 @@ Public Class FamiliesStock
         Ui(Sub() F.Incrementos_de_stock.CheckBox1.Checked = True)
         Assert.True(SinImpresora(Ui(Function() F.Incrementos_de_stock.Button4)))
         Assert.Equal({"FSTEST pienso"}, Ui(Function() Filas(F.Incrementos_de_stock.DataGrid4, "Articulo").Where(Function(a) a.StartsWith("FSTEST")).ToList()))
+        ' With the PDF printer the list is printed, under the logo read beside the program.
+        Dim pdf = ImprimirPdf(Ui(Function() F.Incrementos_de_stock.Button4))
+        Assert.Contains("Registro de Entrada de STOCK", pdf)
+        Assert.Contains("FSTEST pienso", pdf)
+        Assert.DoesNotContain("FSTEST collar", pdf)
     End Sub
 
     <Fact>

@@ -24,6 +24,16 @@ Public Module Programa
         If hilo IsNot Nothing Then Exit Sub
         ' The program runs in its own folder, where it finds the files it reads by relative name.
         IO.Directory.SetCurrentDirectory(AppDomain.CurrentDomain.BaseDirectory)
+        ' The pictures it reads as Application.StartupPath & "\…" are put beside its .exe by its build
+        ' (under Mono, files of that whole name in the folder above); here the .exe is the test host.
+        Try
+            For Each copia In {"logotipo2.jpg>\logotipo2.jpg", "logotipo2.jpg>\Resources\logotipo2.jpg", "resources/2018-07-02_1059.png>\resources\2018-07-02_1059.png", "resources/pdf-3383632_960_720.png>\Resources\pdf-3383632_960_720.png"}
+                Dim par = copia.Split(">"c)
+                IO.File.Copy(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, par(0)), Application.StartupPath & par(1), True)
+            Next
+        Catch ex As UnauthorizedAccessException
+            ' A test host's folder that can't be written: the prints that need the logo fail.
+        End Try
         Globalization.CultureInfo.DefaultThreadCurrentCulture = New Globalization.CultureInfo("es-ES")
         hilo = New Thread(Sub()
                               Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("es-ES")
