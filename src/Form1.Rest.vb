@@ -16,7 +16,10 @@ Partial Public Class Form1
         Return tabla_sql("SELECT ID, descripcion, pb_imp_vari, pbt1cr FROM ARTICULOS WHERE pb_es_bolsa = '1' AND pb_grupo = @p0 ORDER BY ID", grupo)
     End Function
 
-    ''' <summary>Writes the articles of a group into the labels grN_id_i, grN_arti, grN_precio_i of a board.</summary>
+    ''' <summary>
+    ''' Writes the articles of a group into the labels grN_id_i, grN_arti, grN_precio_i of a board and
+    ''' shows the names and prices of the rows that hold one (the boards' designers leave them hidden).
+    ''' </summary>
     Private Sub mostrar_grupo_bolsa(ByVal pantalla As Form, ByVal grupo As String, ByVal columna_precio As String)
         Dim filas = articulos_bolsa(grupo).Rows
         For i As Integer = 1 To 20
@@ -26,8 +29,8 @@ Partial Public Class Form1
             If id Is Nothing And art Is Nothing And precio Is Nothing Then Continue For
             Dim hay As Boolean = i <= filas.Count
             If id IsNot Nothing Then id.Text = If(hay, filas(i - 1)("ID").ToString, "")
-            If art IsNot Nothing Then art.Text = If(hay, filas(i - 1)("descripcion").ToString, "")
-            If precio IsNot Nothing Then precio.Text = If(hay, poner_ceros_importes(filas(i - 1)(columna_precio)), "")
+            If art IsNot Nothing Then art.Text = If(hay, filas(i - 1)("descripcion").ToString, "") : art.Visible = hay
+            If precio IsNot Nothing Then precio.Text = If(hay, poner_ceros_importes(filas(i - 1)(columna_precio)), "") : precio.Visible = hay
         Next
     End Sub
 
