@@ -501,7 +501,10 @@ Partial Public Class Form1
                                                         CLIENTES.Show()
                                                     End Sub)
         menu.DropDownItems.Add("Asistencias", Nothing, Sub() ASISTENCIAS.Show())
-        menu.DropDownItems.Add("Hostal", Nothing, Sub() hostal_inicio.Show())
+        menu.DropDownItems.Add("Hostal", Nothing, Sub()
+                                                      inicializar_TPVp()
+                                                      hostal_inicio.Show()
+                                                  End Sub)
         menu.DropDownItems.Add("Articulos vendidos", Nothing, Sub()
                                                                   llenar_lista(art_vend.ComboBox1, "Todos los locales", "SELECT descripcion FROM LOCALES ORDER BY id")
                                                                   art_vend.ComboBox1.SelectedIndex = 0

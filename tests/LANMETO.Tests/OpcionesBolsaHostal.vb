@@ -15,6 +15,11 @@ Public Class OpcionesBolsaHostal
         Loop
     End Sub
 
+    ''' <summary>A click as the user does it (a window a dialog has just left stays disabled under Mono).</summary>
+    Private Shared Sub Clic(boton As Button)
+        GetType(Button).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(boton, {EventArgs.Empty})
+    End Sub
+
     ''' <summary>A key pressed on a window (its KeyDown handler).</summary>
     Private Shared Sub Tecla(ventana As Form, teclas As Keys)
         GetType(Control).GetMethod("OnKeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(ventana, {New KeyEventArgs(teclas)})
@@ -38,6 +43,61 @@ Public Class OpcionesBolsaHostal
         Ui(Sub() Tecla(F.pantalla_bolsa, Keys.Control Or Keys.Shift Or Keys.C))
         Assert.False(Ui(Function() F.pantalla_bolsa.Visible))
         Assert.False(Ui(Function() F.pantalla_bolsa.Timer1.Enabled))
+    End Sub
+
+    <Fact>
+    Sub Hostal_antes_del_TPV_registra_la_entrada_en_una_habitacion()
+        Ejecutar("DELETE FROM CLIENTES WHERE dni = '99887766H'")
+        Ejecutar("REPLACE INTO CAMAREROS (id, nombre, n_tarjeta, activo) VALUES (9815, 'OBH Recepcion', '981555', '1')")
+        ' The guest is registered as the second customer type: the shop has two, and the customer
+        ' window that registers him is made anew to list them.
+        Ejecutar("REPLACE INTO TIPO_CLIENTE (ID, codigo, descripcion) VALUES (9801, 'OBH1', 'OBH Particular'), (9802, 'OBH2', 'OBH Huesped')")
+        Ui(Sub() F.altacliente.Dispose())
+        ' A sales screen not yet started (its till and session still "---").
+        Ui(Sub() F.TPV.Dispose())
+        Ui(Sub() Menu("Hostal").PerformClick())
+        Assert.Equal(Ui(Function() F.Form1.ntpv.Text), Ui(Function() F.TPV.Ntpv.Text))
+        ' Room 101: a new bill for the room, on an open session of this till.
+        Ui(Sub() F.hostal_inicio.b_101.PerformClick())
+        Dim ticket = Ui(Function() F.hostal_inicio.n_t.Text)
+        Assert.True(Ui(Function() F.hostal_inicio.Panel2.Visible))
+        Assert.NotEqual("---", Ui(Function() F.TPV.Nsesion.Text))
+        ' The stay, as a free line, and the guest.
+        Ui(Sub() F.Form1.BeginInvoke(New Action(Sub() F.hostal_inicio.Button12.PerformClick())))
+        EsperarA(Function() F.Añadir_lina_libre.Visible, "la línea libre no se abrió")
+        Ui(Sub()
+               F.Añadir_lina_libre.desc.Text = "Habitacion 101"
+               F.Añadir_lina_libre.precio.Text = "45,00"
+               F.Añadir_lina_libre.Aceptar.PerformClick()
+           End Sub)
+        EsperarA(Function() Not F.Añadir_lina_libre.Visible, "la línea libre no se cerró")
+        Ui(Sub()
+               With F.hostal_inicio
+                   .dni.Text = "99887766H"
+                   .nombre.Text = "OBH Ana"
+                   .apellidos.Text = "Huesped"
+                   .telefono.Text = "600000000"
+                   .email.Text = "ana@example.com"
+               End With
+           End Sub)
+        ' Check-in: the guest is registered and the bill parked on room 101; then the sales screen
+        ' asks who sells next.
+        Dim hecho = False
+        Ui(Sub() F.Form1.BeginInvoke(New Action(Sub()
+                                                    Clic(F.hostal_inicio.Button13)
+                                                    hecho = True
+                                                End Sub)))
+        EsperarA(Function() F.entrdat.Visible, "no se pidió el vendedor")
+        Ui(Sub()
+               F.entrdat.TextBox1.Text = "981555"
+               F.entrdat.Button1.PerformClick()
+           End Sub)
+        EsperarA(Function() hecho, "la entrada no terminó")
+        Dim cliente = Convert.ToString(Valor("SELECT id FROM CLIENTES WHERE dni = '99887766H'"))
+        Assert.NotEqual("", cliente)
+        Assert.Equal("1|1|" & cliente & "|OBH Ana|45,00", Convert.ToString(Valor("SELECT CONCAT(comedor, '|', mesa, '|', cliente, '|', n_cliente, '|', importe) FROM TICKETS_APAR WHERE ticket = @p0", ticket)))
+        Assert.False(Ui(Function() F.hostal_inicio.Panel2.Visible))
+        Ui(Sub() F.hostal_inicio.Hide())
     End Sub
 
 End Class
