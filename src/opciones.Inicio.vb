@@ -4,7 +4,8 @@ Imports System.Reflection
 ''' The start of the options window: the designer's first parts, which make the controls and call
 ''' the rest, are not in the sources. The controls the window declares are made here, the
 ''' designer's remaining parts (3 to 5) set them up and place them, and what those leave without a
-''' parent goes on the window: the pages on its tab control, the other controls below it.
+''' parent goes on the window: the pages on its tab control, the other controls below it. Then the
+''' controls take the options' saved values.
 ''' </summary>
 Partial Class opciones
 
@@ -40,5 +41,6 @@ Partial Class opciones
         Next
         If TabControl1.Parent Is Nothing Then Controls.Add(TabControl1)
         Controls.Add(sueltos)
+        cargar_guardados()
     End Sub
 End Class

@@ -45,6 +45,59 @@ Public Class OpcionesBolsaHostal
         Assert.False(Ui(Function() F.pantalla_bolsa.Timer1.Enabled))
     End Sub
 
+    ''' <summary>Marks the options read by the sales screen and the attendance window, and the seconds the latter stays open.</summary>
+    Private Shared Sub Marcar(si As Boolean, segundos As String)
+        Ui(Sub()
+               With F.opciones
+                   .CheckBox84.Checked = si
+                   .CheckBox28.Checked = si
+                   .CheckBox30.Checked = si
+                   .t_ocultar_Asis.Text = segundos
+                   .Button24.PerformClick()
+               End With
+               F.Ventana_emergente.Hide()
+           End Sub)
+    End Sub
+
+    <Fact>
+    Sub Opciones_guardadas_se_ven_al_abrirla_tras_reiniciar()
+        Ejecutar("REPLACE INTO CAMAREROS (id, nombre, n_tarjeta, activo) VALUES (9816, 'OBH Caja', '981666', '1')")
+        Ui(Sub() CType(F.Form1.MenuStrip1.Items("OpcionesToolStripMenuItem"), ToolStripMenuItem).PerformClick())
+        Try
+            Marcar(True, "45")
+            ' As after a restart: the window is made anew from the saved settings and entries.
+            Ui(Sub()
+                   F.opciones.Dispose()
+                   LANMETO.My.Settings.Reload()
+               End Sub)
+            ' What the attendance window reads, before the options are opened.
+            Assert.True(Ui(Function() F.opciones.CheckBox28.Checked AndAlso F.opciones.CheckBox30.Checked))
+            Ui(Sub() CType(F.Form1.MenuStrip1.Items("OpcionesToolStripMenuItem"), ToolStripMenuItem).PerformClick())
+            Assert.True(Ui(Function() F.opciones.Visible AndAlso F.opciones.CheckBox84.Checked))
+            Assert.Equal("45", Ui(Function() F.opciones.t_ocultar_Asis.Text))
+            ' Leaving the sales screen shows the small window that brings it back.
+            Ui(Sub() If Application.OpenForms.OfType(Of LANMETO.TPV).Any() Then F.TPV.Close())
+            Dim hecho = False
+            Ui(Sub() F.Form1.BeginInvoke(New Action(Sub()
+                                                        CType(F.Form1.MenuStrip1.Items("menu_tpv"), ToolStripMenuItem).DropDownItems(0).PerformClick()
+                                                        hecho = True
+                                                    End Sub)))
+            EsperarA(Function() F.entrdat.Visible, "no se pidió el vendedor")
+            Ui(Sub()
+                   F.entrdat.TextBox1.Text = "981666"
+                   F.entrdat.Button1.PerformClick()
+               End Sub)
+            EsperarA(Function() hecho AndAlso F.TPV.Visible, "el TPV no se abrió")
+            Assert.False(Ui(Function() F.Ventana_emergente.Visible))
+            Ui(Sub() Clic(F.TPV.Button1))
+            Assert.False(Ui(Function() F.TPV.Visible))
+            Assert.True(Ui(Function() F.Ventana_emergente.Visible))
+        Finally
+            Marcar(False, "30")
+            Ui(Sub() F.opciones.Hide())
+        End Try
+    End Sub
+
     <Fact>
     Sub Hostal_antes_del_TPV_registra_la_entrada_en_una_habitacion()
         Ejecutar("DELETE FROM CLIENTES WHERE dni = '99887766H'")
