@@ -58,8 +58,8 @@ Public Class FamiliesStock
             SelectMany(Function(m) m.DropDownItems.OfType(Of ToolStripMenuItem)).First(Function(m) m.Text = texto)
     End Function
 
-    ''' <summary>Prints with the PDF printer and returns the text of the new PDF.</summary>
-    Private Shared Function ImprimirPdf(boton As Button) As String
+    ''' <summary>Prints with the PDF printer and returns the text of the new PDF (the first one holding marca: others print too).</summary>
+    Private Shared Function ImprimirPdf(boton As Button, Optional marca As String = "") As String
         Directory.CreateDirectory(PDFS)
         Dim antes = Directory.GetFiles(PDFS).ToList()
         Ui(Sub()
@@ -75,7 +75,8 @@ Public Class FamiliesStock
                 Dim p = Process.Start(New ProcessStartInfo("pdftotext", "-layout """ & nuevo & """ -") With {.UseShellExecute = False, .RedirectStandardOutput = True})
                 Dim texto = p.StandardOutput.ReadToEnd()
                 p.WaitForExit()
-                Return texto
+                If texto.Contains(marca) Then Return texto
+                antes.Add(nuevo)
             End If
         Loop While Now < fin
         Throw New Exception("no PDF")
@@ -320,8 +321,7 @@ Public Class FamiliesStock
         Assert.True(SinImpresora(Ui(Function() F.Incrementos_de_stock.Button4)))
         Assert.Equal({"FSTEST pienso"}, Ui(Function() Filas(F.Incrementos_de_stock.DataGrid4, "Articulo").Where(Function(a) a.StartsWith("FSTEST")).ToList()))
         ' With the PDF printer the list is printed, under the logo read beside the program.
-        Dim pdf = ImprimirPdf(Ui(Function() F.Incrementos_de_stock.Button4))
-        Assert.Contains("Registro de Entrada de STOCK", pdf)
+        Dim pdf = ImprimirPdf(Ui(Function() F.Incrementos_de_stock.Button4), "Registro de Entrada de STOCK")
         Assert.Contains("FSTEST pienso", pdf)
         Assert.DoesNotContain("FSTEST collar", pdf)
     End Sub

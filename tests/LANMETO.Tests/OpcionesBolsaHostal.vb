@@ -150,7 +150,11 @@ Public Class OpcionesBolsaHostal
         Assert.NotEqual("", cliente)
         Assert.Equal("1|1|" & cliente & "|OBH Ana|45,00", Convert.ToString(Valor("SELECT CONCAT(comedor, '|', mesa, '|', cliente, '|', n_cliente, '|', importe) FROM TICKETS_APAR WHERE ticket = @p0", ticket)))
         Assert.False(Ui(Function() F.hostal_inicio.Panel2.Visible))
-        Ui(Sub() F.hostal_inicio.Hide())
+        ' The customer window keeps the guest it registered: made anew for whoever opens it next.
+        Ui(Sub()
+               F.hostal_inicio.Hide()
+               F.altacliente.Dispose()
+           End Sub)
     End Sub
 
 End Class
