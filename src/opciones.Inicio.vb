@@ -4,7 +4,8 @@ Imports System.Reflection
 ''' The start of the options window: the designer's first parts, which make the controls and call
 ''' the rest, are not in the sources. The controls the window declares are made here, the
 ''' designer's remaining parts (3 to 5) set them up and place them, and what those leave without a
-''' parent goes on the window: the pages on its tab control, the other controls below it.
+''' parent goes on the window: the pages on its tab control, the other controls below it. Then the
+''' controls take the options' saved values.
 ''' </summary>
 Partial Class opciones
 
@@ -42,5 +43,6 @@ Partial Class opciones
         Controls.Add(sueltos)
         ' The VAT list, as Form1 fills it at the start, also when the window is made again after being closed.
         iva.Items.AddRange(Form1.tipo_iva_indice.Select(Function(t) If(t, "0")).ToArray())
+        cargar_guardados()
     End Sub
 End Class

@@ -1,0 +1,160 @@
+''' <summary>The options window's saved values, the price board and the hostel's check-in.</summary>
+<Collection("programa")>
+Public Class OpcionesBolsaHostal
+
+    Private Shared Function Menu(texto As String) As ToolStripMenuItem
+        Return F.Form1.MenuStrip1.Items.Cast(Of ToolStripItem).OfType(Of ToolStripMenuItem).
+            SelectMany(Function(m) m.DropDownItems.OfType(Of ToolStripMenuItem)).First(Function(m) m.Text = texto)
+    End Function
+
+    Private Shared Sub EsperarA(condicion As Func(Of Boolean), que As String, Optional segundos As Integer = 10)
+        Dim fin = Now.AddSeconds(segundos)
+        Do Until Ui(condicion)
+            If Now > fin Then Assert.True(False, que)
+            Esperar(200)
+        Loop
+    End Sub
+
+    ''' <summary>A click as the user does it (a window a dialog has just left stays disabled under Mono).</summary>
+    Private Shared Sub Clic(boton As Button)
+        GetType(Button).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(boton, {EventArgs.Empty})
+    End Sub
+
+    ''' <summary>A key pressed on a window (its KeyDown handler).</summary>
+    Private Shared Sub Tecla(ventana As Form, teclas As Keys)
+        GetType(Control).GetMethod("OnKeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(ventana, {New KeyEventArgs(teclas)})
+    End Sub
+
+    <Fact>
+    Sub Pantalla_bolsa_muestra_los_articulos_de_la_bolsa()
+        Ejecutar("DELETE FROM ARTICULOS WHERE codigo LIKE 'OBH%'")
+        Ejecutar("INSERT INTO ARTICULOS (codigo, descripcion, pb_es_bolsa, pb_grupo, pb_imp_vari, pbt1cr) VALUES " &
+                 "('OBH1', 'OBH cerveza', '1', '1', '2,50', '1,00'), ('OBH2', 'OBH vino', '1', '1', '3,20', '1,50'), ('OBH3', 'OBH agua', '0', '1', '1,00', '0,50')")
+        Ui(Sub() Menu("Pantalla bolsa").PerformClick())
+        ' The board reloads its prices every tenth tick of its one-second clock.
+        Dim filas = Function() Enumerable.Range(1, 10).
+            Select(Function(i) {F.pantalla_bolsa.Controls.Find("gr1_art" & i, True)(0), F.pantalla_bolsa.Controls.Find("gr1_precio_" & i, True)(0)}).
+            Where(Function(par) par(0).Visible AndAlso par(1).Visible).Select(Function(par) par(0).Text & " " & par(1).Text).ToList()
+        EsperarA(Function() filas().Contains("OBH vino 3,20"), "la bolsa no mostró sus artículos", 25)
+        Dim vistas = Ui(filas)
+        Assert.Contains("OBH cerveza 2,50", vistas)
+        Assert.DoesNotContain(vistas, Function(v) v.StartsWith("OBH agua"))
+        ' Ctrl+Shift+C closes the board and stops its clocks.
+        Ui(Sub() Tecla(F.pantalla_bolsa, Keys.Control Or Keys.Shift Or Keys.C))
+        Assert.False(Ui(Function() F.pantalla_bolsa.Visible))
+        Assert.False(Ui(Function() F.pantalla_bolsa.Timer1.Enabled))
+    End Sub
+
+    ''' <summary>Marks the options read by the sales screen and the attendance window, and the seconds the latter stays open.</summary>
+    Private Shared Sub Marcar(si As Boolean, segundos As String)
+        Ui(Sub()
+               With F.opciones
+                   .CheckBox84.Checked = si
+                   .CheckBox28.Checked = si
+                   .CheckBox30.Checked = si
+                   .t_ocultar_Asis.Text = segundos
+                   .Button24.PerformClick()
+               End With
+               F.Ventana_emergente.Hide()
+           End Sub)
+    End Sub
+
+    <Fact>
+    Sub Opciones_guardadas_se_ven_al_abrirla_tras_reiniciar()
+        Ejecutar("REPLACE INTO CAMAREROS (id, nombre, n_tarjeta, activo) VALUES (9816, 'OBH Caja', '981666', '1')")
+        Ui(Sub() CType(F.Form1.MenuStrip1.Items("OpcionesToolStripMenuItem"), ToolStripMenuItem).PerformClick())
+        Try
+            Marcar(True, "45")
+            ' As after a restart: the window is made anew from the saved settings and entries.
+            Ui(Sub()
+                   F.opciones.Dispose()
+                   LANMETO.My.Settings.Reload()
+               End Sub)
+            ' What the attendance window reads, before the options are opened.
+            Assert.True(Ui(Function() F.opciones.CheckBox28.Checked AndAlso F.opciones.CheckBox30.Checked))
+            Ui(Sub() CType(F.Form1.MenuStrip1.Items("OpcionesToolStripMenuItem"), ToolStripMenuItem).PerformClick())
+            Assert.True(Ui(Function() F.opciones.Visible AndAlso F.opciones.CheckBox84.Checked))
+            Assert.Equal("45", Ui(Function() F.opciones.t_ocultar_Asis.Text))
+            ' Leaving the sales screen shows the small window that brings it back.
+            Ui(Sub() If Application.OpenForms.OfType(Of LANMETO.TPV).Any() Then F.TPV.Close())
+            Dim hecho = False
+            Ui(Sub() F.Form1.BeginInvoke(New Action(Sub()
+                                                        CType(F.Form1.MenuStrip1.Items("menu_tpv"), ToolStripMenuItem).DropDownItems(0).PerformClick()
+                                                        hecho = True
+                                                    End Sub)))
+            EsperarA(Function() F.entrdat.Visible, "no se pidió el vendedor")
+            Ui(Sub()
+                   F.entrdat.TextBox1.Text = "981666"
+                   F.entrdat.Button1.PerformClick()
+               End Sub)
+            EsperarA(Function() hecho AndAlso F.TPV.Visible, "el TPV no se abrió")
+            Assert.False(Ui(Function() F.Ventana_emergente.Visible))
+            Ui(Sub() Clic(F.TPV.Button1))
+            Assert.False(Ui(Function() F.TPV.Visible))
+            Assert.True(Ui(Function() F.Ventana_emergente.Visible))
+        Finally
+            Marcar(False, "30")
+            Ui(Sub() F.opciones.Hide())
+        End Try
+    End Sub
+
+    <Fact>
+    Sub Hostal_antes_del_TPV_registra_la_entrada_en_una_habitacion()
+        Ejecutar("DELETE FROM CLIENTES WHERE dni = '99887766H'")
+        Ejecutar("REPLACE INTO CAMAREROS (id, nombre, n_tarjeta, activo) VALUES (9815, 'OBH Recepcion', '981555', '1')")
+        ' The guest is registered as the second customer type: the shop has two, and the customer
+        ' window that registers him is made anew to list them.
+        Ejecutar("REPLACE INTO TIPO_CLIENTE (ID, codigo, descripcion) VALUES (9801, 'OBH1', 'OBH Particular'), (9802, 'OBH2', 'OBH Huesped')")
+        Ui(Sub() F.altacliente.Dispose())
+        ' A sales screen not yet started (its till and session still "---").
+        Ui(Sub() F.TPV.Dispose())
+        Ui(Sub() Menu("Hostal").PerformClick())
+        Assert.Equal(Ui(Function() F.Form1.ntpv.Text), Ui(Function() F.TPV.Ntpv.Text))
+        ' Room 101: a new bill for the room, on an open session of this till.
+        Ui(Sub() F.hostal_inicio.b_101.PerformClick())
+        Dim ticket = Ui(Function() F.hostal_inicio.n_t.Text)
+        Assert.True(Ui(Function() F.hostal_inicio.Panel2.Visible))
+        Assert.NotEqual("---", Ui(Function() F.TPV.Nsesion.Text))
+        ' The stay, as a free line, and the guest.
+        Ui(Sub() F.Form1.BeginInvoke(New Action(Sub() F.hostal_inicio.Button12.PerformClick())))
+        EsperarA(Function() F.Añadir_lina_libre.Visible, "la línea libre no se abrió")
+        Ui(Sub()
+               F.Añadir_lina_libre.desc.Text = "Habitacion 101"
+               F.Añadir_lina_libre.precio.Text = "45,00"
+               F.Añadir_lina_libre.Aceptar.PerformClick()
+           End Sub)
+        EsperarA(Function() Not F.Añadir_lina_libre.Visible, "la línea libre no se cerró")
+        Ui(Sub()
+               With F.hostal_inicio
+                   .dni.Text = "99887766H"
+                   .nombre.Text = "OBH Ana"
+                   .apellidos.Text = "Huesped"
+                   .telefono.Text = "600000000"
+                   .email.Text = "ana@example.com"
+               End With
+           End Sub)
+        ' Check-in: the guest is registered and the bill parked on room 101; then the sales screen
+        ' asks who sells next.
+        Dim hecho = False
+        Ui(Sub() F.Form1.BeginInvoke(New Action(Sub()
+                                                    Clic(F.hostal_inicio.Button13)
+                                                    hecho = True
+                                                End Sub)))
+        EsperarA(Function() F.entrdat.Visible, "no se pidió el vendedor")
+        Ui(Sub()
+               F.entrdat.TextBox1.Text = "981555"
+               F.entrdat.Button1.PerformClick()
+           End Sub)
+        EsperarA(Function() hecho, "la entrada no terminó")
+        Dim cliente = Convert.ToString(Valor("SELECT id FROM CLIENTES WHERE dni = '99887766H'"))
+        Assert.NotEqual("", cliente)
+        Assert.Equal("1|1|" & cliente & "|OBH Ana|45,00", Convert.ToString(Valor("SELECT CONCAT(comedor, '|', mesa, '|', cliente, '|', n_cliente, '|', importe) FROM TICKETS_APAR WHERE ticket = @p0", ticket)))
+        Assert.False(Ui(Function() F.hostal_inicio.Panel2.Visible))
+        ' The customer window keeps the guest it registered: made anew for whoever opens it next.
+        Ui(Sub()
+               F.hostal_inicio.Hide()
+               F.altacliente.Dispose()
+           End Sub)
+    End Sub
+
+End Class
