@@ -50,6 +50,7 @@ Partial Public Class Form1
         For Each c In {TPVs.depsec, aperturas_cajon.ComboBox1, Filtro_busqueda_VALES.ComboBox1, Filtro_busqueda_FACTURAS_DE_CLIENTES.ComboBox1}
             c.SelectedIndex = 0
         Next
+        llenarLOCALES_tickets_cash()
     End Sub
 
     ''' <summary>Families for the new till's main family: "code description", entry 0 is "choose".</summary>
