@@ -168,6 +168,14 @@ Partial Public Class Form1
         End With
     End Sub
 
+    ''' <summary>
+    ''' An invoice made from the ticket list (the sales screen's ticket, session and till are not
+    ''' the ticket's): stores the chosen ticket's number, session and till in it.
+    ''' </summary>
+    Public Sub poner_ticket_Factura(ByVal serie As String, ByVal n_factura As String, ByVal ticket As String, ByVal sesion As String, ByVal n_tpv As String)
+        ejecutar_sql("UPDATE FACTURAS SET ticket = @p0, sesion = @p1, TPV = @p2 WHERE serie = @p3 AND n_factura = @p4", ticket, sesion, n_tpv, serie, n_factura)
+    End Sub
+
     ''' <summary>Closes an invoice: it can then only be reprinted.</summary>
     Public Sub cerrar_Factura(ByVal n_factura As String)
         ejecutar_sql("UPDATE FACTURAS SET estado = 'Cerrada' WHERE n_factura = @p0 AND estado <> 'Anulada'", n_factura)

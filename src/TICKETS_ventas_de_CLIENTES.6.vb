@@ -167,10 +167,12 @@ Partial Public Class TICKETS_ventas_de_CLIENTES
                 ' depends on that series.
                 alta_FACTURAS_A_CLIENTES_TPV.n_fact.Text = Form1.ultfact(alta_FACTURAS_A_CLIENTES_TPV.serie_f.Text)
                 alta_FACTURAS_A_CLIENTES_TPV.cod_prove.Text = prove
-                alta_FACTURAS_A_CLIENTES_TPV.proviene_De.Text = "-"
+                ' The chosen ticket: the invoice window marks it invoiced by this number.
+                alta_FACTURAS_A_CLIENTES_TPV.proviene_De.Text = TICKETS_a_facturar(0)
                 alta_FACTURAS_A_CLIENTES_TPV.tipo_proviene.Text = "Gestion"
                 alta_FACTURAS_A_CLIENTES_TPV.Button9.Enabled = True
                 alta_FACTURAS_A_CLIENTES_TPV.ShowDialog()
+                Form1.poner_ticket_Factura(alta_FACTURAS_A_CLIENTES_TPV.serie_f.Text, alta_FACTURAS_A_CLIENTES_TPV.n_fact.Text, TICKETS_a_facturar(0), TICKETS_sesion_a_facturar(0), TICKETS_TPV_a_facturar(0))
                 Return
             Else
             End If
