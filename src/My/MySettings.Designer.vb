@@ -512,7 +512,7 @@ Namespace My
         
         <Global.System.Configuration.UserScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("3")>  _
         Public Property empre_x() As String
             Get
                 Return CType(Me("empre_x"),String)
@@ -524,7 +524,7 @@ Namespace My
         
         <Global.System.Configuration.UserScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("0")>  _
         Public Property empre_y() As String
             Get
                 Return CType(Me("empre_y"),String)
@@ -548,7 +548,7 @@ Namespace My
         
         <Global.System.Configuration.UserScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("10")>  _
         Public Property tama_fuen_empre() As String
             Get
                 Return CType(Me("tama_fuen_empre"),String)
@@ -572,7 +572,7 @@ Namespace My
         
         <Global.System.Configuration.UserScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("3")>  _
         Public Property cif_empre_x() As String
             Get
                 Return CType(Me("cif_empre_x"),String)
@@ -584,7 +584,7 @@ Namespace My
         
         <Global.System.Configuration.UserScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("16")>  _
         Public Property cif_empre_y() As String
             Get
                 Return CType(Me("cif_empre_y"),String)
@@ -608,7 +608,7 @@ Namespace My
         
         <Global.System.Configuration.UserScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("10")>  _
         Public Property tama_fuen_cif_empre() As String
             Get
                 Return CType(Me("tama_fuen_cif_empre"),String)
@@ -632,7 +632,7 @@ Namespace My
         
         <Global.System.Configuration.UserScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("3")>  _
         Public Property direcc_empre_x() As String
             Get
                 Return CType(Me("direcc_empre_x"),String)
@@ -644,7 +644,7 @@ Namespace My
         
         <Global.System.Configuration.UserScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("49")>  _
         Public Property direcc_empre_y() As String
             Get
                 Return CType(Me("direcc_empre_y"),String)
@@ -668,7 +668,7 @@ Namespace My
         
         <Global.System.Configuration.UserScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("10")>  _
         Public Property tama_fuen_direcc_empre() As String
             Get
                 Return CType(Me("tama_fuen_direcc_empre"),String)
@@ -692,7 +692,7 @@ Namespace My
         
         <Global.System.Configuration.UserScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("3")>  _
         Public Property telefono_empre_x() As String
             Get
                 Return CType(Me("telefono_empre_x"),String)
@@ -704,7 +704,7 @@ Namespace My
         
         <Global.System.Configuration.UserScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("32")>  _
         Public Property telefono_empre_y() As String
             Get
                 Return CType(Me("telefono_empre_y"),String)
@@ -728,7 +728,7 @@ Namespace My
         
         <Global.System.Configuration.UserScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("10")>  _
         Public Property tama_fuen_telefono_empre() As String
             Get
                 Return CType(Me("tama_fuen_telefono_empre"),String)
@@ -752,7 +752,7 @@ Namespace My
         
         <Global.System.Configuration.UserScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("203")>  _
         Public Property nombre_cli_x() As String
             Get
                 Return CType(Me("nombre_cli_x"),String)
@@ -764,7 +764,7 @@ Namespace My
         
         <Global.System.Configuration.UserScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("0")>  _
         Public Property Nombre_cli_y() As String
             Get
                 Return CType(Me("Nombre_cli_y"),String)
@@ -788,7 +788,7 @@ Namespace My
         
         <Global.System.Configuration.UserScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("10")>  _
         Public Property tama_fuen_nom_cli() As String
             Get
                 Return CType(Me("tama_fuen_nom_cli"),String)
@@ -812,7 +812,7 @@ Namespace My
         
         <Global.System.Configuration.UserScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("203")>  _
         Public Property direcc_cli_x() As String
             Get
                 Return CType(Me("direcc_cli_x"),String)
@@ -824,7 +824,7 @@ Namespace My
         
         <Global.System.Configuration.UserScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("49")>  _
         Public Property direcc_cli_y() As String
             Get
                 Return CType(Me("direcc_cli_y"),String)
@@ -848,7 +848,7 @@ Namespace My
         
         <Global.System.Configuration.UserScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("10")>  _
         Public Property tama_fuen_direcc_cli() As String
             Get
                 Return CType(Me("tama_fuen_direcc_cli"),String)
@@ -872,7 +872,7 @@ Namespace My
         
         <Global.System.Configuration.UserScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("203")>  _
         Public Property cif_clie_x() As String
             Get
                 Return CType(Me("cif_clie_x"),String)
@@ -884,7 +884,7 @@ Namespace My
         
         <Global.System.Configuration.UserScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("16")>  _
         Public Property cif_clie_y() As String
             Get
                 Return CType(Me("cif_clie_y"),String)
@@ -908,7 +908,7 @@ Namespace My
         
         <Global.System.Configuration.UserScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("10")>  _
         Public Property tama_fuen_cif_clie() As String
             Get
                 Return CType(Me("tama_fuen_cif_clie"),String)
@@ -932,7 +932,7 @@ Namespace My
         
         <Global.System.Configuration.UserScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("203")>  _
         Public Property telefono_cli_x() As String
             Get
                 Return CType(Me("telefono_cli_x"),String)
@@ -944,7 +944,7 @@ Namespace My
         
         <Global.System.Configuration.UserScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("32")>  _
         Public Property telefono_cli_y() As String
             Get
                 Return CType(Me("telefono_cli_y"),String)
@@ -968,7 +968,7 @@ Namespace My
         
         <Global.System.Configuration.UserScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("10")>  _
         Public Property tama_fuen_telefono_cli() As String
             Get
                 Return CType(Me("tama_fuen_telefono_cli"),String)
@@ -1016,7 +1016,7 @@ Namespace My
         
         <Global.System.Configuration.UserScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("414")>  _
         Public Property fecha_hora_x() As String
             Get
                 Return CType(Me("fecha_hora_x"),String)
@@ -1028,7 +1028,7 @@ Namespace My
         
         <Global.System.Configuration.UserScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("0")>  _
         Public Property fecha_hora_y() As String
             Get
                 Return CType(Me("fecha_hora_y"),String)
@@ -1052,7 +1052,7 @@ Namespace My
         
         <Global.System.Configuration.UserScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("10")>  _
         Public Property tama_fuen_fecha_hora() As String
             Get
                 Return CType(Me("tama_fuen_fecha_hora"),String)
@@ -1076,7 +1076,7 @@ Namespace My
         
         <Global.System.Configuration.UserScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("414")>  _
         Public Property n_fact_x() As String
             Get
                 Return CType(Me("n_fact_x"),String)
@@ -1088,7 +1088,7 @@ Namespace My
         
         <Global.System.Configuration.UserScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("16")>  _
         Public Property n_fact_y() As String
             Get
                 Return CType(Me("n_fact_y"),String)
@@ -1112,7 +1112,7 @@ Namespace My
         
         <Global.System.Configuration.UserScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("10")>  _
         Public Property tama_fuen_n_fact() As String
             Get
                 Return CType(Me("tama_fuen_n_fact"),String)
@@ -1136,7 +1136,7 @@ Namespace My
         
         <Global.System.Configuration.UserScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("414")>  _
         Public Property loc_x() As String
             Get
                 Return CType(Me("loc_x"),String)
@@ -1148,7 +1148,7 @@ Namespace My
         
         <Global.System.Configuration.UserScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("32")>  _
         Public Property loc_y() As String
             Get
                 Return CType(Me("loc_y"),String)
@@ -1172,7 +1172,7 @@ Namespace My
         
         <Global.System.Configuration.UserScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("10")>  _
         Public Property tama_fuen_loc() As String
             Get
                 Return CType(Me("tama_fuen_loc"),String)
@@ -1196,7 +1196,7 @@ Namespace My
         
         <Global.System.Configuration.UserScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("414")>  _
         Public Property mesa_x() As String
             Get
                 Return CType(Me("mesa_x"),String)
@@ -1208,7 +1208,7 @@ Namespace My
         
         <Global.System.Configuration.UserScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("49")>  _
         Public Property mesa_y() As String
             Get
                 Return CType(Me("mesa_y"),String)
@@ -1232,7 +1232,7 @@ Namespace My
         
         <Global.System.Configuration.UserScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("10")>  _
         Public Property tama_fuen_mesa() As String
             Get
                 Return CType(Me("tama_fuen_mesa"),String)
@@ -1268,7 +1268,7 @@ Namespace My
         
         <Global.System.Configuration.UserScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("414")>  _
         Public Property n_comen_x() As String
             Get
                 Return CType(Me("n_comen_x"),String)
@@ -1280,7 +1280,7 @@ Namespace My
         
         <Global.System.Configuration.UserScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("65")>  _
         Public Property n_comen_y() As String
             Get
                 Return CType(Me("n_comen_y"),String)
@@ -1316,7 +1316,7 @@ Namespace My
         
         <Global.System.Configuration.UserScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("10")>  _
         Public Property tama_fuen_n_comen() As String
             Get
                 Return CType(Me("tama_fuen_n_comen"),String)
@@ -1460,7 +1460,7 @@ Namespace My
         
         <Global.System.Configuration.UserScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("7")>  _
         Public Property nom_x() As String
             Get
                 Return CType(Me("nom_x"),String)
@@ -1472,7 +1472,7 @@ Namespace My
         
         <Global.System.Configuration.UserScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("1")>  _
         Public Property nom_y() As String
             Get
                 Return CType(Me("nom_y"),String)
@@ -1484,7 +1484,7 @@ Namespace My
         
         <Global.System.Configuration.UserScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("3")>  _
         Public Property apell_x() As String
             Get
                 Return CType(Me("apell_x"),String)
@@ -1496,7 +1496,7 @@ Namespace My
         
         <Global.System.Configuration.UserScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("16")>  _
         Public Property apell_y() As String
             Get
                 Return CType(Me("apell_y"),String)
@@ -1508,7 +1508,7 @@ Namespace My
         
         <Global.System.Configuration.UserScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("7")>  _
         Public Property id_cli_x() As String
             Get
                 Return CType(Me("id_cli_x"),String)
@@ -1520,7 +1520,7 @@ Namespace My
         
         <Global.System.Configuration.UserScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("48")>  _
         Public Property id_cli_y() As String
             Get
                 Return CType(Me("id_cli_y"),String)
@@ -1532,7 +1532,7 @@ Namespace My
         
         <Global.System.Configuration.UserScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("3")>  _
         Public Property n_soc_x() As String
             Get
                 Return CType(Me("n_soc_x"),String)
@@ -1544,7 +1544,7 @@ Namespace My
         
         <Global.System.Configuration.UserScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("32")>  _
         Public Property n_soc_y() As String
             Get
                 Return CType(Me("n_soc_y"),String)
@@ -1556,7 +1556,7 @@ Namespace My
         
         <Global.System.Configuration.UserScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("3")>  _
         Public Property f_alta_x() As String
             Get
                 Return CType(Me("f_alta_x"),String)
@@ -1568,7 +1568,7 @@ Namespace My
         
         <Global.System.Configuration.UserScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("64")>  _
         Public Property f_alta_y() As String
             Get
                 Return CType(Me("f_alta_y"),String)
@@ -1580,7 +1580,7 @@ Namespace My
         
         <Global.System.Configuration.UserScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("3")>  _
         Public Property email_x() As String
             Get
                 Return CType(Me("email_x"),String)
@@ -1592,7 +1592,7 @@ Namespace My
         
         <Global.System.Configuration.UserScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("80")>  _
         Public Property email_y() As String
             Get
                 Return CType(Me("email_y"),String)
@@ -1604,7 +1604,7 @@ Namespace My
         
         <Global.System.Configuration.UserScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("7")>  _
         Public Property tele_x() As String
             Get
                 Return CType(Me("tele_x"),String)
@@ -1616,7 +1616,7 @@ Namespace My
         
         <Global.System.Configuration.UserScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("96")>  _
         Public Property tele_y() As String
             Get
                 Return CType(Me("tele_y"),String)
@@ -1628,7 +1628,7 @@ Namespace My
         
         <Global.System.Configuration.UserScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("3")>  _
         Public Property t_cli_x() As String
             Get
                 Return CType(Me("t_cli_x"),String)
@@ -1640,7 +1640,7 @@ Namespace My
         
         <Global.System.Configuration.UserScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("112")>  _
         Public Property t_cli_y() As String
             Get
                 Return CType(Me("t_cli_y"),String)
@@ -1652,7 +1652,7 @@ Namespace My
         
         <Global.System.Configuration.UserScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("3")>  _
         Public Property esta_x() As String
             Get
                 Return CType(Me("esta_x"),String)
@@ -1664,7 +1664,7 @@ Namespace My
         
         <Global.System.Configuration.UserScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("144")>  _
         Public Property esta_y() As String
             Get
                 Return CType(Me("esta_y"),String)
@@ -1772,7 +1772,7 @@ Namespace My
         
         <Global.System.Configuration.UserScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("10")>  _
         Public Property tama_fuen_nom() As String
             Get
                 Return CType(Me("tama_fuen_nom"),String)
@@ -1796,7 +1796,7 @@ Namespace My
         
         <Global.System.Configuration.UserScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("10")>  _
         Public Property tama_fuen_tele() As String
             Get
                 Return CType(Me("tama_fuen_tele"),String)
@@ -1808,7 +1808,7 @@ Namespace My
         
         <Global.System.Configuration.UserScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("10")>  _
         Public Property tama_fuen_t_cli() As String
             Get
                 Return CType(Me("tama_fuen_t_cli"),String)
@@ -1880,7 +1880,7 @@ Namespace My
         
         <Global.System.Configuration.UserScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("10")>  _
         Public Property tama_fuen_apell() As String
             Get
                 Return CType(Me("tama_fuen_apell"),String)
@@ -1892,7 +1892,7 @@ Namespace My
         
         <Global.System.Configuration.UserScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("10")>  _
         Public Property tama_fuen_id_cli() As String
             Get
                 Return CType(Me("tama_fuen_id_cli"),String)
@@ -1928,7 +1928,7 @@ Namespace My
         
         <Global.System.Configuration.UserScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("10")>  _
         Public Property tama_fuen_n_soc() As String
             Get
                 Return CType(Me("tama_fuen_n_soc"),String)
@@ -1952,7 +1952,7 @@ Namespace My
         
         <Global.System.Configuration.UserScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("10")>  _
         Public Property tama_fuen_email() As String
             Get
                 Return CType(Me("tama_fuen_email"),String)
@@ -1964,7 +1964,7 @@ Namespace My
         
         <Global.System.Configuration.UserScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("10")>  _
         Public Property tama_fuen_f_alta() As String
             Get
                 Return CType(Me("tama_fuen_f_alta"),String)
@@ -1988,7 +1988,7 @@ Namespace My
         
         <Global.System.Configuration.UserScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("10")>  _
         Public Property tama_fuen_esta() As String
             Get
                 Return CType(Me("tama_fuen_esta"),String)
@@ -2887,7 +2887,7 @@ Namespace My
         
         <Global.System.Configuration.UserScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("90")>  _
         Public Property segundos_duracion_crack() As String
             Get
                 Return CType(Me("segundos_duracion_crack"),String)
@@ -3259,7 +3259,7 @@ Namespace My
         
         <Global.System.Configuration.UserScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("10")>  _
         Public Property c_b_ns_x() As String
             Get
                 Return CType(Me("c_b_ns_x"),String)
@@ -3271,7 +3271,7 @@ Namespace My
         
         <Global.System.Configuration.UserScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("163")>  _
         Public Property c_b_ns_y() As String
             Get
                 Return CType(Me("c_b_ns_y"),String)
@@ -3343,7 +3343,7 @@ Namespace My
         
         <Global.System.Configuration.UserScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("227")>  _
         Public Property foto_x() As String
             Get
                 Return CType(Me("foto_x"),String)
@@ -3355,7 +3355,7 @@ Namespace My
         
         <Global.System.Configuration.UserScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("3")>  _
         Public Property foto_y() As String
             Get
                 Return CType(Me("foto_y"),String)
@@ -3391,7 +3391,7 @@ Namespace My
         
         <Global.System.Configuration.UserScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("0")>  _
         Public Property Sep_superior() As String
             Get
                 Return CType(Me("Sep_superior"),String)
@@ -3883,7 +3883,7 @@ Namespace My
         
         <Global.System.Configuration.UserScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("8888")>  _
         Public Property port_paytef() As String
             Get
                 Return CType(Me("port_paytef"),String)
@@ -4003,7 +4003,7 @@ Namespace My
         
         <Global.System.Configuration.UserScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("False")>  _
         Public Property impr_58mm() As String
             Get
                 Return CType(Me("impr_58mm"),String)
@@ -4485,7 +4485,7 @@ Namespace My
         
         <Global.System.Configuration.UserScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("30")>  _
         Public Property d_val_t_def() As String
             Get
                 Return CType(Me("d_val_t_def"),String)
