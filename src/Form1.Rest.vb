@@ -348,7 +348,10 @@ Partial Public Class Form1
                                                         Conteo_monedas_billetes.RESET_DATOS()
                                                         Conteo_monedas_billetes.Show()
                                                     End Sub)
-        item("Añadir stock por código de barras", Sub() Añadir_STOCK_cb.Show())
+        item("Añadir stock por código de barras", Sub()
+                                                      Añadir_STOCK_cb.nlocal.Text = Nlocal.Text
+                                                      Añadir_STOCK_cb.Show()
+                                                  End Sub)
         item("Diseño de tarjeta de cliente 2", Sub()
                                                    llenardiseños2()
                                                    dise_tarj2.Show()
