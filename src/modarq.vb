@@ -87,8 +87,10 @@ Public Class modarq
             MsgBox("Introduzca la fecha del arqueo")
             Exit Sub
         End If
-        Dim valores As Object() = {CStr(local.SelectedIndex), CStr(n_tpv.SelectedIndex), nsesion.Text, vendedor.Text, ntickets.Text, tvc.Text, tvtc.Text, tvt.Text, tvh.Text, tvr.Text,
-                                   ti.Text, If(IsDate(fecha.Text), Format(CDate(fecha.Text), "yyyy-MM-dd"), fecha.Text), imp_tot.Text, id_Arq_man.Text, nticket.Text}
+        ' The count and the amounts are read back as numbers: an empty one is stored as 0.
+        Dim cero = Function(t As String) If(t.Trim = "", "0", t)
+        Dim valores As Object() = {CStr(local.SelectedIndex), CStr(n_tpv.SelectedIndex), nsesion.Text, vendedor.Text, cero(ntickets.Text), cero(tvc.Text), cero(tvtc.Text), cero(tvt.Text), cero(tvh.Text), cero(tvr.Text),
+                                   cero(ti.Text), If(IsDate(fecha.Text), Format(CDate(fecha.Text), "yyyy-MM-dd"), fecha.Text), cero(imp_tot.Text), id_Arq_man.Text, nticket.Text}
         Dim sql As String
         If tabla("SELECT id FROM ARQUEOS WHERE id = @p0", nticket.Text).Rows.Count > 0 Then
             sql = "UPDATE ARQUEOS SET local = @p0, TPV = @p1, sesion = @p2, empleado = @p3, Numero_de_TICKETS = @p4, total_ventas_contado = @p5, Total_Ventas_Tarjeta_Credito = @p6, " &
