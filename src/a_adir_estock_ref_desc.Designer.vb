@@ -792,7 +792,7 @@ Partial Class añadir_estock_ref_desc
         Me.iding.Name = "iding"
         Me.iding.Size = New System.Drawing.Size(13, 13)
         Me.iding.TabIndex = 208
-        Me.iding.Text = "_"
+        Me.iding.Text = "-"
         '
         'añadir_estock_ref_desc
         '
