@@ -573,6 +573,7 @@ Public Class alta_pedido_a_proveedores
 
         ' The order number and line id are set on the edit form before its Timer1 is enabled and
         ' the form is shown.
+        modificar_linea_de_pedido_a_proveedores.proviene_de = "Alta"
         modificar_linea_de_pedido_a_proveedores.n_pedido.Text = cod_pedido.Text
         modificar_linea_de_pedido_a_proveedores.id_linea.Text = a_modificar
         modificar_linea_de_pedido_a_proveedores.Timer1.Enabled = True
