@@ -37,7 +37,7 @@ Public Class TicketsArqueos
         GetType(DataGridView).GetMethod(metodo, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(grid, {New DataGridViewCellEventArgs(columna, fila)})
     End Sub
 
-    ''' <summary>Store 1 and three tickets (one cancelled, one of a customer) with a line each, on days nobody else uses.</summary>
+    ''' <summary>Store 1 and three tickets (one cancelled, one of a customer on till 2) with a line each, on days nobody else uses.</summary>
     Private Shared Sub Tickets()
         Ejecutar("INSERT INTO LOCALES (id, descripcion) VALUES (1, 'Local uno') ON DUPLICATE KEY UPDATE id = id")
         Ejecutar("DELETE FROM L_TICKETS WHERE n_ticket IN ('97001', '97002', '97003')")
@@ -45,30 +45,36 @@ Public Class TicketsArqueos
         Ejecutar("INSERT INTO TICKETS (n_ticket, local, TPV, sesion, vendedor, cliente, nombre_cliente, f_pago, fecha, hora, importe_entregado_fp1, importe_total, Importe_base_Total, tipo, anulado) VALUES " &
                  "('97001', '1', '1', '9701', '0', '0', '', 'Contado', '2031-03-02', '10:00:00', '12,10', '12,10', '10,00', 'Venta', '0'), " &
                  "('97002', '1', '1', '9701', '0', '0', '', 'Tarjeta', '2031-03-03', '11:00:00', '5,00', '5,00', '4,13', 'Venta', '1'), " &
-                 "('97003', '1', '1', '9701', '0', '970011', 'Rosa Prueba', 'Contado', '2031-03-04', '12:00:00', '12,10', '12,10', '10,00', 'Venta', '0')")
+                 "('97003', '1', '2', '9702', '0', '970011', 'Rosa Prueba', 'Contado', '2031-03-04', '12:00:00', '12,10', '12,10', '10,00', 'Venta', '0')")
         Ejecutar("INSERT INTO L_TICKETS (n_ticket, local, TPV, cod_art, Desc_art, num_art, fecha, hora, precio_SIVA, Precio_CIVA, total_importe, tipo_iva) VALUES " &
                  "('97001', '1', '1', 'TC1', 'Cafe prueba', '2', '2031-03-02', '10:00:00', '5,00', '6,05', '12,10', '1'), " &
                  "('97002', '1', '1', 'TC1', 'Cafe prueba', '1', '2031-03-03', '11:00:00', '4,13', '5,00', '5,00', '1'), " &
-                 "('97003', '1', '1', 'TC1', 'Cafe prueba', '2', '2031-03-04', '12:00:00', '5,00', '6,05', '12,10', '1')")
+                 "('97003', '1', '2', 'TC1', 'Cafe prueba', '2', '2031-03-04', '12:00:00', '5,00', '6,05', '12,10', '1')")
     End Sub
 
     <Fact>
     Sub Tickets_se_listan_por_filtro()
         Tickets()
+        Ejecutar("INSERT INTO TPV (id, n_local, descripcion) VALUES (1, '1', 'Caja uno') ON DUPLICATE KEY UPDATE n_local = '1'")
         Ui(Sub() Menu("Tickets de venta").PerformClick())
         AbrirModal(Sub() F.TICKETS_ventas_de_CLIENTES.Button5.PerformClick(), Function() F.Filtro_busqueda_ALBARANES_TICKETS_de_CLIENTES)
+        ' Store 1 (its position in the list) fills the till list with the store's tills; till 1 is chosen.
         Ui(Sub()
                With F.Filtro_busqueda_ALBARANES_TICKETS_de_CLIENTES
                    .fechalistados1.Text = "2031-03-01" : .fechalistados2.Text = "2031-03-31" : .CheckBox1.Checked = False
+                   Assert.StartsWith("1 - ", .ComboBox1.Items(1).ToString)
+                   .ComboBox1.SelectedIndex = 1
+                   .usuarioslistados.SelectedItem = .usuarioslistados.Items.Cast(Of Object).First(Function(t) t.ToString.StartsWith("1 - "))
                    .Button1.PerformClick()
                End With
            End Sub)
         Esperar(300)
-        Assert.Equal({"97001", "97003"}, Ui(Function() Filas(F.TICKETS_ventas_de_CLIENTES.DataGrid4, "n_ticket")))
+        Assert.Equal({"97001"}, Ui(Function() Filas(F.TICKETS_ventas_de_CLIENTES.DataGrid4, "n_ticket")))
         AbrirModal(Sub() F.TICKETS_ventas_de_CLIENTES.Button5.PerformClick(), Function() F.Filtro_busqueda_ALBARANES_TICKETS_de_CLIENTES)
         Ui(Sub()
                With F.Filtro_busqueda_ALBARANES_TICKETS_de_CLIENTES
                    .CheckBox1.Checked = True
+                   .ComboBox1.SelectedIndex = 0
                    .Button1.PerformClick()
                End With
            End Sub)
@@ -208,7 +214,22 @@ Public Class TicketsArqueos
                End With
            End Sub)
         Esperar(300)
-        Assert.Equal("Rosa Prueba|12,10|Abierta", Valor("SELECT CONCAT(cliente, '|', importe, '|', estado) FROM FACTURAS WHERE n_cliente = '970011'"))
+        ' The invoice keeps the ticket's number, session and till, and the ticket is marked invoiced.
+        Assert.Equal("Rosa Prueba|12,10|Abierta|97003|9702|2", Valor("SELECT CONCAT_WS('|', cliente, importe, estado, ticket, sesion, TPV) FROM FACTURAS WHERE n_cliente = '970011'"))
+        Assert.Equal("1", Valor("SELECT facturado FROM TICKETS WHERE n_ticket = '97003'"))
+        ' Listed again, the same ticket can't be invoiced twice.
+        Listar()
+        Mensajes.Clear()
+        Ui(Sub()
+               With F.TICKETS_ventas_de_CLIENTES.DataGrid4
+                   .ClearSelection()
+                   .Item(1, 2).Selected = True
+               End With
+               F.Form1.BeginInvoke(New Action(Sub() F.TICKETS_ventas_de_CLIENTES.Button10.PerformClick()))
+           End Sub)
+        Esperar(1000)
+        Assert.Contains(Mensajes, Function(m) m.Contains("97003 ya ha sido facturado"))
+        Assert.Equal(1L, Valor("SELECT COUNT(*) FROM FACTURAS WHERE n_cliente = '970011'"))
     End Sub
 
     Private Shared Sub EsperarA(condicion As Func(Of Boolean), Optional que As String = "la ventana no llegó a mostrarse")
@@ -257,14 +278,8 @@ Public Class TicketsArqueos
         AbrirTPV()
         Dim n = CStr(Valor("SELECT IFNULL(MAX(CAST(n_vale AS UNSIGNED)), 0) + 1 FROM VALES"))
         AbrirModal(Sub() F.TPV.Button30.PerformClick(), Function() F.VALES)
-        ' The option "days a ticket voucher is valid" (opciones.d_val): the options window builds
-        ' no controls yet, so its setting is set as its box sets it.
-        Dim antes = Ui(Function() LANMETO.My.Settings.d_val_t_def)
-        Ui(Sub()
-               LANMETO.My.Settings.d_val_t_def = "30"
-               F.VALES.Button5.PerformClick()
-               LANMETO.My.Settings.d_val_t_def = antes
-           End Sub)
+        ' The option "days a ticket voucher is valid" (opciones.d_val) as a new install has it.
+        Ui(Sub() F.VALES.Button5.PerformClick())
         Assert.Equal(Format(Today.AddDays(30), "yyyy-MM-dd"), Ui(Function() F.vale_X_ticket.fechalistados2.Text))
         Ui(Sub()
                With F.vale_X_ticket
