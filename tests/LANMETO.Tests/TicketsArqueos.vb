@@ -219,7 +219,7 @@ Public Class TicketsArqueos
         Assert.Equal("1", Valor("SELECT facturado FROM TICKETS WHERE n_ticket = '97003'"))
         ' Listed again, the same ticket can't be invoiced twice.
         Listar()
-        Mensajes.Clear()
+        SyncLock Mensajes : Mensajes.Clear() : End SyncLock
         Ui(Sub()
                With F.TICKETS_ventas_de_CLIENTES.DataGrid4
                    .ClearSelection()
