@@ -70,7 +70,8 @@ Public Class Form1
     ''' Under Mono a modal window that ends with Me.Hide (as most dialogs here do) leaves the windows
     ''' behind it disabled: a dialog that opened it is enabled again at once, the other windows once
     ''' no modal window is shown. Windows hidden meanwhile (which Mono drops from OpenForms) are
-    ''' remembered, or a dialog hidden while disabled could not be shown again.
+    ''' remembered, or a dialog hidden while disabled could not be shown again; so are the windows'
+    ''' default instances, hidden or not (a dialog may be hidden before it is seen disabled).
     ''' </summary>
     Private deshabilitadas As New List(Of Form)
 
@@ -82,11 +83,17 @@ Public Class Form1
             If Not modales.Any(Function(f) f.Enabled) Then modales.ForEach(Sub(f) f.Enabled = True)
             Exit Sub
         End If
-        For Each f In deshabilitadas.Concat(abiertas)
+        For Each f In deshabilitadas.Concat(abiertas).Concat(ventanas_hechas())
             If Not f.IsDisposed AndAlso Not f.Enabled Then f.Enabled = True
         Next
         deshabilitadas.Clear()
     End Sub
+
+    ''' <summary>The windows' default instances made so far (My.Forms), hidden ones too.</summary>
+    Private Shared ReadOnly campos_ventanas As Reflection.FieldInfo() = GetType(My.MyProject.MyForms).GetFields().Where(Function(c) GetType(Form).IsAssignableFrom(c.FieldType)).ToArray()
+    Private Function ventanas_hechas() As IEnumerable(Of Form)
+        Return campos_ventanas.Select(Function(c) CType(c.GetValue(My.MyProject.Forms), Form)).Where(Function(f) f IsNot Nothing)
+    End Function
 
     ''' <summary>Rows of a query, for a grid or a list. Parameters are named @p0, @p1 …</summary>
     Friend Function tabla_sql(ByVal sql As String, ByVal ParamArray valores() As Object) As DataTable

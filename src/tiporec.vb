@@ -26,8 +26,7 @@ Public Class tiporec
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
         Hide()
         TPV.tipooperacion.Text = "Recarga"
-        ' Asked once this dialog has ended, so that the windows it opens don't leave it disabled.
-        TPV.BeginInvoke(Sub() TPV.ident_tarj())
+        TPV.ident_tarj()
     End Sub
 
     Private Sub Button2_Click(sender As Object, e As EventArgs) Handles Button2.Click
