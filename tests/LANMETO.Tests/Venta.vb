@@ -71,7 +71,7 @@ Public Class Venta
     End Function
 
     ''' <summary>The text of the PDF printed since the files in antes that holds marca (other tests print too).</summary>
-    Private Shared Function PdfNuevo(antes As String(), marca As String) As String
+    Friend Shared Function PdfNuevo(antes As String(), marca As String) As String
         For intento = 1 To 30
             Esperar(500)
             For Each pdf In Directory.GetFiles(PDFS).Except(antes)

@@ -1,5 +1,6 @@
 Imports System.IO
 Imports NBioBSPCOMLib
+Imports LANMETO.Tests.Venta
 
 ''' <summary>
 ''' Part cycle-TPV: the sales screen's cash count and session close, the session's sales, top-ups,
@@ -9,19 +10,6 @@ Imports NBioBSPCOMLib
 Public Class VentaArqueo
     Const PDFS As String = "/var/spool/cups-pdf/out"
     Const TARJETA As String = "971366"
-
-    ''' <summary>Clicks without waiting: for clicks that open a modal window.</summary>
-    Private Shared Sub Posponer(clic As Action)
-        Ui(Sub() F.Form1.BeginInvoke(clic))
-    End Sub
-
-    Private Shared Sub EsperarA(condicion As Func(Of Boolean), Optional que As String = "la ventana no llegó a mostrarse")
-        For i = 1 To 100
-            If Ui(condicion) Then Exit Sub
-            Esperar(100)
-        Next
-        Assert.True(False, que)
-    End Sub
 
     ''' <summary>A click as the user does it (a window a dialog has just left stays disabled under Mono).</summary>
     Private Shared Sub Clic(boton As Control)
@@ -114,19 +102,6 @@ Public Class VentaArqueo
         Ejecutar("INSERT INTO CLIENTES (id, nombre, apellidos, dni, saldo, saldo_regalo, UserFIR, fechaalta) VALUES (@p0, @p1, 'PruebaVA', @p2, '0', '0', @p3, CURDATE())",
                  id, nombre, "DNI" & id, Convert.ToBase64String(Text.Encoding.UTF8.GetBytes(dedo)))
     End Sub
-
-    ''' <summary>The text of the PDF printed since the files in antes that holds marca (other tests print too).</summary>
-    Private Shared Function PdfNuevo(antes As String(), marca As String) As String
-        For intento = 1 To 30
-            Esperar(500)
-            For Each pdf In Directory.GetFiles(PDFS).Except(antes)
-                Dim p = Process.Start(New ProcessStartInfo("pdftotext", "-layout """ & pdf & """ -") With {.UseShellExecute = False, .RedirectStandardOutput = True})
-                Dim texto = p.StandardOutput.ReadToEnd()
-                If texto.Contains(marca) Then Return texto
-            Next
-        Next
-        Return ""
-    End Function
 
     ''' <summary>Closes the till's open session (as its cash count does) and clears its parked tickets: the next opening of the sales screen starts a session of its own.</summary>
     Private Shared Sub SesionNueva()
