@@ -60,6 +60,6 @@ Public Class Buscar_Cliente_MelroTro
 
 
     Private Sub n_tarjeta_TextChanged(sender As Object, e As EventArgs) Handles n_tarjeta.TextChanged
-
+        Button2.Enabled = n_tarjeta.Text <> ""
     End Sub
 End Class

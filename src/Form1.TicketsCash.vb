@@ -210,7 +210,8 @@ Partial Public Class Form1
     ''' <summary>
     ''' Gives the sales screen its store and till when it has not been started ("---", as it is made;
     ''' invoices read them), the company data its prints head with, and the printers, drawer and
-    ''' logo choices of Opciones ("Imprimir en Otra" needs the kitchen printer).
+    ''' logo choices of Opciones ("Imprimir en Otra" needs the kitchen printer); the VIP card button
+    ''' ("Tarjeta Cliente") once an establishment account is saved.
     ''' </summary>
     Public Sub inicializar_TPVp()
         If TPV.Nlocal.Text = "" Or TPV.Nlocal.Text = "---" Then TPV.Nlocal.Text = Nlocal.Text
@@ -225,6 +226,7 @@ Partial Public Class Form1
         TPV.impri_image_200.Text = My.Settings.impr_imagen_200
         TPV.tiene_Cajon.Text = My.Settings.cajon_conectado
         TPV.puerto_cajon.Text = My.Settings.Puerto_cajon
+        TPV.viponecar_botton.Visible = identificador_vip <> "" : TPV.viponecar_botton.Enabled = identificador_vip <> ""
     End Sub
 
     ''' <summary>Loads a customer (by id) into the sales screen.</summary>

@@ -12,8 +12,21 @@ Public Class Form1
     Public constr As String
     ''' <summary>VAT rate (text) of each TIPOS_DE_IVA row, indexed by its ID.</summary>
     Public tipo_iva_indice(7) As String
-    Public identificador_vip As String
-    Public contraseña_vip As String
+    ''' <summary>
+    ''' The establishment account that Datos del establecimiento saved last (settings
+    ''' identificador_melrotro and contrasena_melrotro, encrypted; CONFIGURACION keeps the first one
+    ''' saved), as the VIP windows send it: read when sent, from the start and after each save.
+    ''' </summary>
+    Public ReadOnly Property identificador_vip As String
+        Get
+            Return New encriptador().DesencriptarCadena(My.Settings.identificador_melrotro)
+        End Get
+    End Property
+    Public ReadOnly Property contraseña_vip As String
+        Get
+            Return New encriptador().DesencriptarCadena(My.Settings.contrasena_melrotro)
+        End Get
+    End Property
 
     Public ReadOnly Property AppPath As String
         Get
