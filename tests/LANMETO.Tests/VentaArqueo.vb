@@ -332,8 +332,17 @@ Public Class VentaArqueo
         VenderArticulo()
         Dim nticket = Ui(Function() F.TPV.Nticket.Text)
         Ejecutar("DELETE FROM FACTURAS WHERE ticket = @p0", nticket)
+        ' The invoice window as on a fresh start: made by Crear Factura, its lines read before it is shown.
+        Ui(Sub() F.alta_FACTURAS_A_CLIENTES_TPV = Nothing)
+        SyncLock Mensajes
+            Mensajes.Clear()
+        End SyncLock
         ' The customer is identified in the invoice window, which keeps it, and the invoice saved.
-        Modal(Sub() Clic(F.TPV.Button6), Function() F.alta_FACTURAS_A_CLIENTES_TPV, Sub() Assert.Equal("7,26", F.alta_FACTURAS_A_CLIENTES_TPV.total.Text), cerrar:=False)
+        Modal(Sub() Clic(F.TPV.Button6), Function() F.alta_FACTURAS_A_CLIENTES_TPV,
+              Sub()
+                  Dim v = F.alta_FACTURAS_A_CLIENTES_TPV
+                  Assert.Equal("2|7,26|6,00|1,26", v.DataGridView1.RowCount & "|" & v.total.Text & "|" & v.base_i.Text & "|" & v.imp_iva.Text)
+              End Sub, cerrar:=False)
         Modal(Sub() Clic(F.alta_FACTURAS_A_CLIENTES_TPV.Button1), Function() F.f_ident,
               Sub()
                   Lector.DedoPuesto = "dedo-marta-va"
@@ -348,7 +357,10 @@ Public Class VentaArqueo
         EsperarA(Function() Not F.alta_FACTURAS_A_CLIENTES_TPV.Visible)
         Identificar(Sub() Clic(F.TPV.BUTTONCR))
         Dim factura = Valor("SELECT n_factura FROM FACTURAS WHERE ticket = @p0", nticket).ToString
-        Assert.Equal("7,26|Marta PruebaVA|971301", Valor("SELECT CONCAT_WS('|', importe, cliente, n_cliente) FROM FACTURAS WHERE ticket = @p0", nticket))
+        Assert.Equal("7,26|6,00|1,26|Marta PruebaVA|971301", Valor("SELECT CONCAT_WS('|', importe, base_imponible, importe_iva, cliente, n_cliente) FROM FACTURAS WHERE ticket = @p0", nticket))
+        SyncLock Mensajes
+            Assert.Empty(Mensajes)
+        End SyncLock
         Assert.Equal("1|" & factura, Valor("SELECT CONCAT_WS('|', facturado, numero_factura) FROM TICKETS WHERE n_ticket = @p0", nticket))
 
         ' Opciones opened and closed: its window is made again, with the VAT rates the invoice reads.
