@@ -25,6 +25,8 @@ Partial Class opciones
             End If
             p.SetValue(Me, c)
         Next
+        ' The invoice printer types, in the order of imprimir_Factura's cases (the setting keeps the index).
+        ComboBox2.Items.AddRange(New Object() {"Seleccionar Tipo", "Impresora Ticket", "Factura A5", "Factura A4"})
         InitializeComponentPart3()
         InitializeComponentPart4()
         InitializeComponentPart5()

@@ -1,0 +1,45 @@
+Imports System.IO
+Imports LANMETO.Tests.Venta
+
+''' <summary>Part cycle-TPV: the invoice printer type chosen in Opciones, and the invoice printed with it.</summary>
+<Collection("programa")>
+Public Class FacturaImpresora
+    Const PDFS As String = "/var/spool/cups-pdf/out"
+
+    <Fact>
+    Sub Factura_del_TPV_impresa_con_el_tipo_elegido_en_opciones()
+        ' A family whose lines the invoice lists under its group, with two articles.
+        Ejecutar("DELETE FROM FAMILIAS WHERE id = 9721")
+        Ejecutar("INSERT INTO FAMILIAS (id, descripcion, pagina, posicion, iva, usa_sub_fam, GRUPO) VALUES (9721, 'FamFI', '1', '9', '1', '0', '9721')")
+        Ejecutar("INSERT INTO GRUPO (id, descripcion) VALUES (9721, 'GrupoFI') ON DUPLICATE KEY UPDATE descripcion = 'GrupoFI'")
+        Ejecutar("DELETE FROM ARTICULOS WHERE codigo IN ('FI1', 'FI2')")
+        Ejecutar("INSERT INTO ARTICULOS (codigo, descripcion, iva, familia, pagina, posicion, pc1, ps1, pc2, ps2, pc3, ps3) VALUES " &
+                 "('FI1', 'ArtFI Tostada', '1', '9721', '1', '4', '1,82', '1,50', '1,82', '1,50', '1,82', '1,50'), " &
+                 "('FI2', 'ArtFI Zumo', '1', '9721', '1', '5', '4,84', '4,00', '4,84', '4,00', '4,84', '4,00')")
+        ' Opciones: the invoice printer type; the printer is the one its print dialog would choose.
+        Ui(Sub()
+               LANMETO.My.Settings.impresora_facturas = "PDF"
+               F.Form1.MenuStrip1.Items("OpcionesToolStripMenuItem").PerformClick()
+               Assert.Equal({"Seleccionar Tipo", "Impresora Ticket", "Factura A5", "Factura A4"}, F.opciones.ComboBox2.Items.Cast(Of String))
+               F.opciones.ComboBox2.SelectedItem = "Impresora Ticket"
+               F.opciones.Close()
+           End Sub)
+        AbrirTPV()
+        Ui(Sub()
+               Clic(F.TPV.fam9)
+               Clic(F.TPV.art4)
+               Clic(F.TPV.art5)
+           End Sub)
+        Ejecutar("DELETE FROM FACTURAS WHERE ticket = @p0", Ui(Function() F.TPV.Nticket.Text))
+        Posponer(Sub() Clic(F.TPV.Button6))
+        EsperarA(Function() F.alta_FACTURAS_A_CLIENTES_TPV.Visible)
+        Dim antes = Directory.GetFiles(PDFS)
+        Ui(Sub()
+               Clic(F.alta_FACTURAS_A_CLIENTES_TPV.Button10)
+               Clic(F.alta_FACTURAS_A_CLIENTES_TPV.Button8)
+           End Sub)
+        Dim texto = PdfNuevo(antes, "ArtFI Zumo")
+        Assert.Contains("ArtFI Tostada", texto)
+        Assert.Contains("TOTAL IMPORTE: 6,66", texto)
+    End Sub
+End Class
