@@ -139,7 +139,9 @@ Partial Public Class Form1
     ' ---- Countries and provinces (codes of PAISES / PROVINCIAS) ----
 
     Public Sub llenar_PAISES_list_cliente()
-        llenar_paises_combo(listclie.pais, True)
+        For Each c In {listclie.pais, listclie.N_paisexpedicion, listclie.n_pais_iso}
+            llenar_paises_combo(c, True)
+        Next
     End Sub
 
     Public Sub llenar_PAISES_alta_cliente()

@@ -20,8 +20,8 @@ Module UploadObject
     ''' </summary>
     Public Sub Main()
         Try
-            client = New AmazonS3Client(ConfigS3(Amazon.RegionEndpoint.EUWest1))
             RegistrarPerfil("default", "YOUR_ACCESS_KEY_ID", "YOUR_SECRET_ACCESS_KEY")
+            client = New AmazonS3Client(ConfigS3(Amazon.RegionEndpoint.EUWest1))
             WritingAnObject()
         Catch
         End Try
@@ -30,8 +30,8 @@ Module UploadObject
 
     Public Sub Main2()
         Try
-            client = New AmazonS3Client(ConfigS3(Amazon.RegionEndpoint.EUWest1))
             RegistrarPerfil("default", "YOUR_ACCESS_KEY_ID", "YOUR_SECRET_ACCESS_KEY")
+            client = New AmazonS3Client(ConfigS3(Amazon.RegionEndpoint.EUWest1))
             deleteAnObject2()
         Catch
         End Try

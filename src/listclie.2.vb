@@ -333,7 +333,9 @@ Partial Public Class listclie
         e.KeyChar = ""
     End Sub
 
-    Private Sub prov_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub prov_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles prov.SelectedIndexChanged
+        ' With np "1" the province is looked up by LOCODE (prov_SelectedIndexChanged_1) alone.
+        If My.Settings.np = "1" Then : Exit Sub : End If
         Try
             Select Case My.Settings.idioma
                 Case "1"
