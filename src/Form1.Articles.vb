@@ -253,6 +253,7 @@ Partial Public Class Form1
             v("p_tratamiento") = .p_tratamiento.Text
             v("especie") = .especie.Text
             v("pb_es_bolsa") = valor_check(.CheckBox7)
+            v("pb_grupo") = CStr(Math.Max(0, .pb_grupo.SelectedIndex))
             v("tarificacion_minutos") = valor_check(.tari_minutos)
             v("minutos_gratis") = .min_gratu.Text
             v("minutos_minimos") = .min_min.Text

@@ -273,14 +273,14 @@ Public Class Importar_Familias_desde_Excel
                     cod_barr_especial = ""
                 End Try
                 Try
-                    icoincidencia = Int(I_ID10.Text)
+                    icoincidencia = Int(I_ID11.Text)
                     iva = Datagridview1.Rows(i).Cells(icoincidencia).Value
                 Catch ex As Exception
                     iva = "0"
                 End Try
 
                 Try
-                    icoincidencia = Int(I_ID11.Text)
+                    icoincidencia = Int(I_ID10.Text)
                     mostrar_en_carta_virtual = Datagridview1.Rows(i).Cells(icoincidencia).Value
                 Catch ex As Exception
                     mostrar_en_carta_virtual = "1"

@@ -33,6 +33,7 @@ Public Class listart
     Friend WithEvents CheckBox3 As New CheckBox With {.Location = New Point(440, 56), .Size = New Size(180, 20), .Text = "Existe como txupito"}
     Friend WithEvents CheckBox4 As New CheckBox With {.Location = New Point(440, 80), .Size = New Size(180, 20), .Text = "Existe como copa"}
     Friend WithEvents mostrar_en_carta As New CheckBox With {.Location = New Point(440, 104), .Size = New Size(180, 20), .Text = "Mostrar en carta virtual"}
+    Friend WithEvents pb_grupo As New ComboBox With {.Location = New Point(520, 130), .Size = New Size(88, 21), .DropDownStyle = ComboBoxStyle.DropDownList}
     Friend WithEvents prove As New ComboBox With {.Location = New Point(120, 138), .Size = New Size(200, 21), .DropDownStyle = ComboBoxStyle.DropDown}
     Friend WithEvents Label1 As New Label With {.Location = New Point(8, 170), .Size = New Size(300, 16)}
     Friend WithEvents rut_img_calidad As New Label With {.Location = New Point(320, 170), .Size = New Size(300, 16)}
@@ -190,6 +191,7 @@ Public Class listart
         TabPage0.Controls.Add(CheckBox4)
         TabPage0.Controls.Add(mostrar_en_carta)
         TabPage0.Controls.Add(prove)
+        TabPage0.Controls.Add(pb_grupo)
         TabPage0.Controls.Add(Label1)
         TabPage0.Controls.Add(rut_img_calidad)
         TabPage0.Controls.Add(PictureBox1)
@@ -321,6 +323,7 @@ Public Class listart
         TabPage0.Controls.Add(New Label With {.Text = "Descripción larga", .Location = New Point(8, 88), .AutoSize = True})
         TabPage0.Controls.Add(New Label With {.Text = "Medida", .Location = New Point(8, 114), .AutoSize = True})
         TabPage0.Controls.Add(New Label With {.Text = "Proveedor", .Location = New Point(8, 140), .AutoSize = True})
+        TabPage0.Controls.Add(New Label With {.Text = "Grupo Bolsa", .Location = New Point(440, 133), .AutoSize = True})
         TabPage5.Controls.Add(New Label With {.Text = "Familia 1", .Location = New Point(8, 10), .AutoSize = True})
         TabPage5.Controls.Add(New Label With {.Text = "Pág.", .Location = New Point(290, 10), .AutoSize = True})
         TabPage5.Controls.Add(New Label With {.Text = "Pos.", .Location = New Point(375, 10), .AutoSize = True})
@@ -394,6 +397,7 @@ Public Class listart
         Text = "Artículo"
         ClientSize = New Size(960, 640)
         iva.Items.AddRange(New Object() {"21", "10", "4", "21", "22", "0", "5"})
+        pb_grupo.Items.AddRange(New Object() {"Seleccione", "Grupo 1", "Grupo 2", "Grupo 3", "Grupo 4", "Grupo 5", "Grupo 6", "Grupo 7 ", "Grupo 8"})
         Controls.Add(New Label With {.Text = "Código", .Location = New Point(12, 15), .AutoSize = True})
         Controls.Add(New Label With {.Text = "Descripción", .Location = New Point(12, 43), .AutoSize = True})
         Controls.Add(New Label With {.Text = "IVA", .Location = New Point(12, 71), .AutoSize = True})
@@ -415,13 +419,14 @@ Public Class listart
     Private Sub Timer1_Tick(sender As Object, e As EventArgs) Handles Timer1.Tick
         Timer1.Enabled = False
         cargar_articulo()
-        Using con As New MySqlConnection(Form1.constr), cmd As New MySqlCommand("SELECT descripcion, iva FROM ARTICULOS WHERE ID=@id", con)
+        Using con As New MySqlConnection(Form1.constr), cmd As New MySqlCommand("SELECT descripcion, iva, pb_grupo FROM ARTICULOS WHERE ID=@id", con)
             cmd.Parameters.AddWithValue("@id", cod.Text)
             con.Open()
             Using r = cmd.ExecuteReader()
                 If r.Read() Then
                     desc.Text = r("descripcion").ToString
                     If Val(r("iva").ToString) < iva.Items.Count Then iva.SelectedIndex = CInt(Val(r("iva").ToString))
+                    If Val(r("pb_grupo").ToString) < pb_grupo.Items.Count Then pb_grupo.SelectedIndex = CInt(Val(r("pb_grupo").ToString))
                 End If
             End Using
         End Using
@@ -444,7 +449,8 @@ Public Class listart
             {"iva", CStr(Math.Max(0, iva.SelectedIndex))}, {"ingrediente", CStr(Math.Max(0, ingre_1.SelectedIndex))},
             {"cant_ingrediente", cant_ingre.Text}, {"activo", If(CheckBox1.Checked, "1", "0")},
             {"combinable", If(CheckBox2.Checked, "1", "0")}, {"chupito", If(CheckBox3.Checked, "1", "0")},
-            {"copa", If(CheckBox4.Checked, "1", "0")}, {"mostrar_en_carta_virtual", If(mostrar_en_carta.Checked, "1", "0")}}
+            {"copa", If(CheckBox4.Checked, "1", "0")}, {"mostrar_en_carta_virtual", If(mostrar_en_carta.Checked, "1", "0")},
+            {"pb_grupo", CStr(Math.Max(0, pb_grupo.SelectedIndex))}}
         For i = 1 To 10
             Dim s = If(i = 1, "", CStr(i))
             Dim familia = campo("fam" & i).Text.Trim

@@ -779,6 +779,7 @@ Partial Class pantalla_bolsa_2
         '
         'Timer1
         '
+        Me.Timer1.Enabled = True
         Me.Timer1.Interval = 1000
         '
         'Panel9
@@ -1183,10 +1184,12 @@ Partial Class pantalla_bolsa_2
         '
         'Timer2
         '
+        Me.Timer2.Enabled = True
         Me.Timer2.Interval = 60000
         '
         'Timer3
         '
+        Me.Timer3.Enabled = True
         Me.Timer3.Interval = 1000
         '
         'cabecero_bolsa

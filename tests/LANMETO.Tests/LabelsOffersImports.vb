@@ -398,6 +398,10 @@ Public Class LabelsOffersImports
         Ui(Sub()
                Assert.Equal("3", F.Importar_Familias_desde_Excel.n_reg.Text)
                F.Importar_Familias_desde_Excel.CheckBox4.Checked = True ' columns in the order the window proposes
+               ' IVA and the menu-card flag linked to the sheet's columns by the boxes' captions.
+               For Each enlace In {("IVA", "12"), ("Mostrar_en_carta_virtual", "13")}
+                   Controles(F.Importar_Familias_desde_Excel).OfType(Of Label).First(Function(l) l.Text = enlace.Item1).Parent.Controls.OfType(Of TextBox).First().Text = enlace.Item2
+               Next
            End Sub)
         Assert.Contains(Importar(Function() F.Importar_Familias_desde_Excel.Button2), Function(t) t.Contains("Importacion finalizada"))
         File.Delete(hoja)

@@ -1,0 +1,96 @@
+''' <summary>Issue 22: the price boards show the articles the article window puts in their group.</summary>
+<Collection("programa")>
+Public Class BolsaGrupos
+
+    Private Shared Function Menu(texto As String) As ToolStripMenuItem
+        Return F.Form1.MenuStrip1.Items.OfType(Of ToolStripMenuItem).
+            SelectMany(Function(m) m.DropDownItems.OfType(Of ToolStripMenuItem)).First(Function(m) m.Text = texto)
+    End Function
+
+    ''' <summary>A click as the user does it (a window a dialog has just left stays disabled under Mono).</summary>
+    Private Shared Sub Pulsar(o As Object)
+        o.GetType().GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(o, {EventArgs.Empty})
+    End Sub
+
+    Private Shared Sub EsperarA(condicion As Func(Of Boolean), que As String, Optional segundos As Integer = 10)
+        Dim fin = Now.AddSeconds(segundos)
+        Do Until Ui(condicion)
+            If Now > fin Then Assert.True(False, que)
+            Esperar(200)
+        Loop
+    End Sub
+
+    ''' <summary>The names and prices group 1 of a board shows.</summary>
+    Private Shared Function Filas(pantalla As Form) As List(Of String)
+        Return Enumerable.Range(1, 20).
+            Select(Function(i) {pantalla.Controls.Find("gr1_art" & i, True).FirstOrDefault, pantalla.Controls.Find("gr1_precio_" & i, True).FirstOrDefault}).
+            Where(Function(p) p(0) IsNot Nothing AndAlso p(1) IsNot Nothing AndAlso p(0).Visible AndAlso p(1).Visible).
+            Select(Function(p) p(0).Text & " " & p(1).Text).ToList()
+    End Function
+
+    <Fact>
+    Sub Articulos_del_grupo_1_se_ven_en_las_dos_pantallas_bolsa()
+        Ejecutar("DELETE FROM ARTICULOS WHERE descripcion LIKE 'BGR %'")
+        ' The article window opens an article only in a shop that has its VAT types.
+        If CLng(Valor("SELECT COUNT(*) FROM TIPOS_DE_IVA")) = 0 Then Ejecutar("INSERT INTO TIPOS_DE_IVA (tipo) VALUES ('21')")
+        ' Three new articles in "Grupo 1", two of them marked "en Bolsa", each with its board price (the
+        ' save stores tarifa 1's "Variación Importe" as the price the board shows).
+        Ui(Sub()
+               F.Form1.MenuStrip1.Items.OfType(Of ToolStripMenuItem).First(Function(m) m.Text = "Artículos").
+                   DropDownItems.OfType(Of ToolStripMenuItem).First(Function(m) m.Text = "Artículos").PerformClick()
+               Dim t As New Timer With {.Interval = 300}
+               AddHandler t.Tick, Sub()
+                                      t.Stop()
+                                      For Each a In {("BGR cerveza", "2,40", True), ("BGR vino", "3,10", True), ("BGR agua", "1,00", False)}
+                                          F.alta_articulo.desc.Text = a.Item1
+                                          F.alta_articulo.CheckBox7.Checked = a.Item3
+                                          F.alta_articulo.pb_grupo.SelectedIndex = 1
+                                          F.alta_articulo.pbt1imp_vari.Text = a.Item2
+                                          Pulsar(F.alta_articulo.Button2)
+                                      Next
+                                      Pulsar(F.alta_articulo.Button4)
+                                  End Sub
+               t.Start()
+               Pulsar(F.ARTICULOS.ToolStripMenuItem1)
+           End Sub)
+        ' Opened for change, the article shows its group again, and saving keeps it.
+        Dim cod = Convert.ToString(Valor("SELECT ID FROM ARTICULOS WHERE descripcion = 'BGR cerveza'"))
+        Ui(Sub()
+               F.ARTICULOS.que.Text = "BGR"
+               Dim fila = F.ARTICULOS.DataGrid4.Rows.Cast(Of DataGridViewRow).ToList().FindIndex(Function(r) Convert.ToString(r.Cells(0).Value) = cod)
+               Assert.True(fila >= 0)
+               GetType(DataGridView).GetMethod("OnCellClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).
+                   Invoke(F.ARTICULOS.DataGrid4, {New DataGridViewCellEventArgs(0, fila)})
+               F.Form1.BeginInvoke(New Action(Sub() Pulsar(F.ARTICULOS.ToolStripMenuItem2)))
+           End Sub)
+        EsperarA(Function() F.listart.Visible AndAlso F.listart.desc.Text = "BGR cerveza" AndAlso F.listart.pb_grupo.Text = "Grupo 1", "el artículo no mostró su grupo")
+        Ui(Sub() Pulsar(F.listart.Button2))
+        EsperarA(Function() Not F.listart.Visible, "el artículo no se guardó")
+        ' Both boards reload their prices every tenth tick of their one-second clocks, which run from
+        ' when a board is made until it is closed: they are made anew, as when the program starts.
+        Ui(Sub()
+               F.pantalla_bolsa.Dispose()
+               F.pantalla_bolsa_2.Dispose()
+               Menu("Pantalla bolsa").PerformClick()
+               Menu("Pantalla bolsa 2").PerformClick()
+           End Sub)
+        Try
+            For Each pantalla In New Func(Of Form)() {Function() F.pantalla_bolsa, Function() F.pantalla_bolsa_2}
+                EsperarA(Function() Filas(pantalla()).Contains("BGR vino 3,10"), "una pantalla bolsa no mostró el grupo 1", 40)
+                Dim vistas = Ui(Function() Filas(pantalla()))
+                Assert.Contains("BGR cerveza 2,40", vistas)
+                Assert.DoesNotContain(vistas, Function(v) v.StartsWith("BGR agua"))
+            Next
+        Finally
+            ' Ctrl+Shift+C closes a board and stops its clocks; it is made anew for whoever opens it next.
+            For Each pantalla In New Func(Of Form)() {Function() F.pantalla_bolsa, Function() F.pantalla_bolsa_2}
+                Ui(Sub()
+                       GetType(Control).GetMethod("OnKeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).
+                           Invoke(pantalla(), {New KeyEventArgs(Keys.Control Or Keys.Shift Or Keys.C)})
+                       pantalla().Dispose()
+                   End Sub)
+            Next
+        End Try
+    End Sub
+
+End Class
