@@ -335,7 +335,7 @@ Partial Public Class listclie
 
     Private Sub prov_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles prov.SelectedIndexChanged
         ' With np "1" the province is looked up by LOCODE (prov_SelectedIndexChanged_1) alone.
-        If My.Settings.np = "1" Then : Exit Sub : End If
+        If My.Settings.np = "1" Then Exit Sub
         Try
             Select Case My.Settings.idioma
                 Case "1"
