@@ -54,6 +54,9 @@ Public Class BolsaGrupos
                Pulsar(F.ARTICULOS.ToolStripMenuItem1)
            End Sub)
         ' Opened for change, the article shows its group again, and saving keeps it.
+        ' The list takes clicks again once the program's idle handler has enabled the windows the new-article
+        ' dialog left disabled; a click on its menu before then is dropped (Mono).
+        EsperarA(Function() F.ARTICULOS.ToolStripMenuItem2.Enabled, "la lista de artículos no volvió a estar activa")
         Dim cod = Convert.ToString(Valor("SELECT ID FROM ARTICULOS WHERE descripcion = 'BGR cerveza'"))
         Ui(Sub()
                F.ARTICULOS.que.Text = "BGR"
