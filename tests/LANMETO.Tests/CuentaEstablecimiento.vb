@@ -50,6 +50,11 @@ Public Class CuentaEstablecimiento
         Ui(Sub()
                Dim raizMenu = F.Form1.MenuStrip1.Items.OfType(Of ToolStripMenuItem).First(Function(m) m.Text = "Mesas y reservas")
                raizMenu.DropDownItems.OfType(Of ToolStripMenuItem).First(Function(m) m.Text = "Datos del establecimiento").PerformClick()
+           End Sub)
+        ' Made by an earlier test, the window was disabled with the others while the card lookup was
+        ' open; the program enables them again once it is idle, before the user can type.
+        EsperarA(Function() F.datos_establecimiento_melrotro.Visible AndAlso F.datos_establecimiento_melrotro.Enabled)
+        Ui(Sub()
                F.datos_establecimiento_melrotro.identificador.Text = "comercio7"
                F.datos_establecimiento_melrotro.contrasena.Text = "clave7"
                F.datos_establecimiento_melrotro.Button1.PerformClick()
