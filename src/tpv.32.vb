@@ -237,8 +237,11 @@ Partial Public Class TPV
             Dim cmd2 As New MySqlCommand()
             Dim cmd3 As New MySqlCommand()
             Dim reader2 As MySqlDataReader
-            ' dbCon2 is never opened in this method, so it must already be open when the page
-            ' prints. It is closed at the end.
+            ' dbCon2 is closed and reopened for each group, and closed at the end.
+            If Form1.dbCon2 Is Nothing = False Then
+                Form1.dbCon2.Close()
+            End If
+            Form1.dbCon2.Open()
             cmd2.Connection = Form1.dbCon2
             ' Only two tipo values set a query. "N" reads the per-ticket temp table. "R" reads the
             ' L_TICKETS rows of ticket ultitick.id_t. Any other value leaves CommandText empty.

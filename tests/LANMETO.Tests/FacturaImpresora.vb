@@ -6,8 +6,8 @@ Imports LANMETO.Tests.Venta
 Public Class FacturaImpresora
     Const PDFS As String = "/var/spool/cups-pdf/out"
 
-    <Fact>
-    Sub Factura_del_TPV_impresa_con_el_tipo_elegido_en_opciones()
+    ''' <summary>Two articles sold on the sales screen, with the invoice printer type chosen in Opciones, and its invoice window opened.</summary>
+    Private Sub FacturaAbierta(tipo As String)
         ' A family whose lines the invoice lists under its group, with two articles.
         Ejecutar("DELETE FROM FAMILIAS WHERE id = 9721")
         Ejecutar("INSERT INTO FAMILIAS (id, descripcion, pagina, posicion, iva, usa_sub_fam, GRUPO) VALUES (9721, 'FamFI', '1', '9', '1', '0', '9721')")
@@ -21,7 +21,7 @@ Public Class FacturaImpresora
                LANMETO.My.Settings.impresora_facturas = "PDF"
                F.Form1.MenuStrip1.Items("OpcionesToolStripMenuItem").PerformClick()
                Assert.Equal({"Seleccionar Tipo", "Impresora Ticket", "Factura A5", "Factura A4"}, F.opciones.ComboBox2.Items.Cast(Of String))
-               F.opciones.ComboBox2.SelectedItem = "Impresora Ticket"
+               F.opciones.ComboBox2.SelectedItem = tipo
                F.opciones.Close()
            End Sub)
         AbrirTPV()
@@ -33,6 +33,11 @@ Public Class FacturaImpresora
         Ejecutar("DELETE FROM FACTURAS WHERE ticket = @p0", Ui(Function() F.TPV.Nticket.Text))
         Posponer(Sub() Clic(F.TPV.Button6))
         EsperarA(Function() F.alta_FACTURAS_A_CLIENTES_TPV.Visible)
+    End Sub
+
+    <Fact>
+    Sub Factura_del_TPV_impresa_con_el_tipo_elegido_en_opciones()
+        FacturaAbierta("Impresora Ticket")
         Dim antes = Directory.GetFiles(PDFS)
         Ui(Sub()
                Clic(F.alta_FACTURAS_A_CLIENTES_TPV.Button10)
@@ -41,5 +46,24 @@ Public Class FacturaImpresora
         Dim texto = PdfNuevo(antes, "ArtFI Zumo")
         Assert.Contains("ArtFI Tostada", texto)
         Assert.Contains("TOTAL IMPORTE: 6,66", texto)
+    End Sub
+
+    <Fact>
+    Sub Factura_A5_impresa_dos_veces_sin_mensajes()
+        FacturaAbierta("Factura A5")
+        SyncLock Mensajes
+            Mensajes.Clear()
+        End SyncLock
+        For vez = 1 To 2
+            Dim antes = Directory.GetFiles(PDFS)
+            Ui(Sub() Clic(F.alta_FACTURAS_A_CLIENTES_TPV.Button10))
+            Dim texto = PdfNuevo(antes, "ArtFI Zumo")
+            Assert.Matches("ArtFI Tostada +1 +1,82 +1,82\s+ArtFI Zumo +1 +4,84 +4,84", texto)
+            Assert.Matches("Base Imponible: 5,50 €\s+Iva \(21 %\): 1,16 €\s+TOTAL IMPORTE: 6,66 €", texto)
+        Next
+        Ui(Sub() Clic(F.alta_FACTURAS_A_CLIENTES_TPV.Button8))
+        SyncLock Mensajes
+            Assert.Empty(Mensajes)
+        End SyncLock
     End Sub
 End Class
