@@ -2,7 +2,7 @@
 <Collection("programa")>
 Public Class BolsaGrupos
 
-    Private Shared Function Menu(texto As String) As ToolStripMenuItem
+    Friend Shared Function Menu(texto As String) As ToolStripMenuItem
         Return F.Form1.MenuStrip1.Items.OfType(Of ToolStripMenuItem).
             SelectMany(Function(m) m.DropDownItems.OfType(Of ToolStripMenuItem)).First(Function(m) m.Text = texto)
     End Function
@@ -28,31 +28,47 @@ Public Class BolsaGrupos
             Select(Function(p) p(0).Text & " " & p(1).Text).ToList()
     End Function
 
-    <Fact>
-    Sub Articulos_del_grupo_1_se_ven_en_las_dos_pantallas_bolsa()
-        Ejecutar("DELETE FROM ARTICULOS WHERE descripcion LIKE 'BGR %'")
-        ' The article window opens an article only in a shop that has its VAT types.
-        If CLng(Valor("SELECT COUNT(*) FROM TIPOS_DE_IVA")) = 0 Then Ejecutar("INSERT INTO TIPOS_DE_IVA (tipo) VALUES ('21')")
-        ' Three new articles in "Grupo 1", two of them marked "en Bolsa", each with its board price (the
-        ' save stores tarifa 1's "Variación Importe" as the price the board shows).
+    ''' <summary>Artículos → Artículos → new article: the window that opens is filled and saved by guardar, then closed.</summary>
+    Friend Shared Sub Alta(guardar As Action)
         Ui(Sub()
                F.Form1.MenuStrip1.Items.OfType(Of ToolStripMenuItem).First(Function(m) m.Text = "Artículos").
                    DropDownItems.OfType(Of ToolStripMenuItem).First(Function(m) m.Text = "Artículos").PerformClick()
                Dim t As New Timer With {.Interval = 300}
                AddHandler t.Tick, Sub()
                                       t.Stop()
-                                      For Each a In {("BGR cerveza", "2,40", True), ("BGR vino", "3,10", True), ("BGR agua", "1,00", False)}
-                                          F.alta_articulo.desc.Text = a.Item1
-                                          F.alta_articulo.CheckBox7.Checked = a.Item3
-                                          F.alta_articulo.pb_grupo.SelectedIndex = 1
-                                          F.alta_articulo.pbt1imp_vari.Text = a.Item2
-                                          Pulsar(F.alta_articulo.Button2)
-                                      Next
+                                      guardar()
                                       Pulsar(F.alta_articulo.Button4)
                                   End Sub
                t.Start()
                Pulsar(F.ARTICULOS.ToolStripMenuItem1)
            End Sub)
+    End Sub
+
+    ''' <summary>Ctrl+Shift+C closes a board and stops its clocks; it is made anew for whoever opens it next.</summary>
+    Friend Shared Sub Cerrar(pantalla As Func(Of Form))
+        Ui(Sub()
+               GetType(Control).GetMethod("OnKeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).
+                   Invoke(pantalla(), {New KeyEventArgs(Keys.Control Or Keys.Shift Or Keys.C)})
+               pantalla().Dispose()
+           End Sub)
+    End Sub
+
+    <Fact>
+    Sub Articulos_del_grupo_1_se_ven_en_las_dos_pantallas_bolsa()
+        Ejecutar("DELETE FROM ARTICULOS WHERE descripcion LIKE 'BGR %'")
+        ' The article window opens an article only in a shop that has its VAT types.
+        If CLng(Valor("SELECT COUNT(*) FROM TIPOS_DE_IVA")) = 0 Then Ejecutar("INSERT INTO TIPOS_DE_IVA (tipo) VALUES ('21')")
+        ' Three new articles in "Grupo 1", two of them marked "en Bolsa", each with its price (tarifa 1's,
+        ' where a bolsa article's board price starts).
+        Alta(Sub()
+                 For Each a In {("BGR cerveza", "2,40", True), ("BGR vino", "3,10", True), ("BGR agua", "1,00", False)}
+                     F.alta_articulo.desc.Text = a.Item1
+                     F.alta_articulo.CheckBox7.Checked = a.Item3
+                     F.alta_articulo.pb_grupo.SelectedIndex = 1
+                     F.alta_articulo.pc1.Text = a.Item2
+                     Pulsar(F.alta_articulo.Button2)
+                 Next
+             End Sub)
         ' Opened for change, the article shows its group again, and saving keeps it.
         ' The list takes clicks again once the program's idle handler has enabled the windows the new-article
         ' dialog left disabled; a click on its menu before then is dropped (Mono).
@@ -85,13 +101,8 @@ Public Class BolsaGrupos
                 Assert.DoesNotContain(vistas, Function(v) v.StartsWith("BGR agua"))
             Next
         Finally
-            ' Ctrl+Shift+C closes a board and stops its clocks; it is made anew for whoever opens it next.
             For Each pantalla In New Func(Of Form)() {Function() F.pantalla_bolsa, Function() F.pantalla_bolsa_2}
-                Ui(Sub()
-                       GetType(Control).GetMethod("OnKeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).
-                           Invoke(pantalla(), {New KeyEventArgs(Keys.Control Or Keys.Shift Or Keys.C)})
-                       pantalla().Dispose()
-                   End Sub)
+                Cerrar(pantalla)
             Next
         End Try
     End Sub
