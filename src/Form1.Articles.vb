@@ -275,14 +275,14 @@ Partial Public Class Form1
     End Sub
 
     ''' <summary>
-    ''' Marks the article as a bag article: its board price starts at its tariff 1 price, with tariff
-    ''' 1's limits, units, minutes and step that the board's review reads, and the credits of its nine bands.
+    ''' Marks the article as a bag article with tariff 1's limits, units, minutes and step that the
+    ''' board's review reads, and the credits of its nine bands.
     ''' </summary>
     Public Sub Modificar_articulo_bolsa_Alta(ByVal cod As String)
         With alta_articulo
             ejecutar_sql("UPDATE ARTICULOS SET pb_es_bolsa='1', pb_imp_vari=@p1, pbt1cr=@p2, pbt2cr=@p3, pbt3cr=@p4, pbt4cr=@p5, pbt5cr=@p6, pbt6cr=@p7, pbt7cr=@p8, pbt8cr=@p9, pbt9cr=@p10, " &
                          "pbt1min=@p11, pbt1max=@p12, pbt1Umin=@p13, pbt1Umax=@p14, pbt1T=@p15, pbt1imp_vari=@p16 WHERE ID=@p0",
-                         cod, .pc1.Text, .pbt1cr.Text, .pbt2cr.Text, .pbt3cr.Text, .pbt4cr.Text, .pbt5cr.Text, .pbt6cr.Text, .pbt7cr.Text, .pbt8cr.Text, .pbt9cr.Text,
+                         cod, .pbt1imp_vari.Text, .pbt1cr.Text, .pbt2cr.Text, .pbt3cr.Text, .pbt4cr.Text, .pbt5cr.Text, .pbt6cr.Text, .pbt7cr.Text, .pbt8cr.Text, .pbt9cr.Text,
                          .pbt1min.Text, .pbt1max.Text, .pbt1Umin.Text, .pbt1Umax.Text, .pbt1T.Text, .pbt1imp_vari.Text)
         End With
     End Sub

@@ -58,14 +58,14 @@ Public Class BolsaGrupos
         Ejecutar("DELETE FROM ARTICULOS WHERE descripcion LIKE 'BGR %'")
         ' The article window opens an article only in a shop that has its VAT types.
         If CLng(Valor("SELECT COUNT(*) FROM TIPOS_DE_IVA")) = 0 Then Ejecutar("INSERT INTO TIPOS_DE_IVA (tipo) VALUES ('21')")
-        ' Three new articles in "Grupo 1", two of them marked "en Bolsa", each with its price (tarifa 1's,
-        ' where a bolsa article's board price starts).
+        ' Three new articles in "Grupo 1", two of them marked "en Bolsa", each with its board price (the
+        ' save stores tarifa 1's "Variación Importe" as the price the board shows).
         Alta(Sub()
                  For Each a In {("BGR cerveza", "2,40", True), ("BGR vino", "3,10", True), ("BGR agua", "1,00", False)}
                      F.alta_articulo.desc.Text = a.Item1
                      F.alta_articulo.CheckBox7.Checked = a.Item3
                      F.alta_articulo.pb_grupo.SelectedIndex = 1
-                     F.alta_articulo.pc1.Text = a.Item2
+                     F.alta_articulo.pbt1imp_vari.Text = a.Item2
                      Pulsar(F.alta_articulo.Button2)
                  Next
              End Sub)

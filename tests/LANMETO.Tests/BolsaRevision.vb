@@ -6,11 +6,10 @@ Public Class BolsaRevision
     Sub Revision_de_la_pantalla_bolsa_baja_el_precio_sin_pasar_del_minimo()
         Ejecutar("DELETE FROM ARTICULOS WHERE descripcion LIKE 'BRV %'")
         If CLng(Valor("SELECT COUNT(*) FROM TIPOS_DE_IVA")) = 0 Then Ejecutar("INSERT INTO TIPOS_DE_IVA (tipo) VALUES ('21')")
-        ' A new article at 2,40 "en Bolsa", with tarifa 1's row of the Bolsa tab filled in.
+        ' A new article "en Bolsa", with tarifa 1's row of the Bolsa tab filled in.
         BolsaGrupos.Alta(Sub()
                              With F.alta_articulo
                                  .desc.Text = "BRV caña"
-                                 .pc1.Text = "2,40"
                                  .CheckBox7.Checked = True
                                  .pbt1min.Text = "2,00" : .pbt1max.Text = "3,00" : .pbt1Umin.Text = "5"
                                  .pbt1Umax.Text = "10" : .pbt1T.Text = "10" : .pbt1imp_vari.Text = "0,20"
