@@ -38,6 +38,14 @@ Partial Class opciones
                 If c.Text = "" Then c.Text = c.Name
                 TabControl1.TabPages.Add(CType(c, TabPage))
             Else
+                ' A check box with no caption shows the setting it keeps (its entry in guardados), drawn by
+                ' the system: Mono's own drawing leaves out the underscores of a caption that fits.
+                Dim guardado = guardados.FirstOrDefault(Function(g) g.StartsWith(c.Name & ":"))
+                If TypeOf c Is CheckBox AndAlso c.Text = "" AndAlso guardado IsNot Nothing Then
+                    c.Text = guardado.Split(":"c)(1)
+                    c.AutoSize = True
+                    CType(c, CheckBox).FlatStyle = FlatStyle.System
+                End If
                 sueltos.Controls.Add(c)
             End If
         Next

@@ -106,6 +106,17 @@ Public Class OpcionesBolsaHostal
         ' window that registers him is made anew to list them.
         Ejecutar("REPLACE INTO TIPO_CLIENTE (ID, codigo, descripcion) VALUES (9801, 'OBH1', 'OBH Particular'), (9802, 'OBH2', 'OBH Huesped')")
         Ui(Sub() F.altacliente.Dispose())
+        ' Opciones, from the menu: every check box has a caption; the hostel's, found by it, is ticked.
+        Ui(Sub() CType(F.Form1.MenuStrip1.Items("OpcionesToolStripMenuItem"), ToolStripMenuItem).PerformClick())
+        Dim casillas As Func(Of Control, IEnumerable(Of CheckBox)) = Nothing
+        casillas = Function(c) c.Controls.OfType(Of CheckBox).Concat(c.Controls.Cast(Of Control).SelectMany(Function(h) casillas(h)))
+        Assert.DoesNotContain(Ui(Function() casillas(F.opciones).ToList()), Function(c) c.Text = "")
+        Ui(Sub()
+               casillas(F.opciones).Single(Function(c) c.Text = "usar_skin_hostal").Checked = True
+               F.opciones.Hide()
+               LANMETO.My.Settings.Reload()
+           End Sub)
+        Assert.True(Ui(Function() LANMETO.My.Settings.usar_skin_hostal))
         ' A sales screen not yet started (its till and session still "---").
         Ui(Sub() F.TPV.Dispose())
         Ui(Sub() Menu("Hostal").PerformClick())
@@ -124,6 +135,9 @@ Public Class OpcionesBolsaHostal
                F.Añadir_lina_libre.Aceptar.PerformClick()
            End Sub)
         EsperarA(Function() Not F.Añadir_lina_libre.Visible, "la línea libre no se cerró")
+        ' The sales screen writes the room's bill into the hostel window.
+        Assert.Equal("Habitacion 101", Ui(Function() F.hostal_inicio.DataGridView1.Rows(0).Cells(1).Value.ToString))
+        Assert.Equal("45,00", Ui(Function() F.hostal_inicio.total.Text))
         Ui(Sub()
                With F.hostal_inicio
                    .dni.Text = "99887766H"
@@ -154,6 +168,7 @@ Public Class OpcionesBolsaHostal
         Ui(Sub()
                F.hostal_inicio.Hide()
                F.altacliente.Dispose()
+               F.opciones.CheckBox95.Checked = False
            End Sub)
     End Sub
 
