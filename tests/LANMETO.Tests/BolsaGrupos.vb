@@ -28,6 +28,32 @@ Public Class BolsaGrupos
             Select(Function(p) p(0).Text & " " & p(1).Text).ToList()
     End Function
 
+    Private Shared ReadOnly Pantallas As Func(Of Form)() = {Function() F.pantalla_bolsa, Function() F.pantalla_bolsa_2}
+
+    ''' <summary>
+    ''' Both boards reload their prices every tenth tick of their one-second clocks, which run from
+    ''' when a board is made until it is closed: they are made anew, as when the program starts.
+    ''' </summary>
+    Private Shared Sub AbrirPantallas()
+        Ui(Sub()
+               F.pantalla_bolsa.Dispose()
+               F.pantalla_bolsa_2.Dispose()
+               Menu("Pantalla bolsa").PerformClick()
+               Menu("Pantalla bolsa 2").PerformClick()
+           End Sub)
+    End Sub
+
+    ''' <summary>Ctrl+Shift+C closes a board and stops its clocks; it is made anew for whoever opens it next.</summary>
+    Private Shared Sub CerrarPantallas()
+        For Each pantalla In Pantallas
+            Ui(Sub()
+                   GetType(Control).GetMethod("OnKeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).
+                       Invoke(pantalla(), {New KeyEventArgs(Keys.Control Or Keys.Shift Or Keys.C)})
+                   pantalla().Dispose()
+               End Sub)
+        Next
+    End Sub
+
     <Fact>
     Sub Articulos_del_grupo_1_se_ven_en_las_dos_pantallas_bolsa()
         Ejecutar("DELETE FROM ARTICULOS WHERE descripcion LIKE 'BGR %'")
@@ -69,30 +95,42 @@ Public Class BolsaGrupos
         EsperarA(Function() F.listart.Visible AndAlso F.listart.desc.Text = "BGR cerveza" AndAlso F.listart.pb_grupo.Text = "Grupo 1", "el artículo no mostró su grupo")
         Ui(Sub() Pulsar(F.listart.Button2))
         EsperarA(Function() Not F.listart.Visible, "el artículo no se guardó")
-        ' Both boards reload their prices every tenth tick of their one-second clocks, which run from
-        ' when a board is made until it is closed: they are made anew, as when the program starts.
-        Ui(Sub()
-               F.pantalla_bolsa.Dispose()
-               F.pantalla_bolsa_2.Dispose()
-               Menu("Pantalla bolsa").PerformClick()
-               Menu("Pantalla bolsa 2").PerformClick()
-           End Sub)
+        AbrirPantallas()
         Try
-            For Each pantalla In New Func(Of Form)() {Function() F.pantalla_bolsa, Function() F.pantalla_bolsa_2}
+            For Each pantalla In Pantallas
                 EsperarA(Function() Filas(pantalla()).Contains("BGR vino 3,10"), "una pantalla bolsa no mostró el grupo 1", 40)
                 Dim vistas = Ui(Function() Filas(pantalla()))
                 Assert.Contains("BGR cerveza 2,40", vistas)
                 Assert.DoesNotContain(vistas, Function(v) v.StartsWith("BGR agua"))
             Next
         Finally
-            ' Ctrl+Shift+C closes a board and stops its clocks; it is made anew for whoever opens it next.
-            For Each pantalla In New Func(Of Form)() {Function() F.pantalla_bolsa, Function() F.pantalla_bolsa_2}
-                Ui(Sub()
-                       GetType(Control).GetMethod("OnKeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).
-                           Invoke(pantalla(), {New KeyEventArgs(Keys.Control Or Keys.Shift Or Keys.C)})
-                       pantalla().Dispose()
-                   End Sub)
+            CerrarPantallas()
+        End Try
+    End Sub
+
+    ''' <summary>Issue 25: the boards' labels (font "Arcade", a stand-in here) draw the names they hold.</summary>
+    <Fact>
+    Sub Las_pantallas_bolsa_dibujan_los_nombres_del_grupo_1()
+        Ejecutar("DELETE FROM ARTICULOS WHERE descripcion LIKE 'BGR %'")
+        Ejecutar("INSERT INTO ARTICULOS (descripcion, pb_es_bolsa, pb_grupo, pb_imp_vari) VALUES ('BGR cerveza', '1', '1', '2,40')")
+        AbrirPantallas()
+        Try
+            For Each pantalla In Pantallas
+                EsperarA(Function() Filas(pantalla()).Contains("BGR cerveza 2,40"), "una pantalla bolsa no mostró el grupo 1", 40)
+                ' The article's name label, drawn as the board draws it, has pixels of its fore colour.
+                Dim trazos = Ui(Function()
+                                    Dim nombre = Enumerable.Range(1, 20).Select(Function(i) pantalla().Controls.Find("gr1_art" & i, True).FirstOrDefault).
+                                        First(Function(c) c IsNot Nothing AndAlso c.Text = "BGR cerveza")
+                                    Using imagen As New Bitmap(nombre.Width, nombre.Height)
+                                        nombre.DrawToBitmap(imagen, New Rectangle(Point.Empty, nombre.Size))
+                                        Return Enumerable.Range(0, imagen.Width * imagen.Height).
+                                            Count(Function(p) imagen.GetPixel(p Mod imagen.Width, p \ imagen.Width).ToArgb() = nombre.ForeColor.ToArgb())
+                                    End Using
+                                End Function)
+                Assert.True(trazos > 50, "el nombre del artículo no se dibujó: " & trazos)
             Next
+        Finally
+            CerrarPantallas()
         End Try
     End Sub
 
