@@ -2,22 +2,9 @@
 <Collection("programa")>
 Public Class BolsaGrupos
 
-    Friend Shared Function Menu(texto As String) As ToolStripMenuItem
-        Return F.Form1.MenuStrip1.Items.OfType(Of ToolStripMenuItem).
-            SelectMany(Function(m) m.DropDownItems.OfType(Of ToolStripMenuItem)).First(Function(m) m.Text = texto)
-    End Function
-
     ''' <summary>A click as the user does it (a window a dialog has just left stays disabled under Mono).</summary>
     Private Shared Sub Pulsar(o As Object)
         o.GetType().GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(o, {EventArgs.Empty})
-    End Sub
-
-    Private Shared Sub EsperarA(condicion As Func(Of Boolean), que As String, Optional segundos As Integer = 10)
-        Dim fin = Now.AddSeconds(segundos)
-        Do Until Ui(condicion)
-            If Now > fin Then Assert.True(False, que)
-            Esperar(200)
-        Loop
     End Sub
 
     ''' <summary>The names and prices group 1 of a board shows.</summary>
@@ -54,8 +41,8 @@ Public Class BolsaGrupos
         Ui(Sub()
                F.pantalla_bolsa.Dispose()
                F.pantalla_bolsa_2.Dispose()
-               Menu("Pantalla bolsa").PerformClick()
-               Menu("Pantalla bolsa 2").PerformClick()
+               OpcionesBolsaHostal.Menu("Pantalla bolsa").PerformClick()
+               OpcionesBolsaHostal.Menu("Pantalla bolsa 2").PerformClick()
            End Sub)
     End Sub
 
@@ -93,7 +80,7 @@ Public Class BolsaGrupos
         ' Opened for change, the article shows its group again, and saving keeps it.
         ' The list takes clicks again once the program's idle handler has enabled the windows the new-article
         ' dialog left disabled; a click on its menu before then is dropped (Mono).
-        EsperarA(Function() F.ARTICULOS.ToolStripMenuItem2.Enabled, "la lista de artículos no volvió a estar activa")
+        OpcionesBolsaHostal.EsperarA(Function() F.ARTICULOS.ToolStripMenuItem2.Enabled, "la lista de artículos no volvió a estar activa")
         Dim cod = Convert.ToString(Valor("SELECT ID FROM ARTICULOS WHERE descripcion = 'BGR cerveza'"))
         Ui(Sub()
                F.ARTICULOS.que.Text = "BGR"
@@ -103,13 +90,13 @@ Public Class BolsaGrupos
                    Invoke(F.ARTICULOS.DataGrid4, {New DataGridViewCellEventArgs(0, fila)})
                F.Form1.BeginInvoke(New Action(Sub() Pulsar(F.ARTICULOS.ToolStripMenuItem2)))
            End Sub)
-        EsperarA(Function() F.listart.Visible AndAlso F.listart.desc.Text = "BGR cerveza" AndAlso F.listart.pb_grupo.Text = "Grupo 1", "el artículo no mostró su grupo")
+        OpcionesBolsaHostal.EsperarA(Function() F.listart.Visible AndAlso F.listart.desc.Text = "BGR cerveza" AndAlso F.listart.pb_grupo.Text = "Grupo 1", "el artículo no mostró su grupo")
         Ui(Sub() Pulsar(F.listart.Button2))
-        EsperarA(Function() Not F.listart.Visible, "el artículo no se guardó")
+        OpcionesBolsaHostal.EsperarA(Function() Not F.listart.Visible, "el artículo no se guardó")
         AbrirPantallas()
         Try
             For Each pantalla In Pantallas
-                EsperarA(Function() Filas(pantalla()).Contains("BGR vino 3,10"), "una pantalla bolsa no mostró el grupo 1", 40)
+                OpcionesBolsaHostal.EsperarA(Function() Filas(pantalla()).Contains("BGR vino 3,10"), "una pantalla bolsa no mostró el grupo 1", 40)
                 Dim vistas = Ui(Function() Filas(pantalla()))
                 Assert.Contains("BGR cerveza 2,40", vistas)
                 Assert.DoesNotContain(vistas, Function(v) v.StartsWith("BGR agua"))
@@ -127,7 +114,7 @@ Public Class BolsaGrupos
         AbrirPantallas()
         Try
             For Each pantalla In Pantallas
-                EsperarA(Function() Filas(pantalla()).Contains("BGR cerveza 2,40"), "una pantalla bolsa no mostró el grupo 1", 40)
+                OpcionesBolsaHostal.EsperarA(Function() Filas(pantalla()).Contains("BGR cerveza 2,40"), "una pantalla bolsa no mostró el grupo 1", 40)
                 ' The article's name label, drawn as the board draws it, has pixels of its fore colour.
                 Dim trazos = Ui(Function()
                                     Dim nombre = Enumerable.Range(1, 20).Select(Function(i) pantalla().Controls.Find("gr1_art" & i, True).FirstOrDefault).

@@ -19,7 +19,7 @@ Public Class BolsaRevision
         Const FILA As String = "FROM ARTICULOS WHERE descripcion = 'BRV caña'"
         Assert.Equal("2,00/3,00/5/10/10/0,20", Valor("SELECT CONCAT_WS('/', pbt1min, pbt1max, pbt1Umin, pbt1Umax, pbt1T, pbt1imp_vari) " & FILA))
         ' Más > Pantalla bolsa; its review runs as Timer2 runs it, once.
-        Ui(Sub() BolsaGrupos.Menu("Pantalla bolsa").PerformClick())
+        Ui(Sub() OpcionesBolsaHostal.Menu("Pantalla bolsa").PerformClick())
         Try
             Ui(Sub() GetType(Timer).GetMethod("OnTick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).
                    Invoke(F.pantalla_bolsa.Timer2, {EventArgs.Empty}))

@@ -2,12 +2,12 @@
 <Collection("programa")>
 Public Class OpcionesBolsaHostal
 
-    Private Shared Function Menu(texto As String) As ToolStripMenuItem
+    Friend Shared Function Menu(texto As String) As ToolStripMenuItem
         Return F.Form1.MenuStrip1.Items.Cast(Of ToolStripItem).OfType(Of ToolStripMenuItem).
             SelectMany(Function(m) m.DropDownItems.OfType(Of ToolStripMenuItem)).First(Function(m) m.Text = texto)
     End Function
 
-    Private Shared Sub EsperarA(condicion As Func(Of Boolean), que As String, Optional segundos As Integer = 10)
+    Friend Shared Sub EsperarA(condicion As Func(Of Boolean), que As String, Optional segundos As Integer = 10)
         Dim fin = Now.AddSeconds(segundos)
         Do Until Ui(condicion)
             If Now > fin Then Assert.True(False, que)
