@@ -82,8 +82,8 @@ Partial Public Class pantalla_bolsa
             ' lowers the price. Example: price 3.50, step 0.25 and floor 3.40 give 3.25, which is
             ' clamped to 3.40.
             If contador <= Int(min_ven) Then
-                ' These parameters are strings. The arithmetic converts them to numbers, and the
-                ' result is stored back as a string.
+                ' These parameters are strings. Subtraction converts them to numbers; the result is
+                ' stored back as a string.
                 precio_act = precio_act - cant_var
                 If CDbl(precio_act) < CDbl(pr_min) Then precio_act = pr_min
             End If
@@ -91,7 +91,7 @@ Partial Public Class pantalla_bolsa
             ' This check is independent of the one above. If min_ven is not below max_ven, one
             ' count can lower the price and then raise it.
             If contador >= Int(max_ven) Then
-                precio_act = precio_act + cant_var
+                precio_act = CDbl(precio_act) + CDbl(cant_var)
                 If CDbl(precio_act) > CDbl(pr_max) Then precio_act = pr_max
             End If
 
