@@ -126,24 +126,21 @@ Public Class ALBARANES_A_PROVEEDORES
 
             End If
 
-            Form1.dbCon.Open()
-
+            Dim query As MySqlCommand = Nothing
             Try
-            Catch ex As MySqlException
-                MsgBox(ex.Message.ToString)
-
-            End Try
+            Form1.dbCon.Open()
 
             ' Lines are removed before the note itself, so no line is left pointing at a note that
             ' is already gone. If the second delete fails, the note stays in place with no lines.
             Dim sql As String = "DELETE FROM LINEAS_ALBARANES_A_PROVEEDORES WHERE codigo_albaran= @codigo;"
 
-            Dim query = New MySqlCommand
+            query = New MySqlCommand
             query.CommandText = sql
             query.CommandType = CommandType.Text
             query.Connection = Form1.dbCon
             query.Parameters.AddWithValue("@codigo", a_modificar)
             query.ExecuteNonQuery()
+            query.Dispose()
 
             sql = "DELETE FROM ALBARANES_A_PROVEEDORES WHERE id = @codigo;"
 
@@ -159,7 +156,12 @@ Public Class ALBARANES_A_PROVEEDORES
             ' Clearing the code after a delete makes the edit and delete actions ask for a new
             ' selection instead of acting on a note that no longer exists.
             a_modificar = ""
-            Form1.dbCon.Close()
+            Catch ex As MySqlException
+                MsgBox(ex.Message.ToString)
+            Finally
+                If query IsNot Nothing Then query.Dispose()
+                Form1.dbCon.Close()
+            End Try
 
             ' The grid is reloaded so the deleted note disappears from the list.
             Form1.llenar_ALBARANES_A_Proveedores()
@@ -209,13 +211,8 @@ Public Class ALBARANES_A_PROVEEDORES
 
             End If
 
-            Form1.dbCon.Open()
-
             Try
-            Catch ex As MySqlException
-                MsgBox(ex.Message.ToString)
-
-            End Try
+            Form1.dbCon.Open()
 
             Dim sql As String = "DELETE FROM LINEAS_ALBARANES_A_PROVEEDORES WHERE codigo_albaran= @codigo;"
 
@@ -238,7 +235,11 @@ Public Class ALBARANES_A_PROVEEDORES
 
             MsgBox("Datos eliminados")
             a_modificar = ""
-            Form1.dbCon.Close()
+            Catch ex As MySqlException
+                MsgBox(ex.Message.ToString)
+            Finally
+                Form1.dbCon.Close()
+            End Try
 
             Form1.llenar_ALBARANES_A_Proveedores()
 
@@ -282,13 +283,8 @@ Public Class ALBARANES_A_PROVEEDORES
 
             End If
 
-            Form1.dbCon.Open()
-
             Try
-            Catch ex As MySqlException
-                MsgBox(ex.Message.ToString)
-
-            End Try
+            Form1.dbCon.Open()
 
             Dim sql As String = "DELETE FROM LINEAS_ALBARANES_A_PROVEEDORES WHERE codigo_albaran= @codigo;"
 
@@ -311,7 +307,11 @@ Public Class ALBARANES_A_PROVEEDORES
 
             MsgBox("Datos eliminados")
             a_modificar = ""
-            Form1.dbCon.Close()
+            Catch ex As MySqlException
+                MsgBox(ex.Message.ToString)
+            Finally
+                Form1.dbCon.Close()
+            End Try
 
             Form1.llenar_ALBARANES_A_Proveedores()
 
