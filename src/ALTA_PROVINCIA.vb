@@ -6,16 +6,16 @@ Public Class ALTA_PROVINCIA
         ' "0000", resets the country list to its placeholder in the configured language.
         If Len(cod_pais.Text) = 4 And cod_pais.Text <> "0000" Then
             codig = cod_pais.Text
-            ' Mid returns a string, and comparing it with 0 converts it to a number. Leading zeros
+            ' Mid returns a string, which is compared with "0". Leading zeros
             ' are stripped one at a time, so "0042" becomes "042" and then "42", stopping at the
             ' first non-zero digit.
-            If Mid(codig, 1, 1) = 0 Then
+            If Mid(codig, 1, 1) = "0" Then
                 codig = Mid(codig, 2, 3)
-                If Mid(codig, 1, 1) = 0 Then
+                If Mid(codig, 1, 1) = "0" Then
                     codig = Mid(codig, 2, 2)
-                    If Mid(codig, 1, 1) = 0 Then
+                    If Mid(codig, 1, 1) = "0" Then
                         codig = Mid(codig, 2, 1)
-                        If Mid(codig, 1, 1) = 0 Then
+                        If Mid(codig, 1, 1) = "0" Then
                             Select Case My.Settings.idioma
                                 Case "1"
                                     Form1.Msg_temp(5, "Introduzca un codigo de pais valido", "", 2)
@@ -133,13 +133,13 @@ Public Class ALTA_PROVINCIA
             Else
                 ' The code is stored without leading zeros, in the same form used for the lookup.
                 codig = cod_pais.Text
-                If Mid(codig, 1, 1) = 0 Then
+                If Mid(codig, 1, 1) = "0" Then
                     codig = Mid(codig, 2, 3)
-                    If Mid(codig, 1, 1) = 0 Then
+                    If Mid(codig, 1, 1) = "0" Then
                         codig = Mid(codig, 2, 2)
-                        If Mid(codig, 1, 1) = 0 Then
+                        If Mid(codig, 1, 1) = "0" Then
                             codig = Mid(codig, 2, 1)
-                            If Mid(codig, 1, 1) = 0 Then
+                            If Mid(codig, 1, 1) = "0" Then
                                 Select Case My.Settings.idioma
                                     Case "1"
                                         Form1.Msg_temp(5, "Introduzca un codigo de pais valido", "", 2)
@@ -166,16 +166,20 @@ Public Class ALTA_PROVINCIA
 
                 Dim DbCmd5 As MySqlCommand
                 DbCmd5 = New MySqlCommand
-                ' Both values are bound as parameters, so quotes in the name cannot break the
-                ' statement.
-                DbCmd5.CommandText = "INSERT INTO PROVINCIAS (descripcion, cod_pais) values(@descripcion, @cod_pais)"
-                DbCmd5.Parameters.AddWithValue("@descripcion", prov.Text)
-                DbCmd5.Parameters.AddWithValue("@cod_pais", codig)
+                Try
+                    ' Both values are bound as parameters, so quotes in the name cannot break the
+                    ' statement.
+                    DbCmd5.CommandText = "INSERT INTO PROVINCIAS (descripcion, cod_pais) values(@descripcion, @cod_pais)"
+                    DbCmd5.Parameters.AddWithValue("@descripcion", prov.Text)
+                    DbCmd5.Parameters.AddWithValue("@cod_pais", codig)
 
-                DbCmd5.CommandType = CommandType.Text
-                DbCmd5.Connection = Form1.dbCon
-                DbCmd5.ExecuteNonQuery()
-                Form1.dbCon.Close()
+                    DbCmd5.CommandType = CommandType.Text
+                    DbCmd5.Connection = Form1.dbCon
+                    DbCmd5.ExecuteNonQuery()
+                Finally
+                    DbCmd5.Dispose()
+                    Form1.dbCon.Close()
+                End Try
 
 
                 Select Case My.Settings.idioma
