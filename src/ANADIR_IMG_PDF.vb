@@ -4,14 +4,18 @@ Imports PdfSharp.Drawing
 
 Module ANADIR_IMG_PDF
     Sub AddImageToAllPages()
-        Dim document As PdfDocument = PdfReader.Open("C:\infoLanmeto\firmas\document.pdf")
+        Using document As PdfDocument = PdfReader.Open("C:\infoLanmeto\firmas\document.pdf")
         For Each page As PdfPage In document.Pages
-            Dim gfx As XGraphics = XGraphics.FromPdfPage(page)
+            Using gfx As XGraphics = XGraphics.FromPdfPage(page)
             ' Drawn at the top-left corner, over the existing page content.
-            gfx.DrawImage(XImage.FromFile("C:\infoLanmeto\firmas\1119122017936686.png"), 0, 0)
+            Using img As XImage = XImage.FromFile("C:\infoLanmeto\firmas\1119122017936686.png")
+            gfx.DrawImage(img, 0, 0)
+            End Using
+            End Using
         Next
 
         ' A new file name keeps the source PDF unchanged.
         document.Save("C:\infoLanmeto\firmas\document2.pdf")
+        End Using
     End Sub
 End Module
