@@ -50,6 +50,7 @@ Public Class ARQUEOS
         pointt.Y = 15.0F
         If img IsNot Nothing Then
             e.Graphics.DrawImage(img, pointt)
+            img.Dispose()
         End If
 
 
@@ -145,9 +146,11 @@ Public Class ARQUEOS
                 For c = 0 To (Columnas - 1)
                     Try
                         ' Cell text is cut to its first 11 characters. When a cell throws, for
-                        ' example CStr on a DBNull value, the width step inside the Try is skipped
-                        ' as well, so the next column draws at the same x.
+                        ' example CStr on a DBNull value, nothing is drawn for it but the width
+                        ' step below still runs, so the next column keeps its x.
                         e.Graphics.DrawString(Mid(CStr(datgr.Item(c, f).Value), 1, 11), fuente1, Brushes.Black, xpos0, yPos)
+                    Catch
+                    End Try
                         If c = 0 Then
                             xpos0 = xpos0 + 20
                         ElseIf c = 1 Then
@@ -177,8 +180,6 @@ Public Class ARQUEOS
                         Else
                             xpos0 = xpos0 + 50
                         End If
-                    Catch
-                    End Try
                 Next
                 yPos = yPos + fuente1.GetHeight(e.Graphics)
             End With
@@ -217,9 +218,9 @@ Public Class ARQUEOS
         End Select
         yPos = yPos + fuente1.GetHeight(e.Graphics)
         yPos = yPos + newLine
-        ' HasMorePages follows yPos after the footer height has been added. When it is set, pagina
+        ' HasMorePages is set while rows remain to be printed. When it is set, pagina
         ' is bumped so the next page's footer shows the following number.
-        If yPos >= 730 Then
+        If f < Filas Then
             e.HasMorePages = True
             pagina = pagina + 1
 
@@ -263,12 +264,12 @@ Public Class ARQUEOS
                 Form1.dbCon.Close()
             End If
 
-            Form1.dbCon.Open()
-
             Try
+                Form1.dbCon.Open()
             Catch myerror As MySqlException
                 MsgBox(myerror.Message.ToString)
                 abierta = False
+                Exit Sub
             End Try
 
             Dim consulta As New MySqlCommand
@@ -541,12 +542,11 @@ Public Class ARQUEOS
             Form1.dbCon.Close()
         End If
 
-        Form1.dbCon.Open()
-
         Try
+            Form1.dbCon.Open()
         Catch myerror As MySqlException
             MsgBox(myerror.Message.ToString)
-
+            Exit Sub
         End Try
 
         Dim consulta As New MySqlCommand
@@ -633,12 +633,12 @@ Public Class ARQUEOS
             Form1.dbCon.Close()
         End If
 
-        Form1.dbCon.Open()
-
         Try
+            Form1.dbCon.Open()
         Catch myerror As MySqlException
             MsgBox(myerror.Message.ToString)
             abierta = False
+            Exit Sub
         End Try
 
         Dim consulta As New MySqlCommand
@@ -709,6 +709,8 @@ Public Class ARQUEOS
             .tvh.Enabled = True
             .tvr.Enabled = True
             .ti.Enabled = True
+            .ntickets.Enabled = True
+            .tvtc.Enabled = True
             .Button2.Enabled = True
             .fecha.Enabled = True
             .imp_tot.Enabled = True
@@ -756,12 +758,12 @@ Public Class ARQUEOS
             Form1.dbCon.Close()
         End If
 
-        Form1.dbCon.Open()
-
         Try
+            Form1.dbCon.Open()
         Catch myerror As MySqlException
             MsgBox(myerror.Message.ToString)
             abierta = False
+            Exit Sub
         End Try
 
         Dim consulta As New MySqlCommand
@@ -856,6 +858,8 @@ Public Class ARQUEOS
             .tvh.Enabled = True
             .tvr.Enabled = True
             .ti.Enabled = True
+            .ntickets.Enabled = True
+            .tvtc.Enabled = True
             .fecha.Enabled = True
             .Button2.Enabled = True
             .imp_tot.Enabled = True
@@ -897,12 +901,11 @@ Public Class ARQUEOS
                             Form1.dbCon.Close()
                         End If
 
-                        Form1.dbCon.Open()
-
                         Try
+                            Form1.dbCon.Open()
                         Catch myerror As MySqlException
                             MsgBox(myerror.Message.ToString)
-
+                            Exit Sub
                         End Try
 
                         Dim consulta As String
@@ -928,12 +931,11 @@ Public Class ARQUEOS
                             Form1.dbCon.Close()
                         End If
 
-                        Form1.dbCon.Open()
-
                         Try
+                            Form1.dbCon.Open()
                         Catch myerror As MySqlException
                             MsgBox(myerror.Message.ToString)
-
+                            Exit Sub
                         End Try
 
                         Dim consulta As String
@@ -958,12 +960,11 @@ Public Class ARQUEOS
                             Form1.dbCon.Close()
                         End If
 
-                        Form1.dbCon.Open()
-
                         Try
+                            Form1.dbCon.Open()
                         Catch myerror As MySqlException
                             MsgBox(myerror.Message.ToString)
-
+                            Exit Sub
                         End Try
 
                         Dim consulta As String
@@ -988,12 +989,11 @@ Public Class ARQUEOS
                             Form1.dbCon.Close()
                         End If
 
-                        Form1.dbCon.Open()
-
                         Try
+                            Form1.dbCon.Open()
                         Catch myerror As MySqlException
                             MsgBox(myerror.Message.ToString)
-
+                            Exit Sub
                         End Try
 
                         Dim consulta As String
@@ -1044,12 +1044,11 @@ Public Class ARQUEOS
                             Form1.dbCon.Close()
                         End If
 
-                        Form1.dbCon.Open()
-
                         Try
+                            Form1.dbCon.Open()
                         Catch myerror As MySqlException
                             MsgBox(myerror.Message.ToString)
-
+                            Exit Sub
                         End Try
 
                         Dim consulta As String
@@ -1075,12 +1074,11 @@ Public Class ARQUEOS
                             Form1.dbCon.Close()
                         End If
 
-                        Form1.dbCon.Open()
-
                         Try
+                            Form1.dbCon.Open()
                         Catch myerror As MySqlException
                             MsgBox(myerror.Message.ToString)
-
+                            Exit Sub
                         End Try
 
                         Dim consulta As String
@@ -1106,12 +1104,11 @@ Public Class ARQUEOS
                             Form1.dbCon.Close()
                         End If
 
-                        Form1.dbCon.Open()
-
                         Try
+                            Form1.dbCon.Open()
                         Catch myerror As MySqlException
                             MsgBox(myerror.Message.ToString)
-
+                            Exit Sub
                         End Try
 
                         Dim consulta As String
@@ -1137,12 +1134,11 @@ Public Class ARQUEOS
                             Form1.dbCon.Close()
                         End If
 
-                        Form1.dbCon.Open()
-
                         Try
+                            Form1.dbCon.Open()
                         Catch myerror As MySqlException
                             MsgBox(myerror.Message.ToString)
-
+                            Exit Sub
                         End Try
 
                         Dim consulta As String
