@@ -2,6 +2,7 @@ Imports System.Data.OleDb
 Imports MySql.Data.MySqlClient
 Imports System.Drawing.Printing
 Imports Newtonsoft.Json
+Imports System.Globalization
 Partial Public Class ASISTENCIAS
     Inherits Form
 
@@ -3518,20 +3519,15 @@ Partial Public Class ASISTENCIAS
         ' date here even though no year button was highlighted.
         semana = dia & "/" & mes & "/" & ano
 
-        ' CDate reads the text using the current culture's date format. This day/month/year order
-        ' therefore gives the intended date only where the culture puts the day first. Under a
-        ' month-first culture, "5/3/2014" would be read as the 3rd of May instead of the 5th of
-        ' March, and a day above 12 can fail to convert. A date that does not exist, such as
-        ' "31/2/2014", makes CDate throw. In that case the button colors set above stay,
-        ' dia_Semana keeps its old text and n_tarj does not get focus. Weekday with
-        ' FirstDayOfWeek.System returns 1 to 7, counted from the first day of the week set in
-        ' Windows.
-        dia_sema = Weekday(CDate(semana), FirstDayOfWeek.System)
+        ' The text is always read in this day/month/year order, whatever the current culture, so
+        ' "5/3/2014" is the 5th of March. A date that does not exist, such as "31/2/2014", makes
+        ' the parse throw. In that case the button colors set above stay, dia_Semana keeps its
+        ' old text and n_tarj does not get focus. Weekday with FirstDayOfWeek.Monday returns 1 to
+        ' 7, counted from Monday.
+        dia_sema = Weekday(Date.ParseExact(semana, "d/M/yyyy", CultureInfo.InvariantCulture), FirstDayOfWeek.Monday)
 
-        ' The names below fit a week that starts on Monday: then Monday gives 1 and Sunday gives
-        ' 7. For example, 5/5/2014 is a Monday and shows "Lunes". If Windows starts the week on
-        ' Sunday, Sunday gives 1 and every name below is one day off: that same Monday returns 2
-        ' and shows "Martes".
+        ' The names below fit a week that starts on Monday: Monday gives 1 and Sunday gives 7.
+        ' For example, 5/5/2014 is a Monday and shows "Lunes".
         Select Case dia_sema
             Case "0"
                 dia_Semana.Text = "Domingo"
