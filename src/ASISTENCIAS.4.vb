@@ -10,6 +10,7 @@ Partial Public Class ASISTENCIAS
         Dim prt As New System.Drawing.Printing.PrintDocument
         AddHandler prt.PrintPage, AddressOf prt_PrintPage
         prt.Print()
+        prt.Dispose()
     End Sub
 
     ''' <summary>
@@ -39,19 +40,19 @@ Partial Public Class ASISTENCIAS
             h_ticket_image = TPV.PictureBox3.Image.Height
 
             If TPV.impri_image_200.Text <> "1" Then
-                ' X is centred on the image's own width, not on the drawn width. "/" yields a
-                ' Double and the Integer assignment rounds to even. For example, width 101 gives
-                ' 84.5, which becomes 84.
-                Dim X As Integer = (270 - w_Imag) / 2
+                ' X is centred on the drawn width. "/" yields a
+                ' Double and the Integer assignment rounds to even. For example, drawn width 100
+                ' gives 85.
+                Dim X As Integer = (270 - 100) / 2
                 e.Graphics.DrawImage(TPV.PictureBox3.Image, X, 10, 100, 100)
             Else
-                Dim X As Integer = (270 - w_Imag) / 2
+                Dim X As Integer = (270 - 200) / 2
                 e.Graphics.DrawImage(TPV.PictureBox3.Image, X, 10, 200, 100)
 
             End If
-            ' Text starts below the image's own height plus 20, whatever size the logo was drawn
-            ' at.
-            y = h_ticket_image + 20
+            ' Text starts below the drawn height of 100 plus 20, whatever size the logo image
+            ' has.
+            y = 100 + 20
         Else
             y = 10
         End If
@@ -137,12 +138,17 @@ Partial Public Class ASISTENCIAS
                     jx += superior
                 Next
             Next i
+            verde1.Dispose()
+            negro1.Dispose()
             ' Puts the timestamp just under the bars, which run from y+5 to y+30.
             y = y + 30
             e.Graphics.DrawString(Now.ToString, fuente1, System.Drawing.Brushes.Black, 50, y)
         End If
         y = y + 10
 
+        font11.Dispose()
+        fuente19.Dispose()
+        fuente1.Dispose()
         e.HasMorePages = False
 
     End Sub
@@ -170,9 +176,13 @@ Partial Public Class ASISTENCIAS
             ' text.
             segundos_cierre = Int(opciones.t_ocultar_Asis.Text)
             If opciones.CheckBox30.Checked = True Then
-                ' Printing runs before the visit is added. An exception from printing therefore
-                ' leaves the visit unrecorded.
-                enviar_impi()
+                ' Printing runs before the visit is added. An exception from printing is shown
+                ' and the visit is still recorded.
+                Try
+                    enviar_impi()
+                Catch ex As Exception
+                    MsgBox(ex.Message)
+                End Try
             End If
             Form1.añadir_asistencia()
         End If
