@@ -25,6 +25,7 @@ Public Class Añadir_STOCK_cb
         If id_ing = "0" Then
             Label4.Visible = True
         Else
+            Label4.Visible = False
             sumar_STOCK(id_ing)
         End If
 
@@ -48,6 +49,7 @@ Public Class Añadir_STOCK_cb
 
         ' The read goes through dbCon3 and the writes through dbCon2. Each connection is closed
         ' and reopened, so it starts this method freshly opened whatever state it was left in.
+        Try
         If Form1.dbCon3 IsNot Nothing Then
             Form1.dbCon3.Close()
         End If
@@ -58,12 +60,10 @@ Public Class Añadir_STOCK_cb
         End If
         Form1.dbCon2.Open()
 
-        Try
-
         Catch ex As MySql.Data.MySqlClient.MySqlException
             MsgBox(ex.Message.ToString)
             Form1.gestion_de_error(ex.Message.ToString)
-
+            Exit Sub
         End Try
 
         Dim comando As New MySql.Data.MySqlClient.MySqlCommand
@@ -266,14 +266,14 @@ Public Class Añadir_STOCK_cb
         If Form1.dbCon IsNot Nothing Then
             Form1.dbCon.Close()
         End If
-        Form1.dbCon.Open()
 
         Try
-
+        Form1.dbCon.Open()
         Catch ex As MySql.Data.MySqlClient.MySqlException
             MsgBox(ex.Message.ToString)
             Form1.gestion_de_error(ex.Message.ToString)
             estado_conexionBBDD = False
+            Exit Sub
         End Try
 
         Dim comando As New MySql.Data.MySqlClient.MySqlCommand
@@ -319,13 +319,13 @@ Public Class Añadir_STOCK_cb
         If Form1.dbCon IsNot Nothing Then
             Form1.dbCon.Close()
         End If
-        Form1.dbCon.Open()
 
         Try
-
+        Form1.dbCon.Open()
         Catch ex As MySql.Data.MySqlClient.MySqlException
             MsgBox(ex.Message.ToString)
             estado_conexionBBDD = False
+            Return ""
         End Try
 
         Dim comando As New MySql.Data.MySqlClient.MySqlCommand
