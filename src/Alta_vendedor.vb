@@ -15,15 +15,13 @@ Public Class alta_vendedor
             Case "2"
                 OpenFileDialog1.Filter = "fichiers JPG | JPG | * | *. Bmp Bmp. | Fichiers GIF | * | Gif. Icône des fichiers | *. Ico"
             Case "3"
-                OpenFileDialog1.Filter = "Jpg Files | *. Jpg | bmp | *. Bmp | gif files | *. Gif | icon files | *. Ico"
+                OpenFileDialog1.Filter = "Jpg Files|*.jpg|Bmp Files|*.bmp|Gif Files|*.gif|Icon Files|*.ico"
             Case Else
                 OpenFileDialog1.Filter = "Archivos Jpg|*.jpg|Archivos Bmp|*.bmp|Archivos Gif|*.gif|Archivos de íconos|*.ico"
         End Select
 
-        ' The dialog result is not checked. On Cancel, FileName keeps its earlier value, which is
-        ' "OpenFileDialog1" from the designer the first time. The Load below then fails and the
-        ' catch reports it.
-        OpenFileDialog1.ShowDialog()
+        ' On Cancel nothing is loaded and the earlier photo, if any, stays as it was.
+        If OpenFileDialog1.ShowDialog() <> DialogResult.OK Then Exit Sub
 
         Dim s As Integer
         Try
@@ -122,8 +120,8 @@ Public Class alta_vendedor
                 ' MsgBox returns Yes as 6. r2 is a String, so "6" is converted back to a number
                 ' for this comparison. No and Cancel both leave the form.
                 If r2 = 6 Then
-                    ' Only this blank-password branch removes every "_" and "%" from the card
-                    ' number before saving. The branch below saves the card number as typed.
+                    ' Both save branches remove every "_" and "%" from the card number before
+                    ' saving.
                     ntarjeta.Text = Replace(ntarjeta.Text, "_", "")
                     ntarjeta.Text = Replace(ntarjeta.Text, "%", "")
                     ' Val turns an empty or non-numeric ncod into 0.
@@ -135,7 +133,7 @@ Public Class alta_vendedor
                     telefonoalta.Text = ""
                     Label1.Text = "---"
                     nom2.Text = "---"
-                    ' direcc, pobla and cod are cleared only in this branch.
+                    ' direcc, pobla and cod are cleared in both branches.
                     direcc.Text = ""
                     pobla.Text = ""
                     cod.Text = ""
@@ -176,10 +174,14 @@ Public Class alta_vendedor
 
                     Exit Sub
                 End If
+                ntarjeta.Text = Replace(ntarjeta.Text, "_", "")
+                ntarjeta.Text = Replace(ntarjeta.Text, "%", "")
                 Form1.Guardar_camarero(Val(ncod.Text), img)
-                ' Unlike the blank-password branch, direcc, pobla and cod are not cleared here.
-                ' They are still filled when the form is shown again.
+                ' As in the blank-password branch, direcc, pobla and cod are cleared here.
                 ncod.Text = ""
+                direcc.Text = ""
+                pobla.Text = ""
+                cod.Text = ""
                 nombrealta.Text = ""
                 apellidosalta.Text = ""
                 emailalta.Text = ""
@@ -278,7 +280,7 @@ Public Class alta_vendedor
 
 
     Private Sub altacama_Load(sender As Object, e As EventArgs) Handles MyBase.Load
-
+        OpenFileDialog1.FileName = ""
     End Sub
 
 
