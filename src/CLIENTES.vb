@@ -43,7 +43,7 @@ Public Class CLIENTES
 
     desc_a_modificar = DataGrid4.Rows(e.RowIndex).Cells(2).Value & " " & DataGrid4.Rows(e.RowIndex).Cells(3).Value & " " & DataGrid4.Rows(e.RowIndex).Cells(4).Value
 
-    DNI_A_ELIMINAR = DataGrid4.Rows(e.RowIndex).Cells(11).Value
+    DNI_A_ELIMINAR = Convert.ToString(DataGrid4.Rows(e.RowIndex).Cells(11).Value)
     DNI_A_ELIMINAR = DNI_A_ELIMINAR.Trim
   End Sub
 
@@ -89,6 +89,7 @@ Public Class CLIENTES
   ''' ID_CLIENTE is matched against the DNI here, not the numeric client ID.
   ''' </summary>
   Sub ELIMINAR_DOCUMENTOS_DE_USUARIO(DNI As String)
+    If DNI = "" Then Exit Sub
     If Form1.dbCon IsNot Nothing Then
       Form1.dbCon.Close()
     End If
@@ -332,7 +333,7 @@ Public Class CLIENTES
 
     Select Case My.Settings.idioma
       Case "1"
-        If My.Settings.impresora <> "" Or My.Settings.impresora <> "Ninguna" Then
+        If My.Settings.impresora <> "" AndAlso My.Settings.impresora <> "Ninguna" Then
           altacliente.Button5.Enabled = True
         End If
         Form1.llenarTIPO_CLIENTE()
@@ -361,7 +362,7 @@ Public Class CLIENTES
 
 
       Case "2"
-        If My.Settings.impresora <> "" Or My.Settings.impresora <> "Aucun" Then
+        If My.Settings.impresora <> "" AndAlso My.Settings.impresora <> "Aucun" Then
           altacliente.Button5.Enabled = True
         End If
         Form1.llenarTIPO_CLIENTE()
@@ -387,7 +388,7 @@ Public Class CLIENTES
 
 
       Case "3"
-        If My.Settings.impresora <> "" Or My.Settings.impresora <> "None" Then
+        If My.Settings.impresora <> "" AndAlso My.Settings.impresora <> "None" Then
           altacliente.Button5.Enabled = True
         End If
         Form1.llenarTIPO_CLIENTE()
@@ -413,7 +414,7 @@ Public Class CLIENTES
 
 
       Case Else
-        If My.Settings.impresora <> "" Or My.Settings.impresora <> "Ninguna" Then
+        If My.Settings.impresora <> "" AndAlso My.Settings.impresora <> "Ninguna" Then
           altacliente.Button5.Enabled = True
         End If
         Form1.llenarTIPO_CLIENTE()
@@ -475,7 +476,7 @@ Public Class CLIENTES
 
     desc_a_modificar = DataGrid4.Rows(e.RowIndex).Cells(2).Value & " " & DataGrid4.Rows(e.RowIndex).Cells(3).Value & " " & DataGrid4.Rows(e.RowIndex).Cells(4).Value
 
-    DNI_A_ELIMINAR = DataGrid4.Rows(e.RowIndex).Cells(11).Value
+    DNI_A_ELIMINAR = Convert.ToString(DataGrid4.Rows(e.RowIndex).Cells(11).Value)
     DNI_A_ELIMINAR = DNI_A_ELIMINAR.Trim
   End Sub
 
@@ -1061,19 +1062,19 @@ Public Class CLIENTES
       Else
         Select Case My.Settings.idioma
           Case "1"
-            If My.Settings.impresora <> "" Or My.Settings.impresora <> "Ninguna" Then
+            If My.Settings.impresora <> "" AndAlso My.Settings.impresora <> "Ninguna" Then
               listclie.Button6.Enabled = True
             End If
           Case "2"
-            If My.Settings.impresora <> "" Or My.Settings.impresora <> "Aucun" Then
+            If My.Settings.impresora <> "" AndAlso My.Settings.impresora <> "Aucun" Then
               listclie.Button6.Enabled = True
             End If
           Case "3"
-            If My.Settings.impresora <> "" Or My.Settings.impresora <> "None" Then
+            If My.Settings.impresora <> "" AndAlso My.Settings.impresora <> "None" Then
               listclie.Button6.Enabled = True
             End If
           Case Else
-            If My.Settings.impresora <> "" Or My.Settings.impresora <> "Ninguna" Then
+            If My.Settings.impresora <> "" AndAlso My.Settings.impresora <> "Ninguna" Then
               listclie.Button6.Enabled = True
             End If
         End Select
@@ -1343,19 +1344,19 @@ Public Class CLIENTES
 
       Select Case My.Settings.idioma
         Case "1"
-          If My.Settings.impresora <> "" Or My.Settings.impresora <> "Ninguna" Then
+          If My.Settings.impresora <> "" AndAlso My.Settings.impresora <> "Ninguna" Then
             listclie.Button6.Enabled = True
           End If
         Case "2"
-          If My.Settings.impresora <> "" Or My.Settings.impresora <> "Aucun" Then
+          If My.Settings.impresora <> "" AndAlso My.Settings.impresora <> "Aucun" Then
             listclie.Button6.Enabled = True
           End If
         Case "3"
-          If My.Settings.impresora <> "" Or My.Settings.impresora <> "None" Then
+          If My.Settings.impresora <> "" AndAlso My.Settings.impresora <> "None" Then
             listclie.Button6.Enabled = True
           End If
         Case Else
-          If My.Settings.impresora <> "" Or My.Settings.impresora <> "Ninguna" Then
+          If My.Settings.impresora <> "" AndAlso My.Settings.impresora <> "Ninguna" Then
             listclie.Button6.Enabled = True
           End If
       End Select
@@ -1611,21 +1612,21 @@ Public Class CLIENTES
 
     Select Case My.Settings.idioma
       Case "1"
-        If My.Settings.impresora <> "" Or My.Settings.impresora <> "Ninguna" Then
+        If My.Settings.impresora <> "" AndAlso My.Settings.impresora <> "Ninguna" Then
           altacliente.Button5.Enabled = True
         End If
 
       Case "2"
-        If My.Settings.impresora <> "" Or My.Settings.impresora <> "Aucun" Then
+        If My.Settings.impresora <> "" AndAlso My.Settings.impresora <> "Aucun" Then
           altacliente.Button5.Enabled = True
         End If
       Case "3"
-        If My.Settings.impresora <> "" Or My.Settings.impresora <> "None" Then
+        If My.Settings.impresora <> "" AndAlso My.Settings.impresora <> "None" Then
           altacliente.Button5.Enabled = True
         End If
 
       Case Else
-        If My.Settings.impresora <> "" Or My.Settings.impresora <> "Ninguna" Then
+        If My.Settings.impresora <> "" AndAlso My.Settings.impresora <> "Ninguna" Then
           altacliente.Button5.Enabled = True
         End If
     End Select
@@ -1662,19 +1663,19 @@ Public Class CLIENTES
 
       Select Case My.Settings.idioma
         Case "1"
-          If My.Settings.impresora <> "" Or My.Settings.impresora <> "Ninguna" Then
+          If My.Settings.impresora <> "" AndAlso My.Settings.impresora <> "Ninguna" Then
             listclie.Button6.Enabled = True
           End If
         Case "2"
-          If My.Settings.impresora <> "" Or My.Settings.impresora <> "Aucun" Then
+          If My.Settings.impresora <> "" AndAlso My.Settings.impresora <> "Aucun" Then
             listclie.Button6.Enabled = True
           End If
         Case "3"
-          If My.Settings.impresora <> "" Or My.Settings.impresora <> "None" Then
+          If My.Settings.impresora <> "" AndAlso My.Settings.impresora <> "None" Then
             listclie.Button6.Enabled = True
           End If
         Case Else
-          If My.Settings.impresora <> "" Or My.Settings.impresora <> "Ninguna" Then
+          If My.Settings.impresora <> "" AndAlso My.Settings.impresora <> "Ninguna" Then
             listclie.Button6.Enabled = True
           End If
       End Select
@@ -1872,7 +1873,7 @@ Public Class CLIENTES
 
     desc_a_modificar = DataGrid4.Rows(e.RowIndex).Cells(2).Value & " " & DataGrid4.Rows(e.RowIndex).Cells(3).Value & " " & DataGrid4.Rows(e.RowIndex).Cells(4).Value
 
-    DNI_A_ELIMINAR = DataGrid4.Rows(e.RowIndex).Cells(11).Value
+    DNI_A_ELIMINAR = Convert.ToString(DataGrid4.Rows(e.RowIndex).Cells(11).Value)
     DNI_A_ELIMINAR = DNI_A_ELIMINAR.Trim
     LIST_CLIE()
   End Sub
@@ -1888,7 +1889,7 @@ Public Class CLIENTES
     a_modificar = a_modificar.Trim
 
     desc_a_modificar = DataGrid4.Rows(e.RowIndex).Cells(2).Value & " " & DataGrid4.Rows(e.RowIndex).Cells(3).Value & " " & DataGrid4.Rows(e.RowIndex).Cells(4).Value
-    DNI_A_ELIMINAR = DataGrid4.Rows(e.RowIndex).Cells(11).Value
+    DNI_A_ELIMINAR = Convert.ToString(DataGrid4.Rows(e.RowIndex).Cells(11).Value)
     DNI_A_ELIMINAR = DNI_A_ELIMINAR.Trim
 
     LIST_CLIE()
