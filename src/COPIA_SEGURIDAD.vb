@@ -297,6 +297,8 @@ Public Class COPIA_SEGURIDAD
             lReader = cmddbco.ExecuteReader()
         Catch
             Form1.Msg_temp(5, "Error ", Err.Description, 2)
+            dbCon.Close()
+            dbCon2.Close()
             Exit Sub
         End Try
         Do While lReader.Read
@@ -316,8 +318,8 @@ Public Class COPIA_SEGURIDAD
                 "encargado," &
                 "gestion) values( '" &
                 lReader("id") & "','" &
-                lReader("nombre") & "','" &
-                lReader("apellidos") & "','" &
+                MySqlHelper.EscapeString(lReader("nombre") & "") & "','" &
+                MySqlHelper.EscapeString(lReader("apellidos") & "") & "','" &
                 lReader("telefono") & "','" &
                 lReader("email") & "','" &
                 fechaalta & "','" &
@@ -381,6 +383,8 @@ Public Class COPIA_SEGURIDAD
             lReader2 = cmddbco.ExecuteReader()
         Catch
             Form1.Msg_temp(5, "Error ", Err.Description, 2)
+            dbCon.Close()
+            dbCon2.Close()
             Exit Sub
         End Try
 
@@ -454,6 +458,9 @@ Public Class COPIA_SEGURIDAD
             lReader3 = cmddbco.ExecuteReader()
         Catch
             Form1.Msg_temp(5, "Error ", Err.Description, 2)
+            dbCon.Close()
+            dbCon2.Close()
+            Exit Sub
         End Try
         Do While lReader3.Read
             Dim fecha As String = Format(lReader3("fecha"), "yyyy-MM-dd")
@@ -484,6 +491,9 @@ Public Class COPIA_SEGURIDAD
             lReader4 = cmddbco.ExecuteReader()
         Catch
             Form1.Msg_temp(5, "Error ", Err.Description, 2)
+            dbCon.Close()
+            dbCon2.Close()
+            Exit Sub
         End Try
         Do While lReader4.Read
             sSQL = "INSERT INTO INGREDIENTES(id,STOCK_minimo,avisar,codigo,DESCRIPCION,ps1,ps2,ps3,ps4,ps5,ps6,ps7,ps8,ps9,pc1,pc2,pc3,pc4,pc5,pc6,pc7,pc8,pc9,STOCK,filename) values( '" & lReader4("id") & "','" & lReader4("STOCK_minimo") & "','" & lReader4("avisar") & "','" & lReader4("codigo") & "','" & lReader4("descripcion") & "','" & lReader4("ps1") & "','" & lReader4("ps2") & "','" & lReader4("ps3") & "','" & lReader4("ps4") & "','" & lReader4("ps5") & "','" & lReader4("ps6") & "','" & lReader4("ps7") & "','" & lReader4("ps8") & "','" & lReader4("ps9") & "','" & lReader4("pc1") & "','" & lReader4("pc2") & "','" & lReader4("pc3") & "','" & lReader4("pc4") & "','" & lReader4("pc5") & "','" & lReader4("pc6") & "','" & lReader4("pc7") & "','" & lReader4("pc8") & "','" & lReader4("pc9") & "','" & lReader4("STOCK") & "','" & lReader4("filename") & "' )"
@@ -539,6 +549,9 @@ Public Class COPIA_SEGURIDAD
             lReader5 = cmddbco.ExecuteReader()
         Catch
             Form1.Msg_temp(5, "Error ", Err.Description, 2)
+            dbCon.Close()
+            dbCon2.Close()
+            Exit Sub
         End Try
 
 
@@ -866,6 +879,9 @@ Public Class COPIA_SEGURIDAD
             lReaderTPV = cmddbco.ExecuteReader()
         Catch
             Form1.Msg_temp(5, "Error ", Err.Description, 2)
+            dbCon.Close()
+            dbCon2.Close()
+            Exit Sub
         End Try
 
 
@@ -903,6 +919,9 @@ Public Class COPIA_SEGURIDAD
             lReaderLoc = cmddbco.ExecuteReader()
         Catch
             Form1.Msg_temp(5, "Error ", Err.Description, 2)
+            dbCon.Close()
+            dbCon2.Close()
+            Exit Sub
         End Try
 
 
@@ -941,6 +960,9 @@ Public Class COPIA_SEGURIDAD
             lReaderTPV2 = cmddbco.ExecuteReader()
         Catch
             Form1.Msg_temp(5, "Error ", Err.Description, 2)
+            dbCon.Close()
+            dbCon2.Close()
+            Exit Sub
         End Try
 
         Dim valor_tpv As String
@@ -993,7 +1015,7 @@ Public Class COPIA_SEGURIDAD
                 cmddb2.Connection = dbCon2
                 cmddb2.ExecuteNonQuery()
             Catch ex As Exception
-
+                Form1.Msg_temp(5, "Error ", ex.Message, 2)
             End Try
 
             If dbCon3 IsNot Nothing Then
@@ -1013,6 +1035,11 @@ Public Class COPIA_SEGURIDAD
                 lReaderTPV_Tarifas = cmddbco2.ExecuteReader()
             Catch
                 Form1.Msg_temp(5, "Error ", Err.Description, 2)
+                dbCon.Close()
+                dbCon2.Close()
+                dbCon3.Close()
+                dbCon4.Close()
+                Exit Sub
             End Try
 
             Do While lReaderTPV_Tarifas.Read
@@ -1062,6 +1089,8 @@ Public Class COPIA_SEGURIDAD
             lReaderCom = cmddbco.ExecuteReader()
         Catch
             Form1.Msg_temp(5, "Error ", Err.Description, 2)
+            dbCon.Close()
+            dbCon2.Close()
             Exit Sub
         End Try
 
@@ -1097,6 +1126,9 @@ Public Class COPIA_SEGURIDAD
             lReaderMesas = cmddbco.ExecuteReader()
         Catch
             Form1.Msg_temp(5, "Error ", Err.Description, 2)
+            dbCon.Close()
+            dbCon2.Close()
+            Exit Sub
 
         End Try
 
@@ -1140,6 +1172,9 @@ Public Class COPIA_SEGURIDAD
             lReaderConf = cmddbco.ExecuteReader()
         Catch
             Form1.Msg_temp(5, "Error ", Err.Description, 2)
+            dbCon.Close()
+            dbCon2.Close()
+            Exit Sub
         End Try
 
 
@@ -1181,6 +1216,8 @@ Public Class COPIA_SEGURIDAD
             dbCon.Close()
             dbCon2.Close()
         Catch
+            dbCon.Close()
+            dbCon2.Close()
         End Try
 
         Application.DoEvents()
@@ -1198,6 +1235,9 @@ Public Class COPIA_SEGURIDAD
             lReaderDatosEmpresa = cmddbco.ExecuteReader()
         Catch
             Form1.Msg_temp(5, "Error ", Err.Description, 2)
+            dbCon.Close()
+            dbCon2.Close()
+            Exit Sub
         End Try
         While lReaderDatosEmpresa.Read
             Try
@@ -1251,6 +1291,9 @@ Public Class COPIA_SEGURIDAD
             lReaderReservas = cmddbco.ExecuteReader()
         Catch
             Form1.Msg_temp(5, "Error ", Err.Description, 2)
+            dbCon.Close()
+            dbCon2.Close()
+            Exit Sub
         End Try
         While lReaderReservas.Read
             fecha_res = Format(lReaderReservas("fecha"), "yyyy-MM-dd")
@@ -1269,22 +1312,23 @@ Public Class COPIA_SEGURIDAD
                    lReaderReservas("id") & "','" & _
                    lReaderReservas("local") & "','" & _
                    lReaderReservas("cod_cliente") & "','" & _
-                   lReaderReservas("nombre_cliente") & "','" & _
-                   lReaderReservas("apellidos_cliente") & "','" & _
+                   MySqlHelper.EscapeString(lReaderReservas("nombre_cliente") & "") & "','" & _
+                   MySqlHelper.EscapeString(lReaderReservas("apellidos_cliente") & "") & "','" & _
                    lReaderReservas("telefono_cliente") & "','" & _
                    lReaderReservas("comedor") & "','" & _
                    lReaderReservas("mesa") & "','" & _
                    lReaderReservas("comensales") & "','" & _
                    fecha_res & "','" & _
                    lReaderReservas("hora") & "','" & _
-                   lReaderReservas("comentarios") & "' )"
+                   MySqlHelper.EscapeString(lReaderReservas("comentarios") & "") & "' )"
             Try
                 cmddb2 = New MySqlCommand
                 cmddb2.CommandText = sSQL
                 cmddb2.CommandType = CommandType.Text
                 cmddb2.Connection = dbCon2
                 cmddb2.ExecuteNonQuery()
-            Catch
+            Catch ex As Exception
+                Form1.insertar_notificacion("Error importando reserva id " & lReaderReservas("id") & " Desc. error: " & ex.ToString)
             End Try
         End While
 
@@ -1309,6 +1353,9 @@ Public Class COPIA_SEGURIDAD
             lReaderOfertas = cmddbco.ExecuteReader()
         Catch
             Form1.Msg_temp(5, "Error ", Err.Description, 2)
+            dbCon.Close()
+            dbCon2.Close()
+            Exit Sub
         End Try
         While lReaderOfertas.Read
             fecha_des = Format(lReaderOfertas("fecha_desde"), "yyyy-MM-dd")
@@ -1334,7 +1381,8 @@ Public Class COPIA_SEGURIDAD
                 cmddb2.CommandType = CommandType.Text
                 cmddb2.Connection = dbCon2
                 cmddb2.ExecuteNonQuery()
-            Catch
+            Catch ex As Exception
+                Form1.insertar_notificacion("Error importando oferta id " & lReaderOfertas("id") & " Desc. error: " & ex.ToString)
             End Try
         End While
 
@@ -1357,6 +1405,7 @@ Public Class COPIA_SEGURIDAD
             Dim Filas As String = micon.ExecuteNonQuery().ToString
             Return Filas
         Catch ex As Exception
+            Form1.insertar_notificacion("Error actualizando imagen. Desc. error: " & ex.ToString)
             Return ex.Message
         Finally
             dbCon3.Close()
@@ -1365,13 +1414,14 @@ Public Class COPIA_SEGURIDAD
     Public Function imagen_Bytes(ByVal Path As String) As Byte()
         Dim Arch_E As String = Path
         Try
-            Dim Fs As New System.IO.FileStream(Arch_E, IO.FileMode.Open, IO.FileAccess.Read)
-            Dim Bin(Fs.Length - 1) As Byte
-            Fs.Read(Bin, 0, Fs.Length)
-            Fs.Close()
-            Return Bin
+            Using Fs As New System.IO.FileStream(Arch_E, IO.FileMode.Open, IO.FileAccess.Read)
+                Dim Bin(Fs.Length - 1) As Byte
+                Fs.Read(Bin, 0, Fs.Length)
+                Fs.Close()
+                Return Bin
+            End Using
         Catch ex As Exception
-
+            Throw
         End Try
     End Function
     Public Sub Bytes_imagen(ByVal Bin() As Byte, ByVal nombre As String, ByVal picture As PictureBox)
@@ -1393,7 +1443,9 @@ Public Class COPIA_SEGURIDAD
     End Sub
 
     Private Sub COPIA_SEGURIDAD_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
-        e.Cancel = True
+        If e.CloseReason = CloseReason.UserClosing Then
+            e.Cancel = True
+        End If
     End Sub
 
     Private Sub COPIA_SEGURIDAD_Load(sender As Object, e As EventArgs) Handles Me.Load
