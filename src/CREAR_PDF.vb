@@ -251,10 +251,38 @@ Public Class CREAR_PDF
             ' appears only once.
             Dim num_depend As Integer
 
-            ' No page-break check runs inside this loop. Each dependant adds 145 points (a
+            ' A page-break check runs before each dependant. Each dependant adds 145 points (a
             ' 25-point gap plus eight 15-point lines). The holder block ends at 435, so one
             ' dependant ends at 580 and two end at 725.
             While reader.Read()
+                If pointY >= 650 Then
+                    ' Create a new page
+                    numpag = numpag + 1
+                    Dim rectpie As XRect = New XRect(pointX + 15, 750, 585, 20)
+
+                    gfx.DrawString("Mediterranea Zenbera S.L. - C.I.F:B00000000 - Inscrita en el R.M. de Ibiza - 0/0/000 - Página " & numpag, font, XBrushes.Black, rectpie, XStringFormat.Center)
+                    page = document.AddPage()
+                    page.Size = PageSize.Letter
+                    page.Orientation = PageOrientation.Portrait
+
+                    ' Get an XGraphics object for drawing
+                    gfx = XGraphics.FromPdfPage(page)
+                    pointY = 1
+                    Try
+                        Try
+                            Dim img As XImage = XImage.FromFile(Form1.AppPath & "\resources\2018-07-02_1059.png")
+                            gfx.DrawImage(img, 1, pointY, 610, 110)
+
+                        Catch
+                            Dim img2 As XImage = XImage.FromFile("c:\Program Files (x86)\Velnenix Biometria\D-TPV 2\resources\2018-07-02_1059.png")
+                            gfx.DrawImage(img2, 1, pointY, 610, 110)
+                        End Try
+                    Catch ex As Exception
+                        MsgBox("Error imprimiendo firma:" & ex.ToString)
+                    End Try
+                    pointY = pointY + 110
+
+                End If
                 num_depend = num_depend + 1
                 ' The heading shares the y position of the first profile's 25-point gap. Later
                 ' profiles get the same gap without a heading.
@@ -473,7 +501,8 @@ Public Class CREAR_PDF
 
             Dim rectpie As XRect = New XRect(pointX + 15, 750, 585, 20)
 
-            ' In this break block numpag is not incremented before the footer.
+            numpag = numpag + 1
+            ' In this break block numpag is incremented before the footer.
             gfx.DrawString("Mediterranea Zenbera S.L. - C.I.F:B00000000 - Inscrita en el R.M. de Ibiza - 0/0/000 - Página " & numpag, font, XBrushes.Black, rectpie, XStringFormat.Center)
             page = document.AddPage()
             page.Size = PageSize.Letter
@@ -721,6 +750,8 @@ Public Class CREAR_PDF
         ' Get an XGraphics object for drawing
         gfx = XGraphics.FromPdfPage(page)
 
+        document.Pages.Remove(page)
+
         'relizo copia en disco duro
 
         Try
@@ -819,21 +850,23 @@ Public Class CREAR_PDF
 
         Dim Path As String = "C:\infoLanmeto\img_temp\capt_dni_multiple" & nom_pdf & ".pdf"
         pointY = 10
+        ' Both scans share the page height left after the three 10-point margins.
+        Dim alto As Double = (page.Height.Point - 30) / 2
         Try
-            ' Each image is stretched to 600 x 400 whatever its own aspect ratio. A failed load
-            ' shows a message and leaves that area empty.
+            ' Each image is stretched to 600 wide and alto high whatever its own aspect ratio. A
+            ' failed load shows a message and leaves that area empty.
             Dim img As XImage = XImage.FromFile(imagen_1)
-            gfx.DrawImage(img, 1, pointY, 600, 400)
+            gfx.DrawImage(img, 1, pointY, 600, alto)
 
         Catch ex As Exception
             MsgBox("Error imprimiendoimg:" & ex.ToString)
         End Try
 
-        ' The second scan starts 10 points below the first one's 400-point height.
-        pointY = pointY + 410
+        ' The second scan starts 10 points below the first one's height.
+        pointY = CInt(pointY + alto + 10)
         Try
             Dim img As XImage = XImage.FromFile(imagen_2)
-            gfx.DrawImage(img, 1, pointY, 600, 400)
+            gfx.DrawImage(img, 1, pointY, 600, alto)
 
         Catch ex As Exception
             MsgBox("Error imprimiendoimg:" & ex.ToString)
@@ -945,8 +978,8 @@ Public Class CREAR_PDF
         Dim pointX As Integer
         Dim Layout As XTextFormatter
 
-        ' Fixed file name, so every run overwrites the previous form in img_temp.
-        Dim Path As String = "C:\infoLanmeto\img_temp\Prueba.pdf"
+        ' A separate file name per run, so an earlier form still open in img_temp is not overwritten.
+        Dim Path As String = "C:\infoLanmeto\img_temp\Prueba" & Now.Ticks & ".pdf"
         pointY = 0
         ' Draw the text
         Try
