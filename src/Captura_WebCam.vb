@@ -218,7 +218,7 @@ Public Class Captura_WebCam
             SaveFileDialog1.FileName = nombre
             SaveFileDialog1.Filter = "Archivo jpg|*.jpg"
             If SaveFileDialog1.ShowDialog() = Windows.Forms.DialogResult.OK Then
-                bitmap.Save(SaveFileDialog1.FileName, ImageFormat.Bmp)
+                bitmap.Save(SaveFileDialog1.FileName, ImageFormat.Jpeg)
                 Label2.Text = SaveFileDialog1.FileName
                 ' The form hides only when the user confirms the save dialog.
                 Me.Hide()
