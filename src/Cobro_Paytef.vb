@@ -110,6 +110,8 @@ Public Class Cobro_Paytef
         Catch ex As Exception
             mMemo.Text = mMemo.Text + Chr(13) + Chr(10) + "DESCONECTADO"
             Form1.Msg_temp(5, "Error al conectar al servidor " & My.Settings.ip_paytef, ex.Message, 2)
+            Me.Hide()
+            Exit Function
         End Try
 
         Try
@@ -127,13 +129,19 @@ Public Class Cobro_Paytef
 
 
         ' Busy-wait on the UI thread. DoEvents lets the DatosRecibidos handler and the Cancel
-        ' button run while the loop waits. The loop ends only when mi_ret is set from a complete
-        ' reply.
+        ' button run while the loop waits. The loop ends when mi_ret is set from a complete
+        ' reply, or when the operation is cancelled.
         While mi_ret = ""
             Application.DoEvents()
             Me.Refresh()
 
             If los_datos <> "" Then
+                If los_datos = "Cancelada" Then
+                    los_datos = ""
+                    TextBox2.Text = ""
+                    Me.Hide()
+                    Exit While
+                End If
                 ' Replies can arrive in several pieces, so each piece is appended to TextBox2 and
                 ' the buffer is cleared for the next one. The whole accumulated text is what gets
                 ' parsed.
@@ -203,7 +211,7 @@ Public Class Cobro_Paytef
                     mMemo.Text = mMemo.Text + Chr(13) + Chr(10) + "Tipo tarjeta :" & Mid(mmsj_cod, 238, 2)
                     Tipo_tarjeta = Mid(mmsj_cod, 238, 2)
 
-                    ' A non-empty mi_ret is the only exit condition of the wait loop.
+                    ' A non-empty mi_ret ends the wait loop.
                     mi_ret = TextBox2.Text
 
                     ' aqui si grabo en mysql
@@ -238,10 +246,12 @@ Public Class Cobro_Paytef
             ' The cardholder page goes first. Its handler turns the verification code F, P or *
             ' into FIRMA, PIN or CONTACTLESS, and the merchant page tests for those words.
             MyPrintDocument_cliente.Print()
+            RemoveHandler MyPrintDocument_cliente.PrintPage, AddressOf prt_PrintPage_cliente
 
             ' imrpimir ejemplar establecimiento
             AddHandler MyPrintDocument_establecimiento.PrintPage, AddressOf prt_PrintPage_establecimiento
             MyPrintDocument_establecimiento.Print()
+            RemoveHandler MyPrintDocument_establecimiento.PrintPage, AddressOf prt_PrintPage_establecimiento
 
         Next
     End Sub
@@ -696,7 +706,7 @@ Public Class Cobro_Paytef
             Modo_verificacion_usuario = "PIN"
         ElseIf Modo_verificacion_usuario = "*" Then
             Modo_verificacion_usuario = "CONTACTLESS"
-        Else
+        ElseIf Modo_verificacion_usuario <> "FIRMA" AndAlso Modo_verificacion_usuario <> "PIN" Then
             Modo_verificacion_usuario = "CONTACTLESS"
         End If
 
@@ -1054,9 +1064,11 @@ Public Class Cobro_Paytef
         Try
             Form1.dbCon4.Open()
         Catch ex As Exception
-            ' If the database cannot be opened, the method returns at once. Nothing is stored or
-            ' printed, the fields and TextBox2 keep the reply, and the terminal socket stays
-            ' connected.
+            ' If the database cannot be opened, a message is shown, the reply buffer is emptied,
+            ' the terminal is disconnected and the method returns. Nothing is stored or printed.
+            Form1.Msg_temp(5, "Error al conectar con la base de datos.", ex.Message, 2)
+            TextBox2.Text = ""
+            socketCliente.Desconectar()
             Exit Sub
         End Try
 
@@ -1107,7 +1119,7 @@ Public Class Cobro_Paytef
         cmd_insert_operaciones_pago.CommandType = CommandType.Text
         Try
             ' Printing is reached only after the insert succeeds. Errors from either step are
-            ' swallowed without any message.
+            ' shown in a message.
             cmd_insert_operaciones_pago.ExecuteNonQuery()
             ' IMPRIMIR RECIBO
             If My.Settings.impri_paytef = "1" Then
@@ -1116,7 +1128,7 @@ Public Class Cobro_Paytef
             End If
 
         Catch ex As Exception
-
+            Form1.Msg_temp(5, "Error al guardar o imprimir la operación.", ex.Message, 2)
         End Try
 
         ' PrintDocument.Print returns only after its pages are rendered, so clearing the fields
