@@ -70,6 +70,7 @@ Public Class Con_STOCK_MR
         Catch ex As Exception
             MsgBox(ex.ToString)
         End Try
+        prt.Dispose()
         ' Puts the row cursor back to the first row so the next print job starts from the top. The
         ' cursor has to live outside PrintPage because the handler runs once per page.
         f = 0
@@ -196,7 +197,7 @@ Public Class Con_STOCK_MR
                 ' prints.
                 Try
 
-                    e.Graphics.DrawString(datgr.Item(c, f).Value, drawFont7, System.Drawing.Brushes.Black, posx, yPosicion)
+                    e.Graphics.DrawString(Convert.ToString(datgr.Item(c, f).Value), drawFont7, System.Drawing.Brushes.Black, posx, yPosicion)
                     If c = 0 Then
                         posx = posx + 20
                     ElseIf c = 1 Then
@@ -254,6 +255,12 @@ Public Class Con_STOCK_MR
             pagina = pagina + 1
         Else
             e.HasMorePages = False
+        End If
+        drawFont.Dispose()
+        drawFont1.Dispose()
+        drawFont7.Dispose()
+        If img IsNot Nothing Then
+            img.Dispose()
         End If
     End Sub
 End Class
