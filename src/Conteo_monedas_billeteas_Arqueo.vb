@@ -256,12 +256,12 @@ Public Class Conteo_monedas_billeteas_Arqueo
 
     Private Sub m_1_TextChanged(sender As Object, e As EventArgs) Handles m_1.TextChanged
         Try
-            ' The factor is a string that VB converts with the current culture, so it reads as
-            ' 0.01 only where the comma is the decimal separator. With 3 coins the amount is 3 ×
-            ' 0,01 = 0,03. If the count is not numeric (empty, letters), the line amount keeps its
-            ' previous value.
-            iM_M_1.Text = Form1.poner_ceros_importes(CDbl(m_1.Text) * "0,01")
+            ' The factor is a numeric literal, so it reads as 0.01 under any culture. With 3 coins
+            ' the amount is 3 × 0,01 = 0,03. If the count is not numeric (empty, letters), the line
+            ' amount is set to zero.
+            iM_M_1.Text = Form1.poner_ceros_importes(CDbl(m_1.Text) * 0.01)
         Catch
+            iM_M_1.Text = Form1.poner_ceros_importes(0)
         End Try
 
         ' This runs outside the Try, so the total is recomputed even when the count could not be
@@ -271,8 +271,9 @@ Public Class Conteo_monedas_billeteas_Arqueo
 
     Private Sub M_2_TextChanged(sender As Object, e As EventArgs) Handles M_2.TextChanged
         Try
-            iM_M_2.Text = Form1.poner_ceros_importes(CDbl(M_2.Text) * "0,02")
+            iM_M_2.Text = Form1.poner_ceros_importes(CDbl(M_2.Text) * 0.02)
         Catch
+            iM_M_2.Text = Form1.poner_ceros_importes(0)
         End Try
 
         Call resumar()
@@ -281,8 +282,9 @@ Public Class Conteo_monedas_billeteas_Arqueo
 
     Private Sub M_3_TextChanged(sender As Object, e As EventArgs) Handles M_3.TextChanged
         Try
-            iM_M_3.Text = Form1.poner_ceros_importes(CDbl(M_3.Text) * "0,05")
+            iM_M_3.Text = Form1.poner_ceros_importes(CDbl(M_3.Text) * 0.05)
         Catch
+            iM_M_3.Text = Form1.poner_ceros_importes(0)
         End Try
 
         Call resumar()
@@ -292,8 +294,9 @@ Public Class Conteo_monedas_billeteas_Arqueo
     Private Sub M_4_TextChanged(sender As Object, e As EventArgs) Handles M_4.TextChanged
         Try
             ' For 7 coins the amount is 7 × 0,1 = 0,7 before it goes through poner_ceros_importes.
-            iM_M_4.Text = Form1.poner_ceros_importes(CDbl(M_4.Text) * "0,1")
+            iM_M_4.Text = Form1.poner_ceros_importes(CDbl(M_4.Text) * 0.1)
         Catch
+            iM_M_4.Text = Form1.poner_ceros_importes(0)
         End Try
 
         Call resumar()
@@ -302,8 +305,9 @@ Public Class Conteo_monedas_billeteas_Arqueo
 
     Private Sub M_5_TextChanged(sender As Object, e As EventArgs) Handles M_5.TextChanged
         Try
-            iM_M_5.Text = Form1.poner_ceros_importes(CDbl(M_5.Text) * "0,2")
+            iM_M_5.Text = Form1.poner_ceros_importes(CDbl(M_5.Text) * 0.2)
         Catch
+            iM_M_5.Text = Form1.poner_ceros_importes(0)
         End Try
 
         Call resumar()
@@ -312,8 +316,9 @@ Public Class Conteo_monedas_billeteas_Arqueo
 
     Private Sub M_6_TextChanged(sender As Object, e As EventArgs) Handles M_6.TextChanged
         Try
-            iM_M_6.Text = Form1.poner_ceros_importes(CDbl(M_6.Text) * "0,5")
+            iM_M_6.Text = Form1.poner_ceros_importes(CDbl(M_6.Text) * 0.5)
         Catch
+            iM_M_6.Text = Form1.poner_ceros_importes(0)
         End Try
 
         Call resumar()
@@ -324,6 +329,7 @@ Public Class Conteo_monedas_billeteas_Arqueo
         Try
             iM_M_7.Text = Form1.poner_ceros_importes(CDbl(M_7.Text) * "1")
         Catch
+            iM_M_7.Text = Form1.poner_ceros_importes(0)
         End Try
 
         Call resumar()
@@ -334,6 +340,7 @@ Public Class Conteo_monedas_billeteas_Arqueo
         Try
             iM_M_8.Text = Form1.poner_ceros_importes(CDbl(M_8.Text) * "2")
         Catch
+            iM_M_8.Text = Form1.poner_ceros_importes(0)
         End Try
 
         Call resumar()
@@ -344,6 +351,7 @@ Public Class Conteo_monedas_billeteas_Arqueo
         Try
             iM_B_1.Text = Form1.poner_ceros_importes(CDbl(B_1.Text) * "5")
         Catch
+            iM_B_1.Text = Form1.poner_ceros_importes(0)
         End Try
 
         Call resumar()
@@ -354,6 +362,7 @@ Public Class Conteo_monedas_billeteas_Arqueo
         Try
             iM_B_2.Text = Form1.poner_ceros_importes(CDbl(B_2.Text) * "10")
         Catch
+            iM_B_2.Text = Form1.poner_ceros_importes(0)
         End Try
 
         Call resumar()
@@ -364,6 +373,7 @@ Public Class Conteo_monedas_billeteas_Arqueo
         Try
             iM_B_3.Text = Form1.poner_ceros_importes(CDbl(B_3.Text) * "20")
         Catch
+            iM_B_3.Text = Form1.poner_ceros_importes(0)
         End Try
 
         Call resumar()
@@ -374,6 +384,7 @@ Public Class Conteo_monedas_billeteas_Arqueo
         Try
             iM_B_4.Text = Form1.poner_ceros_importes(CDbl(B_4.Text) * "50")
         Catch
+            iM_B_4.Text = Form1.poner_ceros_importes(0)
         End Try
 
         Call resumar()
@@ -384,6 +395,7 @@ Public Class Conteo_monedas_billeteas_Arqueo
         Try
             iM_B_5.Text = Form1.poner_ceros_importes(CDbl(B_5.Text) * "100")
         Catch
+            iM_B_5.Text = Form1.poner_ceros_importes(0)
         End Try
 
         Call resumar()
@@ -394,6 +406,7 @@ Public Class Conteo_monedas_billeteas_Arqueo
         Try
             iM_B_6.Text = Form1.poner_ceros_importes(CDbl(B_6.Text) * "200")
         Catch
+            iM_B_6.Text = Form1.poner_ceros_importes(0)
         End Try
 
         Call resumar()
@@ -405,6 +418,7 @@ Public Class Conteo_monedas_billeteas_Arqueo
             ' For 2 notes the amount is 2 × 500 = 1000.
             iM_B_7.Text = Form1.poner_ceros_importes(CDbl(B_7.Text) * "500")
         Catch
+            iM_B_7.Text = Form1.poner_ceros_importes(0)
         End Try
 
         Call resumar()
@@ -424,9 +438,9 @@ Public Class Conteo_monedas_billeteas_Arqueo
         ' "0.00" becomes "0,00" and is asked about.
         IMP_INGRE.Text = Replace(IMP_INGRE.Text, ".", ",")
 
-        ' This is an exact string match, so only "0,00" asks for confirmation. Text such as "0",
-        ' "0,0" or an empty box is accepted directly.
-        If IMP_INGRE.Text = "0,00" Then
+        ' Any numeric text equal to zero, such as "0,00", "0" or "0,0", asks for confirmation. An
+        ' empty box is accepted directly.
+        If IMP_INGRE.Text = "0,00" OrElse (IsNumeric(IMP_INGRE.Text) AndAlso CDbl(IMP_INGRE.Text) = 0) Then
             Dim result As String
             ' "1", "2" and "3" pick the message language. Any other value falls back to the same
             ' Spanish text as "1".
@@ -466,13 +480,15 @@ Public Class Conteo_monedas_billeteas_Arqueo
     End Sub
 
     ''' <summary>
-    ''' Every close request is cancelled, whatever its CloseReason, so the title-bar close does
+    ''' A close request from the user is cancelled, so the title-bar close does
     ''' nothing. The dialog only leaves the screen through Me.Hide in Button2_Click, and the same
     ''' instance keeps its counts for the next use.
     ''' </summary>
     Private Sub Conteo_monedas_billeteas_Arqueo_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
         ' Removing this lets the form close, and a later Show on this instance would then fail.
-        e.Cancel = True
+        If e.CloseReason = CloseReason.UserClosing Then
+            e.Cancel = True
+        End If
     End Sub
 
     Private Sub Conteo_monedas_billeteas_Arqueo_Load(sender As Object, e As EventArgs) Handles MyBase.Load
