@@ -5,6 +5,8 @@
 ''' </summary>
 Public Class Conteo_monedas_billetes
 
+    Private desc_en_entrada As Boolean = False
+
     Private Sub IMP_INGRE_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles IMP_INGRE.Click
 
         ' Numeric mode is on only while entdatos runs and is switched off again afterwards.
@@ -357,20 +359,21 @@ Public Class Conteo_monedas_billetes
     Private Sub m_1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles m_1.TextChanged
         Try
             ' Row amount is count times face value. For example, 7 one-cent coins give 7 * 0,01 =
-            ' 0,07. The face value is parsed from text with the current culture, the same as the
-            ' counts, so "0,01" reads as one cent only under a comma-decimal culture.
-            iM_M_1.Text = Form1.poner_ceros_importes(CDbl(m_1.Text) * CDbl("0,01"))
+            ' 0,07. The face value is a numeric literal, so it reads as one cent under any culture.
+            iM_M_1.Text = Form1.poner_ceros_importes(CDbl(m_1.Text) * 0.01)
         Catch
+            iM_M_1.Text = Form1.poner_ceros_importes(0)
         End Try
 
         ' Runs outside the Try, so the total is recomputed even when the count is not numeric. In
-        ' that case the row amount keeps its last value and still counts toward the total.
+        ' that case the row amount is zero.
         resumar()
     End Sub
     Private Sub M_2_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles M_2.TextChanged
         Try
-            iM_M_2.Text = Form1.poner_ceros_importes(CDbl(M_2.Text) * CDbl("0,02"))
+            iM_M_2.Text = Form1.poner_ceros_importes(CDbl(M_2.Text) * 0.02)
         Catch
+            iM_M_2.Text = Form1.poner_ceros_importes(0)
         End Try
 
 
@@ -378,32 +381,36 @@ Public Class Conteo_monedas_billetes
     End Sub
     Private Sub M_3_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles M_3.TextChanged
         Try
-            iM_M_3.Text = Form1.poner_ceros_importes(CDbl(M_3.Text) * CDbl("0,05"))
+            iM_M_3.Text = Form1.poner_ceros_importes(CDbl(M_3.Text) * 0.05)
         Catch
+            iM_M_3.Text = Form1.poner_ceros_importes(0)
         End Try
 
         resumar()
     End Sub
     Private Sub M_4_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles M_4.TextChanged
         Try
-            iM_M_4.Text = Form1.poner_ceros_importes(CDbl(M_4.Text) * CDbl("0,1"))
+            iM_M_4.Text = Form1.poner_ceros_importes(CDbl(M_4.Text) * 0.1)
         Catch
+            iM_M_4.Text = Form1.poner_ceros_importes(0)
         End Try
         resumar()
     End Sub
     Private Sub M_5_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles M_5.TextChanged
 
         Try
-            iM_M_5.Text = Form1.poner_ceros_importes(CDbl(M_5.Text) * CDbl("0,2"))
+            iM_M_5.Text = Form1.poner_ceros_importes(CDbl(M_5.Text) * 0.2)
         Catch
+            iM_M_5.Text = Form1.poner_ceros_importes(0)
         End Try
         resumar()
 
     End Sub
     Private Sub M_6_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles M_6.TextChanged
         Try
-            iM_M_6.Text = Form1.poner_ceros_importes(CDbl(M_6.Text) * CDbl("0,5"))
+            iM_M_6.Text = Form1.poner_ceros_importes(CDbl(M_6.Text) * 0.5)
         Catch
+            iM_M_6.Text = Form1.poner_ceros_importes(0)
         End Try
         resumar()
     End Sub
@@ -411,6 +418,7 @@ Public Class Conteo_monedas_billetes
         Try
             iM_M_7.Text = Form1.poner_ceros_importes(CDbl(M_7.Text) * CDbl("1"))
         Catch
+            iM_M_7.Text = Form1.poner_ceros_importes(0)
         End Try
         resumar()
     End Sub
@@ -418,6 +426,7 @@ Public Class Conteo_monedas_billetes
         Try
             iM_M_8.Text = Form1.poner_ceros_importes(CDbl(M_8.Text) * CDbl("2"))
         Catch
+            iM_M_8.Text = Form1.poner_ceros_importes(0)
         End Try
 
         resumar()
@@ -426,6 +435,7 @@ Public Class Conteo_monedas_billetes
         Try
             iM_B_1.Text = Form1.poner_ceros_importes(CDbl(B_1.Text) * CDbl("5"))
         Catch
+            iM_B_1.Text = Form1.poner_ceros_importes(0)
         End Try
         resumar()
     End Sub
@@ -433,6 +443,7 @@ Public Class Conteo_monedas_billetes
         Try
             iM_B_2.Text = Form1.poner_ceros_importes(CDbl(B_2.Text) * CDbl("10"))
         Catch
+            iM_B_2.Text = Form1.poner_ceros_importes(0)
         End Try
         resumar()
     End Sub
@@ -440,6 +451,7 @@ Public Class Conteo_monedas_billetes
         Try
             iM_B_3.Text = Form1.poner_ceros_importes(CDbl(B_3.Text) * CDbl("20"))
         Catch
+            iM_B_3.Text = Form1.poner_ceros_importes(0)
         End Try
         resumar()
     End Sub
@@ -447,6 +459,7 @@ Public Class Conteo_monedas_billetes
         Try
             iM_B_4.Text = Form1.poner_ceros_importes(CDbl(B_4.Text) * CDbl("50"))
         Catch
+            iM_B_4.Text = Form1.poner_ceros_importes(0)
         End Try
         resumar()
     End Sub
@@ -454,6 +467,7 @@ Public Class Conteo_monedas_billetes
         Try
             iM_B_5.Text = Form1.poner_ceros_importes(CDbl(B_5.Text) * CDbl("100"))
         Catch
+            iM_B_5.Text = Form1.poner_ceros_importes(0)
         End Try
         resumar()
     End Sub
@@ -461,6 +475,7 @@ Public Class Conteo_monedas_billetes
         Try
             iM_B_6.Text = Form1.poner_ceros_importes(CDbl(B_6.Text) * CDbl("200"))
         Catch
+            iM_B_6.Text = Form1.poner_ceros_importes(0)
         End Try
         resumar()
     End Sub
@@ -468,6 +483,7 @@ Public Class Conteo_monedas_billetes
         Try
             iM_B_7.Text = Form1.poner_ceros_importes(CDbl(B_7.Text) * CDbl("500"))
         Catch
+            iM_B_7.Text = Form1.poner_ceros_importes(0)
         End Try
         resumar()
     End Sub
@@ -512,7 +528,9 @@ Public Class Conteo_monedas_billetes
     Private Sub desc_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles desc.Click
 
         ' Called without numeric mode, because the description is free text.
+        desc_en_entrada = True
         entrdat.entdatos(desc, Me, 0)
+        desc_en_entrada = False
 
     End Sub
 
@@ -613,6 +631,9 @@ Public Class Conteo_monedas_billetes
     End Sub
 
     Private Sub desc_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles desc.TextChanged
+        If desc_en_entrada Then Return
+        desc_en_entrada = True
         entrdat.entdatos(desc, Me, 0)
+        desc_en_entrada = False
     End Sub
 End Class
