@@ -167,6 +167,7 @@ Public Class Control_pago_Cash_Cube
     ''' last because setting IMP_INGRE recalculates it.
     ''' </summary>
     Public Sub RESET_DATOS()
+        IMPORTE = 0
         Me.m_1.Text = "0"
         Me.M_2.Text = "0"
         Me.M_3.Text = "0"
@@ -186,34 +187,34 @@ Public Class Control_pago_Cash_Cube
         Me.IMP_PEN.Text = "0,00"
     End Sub
     Private Sub m_1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles m_1.TextChanged
-        ' The string factor is converted with the current culture, so "0,01" needs comma as the
-        ' decimal separator. Worked example: 3 × 0,01 = 0,03.
-        Me.iM_M_1.Text = Form1.poner_ceros_importes(Me.m_1.Text * "0,01")
+        ' The factor is a numeric literal, so it reads as 0,01 under any culture. Worked example:
+        ' 3 × 0,01 = 0,03.
+        Me.iM_M_1.Text = Form1.poner_ceros_importes(Me.m_1.Text * 0.01)
 
     End Sub
 
     Private Sub M_2_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles M_2.TextChanged
-        Me.iM_M_2.Text = Form1.poner_ceros_importes(Me.M_2.Text * "0,02")
+        Me.iM_M_2.Text = Form1.poner_ceros_importes(Me.M_2.Text * 0.02)
 
     End Sub
 
     Private Sub M_3_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles M_3.TextChanged
-        Me.iM_M_3.Text = Form1.poner_ceros_importes(Me.M_3.Text * "0,05")
+        Me.iM_M_3.Text = Form1.poner_ceros_importes(Me.M_3.Text * 0.05)
 
     End Sub
 
     Private Sub M_4_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles M_4.TextChanged
-        Me.iM_M_4.Text = Form1.poner_ceros_importes(Me.M_4.Text * "0,1")
+        Me.iM_M_4.Text = Form1.poner_ceros_importes(Me.M_4.Text * 0.1)
 
     End Sub
 
     Private Sub M_5_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles M_5.TextChanged
-        Me.iM_M_5.Text = Form1.poner_ceros_importes(Me.M_5.Text * "0,2")
+        Me.iM_M_5.Text = Form1.poner_ceros_importes(Me.M_5.Text * 0.2)
 
     End Sub
 
     Private Sub M_6_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles M_6.TextChanged
-        Me.iM_M_6.Text = Form1.poner_ceros_importes(Me.M_6.Text * "0,5")
+        Me.iM_M_6.Text = Form1.poner_ceros_importes(Me.M_6.Text * 0.5)
 
     End Sub
 
