@@ -39,33 +39,36 @@ Partial Public Class CrearBD
 
             ' The Location value must end with a path separator, because "bin\" is appended to it
             ' directly.
-            directorio = CStr(My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\SOFTWARE\MySQL AB\MYSQL Server 5.0", "Location", 0))
+            directorio = CStr(My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\SOFTWARE\MySQL AB\MYSQL Server 5.0", "Location", ""))
 
-            ' The password checked here and written into the command comes from Form1.password,
-            ' not from the pass box on this form.
-            If nbd.Text.IndexOfAny(caracteresNoPermitidos) >= 0 OrElse Form1.password.Text.IndexOfAny(caracteresNoPermitidos) >= 0 Then
+            ' The password comes from the pass box on this form and reaches mysql through the
+            ' MYSQL_PWD environment variable of the script process, not through the command.
+            If directorio = "" OrElse nbd.Text.IndexOfAny(caracteresNoPermitidos) >= 0 Then
                 MsgBox("Revise los datos por favor")
                 Exit Sub
             End If
 
             ' Input is redirected from c:\demo.sql, so that file must exist at that path when the
             ' script runs.
-            comando = """" + directorio + "bin\""mysql.exe --host=localhost --user=root --password=" + Form1.password.Text + " --force " + nbd.Text + " < c:\demo.sql"
+            comando = """" + directorio + "bin\""mysql.exe --host=localhost --user=root --force " + nbd.Text + " < c:\demo.sql"
             Try
 
-                archivo = Form1.creararchivobat(comando, Application.StartupPath + "restaurar.bat", "")
+                archivo = Form1.creararchivobat(comando, IO.Path.Combine(Application.StartupPath, "restaurar.bat"), "")
 
                 ' Process.Start does not wait for the script, so the restore's result is never
                 ' checked. The message appears only when the script file could not be created.
                 If archivo = True Then
-                    Process.Start(Application.StartupPath + "restaurar.bat")
+                    Dim inicio As New ProcessStartInfo(IO.Path.Combine(Application.StartupPath, "restaurar.bat"))
+                    inicio.UseShellExecute = False
+                    inicio.EnvironmentVariables("MYSQL_PWD") = pass.Text
+                    Process.Start(inicio)
                 Else
                     MsgBox("sucedio un error al respaldar")
                 End If
 
 
             Catch ex As Exception
-
+                MsgBox("Ha ocurrido un error al intentar restaurar la base de datos", MsgBoxStyle.Critical, "Error al Restaurar")
             End Try
 
 
