@@ -243,19 +243,18 @@ Public Class DIVISAS
                     Dim sqlCommand As MySqlCommand
 
                     Try
+                        borradoCLI = "DELETE FROM DIVISAS WHERE id = @id;"
+                        sqlCommand = New MySqlCommand
+                        sqlCommand.CommandText = borradoCLI
+                        sqlCommand.Parameters.AddWithValue("@id", a_modificar)
+                        sqlCommand.CommandType = CommandType.Text
+                        sqlCommand.Connection = Form1.dbCon
+                        sqlCommand.ExecuteNonQuery()
 
+                        MsgBox("Datos Borrados.")
                     Catch myerror As MySqlException
                         MsgBox(myerror.Message.ToString())
                     End Try
-                    borradoCLI = "DELETE FROM DIVISAS WHERE id = @id;"
-                    sqlCommand = New MySqlCommand
-                    sqlCommand.CommandText = borradoCLI
-                    sqlCommand.Parameters.AddWithValue("@id", a_modificar)
-                    sqlCommand.CommandType = CommandType.Text
-                    sqlCommand.Connection = Form1.dbCon
-                    sqlCommand.ExecuteNonQuery()
-
-                    MsgBox("Datos Borrados.")
 
                     Form1.dbCon.Close()
                 Else
@@ -271,19 +270,18 @@ Public Class DIVISAS
                     Dim sqlCommand As MySqlCommand
 
                     Try
+                        borradoCLI = "DELETE FROM DIVISAS WHERE id = @id;"
+                        sqlCommand = New MySqlCommand
+                        sqlCommand.CommandText = borradoCLI
+                        sqlCommand.Parameters.AddWithValue("@id", a_modificar)
+                        sqlCommand.CommandType = CommandType.Text
+                        sqlCommand.Connection = Form1.dbCon
+                        sqlCommand.ExecuteNonQuery()
 
+                        MsgBox("Supprimé des données.")
                     Catch myerror As MySqlException
                         MsgBox(myerror.Message.ToString())
                     End Try
-                    borradoCLI = "DELETE FROM DIVISAS WHERE id = @id;"
-                    sqlCommand = New MySqlCommand
-                    sqlCommand.CommandText = borradoCLI
-                    sqlCommand.Parameters.AddWithValue("@id", a_modificar)
-                    sqlCommand.CommandType = CommandType.Text
-                    sqlCommand.Connection = Form1.dbCon
-                    sqlCommand.ExecuteNonQuery()
-
-                    MsgBox("Supprimé des données.")
 
                     Form1.dbCon.Close()
                 Else
@@ -298,19 +296,18 @@ Public Class DIVISAS
                     Dim sqlCommand As MySqlCommand
 
                     Try
+                        borradoCLI = "DELETE FROM DIVISAS WHERE id = @id;"
+                        sqlCommand = New MySqlCommand
+                        sqlCommand.CommandText = borradoCLI
+                        sqlCommand.Parameters.AddWithValue("@id", a_modificar)
+                        sqlCommand.CommandType = CommandType.Text
+                        sqlCommand.Connection = Form1.dbCon
+                        sqlCommand.ExecuteNonQuery()
 
+                        MsgBox("deleted data.")
                     Catch myerror As MySqlException
                         MsgBox(myerror.Message.ToString())
                     End Try
-                    borradoCLI = "DELETE FROM DIVISAS WHERE id = @id;"
-                    sqlCommand = New MySqlCommand
-                    sqlCommand.CommandText = borradoCLI
-                    sqlCommand.Parameters.AddWithValue("@id", a_modificar)
-                    sqlCommand.CommandType = CommandType.Text
-                    sqlCommand.Connection = Form1.dbCon
-                    sqlCommand.ExecuteNonQuery()
-
-                    MsgBox("deleted data.")
 
                     Form1.dbCon.Close()
                 Else
@@ -325,19 +322,18 @@ Public Class DIVISAS
                     Dim sqlCommand As MySqlCommand
 
                     Try
+                        borradoCLI = "DELETE FROM DIVISAS WHERE id = @id;"
+                        sqlCommand = New MySqlCommand
+                        sqlCommand.CommandText = borradoCLI
+                        sqlCommand.Parameters.AddWithValue("@id", a_modificar)
+                        sqlCommand.CommandType = CommandType.Text
+                        sqlCommand.Connection = Form1.dbCon
+                        sqlCommand.ExecuteNonQuery()
 
+                        MsgBox("Datos Borrados.")
                     Catch myerror As MySqlException
                         MsgBox(myerror.Message.ToString())
                     End Try
-                    borradoCLI = "DELETE FROM DIVISAS WHERE id = @id;"
-                    sqlCommand = New MySqlCommand
-                    sqlCommand.CommandText = borradoCLI
-                    sqlCommand.Parameters.AddWithValue("@id", a_modificar)
-                    sqlCommand.CommandType = CommandType.Text
-                    sqlCommand.Connection = Form1.dbCon
-                    sqlCommand.ExecuteNonQuery()
-
-                    MsgBox("Datos Borrados.")
 
                     Form1.dbCon.Close()
                 Else
