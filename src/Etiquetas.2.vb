@@ -80,15 +80,15 @@ Partial Public Class etiquetas
                 Form1.dbCon.Close()
             End If
 
-            Form1.dbCon.Open()
-
             Dim conexion_ok As Boolean
             Try
-
+                Form1.dbCon.Open()
             Catch e65 As MySqlException
                 MsgBox(e65.Message.ToString)
                 Form1.gestion_de_error(e65.Message.ToString)
                 conexion_ok = False
+                e.Cancel = True
+                Exit Do
             End Try
 
             Dim escaparate As String = "ARTICULOS"
@@ -104,16 +104,18 @@ Partial Public Class etiquetas
             sSQL.CommandType = CommandType.Text
 
             Try
-
+                pPos_dataReader = sSQL.ExecuteReader
             Catch e65 As MySqlException
                 MsgBox(e65.Message.ToString)
                 Form1.gestion_de_error(e65.Message.ToString)
+                Form1.dbCon.Close()
+                e.Cancel = True
+                Exit Do
             End Try
-
-            pPos_dataReader = sSQL.ExecuteReader
 
             ' An id with no matching row draws nothing and does not move on to the next column. An
             ' id matching several rows prints one label per row.
+            Try
             While pPos_dataReader.Read
 
                 Select Case (g_i_run)
@@ -196,6 +198,8 @@ Partial Public Class etiquetas
                                     Next gd_grueso_espacio_COB
 
                                 Next gd_grueso_barra_COB
+                                grueso_linea_blanca.Dispose()
+                                grueso_linea_negra.Dispose()
 
                                 ' The code text lands seo_entr_eti minus 10 below the top of the
                                 ' bars. It clears the 32-unit bars only when that setting is at
@@ -276,6 +280,8 @@ Partial Public Class etiquetas
                                     Next gd_grueso_espacio_COB
 
                                 Next gd_grueso_barra_COB
+                                grueso_linea_blanca.Dispose()
+                                grueso_linea_negra.Dispose()
 
                                 k_alid += Int(seo_entr_eti.Text)
 
@@ -349,6 +355,8 @@ Partial Public Class etiquetas
                                     Next gd_grueso_espacio_COB
 
                                 Next gd_grueso_barra_COB
+                                grueso_linea_blanca.Dispose()
+                                grueso_linea_negra.Dispose()
 
                                 k_alit += Int(seo_entr_eti.Text)
 
@@ -424,6 +432,8 @@ Partial Public Class etiquetas
                                     Next gd_grueso_espacio_COB
 
                                 Next gd_grueso_barra_COB
+                                grueso_linea_blanca.Dispose()
+                                grueso_linea_negra.Dispose()
 
                                 k_alic += Int(seo_entr_eti.Text)
 
@@ -500,6 +510,8 @@ Partial Public Class etiquetas
                                     Next gd_grueso_espacio_COB
 
                                 Next gd_grueso_barra_COB
+                                grueso_linea_blanca.Dispose()
+                                grueso_linea_negra.Dispose()
 
                                 k_alick += Int(seo_entr_eti.Text)
 
@@ -518,9 +530,11 @@ Partial Public Class etiquetas
                 End Select
 
             End While
+            Finally
             ' The reader is closed before the connection so the next item can run its own query.
             pPos_dataReader.Close()
             Form1.dbCon.Close()
+            End Try
             ' This advances even when the id matched no row, so an unknown id is skipped rather
             ' than retried.
             id_valor += 1
@@ -546,6 +560,11 @@ Partial Public Class etiquetas
 
 
         End Try
+
+        obc_codigo_fuente.Dispose()
+        obc_pc1_fuente.Dispose()
+        k_font65.Dispose()
+        obc_codigo_de_barras_fuente.Dispose()
 
     End Sub
 
