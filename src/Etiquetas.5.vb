@@ -46,18 +46,18 @@ Partial Public Class etiquetas
         End If
 
 
-        Form1.dbCon.Open()
-
         Dim conectado As Boolean
 
         'ABRIMOS LA CONEXION A LA BASE DE DATOS PARA ACCEDER A LAS TABLAS
         Try
+            Form1.dbCon.Open()
         Catch myerror As MySqlException
 
             MsgBox(myerror.Message.ToString)
 
             Call Form1.gestion_de_error(myerror.Message.ToString)
             conectado = False
+            GoTo fin
 
         End Try
 
@@ -76,15 +76,17 @@ Partial Public Class etiquetas
         Dim donde As IDataReader
 
         Try
+            donde = consulta1.ExecuteReader()
         Catch myerror As MySqlException
 
             MsgBox(myerror.Message.ToString)
 
             Call Form1.gestion_de_error(myerror.Message.ToString)
+            Form1.dbCon.Close()
+            GoTo fin
         End Try
 
-        donde = consulta1.ExecuteReader()
-
+        Try
         Do While donde.Read()
             ' Only the first 30 characters of the description are printed.
             e.Graphics.DrawString(Mid(CStr(donde.Item("descripcion")), 1, 30), normal10, Brushes.Black, y_inic, x_inic)
@@ -134,6 +136,8 @@ Partial Public Class etiquetas
                         Next
                     Next
                     e.Graphics.DrawString(CStr(donde.Item("codigo_de_barras")), printFont, Brushes.Black, y_inic + 35, x_inic + 70)
+                    pincel_blanco.Dispose()
+                    pincel_negro.Dispose()
                 Else
                     CreateEan13(CStr(donde.Item("codigo_de_barras")))
                     ean13.Scale = 1
@@ -146,8 +150,8 @@ Partial Public Class etiquetas
                 ' override falls back to pc1 in the Catch; a non-numeric pc1 still throws there.
                 If valor_P_o(id_valor) <> Nothing Then
 
-                    ' The rounded Double is converted to text with the current culture. Only ","
-                    ' is recognised below as the decimal separator.
+                    ' The rounded Double is converted to text with the current culture; a "." is
+                    ' turned into the "," that is recognised below as the decimal separator.
                     pc_precio = Math.Round(CDbl(valor_P_o(id_valor)), 2)
                 Else
                     pc_precio = Math.Round(CDbl(donde.Item("pc1")), 2)
@@ -155,6 +159,7 @@ Partial Public Class etiquetas
             Catch
                 pc_precio = Math.Round(CDbl(donde.Item("pc1")), 2)
             End Try
+            pc_precio = Replace(pc_precio, ".", ",")
 
             Dim y_pre As Int32 = 0
             Dim aver1 As String = ""
@@ -200,7 +205,7 @@ Partial Public Class etiquetas
 
             ' The price moves 2 units left per extra character, from 78 for 4 characters ("1,00")
             ' to 70 for 8 ("1234,00"). Lengths outside 4–8 leave izq_pre at 0. The position is
-            ' absolute and ignores the left margin.
+            ' measured from the left margin, as the description and barcode are.
             If Len(pc_precio) = 4 Then
                 izq_pre = 78
             End If
@@ -217,16 +222,17 @@ Partial Public Class etiquetas
                 izq_pre = 70
             End If
 
-            e.Graphics.DrawString(pc_precio & " " & Form1.simbolo_moneda.Text, normal14, Brushes.Black, izq_pre, x_inic + 90)
+            e.Graphics.DrawString(pc_precio & " " & Form1.simbolo_moneda.Text, normal14, Brushes.Black, y_inic + izq_pre, x_inic + 90)
 
             ' Moves down one label spacing plus 15 for any further row the reader returns.
             x_inic = x_inic + Int(seo_entr_eti.Text)
             x_inic = x_inic + 15
         Loop
+        Finally
+            donde.Close()
 
-        donde.Close()
-
-        Form1.dbCon.Close()
+            Form1.dbCon.Close()
+        End Try
 
         ' Advanced only after a product was queried, so the next PrintPage call takes the next
         ' entry.
@@ -246,6 +252,12 @@ sali:
         Catch
             e.HasMorePages = False
         End Try
+fin:
+        printFont.Dispose()
+        normal8.Dispose()
+        normal10.Dispose()
+        normal14.Dispose()
+        normal18.Dispose()
     End Sub
 
     ''' <summary>
@@ -281,18 +293,18 @@ sali:
         End If
 
 
-        Form1.dbCon.Open()
-
         Dim conectado As Boolean
 
         'ABRIMOS LA CONEXION A LA BASE DE DATOS PARA ACCEDER A LAS TABLAS
         Try
+            Form1.dbCon.Open()
         Catch myerror As MySqlException
 
             MsgBox(myerror.Message.ToString)
 
             Call Form1.gestion_de_error(myerror.Message.ToString)
             conectado = False
+            GoTo fin
 
         End Try
 
@@ -310,15 +322,17 @@ sali:
         Dim donde As IDataReader
 
         Try
+            donde = consulta1.ExecuteReader()
         Catch myerror As MySqlException
 
             MsgBox(myerror.Message.ToString)
 
             Call Form1.gestion_de_error(myerror.Message.ToString)
+            Form1.dbCon.Close()
+            GoTo fin
         End Try
 
-        donde = consulta1.ExecuteReader()
-
+        Try
         Do While donde.Read()
             e.Graphics.DrawString(Mid(CStr(donde.Item("descripcion")), 1, 30), normal10, Brushes.Black, y_inic, x_inic)
 
@@ -360,6 +374,8 @@ sali:
                         Next
                     Next
                     e.Graphics.DrawString(CStr(donde.Item("codigo_de_barras")), printFont, Brushes.Black, y_inic + 35, x_inic + 65)
+                    pincel_blanco.Dispose()
+                    pincel_negro.Dispose()
                 Else
                     CreateEan13(CStr(donde.Item("codigo_de_barras")))
                     ean13.Scale = 1
@@ -379,6 +395,7 @@ sali:
             Catch
                 pc_precio = Math.Round(CDbl(donde.Item("pc1")), 2)
             End Try
+            pc_precio = Replace(pc_precio, ".", ",")
 
             Dim y_pre As Int32 = 0
             Dim aver1 As String = ""
@@ -437,15 +454,16 @@ sali:
                 izq_pre = 70
             End If
 
-            e.Graphics.DrawString(pc_precio & " " & Form1.simbolo_moneda.Text, normal14, Brushes.Black, izq_pre, x_inic + 80)
+            e.Graphics.DrawString(pc_precio & " " & Form1.simbolo_moneda.Text, normal14, Brushes.Black, y_inic + izq_pre, x_inic + 80)
 
             x_inic = x_inic + Int(seo_entr_eti.Text)
             x_inic = x_inic + 15
         Loop
+        Finally
+            donde.Close()
 
-        donde.Close()
-
-        Form1.dbCon.Close()
+            Form1.dbCon.Close()
+        End Try
 
         ' Advanced only after a product was queried. An empty entry stops the job without
         ' advancing.
@@ -464,5 +482,11 @@ sali:
         Catch
             e.HasMorePages = False
         End Try
+fin:
+        printFont.Dispose()
+        normal8.Dispose()
+        normal10.Dispose()
+        normal14.Dispose()
+        normal18.Dispose()
     End Sub
 End Class
