@@ -41,16 +41,17 @@ Partial Public Class etiquetas
         Else
             Form1.dbCon.Close()
         End If
-        Form1.dbCon.Open()
 
         Dim conexion_ok As Boolean
 
         Try
-
+            Form1.dbCon.Open()
         Catch myerror As MySqlException
             MsgBox(myerror.Message.ToString)
             Form1.gestion_de_error(myerror.Message.ToString)
             conexion_ok = False
+            e.Cancel = True
+            GoTo salir
         End Try
 
         Dim loc_tabla As String = "ARTICULOS"
@@ -61,15 +62,18 @@ Partial Public Class etiquetas
         ' The id goes in as a parameter rather than being joined into the SQL text.
         Com.Parameters.AddWithValue("@id", valor(id_valor))
         Com.CommandType = CommandType.Text
+        Dim Reader As IDataReader
         Try
-
+            Reader = Com.ExecuteReader()
         Catch myerror As MySqlException
             MsgBox(myerror.Message.ToString)
             Form1.gestion_de_error(myerror.Message.ToString)
+            Form1.dbCon.Close()
+            e.Cancel = True
+            GoTo salir
         End Try
 
-        Dim Reader As IDataReader = Com.ExecuteReader()
-
+        Try
         While Reader.Read
 
             e.Graphics.DrawString(Mid(Reader("descripcion"), 1, 30), fuente4, Brushes.Black, derecha, abajo)
@@ -136,6 +140,9 @@ Partial Public Class etiquetas
                         Next
                     Next
 
+                    borrar.Dispose()
+                    pintar.Dispose()
+
                     e.Graphics.DrawString(Reader("codigo_de_barras"), fuente, Brushes.Black, derecha + 35, abajo + 60)
 
 
@@ -159,6 +166,7 @@ Partial Public Class etiquetas
 
                 cad_precio = Math.Round(CDbl(Reader("pc1")), 2)
             End Try
+            cad_precio = Replace(cad_precio, ".", ",")
 
 
             Dim i1 As Integer = 0
@@ -172,8 +180,8 @@ Partial Public Class etiquetas
 
 
             ' Counts the comma and every character after it. "12,5" gives 2 and becomes "12,50",
-            ' and "12" gives 0 and becomes "12,00". This expects the rounded price to be written
-            ' with a comma.
+            ' and "12" gives 0 and becomes "12,00". A "." written by the current culture has been
+            ' turned into a comma above.
             For i1 = 1 To yyy Step 1
                 car = Mid(cad_precio, i1, 1)
                 If car = "," Or encontrado_coma = True Then
@@ -214,7 +222,7 @@ Partial Public Class etiquetas
                 Case 8
                     posic_x3 = 70
             End Select
-            e.Graphics.DrawString(cad_precio & " " & Form1.simbolo_moneda.Text, fuente5, Brushes.Black, posic_x3, abajo + 70)
+            e.Graphics.DrawString(cad_precio & " " & Form1.simbolo_moneda.Text, fuente5, Brushes.Black, derecha + posic_x3, abajo + 70)
 
 
             abajo = abajo + Int(seo_entr_eti.Text)
@@ -222,10 +230,14 @@ Partial Public Class etiquetas
             abajo = abajo + 15
 
         End While
+        Catch errorLectura As Exception
+            MsgBox(errorLectura.Message.ToString)
+            Form1.gestion_de_error(errorLectura.Message.ToString)
+        Finally
+            Reader.Close()
 
-        Reader.Close()
-
-        Form1.dbCon.Close()
+            Form1.dbCon.Close()
+        End Try
 
         ' Advances only after a printed article, so salir checks the next entry to decide
         ' HasMorePages.
@@ -240,6 +252,12 @@ salir:
         Catch
             e.HasMorePages = False
         End Try
+
+        fuente.Dispose()
+        fuente3.Dispose()
+        fuente4.Dispose()
+        fuente5.Dispose()
+        fuente_bar.Dispose()
 
     End Sub
 
