@@ -225,12 +225,9 @@ Public Class FAMILIAS
                         ' Close on an already closed MySqlConnection does nothing, while Open on
                         ' an open one throws. Closing first lets Open run whatever state the
                         ' shared Form1.dbCon was left in.
+                        Try
                         If Not Form1.dbCon Is Nothing Then Form1.dbCon.Close()
                         Form1.dbCon.Open()
-                        Try
-                        Catch ex As MySqlException
-                            MsgBox(ex.Message.ToString)
-                        End Try
 
                         ' The id is passed as a parameter, so the selected value is never spliced
                         ' into the SQL text.
@@ -250,6 +247,12 @@ Public Class FAMILIAS
                         ' Form1.dbCon is shared with other screens, so it is closed again once the
                         ' delete has run.
                         Form1.dbCon.Close()
+                        Form1.llenarFAMILIAS()
+                        a_modificar = ""
+                        Catch ex As MySqlException
+                            MsgBox(ex.Message.ToString)
+                            Form1.dbCon.Close()
+                        End Try
 
                     Else
 
@@ -258,12 +261,9 @@ Public Class FAMILIAS
                 Case "2"
 
                     If MessageBox.Show("Etes-vous sûr que vous voulez supprimer de la famille avec l'ID " + cod + " ?", "D-TPV - Suppression des données", MessageBoxButtons.YesNo, MessageBoxIcon.Exclamation) = DialogResult.Yes Then
+                        Try
                         If Not Form1.dbCon Is Nothing Then Form1.dbCon.Close()
                         Form1.dbCon.Open()
-                        Try
-                        Catch ex As MySqlException
-                            MsgBox(ex.Message.ToString)
-                        End Try
 
                         Dim sSQL1 As String = "DELETE FROM FAMILIAS WHERE id = @id;"
                         Dim cmd = New MySqlCommand
@@ -277,6 +277,12 @@ Public Class FAMILIAS
 
                         MsgBox("Supprimé des données.")
                         Form1.dbCon.Close()
+                        Form1.llenarFAMILIAS()
+                        a_modificar = ""
+                        Catch ex As MySqlException
+                            MsgBox(ex.Message.ToString)
+                            Form1.dbCon.Close()
+                        End Try
 
                     Else
 
@@ -286,12 +292,9 @@ Public Class FAMILIAS
 
 
                     If MessageBox.Show("Are you sure you want to delete the Family with ID " + cod + " ?", "D-TPV - Deleting data ", MessageBoxButtons.YesNo, MessageBoxIcon.Exclamation) = DialogResult.Yes Then
+                        Try
                         If Not Form1.dbCon Is Nothing Then Form1.dbCon.Close()
                         Form1.dbCon.Open()
-                        Try
-                        Catch ex As MySqlException
-                            MsgBox(ex.Message.ToString)
-                        End Try
 
                         Dim sSQL1 As String = "DELETE FROM FAMILIAS WHERE id = @id;"
                         Dim cmd = New MySqlCommand
@@ -305,6 +308,12 @@ Public Class FAMILIAS
 
                         MsgBox("deleted data.")
                         Form1.dbCon.Close()
+                        Form1.llenarFAMILIAS()
+                        a_modificar = ""
+                        Catch ex As MySqlException
+                            MsgBox(ex.Message.ToString)
+                            Form1.dbCon.Close()
+                        End Try
 
                     Else
 
@@ -312,12 +321,9 @@ Public Class FAMILIAS
 
                 Case Else
                     If MessageBox.Show("¿Esta seguro de que desea eliminar la Familia con ID " + cod + " ?", "D-TPV - Eliminacion de Datos", MessageBoxButtons.YesNo, MessageBoxIcon.Exclamation) = DialogResult.Yes Then
+                        Try
                         If Not Form1.dbCon Is Nothing Then Form1.dbCon.Close()
                         Form1.dbCon.Open()
-                        Try
-                        Catch ex As MySqlException
-                            MsgBox(ex.Message.ToString)
-                        End Try
 
                         Dim sSQL1 As String = "DELETE FROM FAMILIAS WHERE id = @id;"
                         Dim cmd = New MySqlCommand
@@ -331,6 +337,12 @@ Public Class FAMILIAS
 
                         MsgBox("Datos Borrados.")
                         Form1.dbCon.Close()
+                        Form1.llenarFAMILIAS()
+                        a_modificar = ""
+                        Catch ex As MySqlException
+                            MsgBox(ex.Message.ToString)
+                            Form1.dbCon.Close()
+                        End Try
 
                     Else
 
@@ -500,12 +512,9 @@ Public Class FAMILIAS
                 Case "1"
 
                     If MessageBox.Show("¿Esta seguro de que desea eliminar la Familia con ID " + cod + " ?", "D-TPV - Eliminacion de Datos", MessageBoxButtons.YesNo, MessageBoxIcon.Exclamation) = DialogResult.Yes Then
+                        Try
                         If Not Form1.dbCon Is Nothing Then Form1.dbCon.Close()
                         Form1.dbCon.Open()
-                        Try
-                        Catch ex As MySqlException
-                            MsgBox(ex.Message.ToString)
-                        End Try
 
                         Dim sSQL1 As String = "DELETE FROM FAMILIAS WHERE id = @id;"
                         Dim cmd = New MySqlCommand
@@ -519,6 +528,12 @@ Public Class FAMILIAS
 
                         MsgBox("Datos Borrados.")
                         Form1.dbCon.Close()
+                        Form1.llenarFAMILIAS()
+                        a_modificar = ""
+                        Catch ex As MySqlException
+                            MsgBox(ex.Message.ToString)
+                            Form1.dbCon.Close()
+                        End Try
 
                     Else
 
@@ -527,12 +542,9 @@ Public Class FAMILIAS
                 Case "2"
 
                     If MessageBox.Show("Etes-vous sûr que vous voulez supprimer de la famille avec l'ID " + cod + " ?", "D-TPV - Suppression des données", MessageBoxButtons.YesNo, MessageBoxIcon.Exclamation) = DialogResult.Yes Then
+                        Try
                         If Not Form1.dbCon Is Nothing Then Form1.dbCon.Close()
                         Form1.dbCon.Open()
-                        Try
-                        Catch ex As MySqlException
-                            MsgBox(ex.Message.ToString)
-                        End Try
 
                         Dim sSQL1 As String = "DELETE FROM FAMILIAS WHERE id = @id;"
                         Dim cmd = New MySqlCommand
@@ -546,6 +558,12 @@ Public Class FAMILIAS
 
                         MsgBox("Supprimé des données.")
                         Form1.dbCon.Close()
+                        Form1.llenarFAMILIAS()
+                        a_modificar = ""
+                        Catch ex As MySqlException
+                            MsgBox(ex.Message.ToString)
+                            Form1.dbCon.Close()
+                        End Try
 
                     Else
 
@@ -555,12 +573,9 @@ Public Class FAMILIAS
 
 
                     If MessageBox.Show("Are you sure you want to delete the Family with ID " + cod + " ?", "D-TPV - Deleting data ", MessageBoxButtons.YesNo, MessageBoxIcon.Exclamation) = DialogResult.Yes Then
+                        Try
                         If Not Form1.dbCon Is Nothing Then Form1.dbCon.Close()
                         Form1.dbCon.Open()
-                        Try
-                        Catch ex As MySqlException
-                            MsgBox(ex.Message.ToString)
-                        End Try
 
                         Dim sSQL1 As String = "DELETE FROM FAMILIAS WHERE id = @id;"
                         Dim cmd = New MySqlCommand
@@ -574,6 +589,12 @@ Public Class FAMILIAS
 
                         MsgBox("deleted data.")
                         Form1.dbCon.Close()
+                        Form1.llenarFAMILIAS()
+                        a_modificar = ""
+                        Catch ex As MySqlException
+                            MsgBox(ex.Message.ToString)
+                            Form1.dbCon.Close()
+                        End Try
 
                     Else
 
@@ -581,12 +602,9 @@ Public Class FAMILIAS
 
                 Case Else
                     If MessageBox.Show("¿Esta seguro de que desea eliminar la Familia con ID " + cod + " ?", "D-TPV - Eliminacion de Datos", MessageBoxButtons.YesNo, MessageBoxIcon.Exclamation) = DialogResult.Yes Then
+                        Try
                         If Not Form1.dbCon Is Nothing Then Form1.dbCon.Close()
                         Form1.dbCon.Open()
-                        Try
-                        Catch ex As MySqlException
-                            MsgBox(ex.Message.ToString)
-                        End Try
 
                         Dim sSQL1 As String = "DELETE FROM FAMILIAS WHERE id = @id;"
                         Dim cmd = New MySqlCommand
@@ -600,6 +618,12 @@ Public Class FAMILIAS
 
                         MsgBox("Datos Borrados.")
                         Form1.dbCon.Close()
+                        Form1.llenarFAMILIAS()
+                        a_modificar = ""
+                        Catch ex As MySqlException
+                            MsgBox(ex.Message.ToString)
+                            Form1.dbCon.Close()
+                        End Try
 
                     Else
 
