@@ -194,20 +194,19 @@ Public Class FORMAS_DE_PAGO
                         Form1.dbCon.Open()
                         Dim cadena As String
                         Try
-
+                            cadena = "DELETE FROM FORMAS_DE_PAGO WHERE id = @id;"
+                            Dim Comand As New MySql.Data.MySqlClient.MySqlCommand
+                            Comand.CommandText = cadena
+                            Comand.CommandType = CommandType.Text
+                            Comand.Connection = Form1.dbCon
+                            ' Passed as a parameter, so the description and the id never become part
+                            ' of the SQL text.
+                            Comand.Parameters.AddWithValue("@id", Me.a_modificar)
+                            Comand.ExecuteNonQuery()
+                            MsgBox("Datos Borrados.")
                         Catch MyEx As MySql.Data.MySqlClient.MySqlException
                             MsgBox(MyEx.Message.ToString)
                         End Try
-                        cadena = "DELETE FROM FORMAS_DE_PAGO WHERE id = @id;"
-                        Dim Comand As New MySql.Data.MySqlClient.MySqlCommand
-                        Comand.CommandText = cadena
-                        Comand.CommandType = CommandType.Text
-                        Comand.Connection = Form1.dbCon
-                        ' Passed as a parameter, so the description and the id never become part
-                        ' of the SQL text.
-                        Comand.Parameters.AddWithValue("@id", Me.a_modificar)
-                        Comand.ExecuteNonQuery()
-                        MsgBox("Datos Borrados.")
                         Form1.dbCon.Close()
                         ' Reloads the grid after the delete. Done after the connection is closed.
                         Form1.llenar_formas_depago_FORMAS_DE_PAGO()
@@ -220,18 +219,17 @@ Public Class FORMAS_DE_PAGO
                         Form1.dbCon.Open()
                         Dim cadena As String
                         Try
-
+                            cadena = "DELETE FROM FORMAS_DE_PAGO WHERE id = @id;"
+                            Dim Comand As New MySql.Data.MySqlClient.MySqlCommand
+                            Comand.CommandText = cadena
+                            Comand.CommandType = CommandType.Text
+                            Comand.Connection = Form1.dbCon
+                            Comand.Parameters.AddWithValue("@id", Me.a_modificar)
+                            Comand.ExecuteNonQuery()
+                            MsgBox("Supprimé des données.")
                         Catch MyEx As MySql.Data.MySqlClient.MySqlException
                             MsgBox(MyEx.Message.ToString)
                         End Try
-                        cadena = "DELETE FROM FORMAS_DE_PAGO WHERE id = @id;"
-                        Dim Comand As New MySql.Data.MySqlClient.MySqlCommand
-                        Comand.CommandText = cadena
-                        Comand.CommandType = CommandType.Text
-                        Comand.Connection = Form1.dbCon
-                        Comand.Parameters.AddWithValue("@id", Me.a_modificar)
-                        Comand.ExecuteNonQuery()
-                        MsgBox("Supprimé des données.")
                         Form1.dbCon.Close()
                         Form1.llenar_formas_depago_FORMAS_DE_PAGO()
                     Else
@@ -243,18 +241,17 @@ Public Class FORMAS_DE_PAGO
                         Form1.dbCon.Open()
                         Dim cadena As String
                         Try
-
+                            cadena = "DELETE FROM FORMAS_DE_PAGO WHERE id = @id;"
+                            Dim Comand As New MySql.Data.MySqlClient.MySqlCommand
+                            Comand.CommandText = cadena
+                            Comand.CommandType = CommandType.Text
+                            Comand.Connection = Form1.dbCon
+                            Comand.Parameters.AddWithValue("@id", Me.a_modificar)
+                            Comand.ExecuteNonQuery()
+                            MsgBox("deleted data.")
                         Catch MyEx As MySql.Data.MySqlClient.MySqlException
                             MsgBox(MyEx.Message.ToString)
                         End Try
-                        cadena = "DELETE FROM FORMAS_DE_PAGO WHERE id = @id;"
-                        Dim Comand As New MySql.Data.MySqlClient.MySqlCommand
-                        Comand.CommandText = cadena
-                        Comand.CommandType = CommandType.Text
-                        Comand.Connection = Form1.dbCon
-                        Comand.Parameters.AddWithValue("@id", Me.a_modificar)
-                        Comand.ExecuteNonQuery()
-                        MsgBox("deleted data.")
                         Form1.dbCon.Close()
                         Form1.llenar_formas_depago_FORMAS_DE_PAGO()
                     Else
@@ -266,18 +263,17 @@ Public Class FORMAS_DE_PAGO
                         Form1.dbCon.Open()
                         Dim cadena As String
                         Try
-
+                            cadena = "DELETE FROM FORMAS_DE_PAGO WHERE id = @id;"
+                            Dim Comand As New MySql.Data.MySqlClient.MySqlCommand
+                            Comand.CommandText = cadena
+                            Comand.CommandType = CommandType.Text
+                            Comand.Connection = Form1.dbCon
+                            Comand.Parameters.AddWithValue("@id", Me.a_modificar)
+                            Comand.ExecuteNonQuery()
+                            MsgBox("Datos Borrados.")
                         Catch MyEx As MySql.Data.MySqlClient.MySqlException
                             MsgBox(MyEx.Message.ToString)
                         End Try
-                        cadena = "DELETE FROM FORMAS_DE_PAGO WHERE id = @id;"
-                        Dim Comand As New MySql.Data.MySqlClient.MySqlCommand
-                        Comand.CommandText = cadena
-                        Comand.CommandType = CommandType.Text
-                        Comand.Connection = Form1.dbCon
-                        Comand.Parameters.AddWithValue("@id", Me.a_modificar)
-                        Comand.ExecuteNonQuery()
-                        MsgBox("Datos Borrados.")
                         Form1.dbCon.Close()
                         Form1.llenar_formas_depago_FORMAS_DE_PAGO()
                     Else
@@ -492,18 +488,17 @@ Public Class FORMAS_DE_PAGO
                         Form1.dbCon.Open()
                         Dim cadena As String
                         Try
-
+                            cadena = "DELETE FROM FORMAS_DE_PAGO WHERE id = @id;"
+                            Dim Comand As New MySql.Data.MySqlClient.MySqlCommand
+                            Comand.CommandText = cadena
+                            Comand.CommandType = CommandType.Text
+                            Comand.Connection = Form1.dbCon
+                            Comand.Parameters.AddWithValue("@id", Me.a_modificar)
+                            Comand.ExecuteNonQuery()
+                            MsgBox("Datos Borrados.")
                         Catch MyEx As MySql.Data.MySqlClient.MySqlException
                             MsgBox(MyEx.Message.ToString)
                         End Try
-                        cadena = "DELETE FROM FORMAS_DE_PAGO WHERE id = @id;"
-                        Dim Comand As New MySql.Data.MySqlClient.MySqlCommand
-                        Comand.CommandText = cadena
-                        Comand.CommandType = CommandType.Text
-                        Comand.Connection = Form1.dbCon
-                        Comand.Parameters.AddWithValue("@id", Me.a_modificar)
-                        Comand.ExecuteNonQuery()
-                        MsgBox("Datos Borrados.")
                         Form1.dbCon.Close()
                         Form1.llenar_formas_depago_FORMAS_DE_PAGO()
                     Else
@@ -515,18 +510,17 @@ Public Class FORMAS_DE_PAGO
                         Form1.dbCon.Open()
                         Dim cadena As String
                         Try
-
+                            cadena = "DELETE FROM FORMAS_DE_PAGO WHERE id = @id;"
+                            Dim Comand As New MySql.Data.MySqlClient.MySqlCommand
+                            Comand.CommandText = cadena
+                            Comand.CommandType = CommandType.Text
+                            Comand.Connection = Form1.dbCon
+                            Comand.Parameters.AddWithValue("@id", Me.a_modificar)
+                            Comand.ExecuteNonQuery()
+                            MsgBox("supprimé des données.")
                         Catch MyEx As MySql.Data.MySqlClient.MySqlException
                             MsgBox(MyEx.Message.ToString)
                         End Try
-                        cadena = "DELETE FROM FORMAS_DE_PAGO WHERE id = @id;"
-                        Dim Comand As New MySql.Data.MySqlClient.MySqlCommand
-                        Comand.CommandText = cadena
-                        Comand.CommandType = CommandType.Text
-                        Comand.Connection = Form1.dbCon
-                        Comand.Parameters.AddWithValue("@id", Me.a_modificar)
-                        Comand.ExecuteNonQuery()
-                        MsgBox("supprimé des données.")
                         Form1.dbCon.Close()
                         Form1.llenar_formas_depago_FORMAS_DE_PAGO()
                     Else
@@ -538,18 +532,17 @@ Public Class FORMAS_DE_PAGO
                         Form1.dbCon.Open()
                         Dim cadena As String
                         Try
-
+                            cadena = "DELETE FROM FORMAS_DE_PAGO WHERE id = @id;"
+                            Dim Comand As New MySql.Data.MySqlClient.MySqlCommand
+                            Comand.CommandText = cadena
+                            Comand.CommandType = CommandType.Text
+                            Comand.Connection = Form1.dbCon
+                            Comand.Parameters.AddWithValue("@id", Me.a_modificar)
+                            Comand.ExecuteNonQuery()
+                            MsgBox("deleted data.")
                         Catch MyEx As MySql.Data.MySqlClient.MySqlException
                             MsgBox(MyEx.Message.ToString)
                         End Try
-                        cadena = "DELETE FROM FORMAS_DE_PAGO WHERE id = @id;"
-                        Dim Comand As New MySql.Data.MySqlClient.MySqlCommand
-                        Comand.CommandText = cadena
-                        Comand.CommandType = CommandType.Text
-                        Comand.Connection = Form1.dbCon
-                        Comand.Parameters.AddWithValue("@id", Me.a_modificar)
-                        Comand.ExecuteNonQuery()
-                        MsgBox("deleted data.")
                         Form1.dbCon.Close()
                         Form1.llenar_formas_depago_FORMAS_DE_PAGO()
                     Else
@@ -561,18 +554,17 @@ Public Class FORMAS_DE_PAGO
                         Form1.dbCon.Open()
                         Dim cadena As String
                         Try
-
+                            cadena = "DELETE FROM FORMAS_DE_PAGO WHERE id = @id;"
+                            Dim Comand As New MySql.Data.MySqlClient.MySqlCommand
+                            Comand.CommandText = cadena
+                            Comand.CommandType = CommandType.Text
+                            Comand.Connection = Form1.dbCon
+                            Comand.Parameters.AddWithValue("@id", Me.a_modificar)
+                            Comand.ExecuteNonQuery()
+                            MsgBox("Datos Borrados.")
                         Catch MyEx As MySql.Data.MySqlClient.MySqlException
                             MsgBox(MyEx.Message.ToString)
                         End Try
-                        cadena = "DELETE FROM FORMAS_DE_PAGO WHERE id = @id;"
-                        Dim Comand As New MySql.Data.MySqlClient.MySqlCommand
-                        Comand.CommandText = cadena
-                        Comand.CommandType = CommandType.Text
-                        Comand.Connection = Form1.dbCon
-                        Comand.Parameters.AddWithValue("@id", Me.a_modificar)
-                        Comand.ExecuteNonQuery()
-                        MsgBox("Datos Borrados.")
                         Form1.dbCon.Close()
                         Form1.llenar_formas_depago_FORMAS_DE_PAGO()
                     Else
