@@ -77,6 +77,7 @@ Public Class Filtro_Busqueda_ARQUEOS
             reader = comando7.ExecuteReader()
         Catch
             MsgBox("Error " & Err.Description)
+            Form1.dbCon.Close()
             Exit Sub
         End Try
 
