@@ -118,6 +118,8 @@ Public Class Filtro_busqueda_ALBARANES_TICKETS_de_CLIENTES
             reader = comm.ExecuteReader()
         Catch
             MsgBox("Error " + Err.Description)
+            Form1.dbCon.Close()
+            comm.Dispose()
             Exit Sub
         End Try
         While reader.Read()
