@@ -121,6 +121,8 @@ Public Class Filtro_busqueda_FACTURAS_DE_CLIENTES
             ' If the query fails, the message is shown and the list keeps only the "all clients"
             ' entry.
             MsgBox("Error " + Err.Description)
+            cmd.Dispose()
+            Form1.dbCon.Close()
             Return
         End Try
         While dataRead.Read()
