@@ -133,6 +133,7 @@ Public Class Filtro_busqueda_VALES
             oReader1 = dbselect.ExecuteReader()
         Catch
             MsgBox("Error " + Err.Description)
+            Form1.dbCon.Close()
             Exit Sub
         End Try
 
