@@ -41,12 +41,13 @@ Public Class GRUPOs
             If Not (Form1.dbCon Is Nothing) Then
                 Form1.dbCon.Close()
             End If
-            Form1.dbCon.Open()
             Try
+                Form1.dbCon.Open()
             Catch myerror As MySqlException
                 MsgBox(myerror.Message.ToString)
                 loadOK = False
             End Try
+            If Not loadOK Then Exit Sub
 
             ' now if all was well we set a MySqlCommand
             Dim CMD1 As New MySqlCommand
@@ -55,7 +56,7 @@ Public Class GRUPOs
             ' Str gives a non-negative number a leading space, so an ID of 12 is sent as " 12".
             CMD1.Parameters.AddWithValue("@id", Str(value))
             CMD1.CommandType = CommandType.Text
-            Dim reader As System.Data.IDataReader
+            Dim reader As System.Data.IDataReader = Nothing
 
             Try
                 reader = CMD1.ExecuteReader
@@ -75,7 +76,11 @@ Public Class GRUPOs
                         Exit Sub
                     End Try
                 End While
-            Catch
+            Catch readError As Exception
+                MessageBox.Show(readError.Message)
+            Finally
+                If reader IsNot Nothing Then reader.Close()
+                Form1.dbCon.Close()
             End Try
             Form1.dbCon.Close()
         End If
@@ -93,12 +98,13 @@ Public Class GRUPOs
             If Not (Form1.dbCon Is Nothing) Then
                 Form1.dbCon.Close()
             End If
-            Form1.dbCon.Open()
             Try
+                Form1.dbCon.Open()
             Catch myerror As MySqlException
                 MsgBox(myerror.Message.ToString)
                 loadOK = False
             End Try
+            If Not loadOK Then Exit Sub
 
             ' now if all was well we set a MySqlCommand
             Dim CMD1 As New MySqlCommand
@@ -106,7 +112,7 @@ Public Class GRUPOs
             CMD1.CommandText = "SELECT * FROM `GRUPO` WHERE `ID`=@id;"
             CMD1.Parameters.AddWithValue("@id", Str(value))
             CMD1.CommandType = CommandType.Text
-            Dim reader As System.Data.IDataReader
+            Dim reader As System.Data.IDataReader = Nothing
 
             Try
                 reader = CMD1.ExecuteReader
@@ -122,7 +128,11 @@ Public Class GRUPOs
                         Exit Sub
                     End Try
                 End While
-            Catch
+            Catch readError As Exception
+                MessageBox.Show(readError.Message)
+            Finally
+                If reader IsNot Nothing Then reader.Close()
+                Form1.dbCon.Close()
             End Try
             Form1.dbCon.Close()
         End If
@@ -136,12 +146,13 @@ Public Class GRUPOs
             If Not (Form1.dbCon Is Nothing) Then
                 Form1.dbCon.Close()
             End If
-            Form1.dbCon.Open()
             Try
+                Form1.dbCon.Open()
             Catch myerror As MySqlException
                 MsgBox(myerror.Message.ToString)
                 loadOK = False
             End Try
+            If Not loadOK Then Exit Sub
 
             ' now if all was well we set a MySqlCommand
             Dim CMD1 As New MySqlCommand
@@ -149,7 +160,7 @@ Public Class GRUPOs
             CMD1.CommandText = "SELECT * FROM `GRUPO` WHERE `ID`=@id;"
             CMD1.Parameters.AddWithValue("@id", Str(value))
             CMD1.CommandType = CommandType.Text
-            Dim reader As System.Data.IDataReader
+            Dim reader As System.Data.IDataReader = Nothing
 
             Try
                 reader = CMD1.ExecuteReader
@@ -165,7 +176,11 @@ Public Class GRUPOs
                         Exit Sub
                     End Try
                 End While
-            Catch
+            Catch readError As Exception
+                MessageBox.Show(readError.Message)
+            Finally
+                If reader IsNot Nothing Then reader.Close()
+                Form1.dbCon.Close()
             End Try
             Form1.dbCon.Close()
         End If
@@ -182,12 +197,13 @@ Public Class GRUPOs
             If Not (Form1.dbCon Is Nothing) Then
                 Form1.dbCon.Close()
             End If
-            Form1.dbCon.Open()
             Try
+                Form1.dbCon.Open()
             Catch myerror As MySqlException
                 MsgBox(myerror.Message.ToString)
                 loadOK = False
             End Try
+            If Not loadOK Then Exit Sub
 
             ' now if all was well we set a MySqlCommand
             Dim CMD1 As New MySqlCommand
@@ -195,7 +211,7 @@ Public Class GRUPOs
             CMD1.CommandText = "SELECT * FROM `GRUPO` WHERE `ID`=@id;"
             CMD1.Parameters.AddWithValue("@id", Str(value))
             CMD1.CommandType = CommandType.Text
-            Dim reader As System.Data.IDataReader
+            Dim reader As System.Data.IDataReader = Nothing
 
             Try
                 reader = CMD1.ExecuteReader
@@ -211,7 +227,11 @@ Public Class GRUPOs
                         Exit Sub
                     End Try
                 End While
-            Catch
+            Catch readError As Exception
+                MessageBox.Show(readError.Message)
+            Finally
+                If reader IsNot Nothing Then reader.Close()
+                Form1.dbCon.Close()
             End Try
             Form1.dbCon.Close()
         End If
