@@ -190,28 +190,30 @@ Public Class INGREDIENTES
                     If Not Form1.dbCon Is Nothing Then
                         Form1.dbCon.Close()
                     End If
-                    Form1.dbCon.Open()
                     Try
+                        Form1.dbCon.Open()
+                        Dim consulta As String
+                        consulta = "DELETE FROM INGREDIENTES WHERE id = @id;"
+                        Dim cmd2 As New MySqlCommand
+                        cmd2.CommandText = consulta
+                        cmd2.CommandType = CommandType.Text
+                        ' The id is sent as a parameter, not concatenated, so a quote in the selected
+                        ' value cannot change the statement.
+                        cmd2.Parameters.AddWithValue("@id", a_modificar)
+                        cmd2.Connection = Form1.dbCon
+                        cmd2.ExecuteNonQuery()
+                        a_modificar = ""
+                        ' ExecuteNonQuery's row count is not read, so this message appears whether or
+                        ' not a row matched the id.
+                        MsgBox("Datos Borrados.")
+                        Form1.showgridbus_list_ingre(que.Text)
                     Catch myerror As MySqlException
                         MsgBox(myerror.Message.ToString)
+                    Finally
+                        ' The connection is closed only after the refresh, so the refresh runs while
+                        ' it is still open.
+                        Form1.dbCon.Close()
                     End Try
-                    Dim consulta As String
-                    consulta = "DELETE FROM INGREDIENTES WHERE id = @id;"
-                    Dim cmd2 As New MySqlCommand
-                    cmd2.CommandText = consulta
-                    cmd2.CommandType = CommandType.Text
-                    ' The id is sent as a parameter, not concatenated, so a quote in the selected
-                    ' value cannot change the statement.
-                    cmd2.Parameters.AddWithValue("@id", a_modificar)
-                    cmd2.Connection = Form1.dbCon
-                    cmd2.ExecuteNonQuery()
-                    ' ExecuteNonQuery's row count is not read, so this message appears whether or
-                    ' not a row matched the id.
-                    MsgBox("Datos Borrados.")
-                    Form1.llenarCLIENTES_nuevo()
-                    ' The connection is closed only after the refresh, so the refresh runs while
-                    ' it is still open.
-                    Form1.dbCon.Close()
                 Else
 
                 End If
@@ -220,22 +222,24 @@ Public Class INGREDIENTES
                     If Not Form1.dbCon Is Nothing Then
                         Form1.dbCon.Close()
                     End If
-                    Form1.dbCon.Open()
                     Try
+                        Form1.dbCon.Open()
+                        Dim consulta As String
+                        consulta = "DELETE FROM INGREDIENTES WHERE id = @id;"
+                        Dim cmd2 As New MySqlCommand
+                        cmd2.CommandText = consulta
+                        cmd2.CommandType = CommandType.Text
+                        cmd2.Parameters.AddWithValue("@id", a_modificar)
+                        cmd2.Connection = Form1.dbCon
+                        cmd2.ExecuteNonQuery()
+                        a_modificar = ""
+                        MsgBox("Supprimé de données.")
+                        Form1.showgridbus_list_ingre(que.Text)
                     Catch myerror As MySqlException
                         MsgBox(myerror.Message.ToString)
+                    Finally
+                        Form1.dbCon.Close()
                     End Try
-                    Dim consulta As String
-                    consulta = "DELETE FROM INGREDIENTES WHERE id = @id;"
-                    Dim cmd2 As New MySqlCommand
-                    cmd2.CommandText = consulta
-                    cmd2.CommandType = CommandType.Text
-                    cmd2.Parameters.AddWithValue("@id", a_modificar)
-                    cmd2.Connection = Form1.dbCon
-                    cmd2.ExecuteNonQuery()
-                    MsgBox("Supprimé de données.")
-                    Form1.llenarCLIENTES_nuevo()
-                    Form1.dbCon.Close()
                 Else
 
                 End If
@@ -244,22 +248,24 @@ Public Class INGREDIENTES
                     If Not Form1.dbCon Is Nothing Then
                         Form1.dbCon.Close()
                     End If
-                    Form1.dbCon.Open()
                     Try
+                        Form1.dbCon.Open()
+                        Dim consulta As String
+                        consulta = "DELETE FROM INGREDIENTES WHERE id = @id;"
+                        Dim cmd2 As New MySqlCommand
+                        cmd2.CommandText = consulta
+                        cmd2.CommandType = CommandType.Text
+                        cmd2.Parameters.AddWithValue("@id", a_modificar)
+                        cmd2.Connection = Form1.dbCon
+                        cmd2.ExecuteNonQuery()
+                        a_modificar = ""
+                        MsgBox("deleted data.")
+                        Form1.showgridbus_list_ingre(que.Text)
                     Catch myerror As MySqlException
                         MsgBox(myerror.Message.ToString)
+                    Finally
+                        Form1.dbCon.Close()
                     End Try
-                    Dim consulta As String
-                    consulta = "DELETE FROM INGREDIENTES WHERE id = @id;"
-                    Dim cmd2 As New MySqlCommand
-                    cmd2.CommandText = consulta
-                    cmd2.CommandType = CommandType.Text
-                    cmd2.Parameters.AddWithValue("@id", a_modificar)
-                    cmd2.Connection = Form1.dbCon
-                    cmd2.ExecuteNonQuery()
-                    MsgBox("deleted data.")
-                    Form1.llenarCLIENTES_nuevo()
-                    Form1.dbCon.Close()
                 Else
 
                 End If
@@ -268,24 +274,26 @@ Public Class INGREDIENTES
                     If Not Form1.dbCon Is Nothing Then
                         Form1.dbCon.Close()
                     End If
-                    Form1.dbCon.Open()
                     Try
+                        Form1.dbCon.Open()
+                        Dim consulta As String
+                        consulta = "DELETE FROM INGREDIENTES WHERE id = @id;"
+                        Dim cmd2 As New MySqlCommand
+                        cmd2.CommandText = consulta
+                        cmd2.CommandType = CommandType.Text
+                        cmd2.Parameters.AddWithValue("@id", a_modificar)
+                        cmd2.Connection = Form1.dbCon
+                        cmd2.ExecuteNonQuery()
+                        a_modificar = ""
+                        MsgBox("Datos Borrados.")
+                        ' In the fallback language branch, as in the others, the grid is refreshed
+                        ' with the current search text.
+                        Form1.showgridbus_list_ingre(que.Text)
                     Catch myerror As MySqlException
                         MsgBox(myerror.Message.ToString)
+                    Finally
+                        Form1.dbCon.Close()
                     End Try
-                    Dim consulta As String
-                    consulta = "DELETE FROM INGREDIENTES WHERE id = @id;"
-                    Dim cmd2 As New MySqlCommand
-                    cmd2.CommandText = consulta
-                    cmd2.CommandType = CommandType.Text
-                    cmd2.Parameters.AddWithValue("@id", a_modificar)
-                    cmd2.Connection = Form1.dbCon
-                    cmd2.ExecuteNonQuery()
-                    MsgBox("Datos Borrados.")
-                    ' In the fallback language branch, the grid is refreshed with the current
-                    ' search text. Branches 1 to 3 call llenarCLIENTES_nuevo instead.
-                    Form1.showgridbus_list_ingre(que.Text)
-                    Form1.dbCon.Close()
                 Else
 
                 End If
@@ -320,22 +328,24 @@ Public Class INGREDIENTES
                     If Not Form1.dbCon Is Nothing Then
                         Form1.dbCon.Close()
                     End If
-                    Form1.dbCon.Open()
                     Try
+                        Form1.dbCon.Open()
+                        Dim consulta As String
+                        consulta = "DELETE FROM INGREDIENTES WHERE id = @id;"
+                        Dim cmd2 As New MySqlCommand
+                        cmd2.CommandText = consulta
+                        cmd2.CommandType = CommandType.Text
+                        cmd2.Parameters.AddWithValue("@id", a_modificar)
+                        cmd2.Connection = Form1.dbCon
+                        cmd2.ExecuteNonQuery()
+                        a_modificar = ""
+                        MsgBox("Datos Borrados.")
+                        Form1.showgridbus_list_ingre(que.Text)
                     Catch myerror As MySqlException
                         MsgBox(myerror.Message.ToString)
+                    Finally
+                        Form1.dbCon.Close()
                     End Try
-                    Dim consulta As String
-                    consulta = "DELETE FROM INGREDIENTES WHERE id = @id;"
-                    Dim cmd2 As New MySqlCommand
-                    cmd2.CommandText = consulta
-                    cmd2.CommandType = CommandType.Text
-                    cmd2.Parameters.AddWithValue("@id", a_modificar)
-                    cmd2.Connection = Form1.dbCon
-                    cmd2.ExecuteNonQuery()
-                    MsgBox("Datos Borrados.")
-                    Form1.llenarCLIENTES_nuevo()
-                    Form1.dbCon.Close()
                 Else
 
                 End If
@@ -344,22 +354,24 @@ Public Class INGREDIENTES
                     If Not Form1.dbCon Is Nothing Then
                         Form1.dbCon.Close()
                     End If
-                    Form1.dbCon.Open()
                     Try
+                        Form1.dbCon.Open()
+                        Dim consulta As String
+                        consulta = "DELETE FROM INGREDIENTES WHERE id = @id;"
+                        Dim cmd2 As New MySqlCommand
+                        cmd2.CommandText = consulta
+                        cmd2.CommandType = CommandType.Text
+                        cmd2.Parameters.AddWithValue("@id", a_modificar)
+                        cmd2.Connection = Form1.dbCon
+                        cmd2.ExecuteNonQuery()
+                        a_modificar = ""
+                        MsgBox("Supprimé de données.")
+                        Form1.showgridbus_list_ingre(que.Text)
                     Catch myerror As MySqlException
                         MsgBox(myerror.Message.ToString)
+                    Finally
+                        Form1.dbCon.Close()
                     End Try
-                    Dim consulta As String
-                    consulta = "DELETE FROM INGREDIENTES WHERE id = @id;"
-                    Dim cmd2 As New MySqlCommand
-                    cmd2.CommandText = consulta
-                    cmd2.CommandType = CommandType.Text
-                    cmd2.Parameters.AddWithValue("@id", a_modificar)
-                    cmd2.Connection = Form1.dbCon
-                    cmd2.ExecuteNonQuery()
-                    MsgBox("Supprimé de données.")
-                    Form1.llenarCLIENTES_nuevo()
-                    Form1.dbCon.Close()
                 Else
 
                 End If
@@ -368,22 +380,24 @@ Public Class INGREDIENTES
                     If Not Form1.dbCon Is Nothing Then
                         Form1.dbCon.Close()
                     End If
-                    Form1.dbCon.Open()
                     Try
+                        Form1.dbCon.Open()
+                        Dim consulta As String
+                        consulta = "DELETE FROM INGREDIENTES WHERE id = @id;"
+                        Dim cmd2 As New MySqlCommand
+                        cmd2.CommandText = consulta
+                        cmd2.CommandType = CommandType.Text
+                        cmd2.Parameters.AddWithValue("@id", a_modificar)
+                        cmd2.Connection = Form1.dbCon
+                        cmd2.ExecuteNonQuery()
+                        a_modificar = ""
+                        MsgBox("deleted data.")
+                        Form1.showgridbus_list_ingre(que.Text)
                     Catch myerror As MySqlException
                         MsgBox(myerror.Message.ToString)
+                    Finally
+                        Form1.dbCon.Close()
                     End Try
-                    Dim consulta As String
-                    consulta = "DELETE FROM INGREDIENTES WHERE id = @id;"
-                    Dim cmd2 As New MySqlCommand
-                    cmd2.CommandText = consulta
-                    cmd2.CommandType = CommandType.Text
-                    cmd2.Parameters.AddWithValue("@id", a_modificar)
-                    cmd2.Connection = Form1.dbCon
-                    cmd2.ExecuteNonQuery()
-                    MsgBox("deleted data.")
-                    Form1.llenarCLIENTES_nuevo()
-                    Form1.dbCon.Close()
                 Else
 
                 End If
@@ -392,22 +406,24 @@ Public Class INGREDIENTES
                     If Not Form1.dbCon Is Nothing Then
                         Form1.dbCon.Close()
                     End If
-                    Form1.dbCon.Open()
                     Try
+                        Form1.dbCon.Open()
+                        Dim consulta As String
+                        consulta = "DELETE FROM INGREDIENTES WHERE id = @id;"
+                        Dim cmd2 As New MySqlCommand
+                        cmd2.CommandText = consulta
+                        cmd2.CommandType = CommandType.Text
+                        cmd2.Parameters.AddWithValue("@id", a_modificar)
+                        cmd2.Connection = Form1.dbCon
+                        cmd2.ExecuteNonQuery()
+                        a_modificar = ""
+                        MsgBox("Datos Borrados.")
+                        Form1.showgridbus_list_ingre(que.Text)
                     Catch myerror As MySqlException
                         MsgBox(myerror.Message.ToString)
+                    Finally
+                        Form1.dbCon.Close()
                     End Try
-                    Dim consulta As String
-                    consulta = "DELETE FROM INGREDIENTES WHERE id = @id;"
-                    Dim cmd2 As New MySqlCommand
-                    cmd2.CommandText = consulta
-                    cmd2.CommandType = CommandType.Text
-                    cmd2.Parameters.AddWithValue("@id", a_modificar)
-                    cmd2.Connection = Form1.dbCon
-                    cmd2.ExecuteNonQuery()
-                    MsgBox("Datos Borrados.")
-                    Form1.showgridbus_list_ingre(que.Text)
-                    Form1.dbCon.Close()
                 Else
 
                 End If
