@@ -52,7 +52,7 @@ Public Class Importar_desde_Excel
 
         Catch ex As Exception
             'Para libros con Extensión (.xlsx)
-            vConn = "Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & vLibro & ";Extended Properties=""Excel 8.0;HDR=YES"""
+            vConn = "Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & vLibro & ";Extended Properties=""" & If(LCase(vLibro).EndsWith(".xlsx"), "Excel 12.0 Xml", "Excel 8.0") & ";HDR=YES"""
             Try
                 Dim OleDbConn2 As New OleDbConnection(vConn)
                 If Not IO.File.Exists(vLibro) Then
@@ -151,7 +151,8 @@ Public Class Importar_desde_Excel
                 Dim id As String
                 If CheckBox2.Checked = False Then
                     Try
-                        id = datagridview1.Rows(i2).Cells(I_ID.Text).Value
+                        Col = Int(I_ID.Text)
+                        id = datagridview1.Rows(i2).Cells(Col).Value
                     Catch ex As Exception
                         id = ""
                     End Try
@@ -440,6 +441,9 @@ siguiente:
 
         Next
 
+        If Form1.dbCon IsNot Nothing Then
+            Form1.dbCon.Close()
+        End If
 
         ' This runs once after all rows, whether or not some failed.
         Form1.llenarCLIENTES_nuevo()
