@@ -52,7 +52,7 @@ Public Class Importar_ventas_excel
 
         Catch
             ' Cadena de conexion con Excel 2007
-            cadena = "Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & vLibro & ";Extended Properties=""Excel 8.0;HDR=YES"""
+            cadena = "Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & vLibro & ";Extended Properties=""" & If(LCase(vLibro).EndsWith(".xlsx"), "Excel 12.0 Xml", "Excel 8.0") & ";HDR=YES"""
             ' Second attempt with the ACE provider, since Jet 4.0 runs only in 32-bit processes.
             Try
                 Dim conn As New OleDbConnection(cadena)
@@ -83,6 +83,7 @@ Public Class Importar_ventas_excel
 
         BARRA.Visible = True
         Dim i As Integer
+        Dim importacion_con_error As Boolean = False
         For i = 0 To datagridview1.RowCount - 1
             Try
                 pb.Value = i
@@ -99,20 +100,20 @@ Public Class Importar_ventas_excel
 
                     ' Columns are read by position 1 to 11, so the sheet must keep the template's
                     ' column order. Column 0 is never read.
-                    codigo = datagridview1.Rows(i).Cells(1).Value
-                    nombre = datagridview1.Rows(i).Cells(2).Value
-                    apellidos = datagridview1.Rows(i).Cells(3).Value
-                    cif = datagridview1.Rows(i).Cells(4).Value
+                    codigo = Convert.ToString(datagridview1.Rows(i).Cells(1).Value)
+                    nombre = Convert.ToString(datagridview1.Rows(i).Cells(2).Value)
+                    apellidos = Convert.ToString(datagridview1.Rows(i).Cells(3).Value)
+                    cif = Convert.ToString(datagridview1.Rows(i).Cells(4).Value)
                     fecha_venta = datagridview1.Rows(i).Cells(5).Value
                     ' In .NET formats "/" becomes the current culture's date separator.
                     Dim fecha_venta_texto As String = Format(fecha_venta, "yyyy/MM/dd")
 
-                    Dim codigo_servicio As String = datagridview1.Rows(i).Cells(6).Value
-                    Dim servicio As String = datagridview1.Rows(i).Cells(7).Value
-                    Dim cantidad As String = datagridview1.Rows(i).Cells(8).Value
-                    Dim precio_venta As String = datagridview1.Rows(i).Cells(9).Value
-                    Dim descuento As String = datagridview1.Rows(i).Cells(10).Value
-                    Dim iva As String = datagridview1.Rows(i).Cells(11).Value
+                    Dim codigo_servicio As String = Convert.ToString(datagridview1.Rows(i).Cells(6).Value)
+                    Dim servicio As String = Convert.ToString(datagridview1.Rows(i).Cells(7).Value)
+                    Dim cantidad As String = Convert.ToString(datagridview1.Rows(i).Cells(8).Value)
+                    Dim precio_venta As String = Convert.ToString(datagridview1.Rows(i).Cells(9).Value)
+                    Dim descuento As String = Convert.ToString(datagridview1.Rows(i).Cells(10).Value)
+                    Dim iva As String = Convert.ToString(datagridview1.Rows(i).Cells(11).Value)
 
                     Dim codcom As String = My.Settings.codcom
                     Dim tipo_gestion As String = "no"
@@ -134,14 +135,19 @@ Public Class Importar_ventas_excel
 
             Catch ex As Exception
                 ' Any failed conversion or call stops the remaining rows. Rows already sent stay
-                ' registered, and the finish message is still shown.
+                ' registered, and an interruption message is shown.
                 Form1.insertar_notificacion("Importacion de ventas desde excel :" + ex.ToString)
+                importacion_con_error = True
                 Exit For
             End Try
         Next
         Form1.showgridbus_list_tick_alba_cliente(TICKETS_ventas_de_CLIENTES.que.Text)
 
-        MsgBox("Importacion finalizada")
+        If importacion_con_error Then
+            MsgBox("Importacion interrumpida en la fila " & i & ". Revise las notificaciones.", 48)
+        Else
+            MsgBox("Importacion finalizada")
+        End If
         Form1.insertar_notificacion("Importacion de ventas desde excel.")
         BARRA.Visible = False
     End Sub
