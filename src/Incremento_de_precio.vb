@@ -15,10 +15,12 @@ Public Class Incremento_de_precio
     ''' pc9 from the new net price.
     ''' </summary>
     Sub incrementar_precio_ARTICULOS_tipo_iva(tipo As String)
+        If Not IsNumeric(a_incrementar.Text) Then Exit Sub
         ' The bar's maximum is derived from ultart(), and its value is the article id rather than
         ' a running count. Progress therefore tracks ids, not rows processed.
         artitot.Text = Form1.ultart() - 1
         Me.Panel3.Visible = True
+        ProgressBar2.Visible = True
         ProgressBar2.Maximum = Int(artitot.Text)
 
         ' Form1.dbCon2 must already exist. It is closed first because opening a connection that is
@@ -40,6 +42,7 @@ Public Class Incremento_de_precio
         command.CommandText = "SELECT * FROM `ARTICULOS` where iva = @tipo;"
         command.Parameters.AddWithValue("@tipo", tipo)
         command.CommandType = CommandType.Text
+        Try
         dataReader2 = command.ExecuteReader
         While dataReader2.Read
 
@@ -311,6 +314,12 @@ Public Class Incremento_de_precio
             ' This closes the per-row update connection before the reader advances.
             Form1.dbCon.Close()
         End While
+        Finally
+            If dataReader2 IsNot Nothing Then dataReader2.Close()
+            command.Dispose()
+            If Form1.dbCon IsNot Nothing Then Form1.dbCon.Close()
+            Form1.dbCon2.Close()
+        End Try
 
         ProgressBar2.Visible = False
 
