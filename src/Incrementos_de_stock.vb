@@ -129,6 +129,7 @@ Public Class Incrementos_de_stock
         LogoRuta.Y = 15
 
         e.Graphics.DrawImage(logotipo, LogoRuta)
+        logotipo.Dispose()
         e.Graphics.DrawString("D-TPV 2 - Registro de Entrada de STOCK", fuente2, Brushes.Black, 130, 120)
 
 
@@ -245,7 +246,7 @@ Public Class Incrementos_de_stock
 
         ' Requesting another page makes the document call this handler again, continuing from row
         ' f.
-        If (yPos >= 1100) Then
+        If (f < Filas) Then
             e.HasMorePages = True
         Else
             e.HasMorePages = False
