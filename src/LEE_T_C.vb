@@ -29,9 +29,15 @@ Public Class LEE_T_C
                 Exit Sub
 
         End Select
-        ' Takes 16 characters from position 3, 4 from 47, then 26 from 20, for up to 46
-        ' characters. Nothing is padded here.
-        tex.Text = Mid(textbox1.Text, 3, 16) + Mid(textbox1.Text, 47, 4) + Mid(textbox1.Text, 20, 26)
+        ' Takes the number, expiry and name between the "^" separators, padding or cutting the
+        ' number to 16 and padding the name to 26 characters. Without separators it takes 16
+        ' characters from position 3, 4 from 47, then 26 from 20.
+        Dim campos() As String = Split(Mid(textbox1.Text, 3), "^")
+        If UBound(campos) >= 2 Then
+            tex.Text = Mid(campos(0).PadRight(16), 1, 16) + Mid(campos(2), 1, 4) + campos(1).PadRight(26)
+        Else
+            tex.Text = Mid(textbox1.Text, 3, 16) + Mid(textbox1.Text, 47, 4) + Mid(textbox1.Text, 20, 26)
+        End If
         Me.Opacity = 0
 
         forma.ShowInTaskbar = True
