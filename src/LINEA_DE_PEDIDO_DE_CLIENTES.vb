@@ -61,6 +61,7 @@ Public Class linea_de_pedido_de_CLIENTES
         ARTICULOS.respuesta_ref = ""
         ARTICULOS.respuesta_precio_sin_iva = "0,00"
         ARTICULOS.respuesta_tipo_iva = "1"
+        ARTICULOS.respuesta_id = "-"
         id.Text = "-"
         ARTICULOS.ORIGEN = "CLIENTES"
         ' ShowDialog blocks until the article dialog closes, so the reads below see the pick.
@@ -116,7 +117,10 @@ Public Class linea_de_pedido_de_CLIENTES
     End Sub
 
     Private Sub cantidad_Validated(sender As Object, e As EventArgs) Handles cantidad.Validated
-        calculo_precio()
+        Try
+            calculo_precio()
+        Catch ex As InvalidCastException
+        End Try
     End Sub
 
     Private Sub cantidad_Validating(sender As Object, e As System.ComponentModel.CancelEventArgs) Handles cantidad.Validating
@@ -128,7 +132,10 @@ Public Class linea_de_pedido_de_CLIENTES
     End Sub
 
     Private Sub precio_unidad_Validated(sender As Object, e As EventArgs) Handles precio_unidad.Validated
-        calculo_precio()
+        Try
+            calculo_precio()
+        Catch ex As InvalidCastException
+        End Try
     End Sub
 
     Private Sub descuento_linea_TextChanged(sender As Object, e As EventArgs) Handles descuento_linea.TextChanged
@@ -136,7 +143,10 @@ Public Class linea_de_pedido_de_CLIENTES
     End Sub
 
     Private Sub descuento_linea_Validated(sender As Object, e As EventArgs) Handles descuento_linea.Validated
-        calculo_precio()
+        Try
+            calculo_precio()
+        Catch ex As InvalidCastException
+        End Try
     End Sub
 
     Private Sub importe_linea_KeyPress(sender As Object, e As KeyPressEventArgs) Handles importe_linea.KeyPress
@@ -157,7 +167,7 @@ Public Class linea_de_pedido_de_CLIENTES
     End Sub
 
     Private Sub Button9_Click(sender As Object, e As EventArgs) Handles Button9.Click
-        If articulo.Text = "" And articulo_pers.Text = "" Then
+        If (articulo.Text = "" Or articulo.Text = "Seleccione Articulo") And articulo_pers.Text = "" Then
             MsgBox("Por favor escoja un Articulo.")
             Exit Sub
         End If
@@ -167,7 +177,12 @@ Public Class linea_de_pedido_de_CLIENTES
             MsgBox("Por favor introduzca una cantidad.")
             Exit Sub
         End If
-        calculo_precio()
+        Try
+            calculo_precio()
+        Catch ex As InvalidCastException
+            MsgBox(ex.Message)
+            Exit Sub
+        End Try
         If Not Form1.dbCon Is Nothing Then
             Form1.dbCon.Close()
         End If
@@ -175,9 +190,10 @@ Public Class linea_de_pedido_de_CLIENTES
         ' Form1 connection.
         Form1.dbCon.Open()
         Dim Select_menu As New MySqlCommand
+        Try
         Dim art As String
         ' A picked article wins over free text when both are filled.
-        If articulo.Text = "" Then
+        If articulo.Text = "" Or articulo.Text = "Seleccione Articulo" Then
             art = articulo_pers.Text
         Else
             art = articulo.Text
@@ -204,7 +220,10 @@ Public Class linea_de_pedido_de_CLIENTES
         Select_menu.CommandType = CommandType.Text
         Select_menu.Connection = Form1.dbCon
         Select_menu.ExecuteNonQuery()
-        Form1.dbCon.Close()
+        Finally
+            Form1.dbCon.Close()
+            Select_menu.Dispose()
+        End Try
         MsgBox("Datos Guardados")
         Me.Hide()
         ARTICULOS.respuesta_desc = "Seleccione Articulo"
