@@ -340,6 +340,7 @@ Public Class LOCALES
 
                             cmd.ExecuteNonQuery()
                             MsgBox("Datos Borrados.")
+                            a_modificar = ""
 
                             Form1.dbCon.Close()
 
@@ -367,6 +368,7 @@ Public Class LOCALES
 
                             cmd.ExecuteNonQuery()
                             MsgBox("Supprimé des données.")
+                            a_modificar = ""
 
                             Form1.dbCon.Close()
 
@@ -394,6 +396,7 @@ Public Class LOCALES
 
                             cmd.ExecuteNonQuery()
                             MsgBox("deleted data.")
+                            a_modificar = ""
                             Form1.dbCon.Close()
 
                         Catch ex As MySql.Data.MySqlClient.MySqlException
@@ -420,6 +423,7 @@ Public Class LOCALES
 
                             cmd.ExecuteNonQuery()
                             MsgBox("Datos Borrados.")
+                            a_modificar = ""
                             Form1.dbCon.Close()
 
                         Catch ex As MySql.Data.MySqlClient.MySqlException
@@ -474,6 +478,7 @@ Public Class LOCALES
 
                             cmd.ExecuteNonQuery()
                             MsgBox("Datos Borrados.")
+                            a_modificar = ""
                             Form1.dbCon.Close()
 
                         Catch ex As MySql.Data.MySqlClient.MySqlException
@@ -500,6 +505,7 @@ Public Class LOCALES
 
                             cmd.ExecuteNonQuery()
                             MsgBox("Supprimé des données.")
+                            a_modificar = ""
                             Form1.dbCon.Close()
 
                         Catch ex As MySql.Data.MySqlClient.MySqlException
@@ -526,6 +532,7 @@ Public Class LOCALES
 
                             cmd.ExecuteNonQuery()
                             MsgBox("Deleted data.")
+                            a_modificar = ""
                             Form1.dbCon.Close()
 
                         Catch ex As MySql.Data.MySqlClient.MySqlException
@@ -552,6 +559,7 @@ Public Class LOCALES
 
                             cmd.ExecuteNonQuery()
                             MsgBox("Datos Borrados.")
+                            a_modificar = ""
                             Form1.dbCon.Close()
 
                         Catch ex As MySql.Data.MySqlClient.MySqlException
