@@ -59,6 +59,7 @@ Public Class Linea_de_Pedido_a_PROVEEDORES
         ARTICULOS.respuesta_ref = ""
         ARTICULOS.respuesta_precio_sin_iva = "0,00"
         ARTICULOS.respuesta_tipo_iva = "1"
+        ARTICULOS.respuesta_id = "-"
         id.Text = "-"
 
         ARTICULOS.ORIGEN = "PROVEEDOR"
@@ -101,18 +102,25 @@ Public Class Linea_de_Pedido_a_PROVEEDORES
 
 
 
-        Catch
+        Catch ex As Exception
+            referencia_articulo.Text = ""
+            precio_unidad.Text = "0,00"
+            iva.SelectedIndex = 1
+            MsgBox(ex.Message)
         End Try
     End Sub
     Private Sub calculo_precio()
         Dim importe_calculo As String
+        If cantidad.Text = "" Then cantidad.Text = "0"
+        If precio_unidad.Text = "" Then precio_unidad.Text = "0"
+        If descuento_linea.Text = "" Then descuento_linea.Text = "0"
 
         ' The discount is applied to the unit price and rounded to cents before multiplying by
         ' quantity: 10 at 15% gives 8,50, and 3 units give 25,50.
         importe_calculo = Math.Round(CDbl(precio_unidad.Text) - CDbl(precio_unidad.Text) * CDbl(descuento_linea.Text) / 100, 2)
         importe_linea.Text = Math.Round(CDbl(cantidad.Text) * importe_calculo, 2)
         ' Values are parsed with the current culture, so the comma defaults like "0,00" only parse
-        ' where comma is the decimal separator. An empty or non-numeric field throws here.
+        ' where comma is the decimal separator. A non-numeric field throws here.
         importe_linea.Text = Form1.poner_ceros_importes(importe_linea.Text)
         descuento_linea.Text = Form1.poner_ceros_importes(descuento_linea.Text)
         cantidad.Text = Form1.poner_ceros_importes(cantidad.Text)
@@ -163,7 +171,7 @@ Public Class Linea_de_Pedido_a_PROVEEDORES
     End Sub
 
     Private Sub Button9_Click(sender As Object, e As EventArgs) Handles Button9.Click
-        If articulo.Text = "" And articulo_pers.Text = "" Then
+        If (articulo.Text = "" Or articulo.Text = "Seleccione Articulo") And articulo_pers.Text = "" Then
             MsgBox("Por favor escoja un Articulo.")
         ElseIf cantidad.Text = "0" Or cantidad.Text = "0,00" Then
             MsgBox("Por favor introduzca una cantidad.")
@@ -178,7 +186,7 @@ Public Class Linea_de_Pedido_a_PROVEEDORES
             Dim Comando6 As New MySqlCommand
             Dim art_guar2 As String
             'agregado nuevo : el campo articulo personalizado
-            If articulo.Text = "" Then
+            If articulo.Text = "" Or articulo.Text = "Seleccione Articulo" Then
                 art_guar2 = articulo_pers.Text
             Else
                 art_guar2 = articulo.Text
