@@ -81,6 +81,7 @@ Public Class Linea_factura_a_cliente
         ARTICULOS.respuesta_ref = ""
         ARTICULOS.respuesta_precio_sin_iva = "0,00"
         ARTICULOS.respuesta_tipo_iva = "1"
+        ARTICULOS.respuesta_id = "-"
         id.Text = "-"
         ' The respuesta_ fields are set before the modal catalogue opens, so closing it without a
         ' pick leaves the placeholder text and a zero price.
@@ -106,7 +107,7 @@ Public Class Linea_factura_a_cliente
     End Sub
 
     Private Sub articulo_SelectedIndexChanged(sender As System.Object, e As System.EventArgs) Handles articulo.SelectedIndexChanged
-        ' Any failure in the lookup is swallowed and the fields keep their previous values.
+        ' Any failure in the lookup is reported and the reference, price and VAT are cleared.
         Try
             Select Case My.Settings.idioma
                 Case "1"
@@ -147,13 +148,16 @@ Public Class Linea_factura_a_cliente
             End Select
 
         Catch err As Exception
-
+            referencia_articulo.Text = ""
+            precio_unidad.Text = "0,00"
+            iva.SelectedIndex = 1
+            MsgBox(err.Message)
         End Try
     End Sub
 
     ''' <summary>
-    ''' Non-numeric text in cantidad, precio_unidad or descuento_linea makes the conversion throw,
-    ''' and nothing in this method catches it.
+    ''' Non-numeric text in cantidad, precio_unidad or descuento_linea makes the conversion throw;
+    ''' the error is shown and the fields are left as typed.
     ''' </summary>
     Private Sub calculo_precio()
         Dim precio_calc As String
@@ -161,8 +165,13 @@ Public Class Linea_factura_a_cliente
         ' where comma is the decimal separator. The discounted unit price is rounded to 2 places
         ' before it is multiplied. For example, price 10,00 with discount 15 gives 8,50, and
         ' quantity 3 gives 25,50.
-        precio_calc = Round(precio_unidad.Text - ((precio_unidad.Text * descuento_linea.Text) / 100), 2)
-        importe_linea.Text = Round(cantidad.Text * precio_calc, 2)
+        Try
+            precio_calc = Round(precio_unidad.Text - ((precio_unidad.Text * descuento_linea.Text) / 100), 2)
+            importe_linea.Text = Round(cantidad.Text * precio_calc, 2)
+        Catch err As InvalidCastException
+            MsgBox(err.Message)
+            Exit Sub
+        End Try
         importe_linea.Text = Form1.poner_ceros_importes(importe_linea.Text)
         descuento_linea.Text = Form1.poner_ceros_importes(descuento_linea.Text)
         cantidad.Text = Form1.poner_ceros_importes(cantidad.Text)
