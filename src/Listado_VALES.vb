@@ -21,9 +21,10 @@ Public Class Listado_VALES
     End Sub
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
 
-        ' Label3 is not reset here, so it keeps whatever visibility the previous opening left.
+        ' Label3 is reset here as well, so it does not keep the visibility of the previous opening.
         VALES.Label1.Visible = False
         VALES.Label2.Visible = False
+        VALES.Label3.Visible = False
         VALES.ShowDialog()
         TPV.Hide()
 
