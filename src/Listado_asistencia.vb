@@ -279,6 +279,10 @@ Public Class Listado_asistencia
         Else
             e.HasMorePages = False
         End If
+        If img IsNot Nothing Then img.Dispose()
+        fontTitle.Dispose()
+        fontEmp.Dispose()
+        printFont2.Dispose()
     End Sub
 
     Private Sub Listado_asistencia_Load(sender As Object, e As EventArgs) Handles MyBase.Load
