@@ -92,13 +92,13 @@ Public Class MESAS
                 Form1.dbCon.Close()
             End If
 
-            Form1.dbCon.Open()
-
             Try
+                Form1.dbCon.Open()
             Catch myerror As MySqlException
                 MsgBox(myerror.Message.ToString)
                 ok = False
             End Try
+            If Not ok Then Exit Sub
 
             Dim micon1 As New MySqlCommand
 
@@ -137,6 +137,7 @@ Public Class MESAS
 
                 End While
             Catch ex As Exception
+                MessageBox.Show(ex.Message)
             End Try
             Form1.dbCon.Close()
         End If
@@ -155,13 +156,13 @@ Public Class MESAS
                 Form1.dbCon.Close()
             End If
 
-            Form1.dbCon.Open()
-
             Try
+                Form1.dbCon.Open()
             Catch myerror As MySqlException
                 MsgBox(myerror.Message.ToString)
                 ok = False
             End Try
+            If Not ok Then Exit Sub
 
             Dim micon1 As New MySqlCommand
 
@@ -189,6 +190,7 @@ Public Class MESAS
 
                 End While
             Catch ex As Exception
+                MessageBox.Show(ex.Message)
             End Try
             Form1.dbCon.Close()
         End If
@@ -210,13 +212,13 @@ Public Class MESAS
                 Form1.dbCon.Close()
             End If
 
-            Form1.dbCon.Open()
-
             Try
+                Form1.dbCon.Open()
             Catch myerror As MySqlException
                 MsgBox(myerror.Message.ToString)
                 ok = False
             End Try
+            If Not ok Then Exit Sub
 
             Dim micon1 As New MySqlCommand
 
@@ -244,6 +246,7 @@ Public Class MESAS
 
                 End While
             Catch ex As Exception
+                MessageBox.Show(ex.Message)
             End Try
             Form1.dbCon.Close()
         End If
@@ -258,13 +261,13 @@ Public Class MESAS
                 Form1.dbCon.Close()
             End If
 
-            Form1.dbCon.Open()
-
             Try
+                Form1.dbCon.Open()
             Catch myerror As MySqlException
                 MsgBox(myerror.Message.ToString)
                 ok = False
             End Try
+            If Not ok Then Exit Sub
 
             Dim micon1 As New MySqlCommand
 
@@ -292,6 +295,7 @@ Public Class MESAS
 
                 End While
             Catch ex As Exception
+                MessageBox.Show(ex.Message)
             End Try
             Form1.dbCon.Close()
         End If
