@@ -68,12 +68,15 @@ Public Class MOD_TPV
                 Catch ex As Exception
                     MessageBox.Show(ex.Message)
                     Form1.gestion_de_error(ex.Message.ToString)
+                    reader.Close()
+                    Form1.dbCon.Close()
                     Exit Sub
                 End Try
 
             End While
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message)
+            Form1.gestion_de_error(ex.Message.ToString)
         End Try
         Form1.dbCon.Close()
     End Sub
