@@ -37,7 +37,14 @@ Public Class Mod_lin_2
 
         Dim base_iva As String
 
-        base_iva = Math.Round(Me.importe.Text / base, 2)
+        Dim importe_num As Double
+        Dim divisor As Double
+
+        If Not Double.TryParse(Me.importe.Text, importe_num) OrElse Not Double.TryParse(base, divisor) Then
+            Exit Sub
+        End If
+
+        base_iva = Math.Round(importe_num / divisor, 2)
 
         base_iva = Form1.poner_ceros_importes(base_iva)
 
