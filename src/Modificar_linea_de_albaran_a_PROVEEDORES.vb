@@ -60,6 +60,7 @@ Public Class Modificar_linea_de_albaran_a_PROVEEDORES
         ARTICULOS.respuesta_ref = ""
         ARTICULOS.respuesta_precio_sin_iva = "0,00"
         ARTICULOS.respuesta_tipo_iva = "1"
+        ARTICULOS.respuesta_id = "-"
         id.Text = "-"
         ARTICULOS.ORIGEN = "PROVEEDOR"
         ARTICULOS.ShowDialog()
@@ -105,6 +106,9 @@ Public Class Modificar_linea_de_albaran_a_PROVEEDORES
     ''' </summary>
     Private Sub calculo_precio()
         Dim precio_con_dto, importe_sin_iva_ulti As String
+        If cantidad.Text = "" Then cantidad.Text = "0"
+        If precio_unidad.Text = "" Then precio_unidad.Text = "0"
+        If descuento_linea.Text = "" Then descuento_linea.Text = "0"
         precio_con_dto = Math.Round((precio_unidad.Text - (precio_unidad.Text * descuento_linea.Text / 100)), 2)
         importe_linea.Text = Math.Round((cantidad.Text * precio_con_dto), 2)
 
