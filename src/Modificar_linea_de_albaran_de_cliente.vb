@@ -51,6 +51,8 @@ Public Class modificar_linea_de_albaran_de_Cliente
             ' holds "21" at both 0 and 3, and a value outside 0 to 6 throws here.
             iva.SelectedIndex = Int(dReader3("tipo_iva"))
         End While
+        dReader3.Close()
+        Form1.dbCon.Close()
 
     End Sub
 
@@ -109,6 +111,7 @@ Public Class modificar_linea_de_albaran_de_Cliente
         ARTICULOS.respuesta_ref = ""
         ARTICULOS.respuesta_precio_sin_iva = "0,00"
         ARTICULOS.respuesta_tipo_iva = "1"
+        ARTICULOS.respuesta_id = "-"
         id.Text = "-"
 
         ARTICULOS.ORIGEN = "CLIENTES"
@@ -159,8 +162,11 @@ Public Class modificar_linea_de_albaran_de_Cliente
     Private Sub calculo_precio()
 
         Dim precio_con_dto As String
+        If cantidad.Text = "" Then cantidad.Text = "0"
+        If precio_unidad.Text = "" Then precio_unidad.Text = "0"
+        If descuento_linea.Text = "" Then descuento_linea.Text = "0"
         ' The text fields are converted to numbers in the current culture, so "0,00" style input
-        ' needs a comma decimal culture, and empty or non-numeric text throws. Example: price
+        ' needs a comma decimal culture, and non-numeric text throws. Example: price
         ' 10,00 with discount 15 gives 8,50, and quantity 3 then gives 25,50.
         precio_con_dto = Math.Round(precio_unidad.Text - (precio_unidad.Text * descuento_linea.Text) / 100, 2)
         ' The discounted unit price is rounded to two decimals before it is multiplied, so the
