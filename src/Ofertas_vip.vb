@@ -34,9 +34,9 @@ Public Class Ofertas_vip
             des = descuento.Text
         Else
 
-            ' Without a "%" symbol, the percentage is taken from the two prices: offer 7,50 over
-            ' normal 10,00 gives 75.
-            des = (100 * precio_oferta.Text) / precio_normal.Text
+            ' Without a "%" symbol, the discount percentage is taken from the two prices: offer 7,50 over
+            ' normal 10,00 gives 25.
+            des = 100 - (100 * precio_oferta.Text) / precio_normal.Text
         End If
 
 
