@@ -151,7 +151,11 @@ Partial Public Class opciones
 
         Dim prt As New System.Drawing.Printing.PrintDocument()
         AddHandler prt.PrintPage, AddressOf prt_PrintPage_Abrir
-        prt.Print()
+        Try
+            prt.Print()
+        Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.OkOnly, Nothing)
+        End Try
 
     End Sub
 
@@ -248,9 +252,9 @@ Partial Public Class opciones
             ' This writes under HKLM, which needs administrator rights. Without them the exception
             ' message is returned instead of a result. The value name is the product name and the
             ' data is the executable path.
-            Dim reg_Run As Microsoft.Win32.RegistryKey = Microsoft.Win32.Registry.LocalMachine.CreateSubKey("SOFTWARE\Microsoft\Windows\CurrentVersion\Run", Microsoft.Win32.RegistryKeyPermissionCheck.ReadWriteSubTree)
+            Using reg_Run As Microsoft.Win32.RegistryKey = Microsoft.Win32.Registry.LocalMachine.CreateSubKey("SOFTWARE\Microsoft\Windows\CurrentVersion\Run", Microsoft.Win32.RegistryKeyPermissionCheck.ReadWriteSubTree)
             With reg_Run
-                .OpenSubKey("SOFTWARE\Microsoft\Windows\CurrentVersion\Run", True)
+                .OpenSubKey("SOFTWARE\Microsoft\Windows\CurrentVersion\Run", True)?.Dispose()
                 Select Case bCrear
                     Case False
                         ' The "" default turns a missing value into an empty string, so ToString
@@ -269,6 +273,7 @@ Partial Public Class opciones
                         Return "Ok .. D-TPV Iniciará con windows"
                 End Select
             End With
+            End Using
 
         Catch ex As Exception
             ' Failures are reported as the message text shown by the caller, never rethrown.
