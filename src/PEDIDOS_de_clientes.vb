@@ -235,11 +235,14 @@ Public Class PEDIDOS_DE_CLIENTES
   End Sub
 
   ''' <summary>
-  ''' Unlike Button2_Click, this menu path does not check the Factura, Albaran or Enviado flags
+  ''' Like Button2_Click, this menu path checks the Factura, Albaran and Enviado flags
   ''' before opening the order for modification.
   ''' </summary>
   Private Sub ToolStripMenuItem2_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem2.Click
     If num_ped_a_modificar = "" Then MsgBox("Seleccione Pedido a Modificar") : Exit Sub
+    If factura_pedido = "Si" Then MsgBox("El Pedido Nª " & num_ped_a_modificar & " serie " & serie_a_modificar & " tiene una Factura creada, no se puede modificar.") : Exit Sub
+    If albaran_pedido = "Si" Then MsgBox("El Pedido Nª " & num_ped_a_modificar & " serie " & serie_a_modificar & "tiene un Albaran creado, no se puede modificar.") : Exit Sub
+    If enviado_pedido = "Si" Then MsgBox("El Pedido Nª " & num_ped_a_modificar & " serie " & serie_a_modificar & "fue enviado, no se puede modificar.") : Exit Sub
     modificar_pedido_De_clientes.cod_pedido.Text = num_ped_a_modificar
     modificar_pedido_De_clientes.serie.SelectedIndex = Int(serie_a_modificar)
     Form1.llenar_CLIENTES_mod_pedido_de_CLIENTES()
