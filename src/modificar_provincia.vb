@@ -13,13 +13,13 @@ Public Class modificar_provincia
             c = cod_pais.Text
             ' Strips up to three leading zeros before the lookup, e.g. "0042" becomes "42" and
             ' "0105" becomes "105".
-            If Mid(c, 1, 1) = 0 Then
+            If Mid(c, 1, 1) = "0" Then
                 c = Mid(c, 2, 3)
-                If Mid(c, 1, 1) = 0 Then
+                If Mid(c, 1, 1) = "0" Then
                     c = Mid(c, 2, 2)
-                    If Mid(c, 1, 1) = 0 Then
+                    If Mid(c, 1, 1) = "0" Then
                         c = Mid(c, 2, 1)
-                        If Mid(c, 1, 1) = 0 Then
+                        If Mid(c, 1, 1) = "0" Then
                             ' The language setting is "1" Spanish, "2" French or "3" English; any
                             ' other value falls back to Spanish.
                             Select Case My.Settings.idioma
@@ -110,13 +110,13 @@ Public Class modificar_provincia
         Dim f As String
         f = cod_pais.Text
         ' The country code is trimmed the same way, e.g. "0034" becomes "34".
-        If Mid(f, 1, 1) = 0 Then
+        If Mid(f, 1, 1) = "0" Then
             f = Mid(f, 2, 3)
-            If Mid(f, 1, 1) = 0 Then
+            If Mid(f, 1, 1) = "0" Then
                 f = Mid(f, 2, 2)
-                If Mid(f, 1, 1) = 0 Then
+                If Mid(f, 1, 1) = "0" Then
                     f = Mid(f, 2, 1)
-                    If Mid(f, 1, 1) = 0 Then
+                    If Mid(f, 1, 1) = "0" Then
                         Select Case My.Settings.idioma
                             Case "1"
                                 MsgBox("Introduzca un codigo de pais valido")
