@@ -214,12 +214,12 @@ Public Class listARQUEOS
             If Not Form1.dbCon Is Nothing Then
                 Form1.dbCon.Close()
             End If
-            Form1.dbCon.Open()
-
             Try
+                Form1.dbCon.Open()
             Catch myerror As MySqlException
                 MsgBox(myerror.Message.ToString)
                 bien = False
+                Exit Sub
             End Try
 
             Dim sqlComm As New MySqlCommand()
@@ -287,12 +287,12 @@ Public Class listARQUEOS
         If Not Form1.dbCon Is Nothing Then
             Form1.dbCon.Close()
         End If
-        Form1.dbCon.Open()
-
         Try
+            Form1.dbCon.Open()
         Catch myerror As MySqlException
             MsgBox(myerror.Message.ToString)
             bien = False
+            Exit Sub
         End Try
 
         Dim sqlComm As New MySqlCommand()
@@ -358,12 +358,12 @@ Public Class listARQUEOS
         If Not Form1.dbCon Is Nothing Then
             Form1.dbCon.Close()
         End If
-        Form1.dbCon.Open()
-
         Try
+            Form1.dbCon.Open()
         Catch myerror As MySqlException
             MsgBox(myerror.Message.ToString)
             bien = False
+            Exit Sub
         End Try
 
         Dim sqlComm As New MySqlCommand()
@@ -424,12 +424,12 @@ Public Class listARQUEOS
         If Not Form1.dbCon Is Nothing Then
             Form1.dbCon.Close()
         End If
-        Form1.dbCon.Open()
-
         Try
+            Form1.dbCon.Open()
         Catch myerror As MySqlException
             MsgBox(myerror.Message.ToString)
             bien = False
+            Exit Sub
         End Try
 
         Dim sqlComm As New MySqlCommand()
@@ -490,12 +490,12 @@ Public Class listARQUEOS
         If Not Form1.dbCon Is Nothing Then
             Form1.dbCon.Close()
         End If
-        Form1.dbCon.Open()
-
         Try
+            Form1.dbCon.Open()
         Catch myerror As MySqlException
             MsgBox(myerror.Message.ToString)
             bien = False
+            Exit Sub
         End Try
 
         Dim sqlComm As New MySqlCommand()
@@ -686,6 +686,7 @@ Public Class listARQUEOS
 
         If imgx IsNot Nothing Then
             e.Graphics.DrawImage(imgx, Posicion)
+            imgx.Dispose()
         End If
         e.Graphics.DrawString("D-TPV - Listado de ARQUEOS", Fuente, Brushes.Black, 130, 120)
         MargenSuperior += Fuente.GetHeight(e.Graphics)
@@ -763,8 +764,10 @@ Public Class listARQUEOS
             For c = 0 To Columnas - 1
                 Try
                     ' Cell text is cut to 11 characters. Any exception while drawing a cell is
-                    ' swallowed and the row goes on with the next column.
+                    ' swallowed and the row goes on with the next column at its own x.
                     e.Graphics.DrawString(Mid(datgr.Item(c, f).Value, 1, 11), fm, Brushes.Black, d, MargenSuperior)
+                Catch
+                End Try
                     If c = 0 Then
                         d = d + 20
                     ElseIf c = 1 Then
@@ -794,8 +797,6 @@ Public Class listARQUEOS
                     Else
                         d = d + 50
                     End If
-                Catch
-                End Try
             Next
             MargenSuperior += fm.GetHeight(e.Graphics)
             ppc = ppc + 1
@@ -835,10 +836,9 @@ Public Class listARQUEOS
         MargenSuperior += Tabulaciones
 
 
-        ' The position tested here already includes the footer's line height. The row loop
-        ' reaching 730 is what asks for another page, and pagina moves on for the next page's
-        ' footer.
-        If MargenSuperior >= 730 Then
+        ' Another page is asked for while rows remain to be printed, and pagina moves on for the
+        ' next page's footer.
+        If f < Filas Then
             e.HasMorePages = True
             pagina = pagina + 1
         Else
