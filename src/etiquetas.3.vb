@@ -63,13 +63,15 @@ Partial Public Class etiquetas
                 ' a fresh reader on it.
                 Form1.dbCon.Close()
             End If
-            Form1.dbCon.Open()
             Dim okk As Boolean
             Try
+                Form1.dbCon.Open()
             Catch mye As MySqlException
                 MsgBox(mye.Message.ToString())
                 Form1.gestion_de_error(mye.Message.ToString())
                 okk = False
+                e.Cancel = True
+                Exit Do
             End Try
             Dim articulos As String = "ARTICULOS"
 
@@ -87,16 +89,19 @@ Partial Public Class etiquetas
             com_ead.Parameters.AddWithValue("@id", valor(id_valor))
             com_ead.CommandType = CommandType.Text
             Try
-
+                read_ead = com_ead.ExecuteReader
             Catch mye As MySqlException
                 MsgBox(mye.Message.ToString())
                 Form1.gestion_de_error(mye.Message.ToString())
+                Form1.dbCon.Close()
+                e.Cancel = True
+                Exit Do
             End Try
-            read_ead = com_ead.ExecuteReader
 
 
             ' If no row matches the id, X does not move, so the next article fills this same
             ' column slot. Every matching row is printed.
+            Try
             While read_ead.Read
 
                 ' X is declared outside the Do loop, so it picks the column for the next label
@@ -157,6 +162,8 @@ Partial Public Class etiquetas
                                             pos_act_x = pos_act_x + matriz
                                         Next
                                     Next
+                                    lienzo.Dispose()
+                                    pincel.Dispose()
                                     posy_art = posy_art + Int(seo_entr_eti.Text)
                                     ' The readable code is drawn 10 units above the new y, in the
                                     ' gap just under the 32-unit-high bars.
@@ -214,6 +221,8 @@ Partial Public Class etiquetas
                                             pos_act_x = pos_act_x + matriz
                                         Next
                                     Next
+                                    lienzo.Dispose()
+                                    pincel.Dispose()
                                     posy_art2 = posy_art2 + Int(seo_entr_eti.Text)
                                     e.Graphics.DrawString(read_ead.Item("codigo_de_barras"), f1, Brushes.Black, posx_art2, posy_art2 - 10)
                                 Else
@@ -264,6 +273,8 @@ Partial Public Class etiquetas
                                             pos_act_x = pos_act_x + matriz
                                         Next
                                     Next
+                                    lienzo.Dispose()
+                                    pincel.Dispose()
                                     posy_art3 = posy_art3 + Int(seo_entr_eti.Text)
                                     e.Graphics.DrawString(read_ead.Item("codigo_de_barras"), f1, Brushes.Black, posx_art3, posy_art3 - 10)
                                 Else
@@ -316,6 +327,8 @@ Partial Public Class etiquetas
                                             pos_act_x = pos_act_x + matriz
                                         Next
                                     Next
+                                    lienzo.Dispose()
+                                    pincel.Dispose()
                                     posy_art4 = posy_art4 + Int(seo_entr_eti.Text)
                                     e.Graphics.DrawString(read_ead.Item("codigo_de_barras"), f1, Brushes.Black, posx_art4, posy_art4 - 10)
                                 Else
@@ -333,12 +346,13 @@ Partial Public Class etiquetas
                 End Select
 
             End While
-
+            Finally
             ' The reader must be closed before the connection closes and the next id reopens it.
             read_ead.Close()
 
 
             Form1.dbCon.Close()
+            End Try
 
             'Se añade 1 al id_valor, que utilizaremos para coger
             'el dato en el array "valor" que contiene los ids para imprimir
@@ -363,6 +377,11 @@ Partial Public Class etiquetas
         Catch 'Salimos si hay error
             e.HasMorePages = False
         End Try
+
+        f1.Dispose()
+        f2.Dispose()
+        fn_art.Dispose()
+        grande.Dispose()
 
     End Sub
 
