@@ -61,14 +61,16 @@ Partial Public Class etiquetas
             End If
             ' #######################################################################################################
             '#######################################################################################################
-            Form1.dbCon.Open()
             Dim EsConec As Boolean
             Try
+                Form1.dbCon.Open()
             Catch myerror As MySqlException
                 MsgBox(myerror.Message.ToString)
                 Form1.gestion_de_error(myerror.Message.ToString)
 
                 EsConec = False
+                e.Cancel = True
+                Exit For
             End Try
             Dim sTabla As String
             Dim cmd As New MySqlCommand
@@ -82,13 +84,16 @@ Partial Public Class etiquetas
             cmd.Parameters.AddWithValue("@id", valor(id_valor))
             cmd.CommandType = CommandType.Text
             Try
+                lector = cmd.ExecuteReader
             Catch myerror As MySqlException
                 MsgBox(myerror.Message.ToString)
                 Form1.gestion_de_error(myerror.Message.ToString)
+                Form1.dbCon.Close()
+                e.Cancel = True
+                Exit For
             End Try
 
-            lector = cmd.ExecuteReader
-
+            Try
             While lector.Read
                 ' The description is cut to 30 characters so it fits on one line of the label.
                 e.Graphics.DrawString(Mid(lector("descripcion"), 1, 30), font_grande_PVP, Brushes.Black, margen_izq + 120, margen_sup + 20)
@@ -151,6 +156,8 @@ Partial Public Class etiquetas
                             pos_barra_l = pos_barra_l + pos_inicial_cod_barras_l
                         Next
                     Next
+                    Lapicito2.Dispose()
+                    Lapicito.Dispose()
                     'pintar el codigo debajo de las barras
                     e.Graphics.DrawString(lector("codigo_de_barras"), font_peque_cod, Brushes.Black, margen_izq, margen_sup + 40)
                 End If
@@ -222,7 +229,7 @@ Partial Public Class etiquetas
 
                 ' Longer price text starts further left, so prices of different widths end near
                 ' the same right edge. For example, "3,50" (4 characters) starts at 695 and
-                ' "1234,50" (7) at 665. Any length outside 4 to 8 leaves h at 0.
+                ' "1234,50" (7) at 665, plus the left margin. Any length outside 4 to 8 leaves h at 0.
                 Select Case Len(con_comas)
                     Case 4
                         h = 695
@@ -239,7 +246,7 @@ Partial Public Class etiquetas
 
                 End Select
                 ' The currency symbol is read from the main form at print time.
-                e.Graphics.DrawString(con_comas + " " & Form1.simbolo_moneda.Text, font_muy_grande_PVP, Brushes.Black, h, margen_sup)
+                e.Graphics.DrawString(con_comas + " " & Form1.simbolo_moneda.Text, font_muy_grande_PVP, Brushes.Black, h + Int(m_izq.Text), margen_sup)
 
                 ' Moves down by the spacing typed by the user plus 15, so the next item lands on
                 ' the next label.
@@ -248,10 +255,12 @@ Partial Public Class etiquetas
                 '++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++
                 ' ‘+++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++
             End While
+            Finally
             lector.Close()
             ' The reader is closed before the connection, and both are closed before the next item
             ' reopens them.
             Form1.dbCon.Close()
+            End Try
             ' The index moves on after every item, even when the query returns no row, so an
             ' unknown id is skipped rather than retried.
             id_valor = id_valor + 1
@@ -267,6 +276,11 @@ Partial Public Class etiquetas
         Catch
             e.HasMorePages = False
         End Try
+        font_peque_cod.Dispose()
+        font_grande_art.Dispose()
+        font_grande_PVP.Dispose()
+        font_muy_grande_PVP.Dispose()
+        font_ean13.Dispose()
     End Sub
 
     ''' <summary>
@@ -313,14 +327,16 @@ Partial Public Class etiquetas
         End If
         ' #######################################################################################################
         '#######################################################################################################
-        Form1.dbCon.Open()
         Dim EsConec As Boolean
         Try
+            Form1.dbCon.Open()
         Catch myerror As MySqlException
             MsgBox(myerror.Message.ToString)
             Form1.gestion_de_error(myerror.Message.ToString)
 
             EsConec = False
+            e.Cancel = True
+            GoTo sal
         End Try
         Dim sTabla As String
         Dim cmd As New MySqlCommand
@@ -332,13 +348,16 @@ Partial Public Class etiquetas
         cmd.Parameters.AddWithValue("@id", valor(id_valor))
         cmd.CommandType = CommandType.Text
         Try
+            lector = cmd.ExecuteReader
         Catch myerror As MySqlException
             MsgBox(myerror.Message.ToString)
             Form1.gestion_de_error(myerror.Message.ToString)
+            Form1.dbCon.Close()
+            e.Cancel = True
+            GoTo sal
         End Try
 
-        lector = cmd.ExecuteReader
-
+        Try
         While lector.Read
 
 
@@ -397,6 +416,8 @@ Partial Public Class etiquetas
                         pos_barra_l = pos_barra_l + pos_inicial_cod_barras_l
                     Next
                 Next
+                Lapicito2.Dispose()
+                Lapicito.Dispose()
                 'pintar el codigo debajo de las barras
                 e.Graphics.DrawString(lector("codigo_de_barras"), font_peque_cod, Brushes.Black, margen_izq, margen_sup + 45)
                 '
@@ -472,15 +493,17 @@ Partial Public Class etiquetas
 
             End Select
             ' The price goes 70 below the top of the label, under the barcode.
-            e.Graphics.DrawString(con_comas + " " & Form1.simbolo_moneda.Text, font_muy_grande_PVP, Brushes.Black, h, margen_sup + 70)
+            e.Graphics.DrawString(con_comas + " " & Form1.simbolo_moneda.Text, font_muy_grande_PVP, Brushes.Black, margen_izq + h, margen_sup + 70)
 
             margen_sup = margen_sup + Int(seo_entr_eti.Text)
             margen_sup = margen_sup + 15
             '++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++
             ' ‘+++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++
         End While
+        Finally
         lector.Close()
         Form1.dbCon.Close()
+        End Try
         id_valor = id_valor + 1
 
 ' Reached after printing the item or when there was nothing to print. In both cases it decides
@@ -495,6 +518,11 @@ sal:
         Catch
             e.HasMorePages = False
         End Try
+        font_peque_cod.Dispose()
+        font_grande_art.Dispose()
+        font_grande_PVP.Dispose()
+        font_muy_grande_PVP.Dispose()
+        font_ean13.Dispose()
     End Sub
 
 End Class
