@@ -72,15 +72,16 @@ Partial Public Class etiquetas
                 Form1.dbCon.Close()
             End If
 
-            Form1.dbCon.Open()
-
             Try
+                Form1.dbCon.Open()
             Catch myerror As MySqlException
 
                 MsgBox(myerror.Message.ToString)
                 Form1.gestion_de_error(myerror.Message.ToString)
 
                 conexion_valida = False
+                e.Cancel = True
+                Exit Do
 
             End Try
 
@@ -98,18 +99,22 @@ Partial Public Class etiquetas
             Dim myReaderSQLO As MySqlDataReader
 
             Try
+                myReaderSQLO = commandSQLO.ExecuteReader()
             Catch myerror As MySqlException
 
                 MsgBox(myerror.Message.ToString)
                 Form1.gestion_de_error(myerror.Message.ToString)
+                Form1.dbCon.Close()
+                e.Cancel = True
+                Exit Do
 
             End Try
-            myReaderSQLO = commandSQLO.ExecuteReader()
 
             ' An id with no matching row draws nothing but still uses one of the 16 slots.
             Dim parte1 As String
 
             Dim precio_unitario As Double
+            Try
             While myReaderSQLO.Read()
 
                 parte1 = "la Unidad a "
@@ -200,6 +205,8 @@ Partial Public Class etiquetas
                             xs += ancho
                         Next
                     Next
+                    lapizb.Dispose()
+                    lapizn.Dispose()
                     dsd = dsd + 25
 
                     e.Graphics.DrawString(myReaderSQLO.Item("codigo_de_barras"), printFonttitu, Brushes.Black, dd, dsd)
@@ -216,6 +223,7 @@ Partial Public Class etiquetas
                     Catch
                         preciostring = Math.Round(CDbl(myReaderSQLO.Item("pc1")), 2)
                     End Try
+                    preciostring = Replace(preciostring, ".", ",")
 
                     Dim variable_coma As Integer = 0
                     Dim nombre_campa As String = ""
@@ -226,8 +234,8 @@ Partial Public Class etiquetas
 
                     var_longitud_campa = Len(preciostring)
 
-                    ' This expects the current culture to write the decimal with a comma. With a
-                    ' point, no comma is found and ",00" is appended to the whole string.
+                    ' A point written by the current culture has been turned into a comma above, so
+                    ' the decimals are found whatever the culture.
                     For variable_coma = 1 To var_longitud_campa  ' esto es un bucle que recorre todo el texto del precio
                         nombre_campa = Mid(preciostring, variable_coma, 1)
                         If nombre_campa = "," Or existe_coma = True Then        ' aqui pilla si existe una coma y el text que existe tras la coma
@@ -326,6 +334,8 @@ Partial Public Class etiquetas
                             xs += ancho
                         Next
                     Next
+                    lapizb.Dispose()
+                    lapizn.Dispose()
                     sup = sup + 25
 
                     e.Graphics.DrawString(myReaderSQLO.Item("codigo_de_barras"), printFonttitu, Brushes.Black, izq, sup)
@@ -341,6 +351,7 @@ Partial Public Class etiquetas
                     Catch
                         preciostring = Math.Round(CDbl(myReaderSQLO.Item("pc1")), 2)
                     End Try
+                    preciostring = Replace(preciostring, ".", ",")
 
 
                     Dim variable_coma As Integer = 0
@@ -392,9 +403,10 @@ Partial Public Class etiquetas
                 End If
             End While
 
-
+            Finally
             myReaderSQLO.Close()
             Form1.dbCon.Close()
+            End Try
 
 
             ' Advanced even when nothing was drawn, so every entry is consumed exactly once.
@@ -415,6 +427,12 @@ Partial Public Class etiquetas
             e.HasMorePages = False
 
         End Try
+
+        printFonttitu.Dispose()
+        printFontlinea1.Dispose()
+        printFontlinea10.Dispose()
+        printFontPrecioGrande.Dispose()
+        printFontCodigoBarras.Dispose()
     End Sub
 
     ''' <summary>
