@@ -36,9 +36,11 @@ Public Class datos_establecimiento_melrotro
     End Sub
 
     Private Sub datos_establecimiento_melrotro_FormClosing(sender As Object, e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
-        ' Closing is always cancelled, so the dialog leaves the screen only by hiding after a
-        ' successful sign-in.
-        e.Cancel = True
+        ' A close by the user is cancelled, so the dialog leaves the screen only by hiding after a
+        ' successful sign-in. A close by Windows (shutdown) goes ahead.
+        If e.CloseReason = CloseReason.UserClosing Then
+            e.Cancel = True
+        End If
 
     End Sub
 
