@@ -34,12 +34,15 @@ Module GetObject
         Dim request As GetObjectRequest = New GetObjectRequest()
         request.BucketName = bucketName
         request.Key = keyName
-        Dim response As GetObjectResponse = client.GetObject(request)
-        Dim responseStream As Stream = response.ResponseStream
-        Dim reader As StreamReader = New StreamReader(responseStream)
-        Dim title As String = response.Metadata("x-amz-meta-title")
-        result = reader.ReadToEnd()
-        Dim byteArray As Byte() = System.Text.Encoding.ASCII.GetBytes(result)
+        Dim byteArray As Byte()
+        Using response As GetObjectResponse = client.GetObject(request)
+            Dim responseStream As Stream = response.ResponseStream
+            byteArray = StreamToByteArray(responseStream)
+            Using reader As StreamReader = New StreamReader(New MemoryStream(byteArray))
+                Dim title As String = response.Metadata("x-amz-meta-title")
+                result = reader.ReadToEnd()
+            End Using
+        End Using
         Dim stream1 As New MemoryStream(byteArray)
         ' Joined by plain concatenation, so this folder must keep its trailing backslash.
         Dim Nombre_archivo As String = "c:\infoLANMETO\img_temp\"
@@ -58,10 +61,11 @@ Module GetObject
         Dim request As New GetObjectRequest()
         request.BucketName = bucketName
         request.Key = keyName
-        Dim response As GetObjectResponse = client.GetObject(request)
-        Dim Nombre_archivo As String = "c:\infoLANMETO\img_temp\"
-        Dim responseFilename As String = Path.Combine(Nombre_archivo, N_NAME)
-        response.WriteResponseStreamToFile(responseFilename)
+        Using response As GetObjectResponse = client.GetObject(request)
+            Dim Nombre_archivo As String = "c:\infoLANMETO\img_temp\"
+            Dim responseFilename As String = Path.Combine(Nombre_archivo, N_NAME)
+            response.WriteResponseStreamToFile(responseFilename)
+        End Using
 
     End Sub
 
