@@ -46,6 +46,7 @@ Public Class aperturas_cajon
         Catch ex As Exception
             MsgBox("Error " & Err.Description)
             ' On a query error, the list keeps only the "all" entry.
+            Form1.dbCon.Close()
             Exit Sub
         End Try
         Do While myReader.Read()
