@@ -160,6 +160,7 @@ Public Class listARQUEOS
             v_reader = sqlComm.ExecuteReader()
         Catch
             MsgBox("Error " & Err.Description)
+            Form1.dbCon.Close()
             Exit Sub
         End Try
         Do While v_reader.Read()
