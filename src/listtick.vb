@@ -1178,6 +1178,7 @@ Public Class listtick
             datareader = dbcmd.ExecuteReader
         Catch
             MsgBox("Error " & Err.Description)
+            Form1.dbCon.Close()
             Exit Sub
         End Try
         While datareader.Read
