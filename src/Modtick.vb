@@ -177,6 +177,7 @@ Private Sub fecha_Click(sender As Object, e As EventArgs) Handles fecha.Click
             SQLreader = SQLcomando.ExecuteReader
         Catch
             MsgBox("Error " & Err.Description)
+            Form1.dbCon.Close()
             Exit Sub
         End Try
 
