@@ -276,6 +276,7 @@ Public Class vale_X_ticket
             dr = cmd.ExecuteReader()
         Catch
             MsgBox("Error " & Err.Description)
+            Form1.dbCon.Close()
             Exit Sub
         End Try
 
