@@ -60,15 +60,18 @@ Public Class lee_t_c_com
                 Dim num_sn1 As String
                 Dim cadena As String
                 Dim punto As Integer
-                num_tar = Mid(XXX, 3, 16)
+                ' The number runs up to the first "^" (19 for 16 digits), padded or cut to 16.
+                Dim ini As Integer = InStr(3, XXX, "^") + 1
+                If ini = 1 Then ini = 20
+                num_tar = Mid(Mid(XXX, 3, ini - 4).PadRight(16), 1, 16)
                 cont = 0
-                ' The name runs from position 20 up to the first "^". For example, a "^" at 30
+                ' The name runs from ini up to the next "^". For example, with ini 20, a "^" at 30
                 ' gives a 10-character name and punto 31, where the 4-character expiry starts.
-                For cont1 = 20 To e_ve
+                For cont1 = ini To e_ve
                     num_a = Mid(XXX, cont1, 1)
                     If num_a = "^" Then
-                        cadena = Mid(XXX, 20, cont)
-                        punto = 20 + cont + 1
+                        cadena = Mid(XXX, ini, cont)
+                        punto = ini + cont + 1
                         Exit For
                     End If
 
