@@ -712,10 +712,11 @@ Partial Public Class TPV
     End Sub
 
     Private Sub Button30_Click(sender As Object, e As EventArgs) Handles Button30.Click
-        ' Both labels are hidden every time before the dialog opens, so the dialog never shows
+        ' The three labels are hidden every time before the dialog opens, so the dialog never shows
         ' them on open.
         VALES.Label1.Visible = False
         VALES.Label2.Visible = False
+        VALES.Label3.Visible = False
         VALES.ShowDialog()
     End Sub
     Private Sub t_pu1_Click(sender As Object, e As EventArgs) Handles t_pu1.Click
