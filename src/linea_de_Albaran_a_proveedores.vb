@@ -49,6 +49,7 @@ Public Class linea_de_Albaran_a_PROVEEDORES
         ARTICULOS.respuesta_ref = ""
         ARTICULOS.respuesta_precio_sin_iva = "0,00"
         ARTICULOS.respuesta_tipo_iva = "1"
+        ARTICULOS.respuesta_id = "-"
         id.Text = "-"
         ARTICULOS.ORIGEN = "PROVEEDOR"
         ARTICULOS.ShowDialog()
