@@ -47,6 +47,7 @@ Public Class linea_de_albaran_de_CLIENTES
         ARTICULOS.respuesta_ref = ""
         ARTICULOS.respuesta_precio_sin_iva = "0,00"
         ARTICULOS.respuesta_tipo_iva = "1"
+        ARTICULOS.respuesta_id = "-"
         id.Text = "-"
         ARTICULOS.ORIGEN = "CLIENTES"
         ARTICULOS.ShowDialog()
