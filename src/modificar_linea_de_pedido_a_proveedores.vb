@@ -51,6 +51,7 @@ Public Class modificar_linea_de_pedido_a_proveedores
         ARTICULOS.respuesta_ref = ""
         ARTICULOS.respuesta_precio_sin_iva = "0,00"
         ARTICULOS.respuesta_tipo_iva = "1"
+        ARTICULOS.respuesta_id = "-"
         id.Text = "-"
         ' ORIGEN is set only while the modal dialog is open and is cleared afterwards.
         ARTICULOS.ORIGEN = "PROVEEDOR"
