@@ -116,6 +116,7 @@ Public Class modificar_linea_de_pedido_de_Cliente
         ARTICULOS.respuesta_ref = ""
         ARTICULOS.respuesta_precio_sin_iva = "0,00"
         ARTICULOS.respuesta_tipo_iva = "1"
+        ARTICULOS.respuesta_id = "-"
         id.Text = "-"
         ARTICULOS.ORIGEN = "CLIENTES"
         ' ShowDialog blocks until the picker closes. The respuesta fields are read only after
