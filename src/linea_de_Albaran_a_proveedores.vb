@@ -128,7 +128,7 @@ Public Class linea_de_Albaran_a_PROVEEDORES
     End Sub
 
     Private Sub Button9_Click(sender As Object, e As EventArgs) Handles Button9.Click
-        If articulo.Text = "" And articulo_pers.Text = "" Then
+        If (articulo.Text = "" Or articulo.Text = "Seleccione Articulo") And articulo_pers.Text = "" Then
             MsgBox("Por favor escoja un Articulo.")
             Exit Sub
         End If
@@ -150,9 +150,9 @@ Public Class linea_de_Albaran_a_PROVEEDORES
         Form1.dbCon.Open()
         Dim articulo_a_guardar As String
 
-        ' The free-text description is used only when the combo text is empty; CheckBox1 is not
-        ' consulted.
-        If articulo.Text = "" Then
+        ' The free-text description is used only when the combo text is empty or the placeholder;
+        ' CheckBox1 is not consulted.
+        If articulo.Text = "" Or articulo.Text = "Seleccione Articulo" Then
             articulo_a_guardar = articulo_pers.Text
 
         Else
