@@ -141,7 +141,7 @@ Public Class linea_de_albaran_de_CLIENTES
     End Sub
 
     Private Sub Button9_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button9.Click
-        If articulo.Text = "" And articulo_pers.Text = "" Then
+        If (articulo.Text = "" Or articulo.Text = "Seleccione Articulo") And articulo_pers.Text = "" Then
             MsgBox("Por favor escoja un Articulo.")
         Else
             ' Only these two exact texts count as a zero quantity.
@@ -160,7 +160,7 @@ Public Class linea_de_albaran_de_CLIENTES
                 Dim articulo_a_introducir As String
                 Dim linea_insertar As New MySql.Data.MySqlClient.MySqlCommand
                 ' Free text is used only when no catalogue article has been chosen.
-                If articulo.Text = "" Then
+                If articulo.Text = "" Or articulo.Text = "Seleccione Articulo" Then
                     articulo_a_introducir = articulo_pers.Text
                 Else
                     articulo_a_introducir = articulo.Text
