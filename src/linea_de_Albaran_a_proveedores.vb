@@ -93,6 +93,9 @@ Public Class linea_de_Albaran_a_PROVEEDORES
     ''' </summary>
     Private Sub calculo_precio()
         Dim precio_unid As String
+        If cantidad.Text = "" Then cantidad.Text = "0"
+        If precio_unidad.Text = "" Then precio_unidad.Text = "0"
+        If descuento_linea.Text = "" Then descuento_linea.Text = "0"
         ' The discount is a percentage of the unit price, rounded to cents before multiplying:
         ' price 10,00 with 15 gives 8,50, and quantity 3 gives 25,50. CDbl follows the current
         ' culture, and these texts use a comma decimal separator.
