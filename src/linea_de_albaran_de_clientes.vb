@@ -90,6 +90,9 @@ Public Class linea_de_albaran_de_CLIENTES
 
     Private Sub calculo_precio()
         Dim precio_c_dto As String = ""
+        If cantidad.Text = "" Then cantidad.Text = "0"
+        If precio_unidad.Text = "" Then precio_unidad.Text = "0"
+        If descuento_linea.Text = "" Then descuento_linea.Text = "0"
         ' Text fields convert to numbers implicitly using the current culture, which is why every
         ' default uses a comma decimal ("0,00"). The discounted unit price is rounded before it is
         ' multiplied by the quantity. Example: price 10,00 with 15 discount gives 8,50, and a
