@@ -96,8 +96,11 @@ Public Class modificar_linea_de_pedido_a_proveedores
     End Sub
 
     Private Sub calculo_precio()
+        If cantidad.Text = "" Then cantidad.Text = "0"
+        If precio_unidad.Text = "" Then precio_unidad.Text = "0"
+        If descuento_linea.Text = "" Then descuento_linea.Text = "0"
         ' Each text box is converted to a number using the current culture, so a comma is the
-        ' decimal separator; empty or non-numeric text throws. The discounted unit price is
+        ' decimal separator; non-numeric text throws. The discounted unit price is
         ' rounded first, and the total is quantity times that rounded price: 10,00 with 15 % gives
         ' 8,50, and 3 × 8,50 gives 25,50.
         Dim precio_despues_del_desc As String = Math.Round(precio_unidad.Text - precio_unidad.Text * descuento_linea.Text / 100, 2)
