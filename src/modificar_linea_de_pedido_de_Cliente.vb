@@ -153,6 +153,9 @@ Public Class modificar_linea_de_pedido_de_Cliente
     End Sub
     Private Sub calculo_precio()
         Dim tot1, tot2 As String
+        If cantidad.Text = "" Then cantidad.Text = "0"
+        If precio_unidad.Text = "" Then precio_unidad.Text = "0"
+        If descuento_linea.Text = "" Then descuento_linea.Text = "0"
 
 
         ' Strings are converted to numbers using the current culture, so "10,00" means ten.
