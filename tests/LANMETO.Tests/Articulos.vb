@@ -192,6 +192,28 @@ Public Class Articulos
     End Sub
 
     <Fact>
+    Sub Ingredientes_baja_lo_quita_de_la_lista()
+        Ejecutar("DELETE FROM INGREDIENTES WHERE descripcion LIKE 'ARTTEST%'")
+        Ejecutar("INSERT INTO INGREDIENTES (id, descripcion, STOCK, id_articulo) VALUES ((SELECT IFNULL(MAX(i.id),0)+1 FROM INGREDIENTES i), 'ARTTEST Azucar', '3', '0')")
+        Dim cod = Valor("SELECT id FROM INGREDIENTES WHERE descripcion='ARTTEST Azucar'").ToString
+        Ui(Sub()
+               Menu("Ingredientes").PerformClick()
+               F.INGREDIENTES.que.Text = "ARTTEST"
+               ClickFila(F.INGREDIENTES.DataGrid4, Filas(F.INGREDIENTES.DataGrid4, 0).IndexOf(cod))
+           End Sub)
+        ContestarSi = True
+        Try
+            Ui(Sub() Clic(F.INGREDIENTES.Button3))
+            Esperar(600)
+        Finally
+            ContestarSi = False
+        End Try
+        Assert.Equal(0L, Convert.ToInt64(Valor("SELECT COUNT(*) FROM INGREDIENTES WHERE id=@p0", cod)))
+        Assert.DoesNotContain(cod, Ui(Function() Filas(F.INGREDIENTES.DataGrid4, 0)))
+        Ui(Sub() F.INGREDIENTES.que.Text = "")
+    End Sub
+
+    <Fact>
     Sub Proveedores_alta_y_modificacion()
         Ejecutar("DELETE FROM PROVEEDORES WHERE nombre LIKE 'ARTTEST%'")
         Dim cod As String = ""
@@ -260,6 +282,24 @@ Public Class Articulos
         Assert.Contains(Mensajes, Function(m) m.Contains("Proceso Finalizado"))
         Assert.Equal("10,50|12,81", Valor("SELECT CONCAT_WS('|',ps1,pc1) FROM ARTICULOS WHERE ID=@p0", cod))
         Assert.Equal("10,00", Valor("SELECT ps1 FROM ARTICULOS WHERE ID=@p0", otro))
+    End Sub
+
+    <Fact>
+    Sub Incremento_de_precio_sin_porcentaje_no_cambia_precios()
+        Ejecutar("DELETE FROM ARTICULOS WHERE descripcion LIKE 'ARTTEST%'")
+        Ejecutar("INSERT INTO ARTICULOS (descripcion, ps1, iva) VALUES ('ARTTEST Punta', '10,00', '4')")
+        Ui(Sub()
+               EnDialogo(Sub()
+                             F.Incremento_de_precio.RadioButton1.Checked = True
+                             F.Incremento_de_precio.RadioButton3.Checked = True
+                             F.Incremento_de_precio.ComboBox1.SelectedIndex = 4
+                             F.Incremento_de_precio.a_incrementar.Text = ""
+                             Clic(F.Incremento_de_precio.Button1)
+                             Clic(F.Incremento_de_precio.Button2)
+                         End Sub)
+               Clic(F.ARTICULOS.IncrementarPreciosToolStripMenuItem)
+           End Sub)
+        Assert.Equal("10,00", Valor("SELECT ps1 FROM ARTICULOS WHERE descripcion='ARTTEST Punta'"))
     End Sub
 
     <Fact>

@@ -167,6 +167,23 @@ Public Class Clientes
     End Sub
 
     <Fact>
+    Sub Borrado_completo_sin_dni_deja_los_documentos_de_otros()
+        Preparar(New Object() {7709, "PruebaCli Sin Dni", "", ""})
+        Ejecutar("DELETE FROM DOCUMENTOS_ESCANEADOS WHERE LINK='pruebacli-otro.pdf'")
+        Ejecutar("INSERT INTO DOCUMENTOS_ESCANEADOS (COD_TIPO, ID_CLIENTE, LINK) VALUES ('1', '', 'pruebacli-otro.pdf')")
+        Elegir("PruebaCli Sin Dni", 7709)
+        ContestarSi = True
+        Try
+            Ui(Sub() F.CLIENTES.Button3.PerformClick())
+        Finally
+            ContestarSi = False
+        End Try
+        Assert.Equal(0L, CLng(Valor("SELECT COUNT(*) FROM CLIENTES WHERE id=7709")))
+        Assert.Equal(1L, CLng(Valor("SELECT COUNT(*) FROM DOCUMENTOS_ESCANEADOS WHERE LINK='pruebacli-otro.pdf'")))
+        Ejecutar("DELETE FROM DOCUMENTOS_ESCANEADOS WHERE LINK='pruebacli-otro.pdf'")
+    End Sub
+
+    <Fact>
     Sub Articulos_vendidos_por_cliente()
         Preparar(New Object() {7705, "PruebaCli Venta", "", ""})
         Ejecutar("INSERT INTO L_TICKETS (n_ticket, local, TPV, cod_art, Desc_art, num_art, Cod_cliente, Nombre_cliente, fecha, total_importe) VALUES ('1', '1', '1', '88', 'Cafe prueba', '3', '7705', 'PruebaCli Venta', CURDATE(), '4.50')")
@@ -191,6 +208,50 @@ Public Class Clientes
            End Sub)
         Assert.Equal("PruebaCli Socio", Ui(Function() F.ASISTENCIAS.nombre.Text))
         Assert.Equal(1L, CLng(Valor("SELECT COUNT(*) FROM ASISTENCIAS WHERE id_cliente='7706' AND fecha=CURDATE()")))
+        Ui(Sub() F.ASISTENCIAS.Button1.PerformClick())
+    End Sub
+
+    <Fact>
+    Sub Asistencia_se_anota_aunque_falle_el_ticket()
+        Preparar(New Object() {7707, "PruebaCli Ticket", "", "TARJ7707"})
+        Menu("Asistencias")
+        Dim antes = Ui(Function() Tuple.Create(F.opciones.CheckBox30.Checked, F.TPV.impri_image.Text, F.TPV.PictureBox3.Image))
+        Try
+            ' Ticket printing on, with the logo on but no logo picture: printing the ticket throws.
+            Ui(Sub()
+                   F.opciones.CheckBox30.Checked = True
+                   F.TPV.impri_image.Text = "1"
+                   F.TPV.PictureBox3.Image = Nothing
+                   F.ASISTENCIAS.n_tarj.Text = "TARJ7707"
+                   F.ASISTENCIAS.Button16.PerformClick()
+               End Sub)
+        Finally
+            Ui(Sub()
+                   F.opciones.CheckBox30.Checked = antes.Item1
+                   F.TPV.impri_image.Text = antes.Item2
+                   F.TPV.PictureBox3.Image = antes.Item3
+               End Sub)
+        End Try
+        Assert.Equal(1L, CLng(Valor("SELECT COUNT(*) FROM ASISTENCIAS WHERE id_cliente='7707' AND fecha=CURDATE()")))
+        Assert.Equal("", Ui(Function() F.ASISTENCIAS.n_tarj.Text))
+        Ui(Sub() F.ASISTENCIAS.Button1.PerformClick())
+    End Sub
+
+    <Fact>
+    Sub Asistencias_dia_de_la_semana_en_otra_cultura()
+        Menu("Asistencias")
+        Ui(Sub()
+               ' A machine whose dates are month first and whose week starts on Sunday.
+               Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("en-US")
+               Try
+                   F.ASISTENCIAS.ano = "2014"
+                   F.ASISTENCIAS.mes = "5"
+                   F.ASISTENCIAS.d_13.PerformClick()
+               Finally
+                   Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("es-ES")
+               End Try
+           End Sub)
+        Assert.Equal("Martes", Ui(Function() F.ASISTENCIAS.dia_Semana.Text))
         Ui(Sub() F.ASISTENCIAS.Button1.PerformClick())
     End Sub
 

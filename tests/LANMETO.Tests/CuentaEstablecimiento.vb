@@ -77,4 +77,28 @@ Public Class CuentaEstablecimiento
         Identificar(Sub() Clic(F.TPV.BUTTONCR))
         Assert.Equal(antes + 1, registradas())
     End Sub
+
+    <Fact>
+    Sub Oferta_sin_porcentaje_pone_en_la_linea_su_descuento()
+        AbrirTPV()
+        Posponer(Sub() F.Ofertas_vip.ShowDialog())
+        EsperarA(Function() F.Ofertas_vip.Visible)
+        Ui(Sub()
+               With F.Ofertas_vip
+                   .id.Text = "9791" : .titulo_1.Text = "Oferta CE" : .cantidad.Text = "1"
+                   .precio_normal.Text = "10,00" : .precio_oferta.Text = "7,50"
+                   Clic(.Button1)
+               End With
+           End Sub)
+        EsperarA(Function() Not F.Ofertas_vip.Visible)
+        ' Offer 7,50 over a normal 10,00 (no "%" symbol): the line's discount is 25.
+        Dim lineas = Ui(Function() "temp_linea_" & F.TPV.Ntpv.Text & "_" & F.TPV.Nsesion.Text & "_" & F.TPV.Nticket.Text)
+        Assert.Equal("25", Convert.ToString(Valor("SELECT dto_linea FROM `" & lineas & "` WHERE Cod_Articulo = 'VOC-9791'")))
+        ' The ticket is emptied again, as AbrirTPV does.
+        Ejecutar("DROP TABLE IF EXISTS `" & lineas & "`")
+        Ui(Sub()
+               F.TPV.l_ofertas_Cantidades.Text = ""
+               F.TPV.actualizar_ticket()
+           End Sub)
+    End Sub
 End Class

@@ -100,6 +100,69 @@ Public Class Documentos
         Assert.Equal("DocCambio", Valor("SELECT observaciones FROM PEDIDOS_DE_CLIENTES WHERE numero_pedido = @p0", numero))
     End Sub
 
+    ''' <summary>After an article choice left unmade, the article typed in the free-text box is the line's.</summary>
+    <Fact>
+    Sub Pedido_de_cliente_linea_de_articulo_libre()
+        Datos()
+        Menu("Pedidos de clientes")
+        Dim descripcion As Object = Nothing
+        Dialogo(Sub() F.PEDIDOS_DE_CLIENTES.Button1.PerformClick(), Function() F.alta_pedido_De_clientes.Visible,
+                Sub()
+                    Dim numero = Ui(Function() F.alta_pedido_De_clientes.cod_pedido.Text)
+                    Ui(Sub() F.alta_pedido_De_clientes.cod_prove.Text = "9301")
+                    Dialogo(Sub() F.alta_pedido_De_clientes.Button7.PerformClick(), Function() F.linea_de_pedido_de_CLIENTES.Visible,
+                            Sub() Ui(Sub()
+                                         Dim v = F.linea_de_pedido_de_CLIENTES
+                                         v.articulo.Text = "Seleccione Articulo" ' what a cancelled choice leaves
+                                         v.CheckBox1.Checked = True
+                                         v.articulo_pers.Text = "DocLibre"
+                                         v.cantidad.Text = "1,00" : v.precio_unidad.Text = "2,00" : v.descuento_linea.Text = "0,00"
+                                         v.Button9.PerformClick()
+                                     End Sub))
+                    descripcion = Valor("SELECT descripcion_articulo FROM LINEAS_PEDIDOS_DE_CLIENTES WHERE codigo_pedido = @p0 ORDER BY id DESC LIMIT 1", numero)
+                    ContestarSi = True
+                    Try
+                        Ui(Sub() F.alta_pedido_De_clientes.Button8.PerformClick())
+                    Finally
+                        ContestarSi = False
+                    End Try
+                End Sub)
+        Ui(Sub() F.alta_pedido_De_clientes.cod_prove.Text = "0")
+        Assert.Equal("DocLibre", descripcion)
+    End Sub
+
+    ''' <summary>A quantity left empty in the order line: leaving the box does not fail.</summary>
+    <Fact>
+    Sub Linea_de_pedido_de_cliente_con_cantidad_vacia()
+        Ui(Sub()
+               Dim v = F.linea_de_pedido_de_CLIENTES
+               v.cantidad.Text = ""
+               GetType(Control).GetMethod("OnValidated", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(v.cantidad, {EventArgs.Empty})
+               v.cantidad.Text = "1,00"
+           End Sub)
+    End Sub
+
+    <Fact>
+    Sub Pedido_de_cliente_facturado_no_se_modifica_desde_el_menu()
+        Ejecutar("DELETE FROM PEDIDOS_DE_CLIENTES WHERE codigo_cliente = '9302'")
+        Ejecutar("INSERT INTO PEDIDOS_DE_CLIENTES (serie_pedido, numero_pedido, codigo_cliente, cliente, fecha, enviado, Albaran, Factura, importe) VALUES ('0', '99302', '9302', 'DocFacturado', '2030-01-01', 'No', 'No', 'Si', '1,00')")
+        Menu("Pedidos de clientes")
+        Ui(Sub() F.Form1.llenar_PEDIDOS_DE_CLIENTES())
+        Dim fila = Ui(Function() F.PEDIDOS_DE_CLIENTES.DataGrid4.Rows.Cast(Of DataGridViewRow).First(Function(x) Convert.ToString(x.Cells(1).Value) = "99302").Index)
+        ' The invoiced order picked in the list, then Modificar from the menu bar.
+        Ui(Sub() F.Form1.BeginInvoke(Sub()
+                                         Dim g = F.PEDIDOS_DE_CLIENTES.DataGrid4
+                                         g.CurrentCell = g.Rows(fila).Cells(1)
+                                         g.GetType().GetMethod("OnCellClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(g, {New DataGridViewCellEventArgs(1, fila)})
+                                         F.PEDIDOS_DE_CLIENTES.ToolStripMenuItem2.PerformClick()
+                                     End Sub))
+        Esperar(1500)
+        Dim abierto = Ui(Function() F.modificar_pedido_De_clientes.Visible)
+        If abierto Then Ui(Sub() F.modificar_pedido_De_clientes.Hide())
+        Ejecutar("DELETE FROM PEDIDOS_DE_CLIENTES WHERE codigo_cliente = '9302'")
+        Assert.False(abierto)
+    End Sub
+
     <Fact>
     Sub Albaran_de_cliente_alta_y_lista()
         Datos()
@@ -155,6 +218,51 @@ Public Class Documentos
         Assert.Equal("DocProve", Valor("SELECT proveedor FROM PEDIDOS_A_PROVEEDORES WHERE id = @p0", numero))
         Assert.Equal(2L, Convert.ToInt64(Valor("SELECT COUNT(*) FROM LINEAS_PEDIDOS_A_PROVEEDORES WHERE codigo_pedido = @p0", numero)))
         Assert.True(Ui(Function() F.PEDIDOS_A_PROVEEDORES.DataGrid4.Rows.Cast(Of DataGridViewRow).Any(Function(x) Convert.ToString(x.Cells(0).Value) = numero AndAlso Convert.ToString(x.Cells(1).Value) = "DocProve")))
+    End Sub
+
+    <Fact>
+    Sub Linea_de_pedido_a_proveedor_con_articulo_libre()
+        Ejecutar("DELETE FROM LINEAS_PEDIDOS_A_PROVEEDORES WHERE codigo_pedido = '99301'")
+        ' No article picked (the box shows its placeholder), a free-text article typed instead.
+        Dialogo(Sub() F.Linea_de_Pedido_a_PROVEEDORES.ShowDialog(), Function() F.Linea_de_Pedido_a_PROVEEDORES.Visible,
+                Sub() Ui(Sub()
+                             With F.Linea_de_Pedido_a_PROVEEDORES
+                                 .proviene_de = "" : .n_pedido.Text = "99301"
+                                 .articulo.Text = "Seleccione Articulo"
+                                 .CheckBox1.Checked = True : .articulo_pers.Text = "DocArt libre"
+                                 .cantidad.Text = "2,00" : .precio_unidad.Text = "1,00"
+                                 .Button9.PerformClick()
+                             End With
+                         End Sub))
+        Ui(Sub()
+               F.Linea_de_Pedido_a_PROVEEDORES.CheckBox1.Checked = False
+               F.Linea_de_Pedido_a_PROVEEDORES.articulo_pers.Text = ""
+           End Sub)
+        Dim descripcion = Valor("SELECT descripcion_articulo FROM LINEAS_PEDIDOS_A_PROVEEDORES WHERE codigo_pedido = '99301'")
+        Ejecutar("DELETE FROM LINEAS_PEDIDOS_A_PROVEEDORES WHERE codigo_pedido = '99301'")
+        Assert.Equal("DocArt libre", descripcion)
+    End Sub
+
+    <Fact>
+    Sub Linea_de_pedido_a_proveedor_con_la_cantidad_borrada()
+        Dim cantidad = ""
+        Dim fallo As Exception = Nothing
+        ' The quantity emptied and left (its Validated event), then Cancelar.
+        Dialogo(Sub() F.Linea_de_Pedido_a_PROVEEDORES.ShowDialog(), Function() F.Linea_de_Pedido_a_PROVEEDORES.Visible,
+                Sub() Ui(Sub()
+                             With F.Linea_de_Pedido_a_PROVEEDORES
+                                 .cantidad.Text = ""
+                                 Try
+                                     GetType(Control).GetMethod("OnValidated", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(.cantidad, {EventArgs.Empty})
+                                 Catch ex As Reflection.TargetInvocationException
+                                     fallo = ex.InnerException
+                                 End Try
+                                 cantidad = .cantidad.Text
+                                 .Button8.PerformClick()
+                             End With
+                         End Sub))
+        Assert.Null(fallo)
+        Assert.Equal("0,00", cantidad)
     End Sub
 
     <Fact>

@@ -166,6 +166,29 @@ Public Class FamiliesStock
     End Sub
 
     <Fact>
+    Sub Familias_baja_la_quita_de_la_lista()
+        Ejecutar("DELETE FROM FAMILIAS WHERE descripcion = 'FSTEST Baja'")
+        Dim fam = Valor("SELECT IFNULL(MAX(id),0)+1 FROM FAMILIAS").ToString
+        Ejecutar("INSERT INTO FAMILIAS (id, descripcion) VALUES (@p0, 'FSTEST Baja')", fam)
+        Ui(Sub() Menu("Familias").PerformClick())
+        Dim fila = Ui(Function() Filas(F.FAMILIAS.DataGrid4, "descripcion").IndexOf("FSTEST Baja"))
+        Assert.True(fila >= 0)
+        Ui(Sub() ClickFila(F.FAMILIAS.DataGrid4, fila))
+        ContestarSi = True
+        Try
+            Ui(Sub() Clic(F.FAMILIAS.Button3))
+            Esperar(600)
+        Finally
+            ContestarSi = False
+        End Try
+        Assert.Equal(0L, CLng(Valor("SELECT COUNT(*) FROM FAMILIAS WHERE id=@p0", fam)))
+        ' The deleted family leaves the list and is no longer the one selected.
+        Assert.DoesNotContain("FSTEST Baja", Ui(Function() Filas(F.FAMILIAS.DataGrid4, "descripcion")))
+        Assert.Equal("", Ui(Function() F.FAMILIAS.a_modificar))
+        Ui(Sub() F.FAMILIAS.Button4.PerformClick())
+    End Sub
+
+    <Fact>
     Sub Subfamilias_alta_modificacion_y_posicion()
         Ejecutar("DELETE FROM SUBFAMILIAS WHERE descripcion LIKE 'FSTEST%'")
         Ejecutar("DELETE FROM FAMILIAS WHERE descripcion = 'FSTEST FAM Sub'")
@@ -479,6 +502,22 @@ Public Class FamiliesStock
         End Try
         Assert.Equal(0L, CLng(Valor("SELECT COUNT(*) FROM `" & lineas & "`")))
         Ui(Sub() F.TPV.Close())
+    End Sub
+
+    <Fact>
+    Sub Adaptacion_de_IVA_no_termina_sin_decimales_tras_cambiar_a_si()
+        Ejecutar("DELETE FROM FAMILIAS WHERE descripcion = 'FSTEST Aceites'")
+        Dim fam = Valor("SELECT IFNULL(MAX(id),0)+1 FROM FAMILIAS").ToString
+        Ejecutar("INSERT INTO FAMILIAS (id, descripcion, iva, precio_s_iva, precio_c_iva) VALUES (@p0,'FSTEST Aceites','1','10,00','0')", fam)
+        Ui(Sub()
+               Menu("Adaptación de precios al tipo de IVA").PerformClick()
+               ' "No" first, then "Sí": Finish before the decimals are chosen recalculates nothing.
+               F.Adaptacion_IVA.Button2.PerformClick()
+               F.Adaptacion_IVA.Button1.PerformClick()
+               F.Adaptacion_IVA.Button3.PerformClick()
+           End Sub)
+        Assert.Equal("0", Valor("SELECT precio_c_iva FROM FAMILIAS WHERE id=@p0", fam))
+        Ui(Sub() F.Adaptacion_IVA.Hide())
     End Sub
 
     <Fact>

@@ -98,6 +98,49 @@ Public Class FichaCliente
     End Sub
 
     <Fact>
+    Sub Hoja_de_alta_con_tres_autorizados()
+        Ejecutar("DELETE FROM CLIENTES WHERE nombre LIKE 'PruebaFicha Autoriz%'")
+        Ui(Sub() LANMETO.My.Settings.np = "")
+        Dim antes = IO.Directory.GetFiles(AppDomain.CurrentDomain.BaseDirectory, "*alta*.pdf")
+        Ui(Sub()
+               Dim m = CType(F.Form1.MenuStrip1.Items("ClientesToolStripMenuItem"), ToolStripMenuItem)
+               m.DropDownItems.Cast(Of ToolStripItem).First(Function(i) i.Text = "Clientes").PerformClick()
+           End Sub)
+        Dim hecho = False
+        Posponer(Sub()
+                     F.CLIENTES.Añadir.PerformClick()
+                     hecho = True
+                 End Sub)
+        EsperarA(Function() F.altacliente.Visible)
+        Dim titular = Ui(Function() F.altacliente.ncod.Text)
+        Ejecutar("DELETE FROM DEPENDIENTES WHERE ID_USUARIO_TITULAR=@p0", titular)
+        For n = 1 To 3
+            Ejecutar("INSERT INTO CLIENTES (id, nombre, apellidos, Direccion) VALUES (@p0, @p1, 'Ficha', @p2)", CInt(titular) + 100 + n, "PruebaFicha Autorizado" & n, "Calle Autorizado " & n)
+            Ejecutar("INSERT INTO DEPENDIENTES (ID_DEPENDIENTE, ID_USUARIO_TITULAR) VALUES (@p0, @p1)", CInt(titular) + 100 + n, titular)
+        Next
+        Try
+            Ui(Sub()
+                   F.altacliente.nombrealta.Text = "PruebaFicha Autorizante"
+                   F.altacliente.apellidosalta.Text = "Ficha"
+                   F.altacliente.impr_hoja.Checked = True
+                   F.altacliente.guar.PerformClick()
+               End Sub)
+        Catch ex As Exception When TypeOf ex.InnerException Is ComponentModel.Win32Exception
+            Ui(Sub() F.altacliente.Hide())
+        End Try
+        EsperarA(Function() hecho, "el alta no terminó")
+        Ui(Sub() F.altacliente.impr_hoja.Checked = False)
+        Ejecutar("DELETE FROM DEPENDIENTES WHERE ID_USUARIO_TITULAR=@p0", titular)
+        Dim hoja = IO.Directory.GetFiles(AppDomain.CurrentDomain.BaseDirectory, "*alta*.pdf").Except(antes).Single()
+        Dim p = Process.Start(New ProcessStartInfo("pdftotext", """" & hoja & """ -") With {.UseShellExecute = False, .RedirectStandardOutput = True})
+        Dim texto = p.StandardOutput.ReadToEnd()
+        p.WaitForExit()
+        For n = 1 To 3
+            Assert.Contains("Direccion: Calle Autorizado " & n, texto)
+        Next
+    End Sub
+
+    <Fact>
     Sub Primer_documento_subido_sin_perfil_de_credenciales()
         ' A machine with no credentials profile yet: a new profiles file, no keys in the environment,
         ' and none that the storage library found for an earlier upload of this run.

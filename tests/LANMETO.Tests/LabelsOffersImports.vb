@@ -386,6 +386,28 @@ Public Class LabelsOffersImports
         Assert.Equal(0L, CLng(Valor("SELECT COUNT(*) FROM CLIENTES WHERE dni='33333333P'")))
     End Sub
 
+    ''' <summary>Without "Autoincrementar" the customer keeps the ID of the column linked to it.</summary>
+    <Fact>
+    Sub Importar_clientes_desde_Excel_con_el_ID_de_la_hoja()
+        Dim marca = "IMPCLI " & Guid.NewGuid().ToString().Substring(0, 8)
+        Dim id = CLng(Valor("SELECT IFNULL(MAX(id), 0) + 10 FROM CLIENTES"))
+        Dim hoja = Libro({"id", "nombre"}, {id, marca & " Eva"})
+        Menu("Importar clientes desde Excel")
+        Assert.Empty(Cargar(Function() F.Importar_desde_Excel, hoja))
+        Ui(Sub()
+               Dim v = F.Importar_desde_Excel
+               v.CheckBox2.Checked = False
+               v.I_ID.Text = "0" : v.I_NOM.Text = "1" : v.CheckBox4.Checked = False
+               For Each c In {v.CheckBox3, v.CheckBox5, v.CheckBox5_2, v.CheckBox6, v.CheckBox7, v.CheckBox8, v.CheckBox9, v.CheckBox10, v.CheckBox11, v.CheckBox12, v.CheckBox13, v.CheckBox14, v.CheckBox15, v.CheckBox16, v.CheckBox17}
+                   c.Checked = True
+               Next
+           End Sub)
+        Assert.Contains(Importar(Function() F.Importar_desde_Excel.Button2), Function(t) t.Contains("Importacion finalizada"))
+        Ui(Sub() F.Importar_desde_Excel.Close())
+        File.Delete(hoja)
+        Assert.Equal(marca & " Eva", Valor("SELECT nombre FROM CLIENTES WHERE id=@p0", id))
+    End Sub
+
     <Fact>
     Sub Importar_familias_desde_Excel_da_de_alta_las_familias_con_su_iva()
         Dim marca = "IMPFAM " & Guid.NewGuid().ToString().Substring(0, 8)
@@ -437,6 +459,29 @@ Public Class LabelsOffersImports
         Ui(Sub() F.Importar_ventas_excel.Close())
         File.Delete(hoja)
         ' No row failed (a failure is noted and ends the import).
+        Assert.Equal("Importacion de ventas desde excel.", Valor("SELECT GROUP_CONCAT(notificacion) FROM NOTIFICACIONES WHERE id > @p0 AND notificacion LIKE 'Importacion de ventas%'", ultima))
+    End Sub
+
+    ''' <summary>A row with its discount and VAT cells empty is read like the others: no row fails.</summary>
+    <Fact>
+    Sub Importar_ventas_desde_Excel_con_celdas_vacias()
+        Dim hoja = Libro({"n", "codigo", "nombre", "apellidos", "cif", "fecha", "cod_servicio", "servicio", "cantidad", "precio", "descuento", "iva"},
+                         {1, "VC1", "Ana", "Gil", "11111111H", New Date(2031, 3, 2), "S1", "Corte", 1, 12.1, 0, 21},
+                         {2, "VC2", "Eva", "Paz", "22222222J", New Date(2031, 3, 2), "S1", "Corte", 1, 12.1, 0, 21},
+                         {3, "VC3", "Luis", "Ruiz", "33333333P", New Date(2031, 3, 3), "S2", "Tinte", 2, 30, Nothing, Nothing},
+                         {4, "VC4", "Rosa", "Sanz", "44444444A", New Date(2031, 3, 3), "S2", "Tinte", 1, 30, 0, 21})
+        Ui(Sub() CType(F.Form1.MenuStrip1.Items("menu_tickets_cash"), ToolStripMenuItem).DropDownItems.OfType(Of ToolStripMenuItem).First(Function(m) m.Text = "Tickets de venta").PerformClick())
+        Ui(Sub() F.Form1.BeginInvoke(New Action(Sub() F.TICKETS_ventas_de_CLIENTES.ImportarDesdeExcelToolStripMenuItem.PerformClick())))
+        Dim fin = Now.AddSeconds(10)
+        While Not Ui(Function() F.Importar_ventas_excel.Visible)
+            Assert.True(Now < fin, "the sales import did not open")
+            Threading.Thread.Sleep(50)
+        End While
+        Assert.Empty(Cargar(Function() F.Importar_ventas_excel, hoja))
+        Dim ultima = CLng(Valor("SELECT IFNULL(MAX(id), 0) FROM NOTIFICACIONES"))
+        Assert.Contains(Importar(Function() F.Importar_ventas_excel.Button6), Function(t) t.Contains("Importacion finalizada"))
+        Ui(Sub() F.Importar_ventas_excel.Close())
+        File.Delete(hoja)
         Assert.Equal("Importacion de ventas desde excel.", Valor("SELECT GROUP_CONCAT(notificacion) FROM NOTIFICACIONES WHERE id > @p0 AND notificacion LIKE 'Importacion de ventas%'", ultima))
     End Sub
 

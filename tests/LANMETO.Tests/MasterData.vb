@@ -152,6 +152,15 @@ Public Class MasterData
     End Sub
 
     <Fact>
+    Sub Provincia_con_codigo_de_pais_que_empieza_por_letra()
+        Menu("Provincias")
+        AbrirDialogo(Function() F.PROVINCIAS.Button1, Function() F.ALTA_PROVINCIA)
+        Ui(Sub() F.ALTA_PROVINCIA.cod_pais.Text = "E034")
+        Assert.Equal("Seleccione Pais", Ui(Function() F.ALTA_PROVINCIA.pais.Text))
+        Ui(Sub() F.ALTA_PROVINCIA.Hide())
+    End Sub
+
+    <Fact>
     Sub Paises_se_dan_de_alta_cambian_y_borran()
         Ejecutar("DELETE FROM PAISES WHERE descripcion LIKE 'MD Pais _%' AND descripcion <> 'MD Pais de provincias'")
         Menu("Paises")

@@ -99,6 +99,25 @@ Public Class OpcionesBolsaHostal
     End Sub
 
     <Fact>
+    Sub Prueba_del_cajon_con_un_codigo_vacio_no_cierra_el_programa()
+        Ui(Sub() CType(F.Form1.MenuStrip1.Items("OpcionesToolStripMenuItem"), ToolStripMenuItem).PerformClick())
+        Dim fallo As Exception = Nothing
+        ' The first of the drawer's five codes left empty, then the test print.
+        Ui(Sub()
+               Dim antes = F.opciones.TextBox1.Text
+               F.opciones.TextBox1.Text = ""
+               Try
+                   Clic(F.opciones.Button4)
+               Catch ex As Reflection.TargetInvocationException
+                   fallo = ex.InnerException
+               End Try
+               F.opciones.TextBox1.Text = antes
+               F.opciones.Hide()
+           End Sub)
+        Assert.Null(fallo)
+    End Sub
+
+    <Fact>
     Sub Hostal_antes_del_TPV_registra_la_entrada_en_una_habitacion()
         Ejecutar("DELETE FROM CLIENTES WHERE dni = '99887766H'")
         Ejecutar("REPLACE INTO CAMAREROS (id, nombre, n_tarjeta, activo) VALUES (9815, 'OBH Recepcion', '981555', '1')")

@@ -84,6 +84,35 @@ Public Class Servidores
         Assert.Equal(0L, enSegundo("SELECT COUNT(*) FROM FAMILIAS WHERE DESCRIPCION LIKE CONCAT(@p0, '%antigua')"))
         Ui(Sub() F.COPIA_SEGURIDAD.Button3.PerformClick())
     End Sub
+
+    <Fact>
+    Sub La_copia_de_seguridad_lleva_un_vendedor_con_apostrofo()
+        Dim nombre = "Copia" & Now.Ticks.ToString.Substring(10)
+        Ejecutar("UPDATE CAMAREROS SET fechaalta = CURDATE() WHERE fechaalta IS NULL")
+        Ejecutar("INSERT INTO CAMAREROS (nombre, apellidos, fechaalta) VALUES (@p0, 'O''Neill', CURDATE())", nombre)
+        Dim segundo = Ui(Function() "server=" & F.Form1.server2.Text & ";uid=root;password=" & F.Form1.password2.Text & ";database=" & F.Form1.nbd.Text)
+        Dim enSegundo = Function(sql As String)
+                            Using con As New MySqlConnection(segundo), cmd As New MySqlCommand(sql, con)
+                                cmd.Parameters.AddWithValue("@p0", nombre)
+                                con.Open()
+                                Return cmd.ExecuteScalar()
+                            End Using
+                        End Function
+        Try
+            Menu("Copia de seguridad")
+            ' The window hides its start button once a copy has run.
+            Ui(Sub() Clic(F.COPIA_SEGURIDAD.Button1))
+            Assert.Equal("O'Neill", enSegundo("SELECT apellidos FROM CAMAREROS WHERE nombre=@p0"))
+        Finally
+            Ejecutar("DELETE FROM CAMAREROS WHERE nombre=@p0", nombre)
+            ' The window as it first opens, for the next copy.
+            Ui(Sub()
+                   Clic(F.COPIA_SEGURIDAD.Button3)
+                   F.COPIA_SEGURIDAD.Panel3.Visible = False
+                   F.COPIA_SEGURIDAD.Panel2.Visible = True
+               End Sub)
+        End Try
+    End Sub
 End Class
 
 ''' <summary>The S3 stand-in's object (url_s3 by default), Nothing when it keeps none.</summary>

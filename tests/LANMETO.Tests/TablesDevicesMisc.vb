@@ -316,6 +316,18 @@ Public Class TablesDevicesMisc
         Assert.Equal("27", Valor("SELECT TARJETA_CREDITO_ANO_CADUCIDAD FROM CLIENTES WHERE id=@p0", id))
     End Sub
 
+    ''' <summary>A card whose holder name is shorter than 26 characters, as most are: each field gets its part.</summary>
+    <Fact>
+    Sub La_tarjeta_con_nombre_corto_se_lee_en_sus_campos()
+        Ui(Sub()
+               F.LEE_T_C.entdatos(F.listclie.nt_cd_l, F.listclie)
+               F.LEE_T_C.textbox1.Text = "%B1234567890123456^GARCIA/ANA^2712101000000?"
+               F.LEE_T_C.Button31.PerformClick()
+           End Sub)
+        Assert.Equal("1234567890123456|27|12|GARCIA/ANA", Ui(Function() String.Join("|", F.listclie.N_TARJ.Text, F.listclie.CAD_TARJ_A.Text, F.listclie.CAD_TARJ_M.Text, F.listclie.TIT_TARJ.Text.Trim)))
+        Ui(Sub() F.listclie.Hide())
+    End Sub
+
     <Fact>
     Sub Una_huella_se_registra_en_el_alta_y_reconoce_al_cliente_en_el_TPV()
         Avisos()

@@ -68,6 +68,23 @@ Public Class TicketsStockPedidos
     End Sub
 
     <Fact>
+    Sub Stock_por_codigo_de_barras_quita_el_aviso_tras_un_codigo_valido()
+        ArticuloConIngrediente("TSPTEST Sal", "TSP-CS", "8400000097003")
+        Ui(Sub() Menu("Más", "Añadir stock por código de barras").PerformClick())
+        Dim aviso = Ui(Function()
+                           With F.Añadir_STOCK_cb
+                               .TextBox1.Text = "8400000097999"
+                               .Button2.PerformClick()
+                               .TextBox1.Text = "8400000097003"
+                               .Button2.PerformClick()
+                               Return .Label4.Visible
+                           End With
+                       End Function)
+        Assert.False(aviso)
+        Ui(Sub() F.Añadir_STOCK_cb.Button1.PerformClick())
+    End Sub
+
+    <Fact>
     Sub Stock_por_referencia_al_ingrediente_del_articulo()
         Dim ing = ArticuloConIngrediente("TSPTEST Azucar", "TSP-RF", "8400000097002")
         Ui(Sub()
@@ -118,6 +135,25 @@ Public Class TicketsStockPedidos
                          End Sub))
         Assert.Equal({id}, Ui(Function() F.ARQUEOS.DataGrid4.Rows.Cast(Of DataGridViewRow).Where(Function(r) Not r.IsNewRow).Select(Function(r) Convert.ToString(r.Cells("id").Value)).ToArray()))
         Assert.Equal("20,00|0,00", Ui(Function() F.ARQUEOS.totvc.Text & "|" & F.ARQUEOS.totvt.Text))
+    End Sub
+
+    <Fact>
+    Sub Arqueo_nuevo_tras_ver_otro_deja_poner_tickets_y_tarjeta()
+        Ejecutar("INSERT INTO LOCALES (id, descripcion) VALUES (1, 'Local uno') ON DUPLICATE KEY UPDATE id = id")
+        Ejecutar("INSERT INTO TPV (id, n_local, descripcion) VALUES (1, '1', 'Caja uno') ON DUPLICATE KEY UPDATE id = id")
+        Ejecutar("DELETE FROM ARQUEOS WHERE fecha_arqueo BETWEEN '2031-08-01' AND '2031-08-31'")
+        Ejecutar("INSERT INTO ARQUEOS (empleado, fecha_arqueo, local, sesion, TPV) VALUES ('0', '2031-08-02', '1', '9731', '1')")
+        Dim visto = Valor("SELECT MIN(id) FROM ARQUEOS WHERE sesion = '9731'").ToString
+        Ui(Sub() CType(F.Form1.MenuStrip1.Items("menu_tickets_cash"), ToolStripMenuItem).DropDownItems.OfType(Of ToolStripMenuItem).First(Function(m) m.Text = "Arqueos").PerformClick())
+        ' Modificar shows a closure with its fields locked; then Añadir opens the same window.
+        Dialogo(Sub() F.ARQUEOS.cargar_datos_arq(visto), Function() F.modarq.Visible, Sub() Ui(Sub() F.modarq.Button1.PerformClick()))
+        Dim abiertos = False
+        Dialogo(Sub() F.ARQUEOS.Button1.PerformClick(), Function() F.modarq.Visible,
+                Sub() Ui(Sub()
+                             abiertos = F.modarq.ntickets.Enabled AndAlso F.modarq.tvtc.Enabled
+                             F.modarq.Button1.PerformClick()
+                         End Sub))
+        Assert.True(abiertos)
     End Sub
 
     <Fact>

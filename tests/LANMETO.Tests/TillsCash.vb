@@ -276,6 +276,36 @@ Public Class TillsCash
     End Sub
 
     <Fact>
+    Sub Conteo_de_monedas_con_una_cuenta_borrada_no_la_suma()
+        Menu("Conteo de monedas y billetes")
+        Ui(Sub()
+               F.Conteo_monedas_billeteas_Arqueo.M_7.Text = "4"
+               F.Conteo_monedas_billeteas_Arqueo.B_2.Text = "2"
+               F.Conteo_monedas_billeteas_Arqueo.B_2.Text = ""
+           End Sub)
+        Assert.Equal(4.0, CDbl(Ui(Function() F.Conteo_monedas_billeteas_Arqueo.tot.Text)), 2)
+        Ui(Sub() F.Conteo_monedas_billeteas_Arqueo.Hide())
+    End Sub
+
+    <Fact>
+    Sub Conteo_de_monedas_con_punto_decimal_cuenta_centimos()
+        Menu("Conteo de monedas y billetes")
+        Dim cultura = Ui(Function() Threading.Thread.CurrentThread.CurrentCulture)
+        Try
+            Ui(Sub()
+                   Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("en-US")
+                   F.Conteo_monedas_billeteas_Arqueo.m_1.Text = "3"
+               End Sub)
+            Assert.Equal("0.03", Ui(Function() F.Conteo_monedas_billeteas_Arqueo.tot.Text))
+        Finally
+            Ui(Sub()
+                   Threading.Thread.CurrentThread.CurrentCulture = cultura
+                   F.Conteo_monedas_billeteas_Arqueo.Hide()
+               End Sub)
+        End Try
+    End Sub
+
+    <Fact>
     Sub Filtro_de_vales_devuelve_los_vales_que_cumplen()
         Locales()
         Ejecutar("REPLACE INTO TPV (id, descripcion, n_local) VALUES (9803, 'PruebaTC Vales', '1')")
