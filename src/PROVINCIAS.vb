@@ -33,13 +33,13 @@ Public Class PROVINCIAS
             Dim cod_buscar As String = cod_pais.Text
             ' Leading zeros are stripped one at a time before the lookup. For example "0042"
             ' becomes "42", "0100" becomes "100", and "1234" is passed unchanged.
-            If Mid(cod_buscar, 1, 1) = 0 Then
+            If Mid(cod_buscar, 1, 1) = "0" Then
                 cod_buscar = Mid(cod_buscar, 2, 3)
-                If Mid(cod_buscar, 1, 1) = 0 Then
+                If Mid(cod_buscar, 1, 1) = "0" Then
                     cod_buscar = Mid(cod_buscar, 2, 2)
-                    If Mid(cod_buscar, 1, 1) = 0 Then
+                    If Mid(cod_buscar, 1, 1) = "0" Then
                         cod_buscar = Mid(cod_buscar, 2, 1)
-                        If Mid(cod_buscar, 1, 1) = 0 Then
+                        If Mid(cod_buscar, 1, 1) = "0" Then
                             MsgBox("Introduzca un codigo de pais valido")
                             Exit Sub
                         End If
@@ -85,7 +85,7 @@ Public Class PROVINCIAS
             ' obtener el valor de una celda
             Dim Valor As Object
             Valor = DataGrid4.Rows(e.RowIndex).Cells(0).Value
-            If Valor.ToString = "" Then
+            If Valor Is Nothing OrElse Valor.ToString = "" Then
                 Exit Sub
             Else
 
@@ -410,10 +410,6 @@ Public Class PROVINCIAS
 
                         Try
 
-                        Catch ex As MySqlException
-                            MsgBox(ex.Message.ToString())
-                        End Try
-
                         Dim Sql As String
 
                         ' The ID is bound as a parameter, so the description and ID text never
@@ -428,8 +424,13 @@ Public Class PROVINCIAS
                         ' opened.
                         dbCmd.ExecuteNonQuery()
                         MsgBox("Datos Borrados.")
+                        a_modificar = ""
+                        Catch ex As MySqlException
+                            MsgBox(ex.Message.ToString())
+                        Finally
                         ' cerrar conexion
                         Form1.dbCon.Close()
+                        End Try
                     Else
 
                     End If
@@ -449,10 +450,6 @@ Public Class PROVINCIAS
 
                         Try
 
-                        Catch ex As MySqlException
-                            MsgBox(ex.Message.ToString())
-                        End Try
-
                         Dim Sql As String
 
                         Sql = "DELETE FROM PROVINCIAS WHERE id = @id;"
@@ -463,8 +460,13 @@ Public Class PROVINCIAS
                         dbCmd.Connection = Form1.dbCon
                         dbCmd.ExecuteNonQuery()
                         MsgBox("Supprimé des données.")
+                        a_modificar = ""
+                        Catch ex As MySqlException
+                            MsgBox(ex.Message.ToString())
+                        Finally
                         ' cerrar conexion
                         Form1.dbCon.Close()
+                        End Try
                     Else
 
                     End If
@@ -480,10 +482,6 @@ Public Class PROVINCIAS
 
                         Try
 
-                        Catch ex As MySqlException
-                            MsgBox(ex.Message.ToString())
-                        End Try
-
                         Dim Sql As String
 
                         Sql = "DELETE FROM PROVINCIAS WHERE id = @id;"
@@ -494,8 +492,13 @@ Public Class PROVINCIAS
                         dbCmd.Connection = Form1.dbCon
                         dbCmd.ExecuteNonQuery()
                         MsgBox("deleted data.")
+                        a_modificar = ""
+                        Catch ex As MySqlException
+                            MsgBox(ex.Message.ToString())
+                        Finally
                         ' cerrar conexion
                         Form1.dbCon.Close()
+                        End Try
                     Else
 
                     End If
@@ -512,10 +515,6 @@ Public Class PROVINCIAS
 
                         Try
 
-                        Catch ex As MySqlException
-                            MsgBox(ex.Message.ToString())
-                        End Try
-
                         Dim Sql As String
 
                         Sql = "DELETE FROM PROVINCIAS WHERE id = @id;"
@@ -526,8 +525,13 @@ Public Class PROVINCIAS
                         dbCmd.Connection = Form1.dbCon
                         dbCmd.ExecuteNonQuery()
                         MsgBox("Datos Borrados.")
+                        a_modificar = ""
+                        Catch ex As MySqlException
+                            MsgBox(ex.Message.ToString())
+                        Finally
                         ' cerrar conexion
                         Form1.dbCon.Close()
+                        End Try
                     Else
 
                     End If
@@ -571,10 +575,6 @@ Public Class PROVINCIAS
 
                         Try
 
-                        Catch ex As MySqlException
-                            MsgBox(ex.Message.ToString())
-                        End Try
-
                         Dim Sql As String
 
                         Sql = "DELETE FROM PROVINCIAS WHERE id = @id;"
@@ -585,8 +585,13 @@ Public Class PROVINCIAS
                         dbCmd.Connection = Form1.dbCon
                         dbCmd.ExecuteNonQuery()
                         MsgBox("Datos Borrados.")
+                        a_modificar = ""
+                        Catch ex As MySqlException
+                            MsgBox(ex.Message.ToString())
+                        Finally
                         ' cerrar conexion
                         Form1.dbCon.Close()
+                        End Try
                     Else
 
                     End If
@@ -603,10 +608,6 @@ Public Class PROVINCIAS
 
                         Try
 
-                        Catch ex As MySqlException
-                            MsgBox(ex.Message.ToString())
-                        End Try
-
                         Dim Sql As String
 
                         Sql = "DELETE FROM PROVINCIAS WHERE id = @id;"
@@ -617,8 +618,13 @@ Public Class PROVINCIAS
                         dbCmd.Connection = Form1.dbCon
                         dbCmd.ExecuteNonQuery()
                         MsgBox("supprimé des données.")
+                        a_modificar = ""
+                        Catch ex As MySqlException
+                            MsgBox(ex.Message.ToString())
+                        Finally
                         ' cerrar conexion
                         Form1.dbCon.Close()
+                        End Try
                     Else
 
                     End If
@@ -634,10 +640,6 @@ Public Class PROVINCIAS
 
                         Try
 
-                        Catch ex As MySqlException
-                            MsgBox(ex.Message.ToString())
-                        End Try
-
                         Dim Sql As String
 
                         Sql = "DELETE FROM PROVINCIAS WHERE id = @id;"
@@ -648,8 +650,13 @@ Public Class PROVINCIAS
                         dbCmd.Connection = Form1.dbCon
                         dbCmd.ExecuteNonQuery()
                         MsgBox("deleted data.")
+                        a_modificar = ""
+                        Catch ex As MySqlException
+                            MsgBox(ex.Message.ToString())
+                        Finally
                         ' cerrar conexion
                         Form1.dbCon.Close()
+                        End Try
                     Else
 
                     End If
@@ -666,10 +673,6 @@ Public Class PROVINCIAS
 
                         Try
 
-                        Catch ex As MySqlException
-                            MsgBox(ex.Message.ToString())
-                        End Try
-
                         Dim Sql As String
 
                         Sql = "DELETE FROM PROVINCIAS WHERE id = @id;"
@@ -680,8 +683,13 @@ Public Class PROVINCIAS
                         dbCmd.Connection = Form1.dbCon
                         dbCmd.ExecuteNonQuery()
                         MsgBox("Datos Borrados.")
+                        a_modificar = ""
+                        Catch ex As MySqlException
+                            MsgBox(ex.Message.ToString())
+                        Finally
                         ' cerrar conexion
                         Form1.dbCon.Close()
+                        End Try
                     Else
 
                     End If
