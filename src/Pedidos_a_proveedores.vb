@@ -142,15 +142,11 @@ Public Class PEDIDOS_A_PROVEEDORES
 
             ' Closing first means Open does not meet a connection that is already open.
             If Not Form1.dbCon Is Nothing Then Form1.dbCon.Close()
-            Form1.dbCon.Open()
 
             Dim query As String
             Dim command As MySqlCommand
             Try
-
-            Catch ex As MySqlException
-                MsgBox(ex.Message.ToString)
-            End Try
+                Form1.dbCon.Open()
 
 
             ' The lines go before the order header. Their codigo_pedido holds the same value as
@@ -180,7 +176,11 @@ Public Class PEDIDOS_A_PROVEEDORES
             Form1.llenar_PEDIDOS_A_Proveedores()
             a_modificar = ""
 
-            Form1.dbCon.Close()
+            Catch ex As MySqlException
+                MsgBox(ex.Message.ToString)
+            Finally
+                Form1.dbCon.Close()
+            End Try
 
 
         Else
@@ -224,15 +224,11 @@ Public Class PEDIDOS_A_PROVEEDORES
 
 
             If Not Form1.dbCon Is Nothing Then Form1.dbCon.Close()
-            Form1.dbCon.Open()
 
             Dim query As String
             Dim command As MySqlCommand
             Try
-
-            Catch ex As MySqlException
-                MsgBox(ex.Message.ToString)
-            End Try
+                Form1.dbCon.Open()
 
 
             query = "DELETE FROM LINEAS_PEDIDOS_A_PROVEEDORES WHERE codigo_pedido= @codigo;"
@@ -257,7 +253,11 @@ Public Class PEDIDOS_A_PROVEEDORES
             Form1.llenar_PEDIDOS_A_Proveedores()
             a_modificar = ""
 
-            Form1.dbCon.Close()
+            Catch ex As MySqlException
+                MsgBox(ex.Message.ToString)
+            Finally
+                Form1.dbCon.Close()
+            End Try
 
 
         Else
