@@ -177,14 +177,16 @@ Public Class Posfam
             Form1.dbCon.Close()
         End If
 
-        Form1.dbCon.Open()
-
         Try
-
+            Form1.dbCon.Open()
         Catch myerror As MySql.Data.MySqlClient.MySqlException
             MsgBox(myerror.Message.ToString)
             seleccion = False
         End Try
+
+        If Not seleccion Then
+            Exit Sub
+        End If
 
         'Final
         Dim sqlComm As New MySql.Data.MySqlClient.MySqlCommand
@@ -193,6 +195,7 @@ Public Class Posfam
         sqlComm.Parameters.AddWithValue("@pagina", pag.Text)
         sqlComm.CommandType = CommandType.Text
         Dim myReader As IDataReader = sqlComm.ExecuteReader
+        Try
         While myReader.Read
 
             valor = myReader("posicion")
@@ -298,12 +301,14 @@ Public Class Posfam
 
 
         End While
-        ' The reader is closed before the connection, and the connection is closed again at the
-        ' end of each load.
-        myReader.Close()
-        myReader = Nothing
+        Finally
+            ' The reader is closed before the connection, and the connection is closed again at the
+            ' end of each load.
+            myReader.Close()
+            myReader = Nothing
 
-        Form1.dbCon.Close()
+            Form1.dbCon.Close()
+        End Try
     End Sub
 
     Private Sub Button2_Click(sender As Object, e As EventArgs) Handles Button2.Click
