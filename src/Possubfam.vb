@@ -158,12 +158,15 @@ Public Class Possubfam
         If Not Form1.dbCon Is Nothing Then
             Form1.dbCon.Close()
         End If
-        Form1.dbCon.Open()
         Try
+            Form1.dbCon.Open()
         Catch myerror As MySql.Data.MySqlClient.MySqlException
             MsgBox(myerror.Message.ToString())
             flag = False
         End Try
+        If Not flag Then
+            Exit Sub
+        End If
 
 
         Dim cmd = New MySql.Data.MySqlClient.MySqlCommand
