@@ -144,13 +144,14 @@ Public Class Possubfammod
         If Not (Form1.dbCon Is Nothing) Then
             Form1.dbCon.Close()
         End If
-        Form1.dbCon.Open()
 
         Try
+            Form1.dbCon.Open()
         Catch myerror As MySqlException
             MsgBox(myerror.Message.ToString())
             b = False
         End Try
+        If Not b Then Exit Sub
         Dim cmd As New MySqlCommand
         cmd.Connection = Form1.dbCon
         ' The query is filtered by the page shown and by the family in the id_fam label, so id_fam
@@ -160,7 +161,9 @@ Public Class Possubfammod
         cmd.Parameters.AddWithValue("@id_familia", Me.id_fam.Text)
         cmd.CommandType = CommandType.Text
 
-        Dim dr0 As IDataReader = cmd.ExecuteReader()
+        Dim dr0 As IDataReader = Nothing
+        Try
+        dr0 = cmd.ExecuteReader()
 
 
         While dr0.Read()
@@ -256,12 +259,15 @@ Public Class Possubfammod
         End While
 
 
+        Finally
         ' The reader is closed before the shared connection because a MySQL connection cannot
         ' close cleanly or run another command while a reader is still open.
-        dr0.Close()
+        If dr0 IsNot Nothing Then dr0.Close()
         dr0 = Nothing
+        cmd.Dispose()
 
         Form1.dbCon.Close()
+        End Try
     End Sub
 
     ''' <summary>
