@@ -95,13 +95,14 @@ Public Class RESERVAS
         If Not (Form1.dbCon Is Nothing) Then
             Form1.dbCon.Close()
         End If
-        Form1.dbCon.Open()
 
 
         Try
+            Form1.dbCon.Open()
         Catch myerror As MySqlException
             MsgBox(myerror.Message.ToString)
             alta_categoria = False
+            Exit Sub
         End Try
 
         Dim q As New MySql.Data.MySqlClient.MySqlCommand
@@ -153,13 +154,14 @@ Public Class RESERVAS
         If Not (Form1.dbCon Is Nothing) Then
             Form1.dbCon.Close()
         End If
-        Form1.dbCon.Open()
 
 
         Try
+            Form1.dbCon.Open()
         Catch myerror As MySqlException
             MsgBox(myerror.Message.ToString)
             alta_categoria = False
+            Exit Sub
         End Try
 
         Dim q As New MySql.Data.MySqlClient.MySqlCommand
@@ -206,13 +208,14 @@ Public Class RESERVAS
         If Not (Form1.dbCon Is Nothing) Then
             Form1.dbCon.Close()
         End If
-        Form1.dbCon.Open()
 
 
         Try
+            Form1.dbCon.Open()
         Catch myerror As MySqlException
             MsgBox(myerror.Message.ToString)
             alta_categoria = False
+            Exit Sub
         End Try
 
         Dim q As New MySql.Data.MySqlClient.MySqlCommand
@@ -259,13 +262,14 @@ Public Class RESERVAS
         If Not (Form1.dbCon Is Nothing) Then
             Form1.dbCon.Close()
         End If
-        Form1.dbCon.Open()
 
 
         Try
+            Form1.dbCon.Open()
         Catch myerror As MySqlException
             MsgBox(myerror.Message.ToString)
             alta_categoria = False
+            Exit Sub
         End Try
 
         Dim q As New MySql.Data.MySqlClient.MySqlCommand
