@@ -12,6 +12,8 @@ Public Class Select_tratamiento
         t_e_l.Text = ""
         especie.Text = ""
         p_tratamiento.Text = ""
+        n_lote.Text = ""
+        Button1.Enabled = False
         Me.Hide()
 
     End Sub
@@ -24,7 +26,7 @@ Public Class Select_tratamiento
         End If
 
         ' Rows with an empty first cell cannot be selected.
-        If DataGrid4.Rows(e.RowIndex).Cells(0).Value.ToString() = "" Then
+        If Convert.ToString(DataGrid4.Rows(e.RowIndex).Cells(0).Value) = "" Then
             Exit Sub
         End If
 
@@ -49,7 +51,7 @@ Public Class Select_tratamiento
             Exit Sub
         End If
 
-        If DataGrid4.Rows(e.RowIndex).Cells(0).Value.ToString() = "" Then
+        If Convert.ToString(DataGrid4.Rows(e.RowIndex).Cells(0).Value) = "" Then
             Exit Sub
         End If
 
@@ -69,7 +71,7 @@ Public Class Select_tratamiento
             Exit Sub
         End If
 
-        If DataGrid4.Rows(e.RowIndex).Cells(0).Value.ToString() = "" Then
+        If Convert.ToString(DataGrid4.Rows(e.RowIndex).Cells(0).Value) = "" Then
             Exit Sub
         End If
 
@@ -90,7 +92,7 @@ Public Class Select_tratamiento
             Exit Sub
         End If
 
-        If DataGrid4.Rows(e.RowIndex).Cells(0).Value.ToString() = "" Then
+        If Convert.ToString(DataGrid4.Rows(e.RowIndex).Cells(0).Value) = "" Then
             Exit Sub
         End If
 
