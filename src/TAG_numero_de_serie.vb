@@ -75,8 +75,8 @@ Public Class TAG_numero_de_serie
         If Not Form1.dbCon Is Nothing Then
             Form1.dbCon.Close()
         End If
-        Form1.dbCon.Open()
         Try
+            Form1.dbCon.Open()
         Catch ex As MySqlException
             MsgBox(ex.Message.ToString)
             estado = False
@@ -97,12 +97,12 @@ Public Class TAG_numero_de_serie
                     id_tag_m.Text = reader("N_TAG_Serie")
                 Catch ex As Exception
                     MessageBox.Show(ex.Message)
-                    Return
+                    Exit While
 
                 End Try
             End While
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message)
         End Try
         Form1.dbCon.Close()
 
