@@ -42,7 +42,7 @@ Public Class TALLAS
         Dim codigo = DataGrid4.Rows(e.RowIndex).Cells(0).Value
         ' A DBNull cell converts to an empty string, so rows with no code leave the current
         ' selection unchanged.
-        If codigo.ToString = "" Then Exit Sub
+        If codigo Is Nothing OrElse codigo.ToString = "" Then Exit Sub
 
         ' Str gives a non-negative number a leading space for its sign, e.g. Str(7) is " 7", so
         ' the value is trimmed before it is used as the ID.
@@ -61,7 +61,7 @@ Public Class TALLAS
         If e.RowIndex < 0 Then Exit Sub
 
         Dim codigo = DataGrid4.Rows(e.RowIndex).Cells(0).Value
-        If codigo.ToString = "" Then Exit Sub
+        If codigo Is Nothing OrElse codigo.ToString = "" Then Exit Sub
 
         a_modificar = Str(DataGrid4.Rows(e.RowIndex).Cells(0).Value)
         a_modificar = a_modificar.Trim
@@ -78,7 +78,7 @@ Public Class TALLAS
         If e.RowIndex < 0 Then Exit Sub
 
         Dim codigo = DataGrid4.Rows(e.RowIndex).Cells(0).Value
-        If codigo.ToString = "" Then Exit Sub
+        If codigo Is Nothing OrElse codigo.ToString = "" Then Exit Sub
 
         a_modificar = Str(DataGrid4.Rows(e.RowIndex).Cells(0).Value)
         a_modificar = a_modificar.Trim
@@ -122,21 +122,24 @@ Public Class TALLAS
             cmd.Parameters.AddWithValue("@id", a_modificar)
             cmd.CommandType = CommandType.Text
             Dim dr As IDataReader = cmd.ExecuteReader()
-            ' Only the first matching row is read. If no row matches, the dialog fields keep
-            ' whatever they held before and the dialog still opens.
-            While dr.Read()
-                'comprobar si existe
-                With modificar_talla
-                    .descdepartamento.Text = dr("descripcion")
-                    .cod.Text = a_modificar
-                End With
-                Exit While
-            End While
-            ' MySql allows only one open reader per connection, so the reader is closed before the
-            ' connection is closed.
-            dr.Close()
-            dr = Nothing
-            Form1.dbCon.Close()
+            Try
+                ' Only the first matching row is read. If no row matches, the dialog fields keep
+                ' whatever they held before and the dialog still opens.
+                While dr.Read()
+                    'comprobar si existe
+                    With modificar_talla
+                        .descdepartamento.Text = dr("descripcion")
+                        .cod.Text = a_modificar
+                    End With
+                    Exit While
+                End While
+            Finally
+                ' MySql allows only one open reader per connection, so the reader is closed before the
+                ' connection is closed.
+                dr.Close()
+                dr = Nothing
+                Form1.dbCon.Close()
+            End Try
             ' The connection is already closed at this point, so the dialog has to open its own
             ' connection for any database work it does.
             modificar_talla.ShowDialog()
@@ -171,17 +174,20 @@ Public Class TALLAS
             cmd.Parameters.AddWithValue("@id", a_modificar)
             cmd.CommandType = CommandType.Text
             Dim dr As IDataReader = cmd.ExecuteReader()
-            While dr.Read()
-                'comprobar si existe
-                With modificar_talla
-                    .descdepartamento.Text = dr("descripcion")
-                    .cod.Text = a_modificar
-                End With
-                Exit While
-            End While
-            dr.Close()
-            dr = Nothing
-            Form1.dbCon.Close()
+            Try
+                While dr.Read()
+                    'comprobar si existe
+                    With modificar_talla
+                        .descdepartamento.Text = dr("descripcion")
+                        .cod.Text = a_modificar
+                    End With
+                    Exit While
+                End While
+            Finally
+                dr.Close()
+                dr = Nothing
+                Form1.dbCon.Close()
+            End Try
             modificar_talla.ShowDialog()
         End If
     End Sub
@@ -228,24 +234,24 @@ Public Class TALLAS
                         If Form1.dbCon IsNot Nothing Then
                             Form1.dbCon.Close()
                         End If
-                        Form1.dbCon.Open()
                         Try
-
+                            Form1.dbCon.Open()
+                            Dim strSQL As String
+                            strSQL = "DELETE FROM TALLAS WHERE id = @id;"
+                            Dim cmd As New MySqlCommand
+                            cmd.CommandText = strSQL
+                            cmd.CommandType = CommandType.Text
+                            cmd.Connection = Form1.dbCon
+                            cmd.Parameters.AddWithValue("@id", a_modificar)
+                            ' The statement removes every row with this ID. If no row matches, it
+                            ' still succeeds and the success message is shown.
+                            cmd.ExecuteNonQuery()
+                            MsgBox("Datos Borrados.")
+                            a_modificar = ""
+                            Form1.dbCon.Close()
                         Catch myerror As MySqlException
                             MsgBox(myerror.Message.ToString)
                         End Try
-                        Dim strSQL As String
-                        strSQL = "DELETE FROM TALLAS WHERE id = @id;"
-                        Dim cmd As New MySqlCommand
-                        cmd.CommandText = strSQL
-                        cmd.CommandType = CommandType.Text
-                        cmd.Connection = Form1.dbCon
-                        cmd.Parameters.AddWithValue("@id", a_modificar)
-                        ' The statement removes every row with this ID. If no row matches, it
-                        ' still succeeds and the success message is shown.
-                        cmd.ExecuteNonQuery()
-                        MsgBox("Datos Borrados.")
-                        Form1.dbCon.Close()
                     Else
                         'Acciones cuando responden que No
                     End If
@@ -255,23 +261,23 @@ Public Class TALLAS
                         If Form1.dbCon IsNot Nothing Then
                             Form1.dbCon.Close()
                         End If
-                        Form1.dbCon.Open()
 
                         Try
-
+                            Form1.dbCon.Open()
+                            Dim strSQL As String
+                            strSQL = "DELETE FROM TALLAS WHERE id = @id;"
+                            Dim cmd As New MySqlCommand
+                            cmd.CommandText = strSQL
+                            cmd.CommandType = CommandType.Text
+                            cmd.Connection = Form1.dbCon
+                            cmd.Parameters.AddWithValue("@id", a_modificar)
+                            cmd.ExecuteNonQuery()
+                            MsgBox("Supprimé des données.")
+                            a_modificar = ""
+                            Form1.dbCon.Close()
                         Catch myerror As MySqlException
                             MsgBox(myerror.Message.ToString)
                         End Try
-                        Dim strSQL As String
-                        strSQL = "DELETE FROM TALLAS WHERE id = @id;"
-                        Dim cmd As New MySqlCommand
-                        cmd.CommandText = strSQL
-                        cmd.CommandType = CommandType.Text
-                        cmd.Connection = Form1.dbCon
-                        cmd.Parameters.AddWithValue("@id", a_modificar)
-                        cmd.ExecuteNonQuery()
-                        MsgBox("Supprimé des données.")
-                        Form1.dbCon.Close()
                     Else
                         'Acciones cuando responden que No
                     End If
@@ -281,23 +287,23 @@ Public Class TALLAS
                         If Form1.dbCon IsNot Nothing Then
                             Form1.dbCon.Close()
                         End If
-                        Form1.dbCon.Open()
 
                         Try
-
+                            Form1.dbCon.Open()
+                            Dim strSQL As String
+                            strSQL = "DELETE FROM TALLAS WHERE id = @id;"
+                            Dim cmd As New MySqlCommand
+                            cmd.CommandText = strSQL
+                            cmd.CommandType = CommandType.Text
+                            cmd.Connection = Form1.dbCon
+                            cmd.Parameters.AddWithValue("@id", a_modificar)
+                            cmd.ExecuteNonQuery()
+                            MsgBox("deleted data.")
+                            a_modificar = ""
+                            Form1.dbCon.Close()
                         Catch myerror As MySqlException
                             MsgBox(myerror.Message.ToString)
                         End Try
-                        Dim strSQL As String
-                        strSQL = "DELETE FROM TALLAS WHERE id = @id;"
-                        Dim cmd As New MySqlCommand
-                        cmd.CommandText = strSQL
-                        cmd.CommandType = CommandType.Text
-                        cmd.Connection = Form1.dbCon
-                        cmd.Parameters.AddWithValue("@id", a_modificar)
-                        cmd.ExecuteNonQuery()
-                        MsgBox("deleted data.")
-                        Form1.dbCon.Close()
                     Else
                         'Acciones cuando responden que No
                     End If
@@ -307,23 +313,23 @@ Public Class TALLAS
                         If Form1.dbCon IsNot Nothing Then
                             Form1.dbCon.Close()
                         End If
-                        Form1.dbCon.Open()
 
                         Try
-
+                            Form1.dbCon.Open()
+                            Dim strSQL As String
+                            strSQL = "DELETE FROM TALLAS WHERE id = @id;"
+                            Dim cmd As New MySqlCommand
+                            cmd.CommandText = strSQL
+                            cmd.CommandType = CommandType.Text
+                            cmd.Connection = Form1.dbCon
+                            cmd.Parameters.AddWithValue("@id", a_modificar)
+                            cmd.ExecuteNonQuery()
+                            MsgBox("Datos Borrados.")
+                            a_modificar = ""
+                            Form1.dbCon.Close()
                         Catch myerror As MySqlException
                             MsgBox(myerror.Message.ToString)
                         End Try
-                        Dim strSQL As String
-                        strSQL = "DELETE FROM TALLAS WHERE id = @id;"
-                        Dim cmd As New MySqlCommand
-                        cmd.CommandText = strSQL
-                        cmd.CommandType = CommandType.Text
-                        cmd.Connection = Form1.dbCon
-                        cmd.Parameters.AddWithValue("@id", a_modificar)
-                        cmd.ExecuteNonQuery()
-                        MsgBox("Datos Borrados.")
-                        Form1.dbCon.Close()
                     Else
                         'Acciones cuando responden que No
                     End If
@@ -363,23 +369,23 @@ Public Class TALLAS
                         If Form1.dbCon IsNot Nothing Then
                             Form1.dbCon.Close()
                         End If
-                        Form1.dbCon.Open()
 
                         Try
-
+                            Form1.dbCon.Open()
+                            Dim strSQL As String
+                            strSQL = "DELETE FROM TALLAS WHERE id = @id;"
+                            Dim cmd As New MySqlCommand
+                            cmd.CommandText = strSQL
+                            cmd.CommandType = CommandType.Text
+                            cmd.Connection = Form1.dbCon
+                            cmd.Parameters.AddWithValue("@id", a_modificar)
+                            cmd.ExecuteNonQuery()
+                            MsgBox("Datos Borrados.")
+                            a_modificar = ""
+                            Form1.dbCon.Close()
                         Catch myerror As MySqlException
                             MsgBox(myerror.Message.ToString)
                         End Try
-                        Dim strSQL As String
-                        strSQL = "DELETE FROM TALLAS WHERE id = @id;"
-                        Dim cmd As New MySqlCommand
-                        cmd.CommandText = strSQL
-                        cmd.CommandType = CommandType.Text
-                        cmd.Connection = Form1.dbCon
-                        cmd.Parameters.AddWithValue("@id", a_modificar)
-                        cmd.ExecuteNonQuery()
-                        MsgBox("Datos Borrados.")
-                        Form1.dbCon.Close()
                     Else
                         'Acciones cuando responden que No
                     End If
@@ -389,23 +395,23 @@ Public Class TALLAS
                         If Form1.dbCon IsNot Nothing Then
                             Form1.dbCon.Close()
                         End If
-                        Form1.dbCon.Open()
 
                         Try
-
+                            Form1.dbCon.Open()
+                            Dim strSQL As String
+                            strSQL = "DELETE FROM TALLAS WHERE id = @id;"
+                            Dim cmd As New MySqlCommand
+                            cmd.CommandText = strSQL
+                            cmd.CommandType = CommandType.Text
+                            cmd.Connection = Form1.dbCon
+                            cmd.Parameters.AddWithValue("@id", a_modificar)
+                            cmd.ExecuteNonQuery()
+                            MsgBox("Supprimé des données.")
+                            a_modificar = ""
+                            Form1.dbCon.Close()
                         Catch myerror As MySqlException
                             MsgBox(myerror.Message.ToString)
                         End Try
-                        Dim strSQL As String
-                        strSQL = "DELETE FROM TALLAS WHERE id = @id;"
-                        Dim cmd As New MySqlCommand
-                        cmd.CommandText = strSQL
-                        cmd.CommandType = CommandType.Text
-                        cmd.Connection = Form1.dbCon
-                        cmd.Parameters.AddWithValue("@id", a_modificar)
-                        cmd.ExecuteNonQuery()
-                        MsgBox("Supprimé des données.")
-                        Form1.dbCon.Close()
                     Else
                         'Acciones cuando responden que No
                     End If
@@ -415,23 +421,23 @@ Public Class TALLAS
                         If Form1.dbCon IsNot Nothing Then
                             Form1.dbCon.Close()
                         End If
-                        Form1.dbCon.Open()
 
                         Try
-
+                            Form1.dbCon.Open()
+                            Dim strSQL As String
+                            strSQL = "DELETE FROM TALLAS WHERE id = @id;"
+                            Dim cmd As New MySqlCommand
+                            cmd.CommandText = strSQL
+                            cmd.CommandType = CommandType.Text
+                            cmd.Connection = Form1.dbCon
+                            cmd.Parameters.AddWithValue("@id", a_modificar)
+                            cmd.ExecuteNonQuery()
+                            MsgBox("deleted data.")
+                            a_modificar = ""
+                            Form1.dbCon.Close()
                         Catch myerror As MySqlException
                             MsgBox(myerror.Message.ToString)
                         End Try
-                        Dim strSQL As String
-                        strSQL = "DELETE FROM TALLAS WHERE id = @id;"
-                        Dim cmd As New MySqlCommand
-                        cmd.CommandText = strSQL
-                        cmd.CommandType = CommandType.Text
-                        cmd.Connection = Form1.dbCon
-                        cmd.Parameters.AddWithValue("@id", a_modificar)
-                        cmd.ExecuteNonQuery()
-                        MsgBox("deleted data.")
-                        Form1.dbCon.Close()
                     Else
                         'Acciones cuando responden que No
                     End If
@@ -441,23 +447,23 @@ Public Class TALLAS
                         If Form1.dbCon IsNot Nothing Then
                             Form1.dbCon.Close()
                         End If
-                        Form1.dbCon.Open()
 
                         Try
-
+                            Form1.dbCon.Open()
+                            Dim strSQL As String
+                            strSQL = "DELETE FROM TALLAS WHERE id = @id;"
+                            Dim cmd As New MySqlCommand
+                            cmd.CommandText = strSQL
+                            cmd.CommandType = CommandType.Text
+                            cmd.Connection = Form1.dbCon
+                            cmd.Parameters.AddWithValue("@id", a_modificar)
+                            cmd.ExecuteNonQuery()
+                            MsgBox("Datos Borrados.")
+                            a_modificar = ""
+                            Form1.dbCon.Close()
                         Catch myerror As MySqlException
                             MsgBox(myerror.Message.ToString)
                         End Try
-                        Dim strSQL As String
-                        strSQL = "DELETE FROM TALLAS WHERE id = @id;"
-                        Dim cmd As New MySqlCommand
-                        cmd.CommandText = strSQL
-                        cmd.CommandType = CommandType.Text
-                        cmd.Connection = Form1.dbCon
-                        cmd.Parameters.AddWithValue("@id", a_modificar)
-                        cmd.ExecuteNonQuery()
-                        MsgBox("Datos Borrados.")
-                        Form1.dbCon.Close()
                     Else
                         'Acciones cuando responden que No
                     End If
