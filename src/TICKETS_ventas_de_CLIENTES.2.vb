@@ -35,6 +35,7 @@ Partial Public Class TICKETS_ventas_de_CLIENTES
         pos.Y = 15
         If img IsNot Nothing Then
             e.Graphics.DrawImage(img, pos)
+            img.Dispose()
         End If
 
         ' Setting "1" prints Spanish, "2" French and "3" English; any other value falls back to
@@ -126,11 +127,11 @@ Partial Public Class TICKETS_ventas_de_CLIENTES
             For c = 0 To Columnas - 1
 
 
-                ' If a cell fails to convert or draw, for instance a DBNull value under CStr, the
+                ' If a cell fails to draw, the
                 ' catch also skips the h advance. Every later cell in that row then shifts one
                 ' column to the left.
                 Try
-                    e.Graphics.DrawString(CStr(datgr(c, f).Value), printFont, Brushes.Black, h, top)
+                    e.Graphics.DrawString(Convert.ToString(datgr(c, f).Value), printFont, Brushes.Black, h, top)
                     ' These widths have to stay equal to the heading widths above, or the cells
                     ' stop lining up under their headings.
                     If c = 0 Then
@@ -174,7 +175,7 @@ Partial Public Class TICKETS_ventas_de_CLIENTES
             f = f + 1
         End While
         Dim cc As String
-        ' There is no case for "3" here, so the English setting prints the totals line in Spanish.
+        ' Setting "3" prints the totals line in English.
         Select Case My.Settings.idioma
             Case "1"
                 ' The totals come from the status labels as they read at print time, so every page
@@ -182,6 +183,8 @@ Partial Public Class TICKETS_ventas_de_CLIENTES
                 e.Graphics.DrawString(("Total Nº TICKETS: " & totti.Text & " Total Ventas Contado: " & Form1.poner_ceros_importes(totvc.Text) & " Total Ventas Tarjeta Credito: " & Form1.poner_ceros_importes(totvtc.Text)) + " Total Ventas " + Form1.poner_ceros_importes(totv.Text), printFont, Brushes.Black, 10, 760)
             Case "2"
                 e.Graphics.DrawString(("Nombre total billets:" & totti.Text & " Ventes au comptant au total: " & Form1.poner_ceros_importes(totvc.Text) & " Total des ventes carte de crédit: " & Form1.poner_ceros_importes(totvtc.Text)) + " Total ventes " + Form1.poner_ceros_importes(totv.Text), printFont, Brushes.Black, 10, 760)
+            Case "3"
+                e.Graphics.DrawString(("Total No. of TICKETS: " & totti.Text & " Total Cash Sales: " & Form1.poner_ceros_importes(totvc.Text) & " Total Credit Card Sales: " & Form1.poner_ceros_importes(totvtc.Text)) + " Total Sales " + Form1.poner_ceros_importes(totv.Text), printFont, Brushes.Black, 10, 760)
             Case Else
                 e.Graphics.DrawString(("Total Nº TICKETS: " & totti.Text & " Total Ventas Contado: " & Form1.poner_ceros_importes(totvc.Text) & " Total Ventas Tarjeta Credito: " & Form1.poner_ceros_importes(totvtc.Text)) + " Total Ventas " + Form1.poner_ceros_importes(totv.Text), printFont, Brushes.Black, 10, 760)
         End Select
@@ -206,14 +209,17 @@ Partial Public Class TICKETS_ventas_de_CLIENTES
 
 
         top += texto
-        ' top at or past 730 means space on the page cut the rows off. Another PrintPage call is
+        ' top at or past 730 with rows still left means space on the page cut the rows off. Another PrintPage call is
         ' requested, and the page number in the next footer goes up by one.
-        If top >= 730 Then
+        If top >= 730 And f < Filas Then
             e.HasMorePages = True
             pagina = pagina + 1
         Else
             e.HasMorePages = False
         End If
+        ftBanner.Dispose()
+        ftBanner2.Dispose()
+        printFont.Dispose()
     End Sub
     Private Sub prt_PrintPage2(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs)
         Dim top As Single = e.MarginBounds.Top
@@ -233,6 +239,7 @@ Partial Public Class TICKETS_ventas_de_CLIENTES
         pos.Y = 15
         If img IsNot Nothing Then
             e.Graphics.DrawImage(img, pos)
+            img.Dispose()
         End If
 
         Select Case My.Settings.idioma
@@ -317,7 +324,7 @@ Partial Public Class TICKETS_ventas_de_CLIENTES
 
 
                 Try
-                    e.Graphics.DrawString(CStr(datgr(c, f).Value), printFont, Brushes.Black, h, top)
+                    e.Graphics.DrawString(Convert.ToString(datgr(c, f).Value), printFont, Brushes.Black, h, top)
                     ' Keep these widths in step with the heading widths above so the cells line up
                     ' under their headings.
                     If c = 0 Then
@@ -345,7 +352,7 @@ Partial Public Class TICKETS_ventas_de_CLIENTES
                     ElseIf c = 11 Then
                         h = h + 135
                     ElseIf c = 12 Then
-                        h = h + 95
+                        h = h + 90
                     Else
                         h = h + 60
                     End If
@@ -366,6 +373,8 @@ Partial Public Class TICKETS_ventas_de_CLIENTES
                 e.Graphics.DrawString(("Total Nº TICKETS: " & totti.Text & " Total Ventas Contado: " & Form1.poner_ceros_importes(totvc.Text) & " Total Ventas Tarjeta Credito: " & Form1.poner_ceros_importes(totvtc.Text)) + " Total Ventas " + Form1.poner_ceros_importes(totv.Text), printFont, Brushes.Black, 10, 760)
             Case "2"
                 e.Graphics.DrawString(("Nombre total billets:" & totti.Text & " Ventes au comptant au total: " & Form1.poner_ceros_importes(totvc.Text) & " Total des ventes carte de crédit: " & Form1.poner_ceros_importes(totvtc.Text)) + " Total ventes " + Form1.poner_ceros_importes(totv.Text), printFont, Brushes.Black, 10, 760)
+            Case "3"
+                e.Graphics.DrawString(("Total No. of TICKETS: " & totti.Text & " Total Cash Sales: " & Form1.poner_ceros_importes(totvc.Text) & " Total Credit Card Sales: " & Form1.poner_ceros_importes(totvtc.Text)) + " Total Sales " + Form1.poner_ceros_importes(totv.Text), printFont, Brushes.Black, 10, 760)
             Case Else
                 e.Graphics.DrawString(("Total Nº TICKETS: " & totti.Text & " Total Ventas Contado: " & Form1.poner_ceros_importes(totvc.Text) & " Total Ventas Tarjeta Credito: " & Form1.poner_ceros_importes(totvtc.Text)) + " Total Ventas " + Form1.poner_ceros_importes(totv.Text), printFont, Brushes.Black, 10, 760)
         End Select
@@ -389,12 +398,15 @@ Partial Public Class TICKETS_ventas_de_CLIENTES
 
         top += texto
         ' Same page-break rule as in prt_PrintPage.
-        If top >= 730 Then
+        If top >= 730 And f < Filas Then
             e.HasMorePages = True
             pagina = pagina + 1
         Else
             e.HasMorePages = False
         End If
+        ftBanner.Dispose()
+        ftBanner2.Dispose()
+        printFont.Dispose()
     End Sub
 
 
