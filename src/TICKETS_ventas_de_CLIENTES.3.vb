@@ -29,13 +29,13 @@ Partial Public Class TICKETS_ventas_de_CLIENTES
             ' The shared connection is closed and reopened for every row, so each query runs on a
             ' freshly opened connection.
             If Form1.dbCon IsNot Nothing Then Form1.dbCon.Close()
-            Form1.dbCon.Open()
             Try
-
+                Form1.dbCon.Open()
             Catch myerror As MySql.Data.MySqlClient.MySqlException
                 MsgBox(myerror.Message().ToString)
                 sql = False
             End Try
+            If Not sql Then Exit Sub
 
             Dim command As MySqlCommand = New MySqlCommand()
             command.Connection = Form1.dbCon
@@ -48,6 +48,8 @@ Partial Public Class TICKETS_ventas_de_CLIENTES
                 ' mr is summed for every ticket, whatever its type or payment method.
                 MR_TOTALES = MR_TOTALES + CDbl(reader.Item("mr"))
                 campo_forma = reader.Item("f_pago")
+                ' Top-ups are counted only in REC, whatever the payment method.
+                If reader.Item("tipo") = "Recarga" Then campo_forma = ""
                 Select Case campo_forma
                     Case "Contado"
                         If reader.Item("tipo") <> "Recarga" Then 'no sumamos las recargas, que se cobran al contado pero no las sumamos en el contado de tickets 
@@ -55,17 +57,18 @@ Partial Public Class TICKETS_ventas_de_CLIENTES
                         End If
 
                     ' For card and fingerprint tickets, the first amount goes to that method and
-                    ' the second amount counts as cash.
+                    ' the second amount counts as cash unless it was paid on credit.
                     Case "Tarjeta"
                         vta_tarjx = vta_tarjx + CDbl(reader.Item("importe_entregado_fp1"))
-                        vta_contx = vta_contx + CDbl(reader.Item("importe_entregado_fp2"))
+                        If reader.Item("F_PAGO_2") <> "TC" Then vta_contx = vta_contx + CDbl(reader.Item("importe_entregado_fp2"))
                     Case "Huella"
                         vta_hux = vta_hux + CDbl(reader.Item("importe_entregado_fp1"))
-                        vta_contx = vta_contx + CDbl(reader.Item("importe_entregado_fp2"))
+                        If reader.Item("F_PAGO_2") <> "TC" Then vta_contx = vta_contx + CDbl(reader.Item("importe_entregado_fp2"))
                     Case "TC"
                         vta_tc = vta_tc + CDbl(reader.Item("importe_entregado_fp1"))
                 End Select
                 campo_forma3 = reader.Item("F_PAGO_2")
+                If reader.Item("tipo") = "Recarga" Then campo_forma3 = ""
                 Select Case campo_forma3
 
                     ' A second payment by credit adds the second amount to credit, separately from
@@ -97,7 +100,7 @@ Partial Public Class TICKETS_ventas_de_CLIENTES
         totvtc.Text = vta_tc
 
 
-        ' Top-ups are kept out of cash above but added back here, so each is counted once.
+        ' Top-ups are kept out of the payment method totals above but added back here, so each is counted once.
         ' Invitations are left out. Example: cash 10, card 5, top-ups 20 gives 35.
         totv.Text = vta_contx + vta_tarjx + vta_hux + REC + vta_tc
 
@@ -279,7 +282,9 @@ Partial Public Class TICKETS_ventas_de_CLIENTES
         If e.ColumnIndex = 23 Then
             ver_firma.Show()
             ver_firma.Visible = True
+            Dim firma_anterior As Image = ver_firma.PictureBox1.Image
             ver_firma.PictureBox1.Image = Image.FromFile("c:\infodTPV2\firmas\" & DataGrid4.Rows(e.RowIndex).Cells(23).Value)
+            If firma_anterior IsNot Nothing Then firma_anterior.Dispose()
         End If
         Dim valor As String = DataGrid4.Rows(e.RowIndex).Cells(24).Value
         ' Button12 is shown only when column 24 reads "Correcto".
@@ -304,14 +309,14 @@ Partial Public Class TICKETS_ventas_de_CLIENTES
         Dim sql As Boolean = True
 
         If Form1.dbCon IsNot Nothing Then Form1.dbCon.Close()
-        Form1.dbCon.Open()
         Try
-
+            Form1.dbCon.Open()
 
         Catch myerror As MySql.Data.MySqlClient.MySqlException
             MsgBox(myerror.Message().ToString)
             sql = False
         End Try
+        If Not sql Then Exit Sub
 
         Dim command As MySqlCommand = New MySqlCommand()
         command.Connection = Form1.dbCon
@@ -365,7 +370,11 @@ Partial Public Class TICKETS_ventas_de_CLIENTES
         If numrows > 0 Then
             Dim doc As New Printing.PrintDocument
             AddHandler doc.PrintPage, AddressOf prt_PrintPage_ivas
-            doc.Print()
+            Try
+                doc.Print()
+            Catch ex As Exception
+                MsgBox(ex.ToString)
+            End Try
         Else
 
 
