@@ -114,20 +114,19 @@ Partial Public Class TICKETS_ventas_de_CLIENTES
         ' Closing first means Open is never called on a connection that is already open.
         If Form1.dbCon Is Nothing = False Then Form1.dbCon.Close()
 
-        Form1.dbCon.Open()
-
-
         Try
 
+            Form1.dbCon.Open()
 
         Catch myerror As MySqlException
 
-            ' After the error is shown, notified and logged, the method carries on.
+            ' After the error is shown, notified and logged, the method stops.
             MsgBox(myerror.Message.ToString) ''mensaje suelto 158
             Form1.insertar_notificacion(" Error " & myerror.Message.ToString)
             Form1.gestion_de_error(myerror.Message.ToString)
 
             Dim conectado As Boolean = False
+            Exit Sub
 
         End Try
 
@@ -250,7 +249,7 @@ Partial Public Class TICKETS_ventas_de_CLIENTES
             '' ******************************************************************************************************************
 
 
-            If filtro_local = "0" And filtro_vendedor <> "0" And filtro_cliente = "0" Then
+            If filtro_vendedor <> "0" And filtro_cliente = "0" Then
 
                 If estado_check_anular = True Then
                     MySQLCommand.CommandText = "SELECT * FROM TICKETS where (vendedor = @vendedor) and (fecha between @fecha1 And @fecha2)"
@@ -326,16 +325,16 @@ Partial Public Class TICKETS_ventas_de_CLIENTES
 
             Try
 
+                MySQLReader = MySQLCommand.ExecuteReader()
 
             Catch myerror As MySqlException
 
                 MsgBox(myerror.Message.ToString) ''mensaje suelto 255
                 Form1.insertar_notificacion(" Error " & myerror.Message.ToString)
                 Form1.gestion_de_error(myerror.Message.ToString)
+                Exit Sub
 
             End Try
-
-            MySQLReader = MySQLCommand.ExecuteReader()
 
             Dim base3 As Double
             Dim base4 As Double
@@ -998,11 +997,14 @@ Partial Public Class TICKETS_ventas_de_CLIENTES
             If base6 > 0 Then
 
                 tipo_iva = Form1.tipo_iva_indice(6)
-                iva = tipo
-                ' Unlike slots one to five, this sum is not divided by a rate. The summed amount
-                ' is printed as the base, so the tax line shows only its rounding remainder,
-                ' normally 0,00.
-                base_imponible = Form1.poner_ceros_importes(Round(base6, 2))
+                If Len(tipo_iva) = 1 Then
+                    tipo = "0" + tipo_iva
+                Else
+                    tipo = tipo_iva
+                End If
+                iva = "1," & tipo
+                ' As in slots one to five, this sum is divided by the rate to give the base.
+                base_imponible = Form1.poner_ceros_importes(Round((base6 / CDbl(iva)), 2))
                 idioma_defecto = My.Settings.idioma
 
                 If idioma_defecto <> "1" Then
@@ -1066,11 +1068,16 @@ Partial Public Class TICKETS_ventas_de_CLIENTES
             If base7 > 0 Then
 
                 tipo_iva = Form1.tipo_iva_indice(7)
-                iva = tipo
-                ' Like slot six, the sum is printed as the base without dividing by a rate. This
+                If Len(tipo_iva) = 1 Then
+                    tipo = "0" + tipo_iva
+                Else
+                    tipo = tipo_iva
+                End If
+                iva = "1," & tipo
+                ' Like slot six, the sum is divided by the rate to give the base. This
                 ' slot is labelled IGIC in every language, and the French setting uses the Spanish
                 ' wording.
-                base_imponible = Form1.poner_ceros_importes(Round(base7, 2))
+                base_imponible = Form1.poner_ceros_importes(Round((base7 / CDbl(iva)), 2))
 
                 idioma_defecto = My.Settings.idioma
 
@@ -1142,6 +1149,11 @@ Partial Public Class TICKETS_ventas_de_CLIENTES
             ' The whole report is drawn on one page. Anything below the bottom edge is cut off,
             ' not continued on a new page.
             e.HasMorePages = False
+
+            oFont.Dispose()
+            oFont2.Dispose()
+            prn_titulo_font.Dispose()
+            prn_linea_pequeña_font.Dispose()
 
         End With
 
