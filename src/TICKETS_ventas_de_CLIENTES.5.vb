@@ -11,7 +11,11 @@ Partial Public Class TICKETS_ventas_de_CLIENTES
             ' A new PrintDocument is created on each click, so handlers never pile up. No printer
             ' name is set, so this job goes to the system default printer.
             AddHandler myPrintDocument.PrintPage, AddressOf Me.prt_PrintPage_ivas
-            myPrintDocument.Print()
+            Try
+                myPrintDocument.Print()
+            Catch ex As Exception
+                MsgBox(ex.ToString)
+            End Try
         Else
         End If
 
@@ -39,7 +43,9 @@ Partial Public Class TICKETS_ventas_de_CLIENTES
         If e.ColumnIndex = 23 Then
             ver_firma.Show()
             ver_firma.Visible = True
+            Dim firma_anterior As Image = ver_firma.PictureBox1.Image
             ver_firma.PictureBox1.Image = Image.FromFile("c:\infodTPV2\firmas\" & DataGrid4.Rows(e.RowIndex).Cells(23).Value)
+            If firma_anterior IsNot Nothing Then firma_anterior.Dispose()
 
         End If
         ' The cancel-submission button is shown only when column 24 reads exactly "Correcto" for
@@ -81,11 +87,11 @@ Partial Public Class TICKETS_ventas_de_CLIENTES
         If Not Form1.dbCon Is Nothing Then
             Form1.dbCon.Close()
         End If
-        Form1.dbCon.Open()
-
         Try
+            Form1.dbCon.Open()
         Catch myerror As MySqlClient.MySqlException
             MsgBox(myerror.Message.ToString)
+            Exit Sub
         End Try
         ' Al abrir el comando encontramos las funciones como Execute,
         ' ExecuteNonQuery, ExecuteScalar que se utilizan cuando se
@@ -159,11 +165,11 @@ Partial Public Class TICKETS_ventas_de_CLIENTES
         If Not Form1.dbCon Is Nothing Then
             Form1.dbCon.Close()
         End If
-        Form1.dbCon.Open()
-
         Try
+            Form1.dbCon.Open()
         Catch myerror As MySqlClient.MySqlException
             MsgBox(myerror.Message.ToString)
+            Exit Sub
         End Try
         ' Al abrir el comando encontramos las funciones como Execute,
         ' ExecuteNonQuery, ExecuteScalar que se utilizan cuando se
@@ -342,8 +348,7 @@ Partial Public Class TICKETS_ventas_de_CLIENTES
             Dim f As Date
             Dim fecha As String
 
-            ' Any exception in the lookup is swallowed, and the cancellation below is still built
-            ' from whatever values were read.
+            ' Any exception in the lookup is shown and the cancellation is not built.
             Try
                 Dim vSql As New MySqlClient.MySqlCommand
                 vSql.Connection = Form1.dbCon
@@ -366,7 +371,10 @@ Partial Public Class TICKETS_ventas_de_CLIENTES
                 dr.Close()
                 dr = Nothing
 
-            Catch
+            Catch ex As Exception
+                MsgBox(ex.Message)
+                Form1.dbCon.Close()
+                Exit Sub
             End Try
             Form1.dbCon.Close()
             Dim archivo_direc As String
