@@ -201,13 +201,13 @@ Partial Public Class TICKETS_ventas_de_CLIENTES
 
 
                 If Form1.dbCon IsNot Nothing Then Form1.dbCon.Close()
-                Form1.dbCon.Open()
 
                 Try
-
+                    Form1.dbCon.Open()
                 Catch ex As MySqlException
                     MsgBox(ex.Message.ToString)
                     miscoincidencia = False
+                    Exit Sub
 
 
                 End Try
