@@ -133,10 +133,10 @@ Partial Public Class TPV
 
 
         If My.Settings.usa_Ticketbai = "1" Then
-            ' The recipient is left blank only when ncli reads "Ninguno". Any other text sends
+            ' The recipient is left blank only when ncli reads "Ninguno", "Aucun" or "None". Any other text sends
             ' dni_cli as the NIF with country ES and ID type 02. Both branches keep the receipt
             ' simplified ("S").
-            If ncli.Text = "Ninguno" Then
+            If ncli.Text = "Ninguno" Or ncli.Text = "Aucun" Or ncli.Text = "None" Then
                 Form1.el_NIF_destinatario = "" 'FD
                 Form1.el_codigopais_destinatario = "" 'FD
                 Form1.el_IDtype_destinatario = "" 'FD
