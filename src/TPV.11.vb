@@ -7,7 +7,7 @@ Partial Public Class TPV
     ''' <summary>
     ''' Loads the lines of the ticket held in ultitick.id_t into the invoice form. total_importe is
     ''' summed into total and imp_sdto, and the tax base and VAT are derived from the form's iva. If
-    ''' Fill fails, the error is shown and the whole load repeats.
+    ''' Fill fails, the error is shown and the load stops.
     ''' </summary>
     Public Sub actualizar_lineas_factura_reimprimir()
         Dim iva As String
@@ -48,7 +48,8 @@ Partial Public Class TPV
 17:     Catch ex As Exception
 
 18:         MsgBox(ex.ToString)
-19:         GoTo 1
+            Form1.dbCon.Close()
+19:         Exit Sub
         End Try
 
 20:     alta_FACTURAS_A_CLIENTES_TPV.DataGridView1.DataSource = dataSet.Tables(0).DefaultView
@@ -116,7 +117,8 @@ Partial Public Class TPV
 17:     Catch ex As Exception
 
 18:         MsgBox(ex.ToString)
-19:         GoTo 1
+            Form1.dbCon.Close()
+19:         Exit Sub
         End Try
 
 20:     alta_FACTURAS_A_CLIENTES_TPV.DataGridView1.DataSource = dataSet.Tables(0).DefaultView
@@ -254,9 +256,8 @@ Partial Public Class TPV
 28:             lector = conComand.ExecuteReader
 29:         Catch ex As Exception
 30:             reintento()
-                ' reintento() runs and the lookup starts again from label 1. This repeats for as
-                ' long as ExecuteReader throws.
-                GoTo 1
+                ' reintento() runs and the lookup ends as if no line matched.
+                Exit Do
             End Try
             ' When several rows match, the last row read supplies cant, importe and id, and only
             ' that row is updated.
@@ -344,6 +345,7 @@ cont:
             ' This closes the connection chosen for the update under the same condition.
             If Form1.server.Text <> "Localhost" And Form1.server.Text <> "localhost" And Form1.server.Text <> "LOCALHOST" And My.Settings.op_line = "1" And Form1.server2.Text <> "" Then
                 Form1.dbCon6.Close()
+                Form1.dbCon2.Close()
             Else
                 Form1.dbCon2.Close()
             End If
