@@ -124,10 +124,10 @@ Partial Public Class TPV
             End If
 
             ' Comparing a String that was never assigned to "" is True in VB, so a missing gift
-            ' row leads to an insert here.
+            ' row leads to an insert here when the gift quantity is positive.
             If MR_td = "" Then
                 'insertar la linea con el art_regalo
-                añadir_linea_tras_promo3x2(cod_art, "(#)" & art, cant_regalo, "0,00", GRUPO, iva, impri_coci, "0", "0,00", id_tag_serie, tag_serie, CDbl(dat_Art_temp.MR.Text) * cant_regalo, DR)
+                If cant_regalo > 0 Then añadir_linea_tras_promo3x2(cod_art, "(#)" & art, cant_regalo, "0,00", GRUPO, iva, impri_coci, "0", "0,00", id_tag_serie, tag_serie, CDbl(dat_Art_temp.MR.Text) * cant_regalo, DR)
             Else
                 'modificamos el mr y la cantidad asi: cant y MR = cantidad-cant_nueva
                 Dim cmd_Update2 As New MySqlCommand
