@@ -120,15 +120,17 @@ Partial Public Class TPV
 
                 Catch er As Exception
                     Dim w As Exception = er
+                    Dim conexion_linea As MySqlConnection = command2.Connection
+                    If conexion_linea Is Nothing Then conexion_linea = Form1.dbCon
                     Try
                         datetime1 = "INSERT INTO " & nombre_tabla & " (Cod_Articulo,Articulo,cant,importe,GRUPO,iva,impr_coci,dto_linea,imp_sin_dto) values( @p0,@p1,@p2,@p3,@p4,@p5,@p6,@p7,@p8)"
-                        ' From this attempt on, a fresh command is bound to Form1.dbCon, whichever
-                        ' connection the first two attempts used.
+                        ' From this attempt on, a fresh command is bound to the connection the
+                        ' first two attempts used, or to Form1.dbCon when none was set.
                         command2 = New MySqlCommand
                         command2.CommandText = datetime1
                         command2.CommandType = CommandType.Text
                         agregar_parametros(command2, cod, articulo, cantidad, importe, GRUPO, iva, impri_coci, dto_linea, imp_sin_dto)
-                        command2.Connection = Form1.dbCon
+                        command2.Connection = conexion_linea
 
                         command2.ExecuteNonQuery()
 
@@ -140,7 +142,7 @@ Partial Public Class TPV
                             command2.CommandText = datetime1
                             command2.CommandType = CommandType.Text
                             agregar_parametros(command2, cod, articulo, cantidad, importe, GRUPO, iva, impri_coci)
-                            command2.Connection = Form1.dbCon
+                            command2.Connection = conexion_linea
 
                             command2.ExecuteNonQuery()
 
@@ -151,7 +153,7 @@ Partial Public Class TPV
                                 command2.CommandText = datetime1
                                 command2.CommandType = CommandType.Text
                                 agregar_parametros(command2, cod, articulo, cantidad, importe, GRUPO, iva)
-                                command2.Connection = Form1.dbCon
+                                command2.Connection = conexion_linea
 
                                 command2.ExecuteNonQuery()
 
@@ -162,7 +164,7 @@ Partial Public Class TPV
                                     command2.CommandText = datetime1
                                     command2.CommandType = CommandType.Text
                                     agregar_parametros(command2, cod, articulo, cantidad, importe, GRUPO)
-                                    command2.Connection = Form1.dbCon
+                                    command2.Connection = conexion_linea
 
                                     command2.ExecuteNonQuery()
                                 Catch err3 As Exception
@@ -172,7 +174,7 @@ Partial Public Class TPV
                                         command2.CommandText = datetime1
                                         command2.CommandType = CommandType.Text
                                         agregar_parametros(command2, cod, articulo, cantidad, importe)
-                                        command2.Connection = Form1.dbCon
+                                        command2.Connection = conexion_linea
                                         command2.ExecuteNonQuery()
                                     Catch err4 As Exception
                                         Dim z4 As Exception = err4
@@ -252,7 +254,11 @@ OtherReintento:
         agregar_parametros(command2, cod, articulo, cantidad, importe, GRUPO, iva, impri_coci, dto_linea, imp_sin_dto, id_tag_serie, tag_serie, MR, DR)
 
         command2.ExecuteNonQuery()
-        Form1.dbCon.Close()
+        If Form1.server.Text <> "Localhost" And Form1.server.Text <> "localhost" And Form1.server.Text <> "LOCALHOST" And My.Settings.op_line = "1" And Form1.server2.Text <> "" Then
+            Form1.dbCon6.Close()
+        Else
+            Form1.dbCon.Close()
+        End If
 
         Call actualizar_ticket()
         If My.Settings.usar_display = "1" Then
