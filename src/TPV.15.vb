@@ -13,10 +13,11 @@ Partial Public Class TPV
     Public Sub guardar_APERTURA_DE_CAJON()
         Dim str As String
         Dim cmd1 As New MySqlCommand
-        Dim apertura_de_cajones As String = Format(Now.Date, "yyyy/MM/dd")
-        Dim hor As String = Now.Hour.ToString
-        Dim min As String = Now.Minute.ToString
-        Dim sec As String = Now.Second.ToString
+        Dim ahora As DateTime = Now
+        Dim apertura_de_cajones As String = Format(ahora.Date, "yyyy/MM/dd")
+        Dim hor As String = ahora.Hour.ToString
+        Dim min As String = ahora.Minute.ToString
+        Dim sec As String = ahora.Second.ToString
         ' Pads each part to two digits, so 9:5:7 becomes "09:05:07".
         If Len(hor) = 1 Then hor = "0" + hor
         If Len(min) = 1 Then min = "0" + min
