@@ -34,15 +34,16 @@ Partial Public Class TPV
         Dim cons As String
         ' "/" in a custom format string is replaced by the current culture's date separator, so
         ' the stored date text follows the machine's regional settings.
-        Dim fech As String = Format(Now.Date, "yyyy/MM/dd")
+        Dim ahora As Date = Now
+        Dim fech As String = Format(ahora.Date, "yyyy/MM/dd")
         Dim sql_ins As String
         Dim hora_aux, min_aux, seg_aux, hora_b As String
         Dim tabla As String
         Dim ticket_f, cliente_f As String
         tabla = "FACTURAS"
-        hora_aux = Now.Hour.ToString
-        min_aux = Now.Minute.ToString
-        seg_aux = Now.Second.ToString
+        hora_aux = ahora.Hour.ToString
+        min_aux = ahora.Minute.ToString
+        seg_aux = ahora.Second.ToString
 
         ' Now.Hour, Minute and Second give a single digit below 10, so each is left-padded. For
         ' example, 9, 5 and 7 become "09:05:07".
@@ -208,15 +209,16 @@ Partial Public Class TPV
     Public Sub guardar_Factura_nuevo()
         Dim dbcmd As New MySqlCommand
         Dim cons As String
-        Dim fech As String = Format(Now.Date, "yyyy/MM/dd")
+        Dim ahora As Date = Now
+        Dim fech As String = Format(ahora.Date, "yyyy/MM/dd")
         Dim sql_ins As String
         Dim hora_aux, min_aux, seg_aux, hora_b As String
         Dim tabla As String
         Dim ticket_f, cliente_f As String
         tabla = "FACTURAS"
-        hora_aux = Now.Hour.ToString
-        min_aux = Now.Minute.ToString
-        seg_aux = Now.Second.ToString
+        hora_aux = ahora.Hour.ToString
+        min_aux = ahora.Minute.ToString
+        seg_aux = ahora.Second.ToString
 
         If Len(hora_aux) = 1 Then hora_aux = "0" & hora_aux
         If Len(min_aux) = 1 Then min_aux = "0" & min_aux
