@@ -140,9 +140,9 @@ Partial Public Class TPV
                 Form1.dbCon.Close()
 
 
-                ' cantlinea is reset to 0 after each article, so an article with no ticket lines
+                ' carttotal starts at 0 for each article, so an article with no ticket lines
                 ' in the date range is left out of the listing.
-                If cantlinea > 0 Then
+                If carttotal > 0 Then
 
                     lvitem = New ListViewItem(idart)
                     lvitem.SubItems.Add(desc)
@@ -294,10 +294,10 @@ Partial Public Class TPV
 
     Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
         ToolStripStatusLabel1.Text = Now
-        Dim da_new As Object = Now
+        Dim da_new As Date = Now
         Dim date_new As String = Format(da_new, "yyyy-MM-dd")
-        Dim day_new As String = Now.DayOfWeek
-        Dim hor_new As String = Now.Hour
+        Dim day_new As String = da_new.DayOfWeek
+        Dim hor_new As String = da_new.Hour
         ' DayOfWeek gives Sunday as 0. It is mapped to 7 so the week runs from 1 (Monday) to 7
         ' (Sunday), the numbering used for dia_semana in the tariff tables.
         If day_new = "0" Then day_new = "7"
@@ -457,10 +457,15 @@ Partial Public Class TPV
         dbreader3 = dbcmd3.ExecuteReader()
 
         ' Only the first row matching date, terminal and hour is used.
-        dbreader3.Read()
-        dto.Text = dbreader3("dto")
-        ntarifa.Text = dbreader3("tarifa")
-        nfamilia.Text = dbreader3("familia")
+        If dbreader3.Read() Then
+            Try
+                dto.Text = dbreader3("dto")
+            Catch
+                dto.Text = "0"
+            End Try
+            ntarifa.Text = dbreader3("tarifa")
+            nfamilia.Text = dbreader3("familia")
+        End If
 
         dbreader3.Close()
         dbreader3 = Nothing
@@ -487,6 +492,7 @@ Partial Public Class TPV
         Try
             ' When t_pu1 is "1", pressing the family button itself sells a line at the family unit
             ' price imp_pu1. Adding 0 turns the label text into a number.
+            grupo.Text = grupo_f1.Text
             If t_pu1.Text = "1" Then
                 Pu.Visible = True
                 ' A lone "-" means one unit returned. Empty or "0" means one unit. Example:
@@ -507,7 +513,6 @@ Partial Public Class TPV
             ' Each family selection starts again at article page 1, so previous is disabled and
             ' next is enabled.
             Npagart.Text = "1"
-            grupo.Text = grupo_f1.Text
             If Npagart.Text = "1" Then
                 antart.Enabled = False
             End If
