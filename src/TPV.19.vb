@@ -22,12 +22,13 @@ Partial Public Class TPV
 
         '0)Abrimos la conexion a la BD
         If Not Form1.dbCon Is Nothing Then Form1.dbCon.Close()
-        Form1.dbCon.Open()
 
         Try
+            Form1.dbCon.Open()
         Catch myerror As MySql.Data.MySqlClient.MySqlException
             MsgBox(myerror.Message.ToString)
             conn2 = False
+            Exit Sub
         End Try
 
         n_fami.Text = familia
@@ -209,7 +210,8 @@ Partial Public Class TPV
 
 
         ' When t_pu2 is "1", choosing the family itself adds a priced line, with the code "fcu"
-        ' followed by the family id.
+        ' followed by the family id. grupo is set first, so that line carries this family's grupo.
+        grupo.Text = grupo_f2.Text
         If t_pu2.Text = "1" Then
             Pu.Visible = True
             ' An empty or "0" quantity counts as one unit.
@@ -230,9 +232,6 @@ Partial Public Class TPV
         Npagart.Text = "1"
 
         If Npagart.Text = "1" Then antart.Enabled = False
-        ' This runs after the line is added, so that line received the grupo value from before
-        ' this click.
-        grupo.Text = grupo_f2.Text
         sigart.Enabled = True
 
         ' usf2 "1" shows the family's subfamilies, and its id is stored in id_fam_ss first. Any
