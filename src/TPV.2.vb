@@ -170,6 +170,7 @@ Partial Public Class TPV
             consulta.Parameters.AddWithValue("@id", id)
             consulta.CommandType = CommandType.Text
             Dim lector As IDataReader = consulta.ExecuteReader()
+            Try
             ' If several rows match, the last one read fills the form. If none match, the form
             ' keeps its current values.
             While lector.Read
@@ -204,6 +205,10 @@ Partial Public Class TPV
                 End Try
 
             End While
+            Finally
+                lector.Close()
+                Form1.dbCon.Close()
+            End Try
 
 
         End With
