@@ -57,10 +57,11 @@ Partial Public Class TPV
         dr = cmd.ExecuteReader()
 
         Do While dr.Read()
+            Try
             I = Nothing
             ' posicion is compared as text, so only "1" to "9" fill a button and any other value
             ' is skipped. If two rows share a position, the later one read overwrites the earlier.
-            ' A NULL posicion cannot be converted by CStr, so it throws and stops the whole load.
+            ' A NULL posicion cannot be converted by CStr, so it throws and that row is skipped.
             Select Case CStr(dr("posicion"))
                 Case "1"
                     fam1.Text = dr("descripcion")
@@ -94,8 +95,8 @@ Partial Public Class TPV
 
                     End Try
 
-                    ' Unlike GRUPO, iva and id are not guarded. A NULL here throws out of the
-                    ' loop, and the families in the remaining rows are not loaded.
+                    ' Unlike GRUPO, iva and id are not guarded. A NULL here throws, the button
+                    ' stays hidden, and loading goes on with the next row.
                     iv_f1.Text = dr("iva")
                     idfam1.Text = dr("id")
                     ' The button is shown only after its id and VAT have been stored, so a visible
@@ -380,6 +381,9 @@ Partial Public Class TPV
 
 
             End Select
+            Catch ex As Exception
+                Form1.insertar_notificacion("Error cargando FAMILIA. Desc. error: " & ex.Message)
+            End Try
         Loop
         ' The reader is closed before the connection. The connection cannot run another command
         ' while this reader is still open.
