@@ -113,7 +113,8 @@ Partial Public Class TPV
     Private Sub fam3_Click(sender As System.Object, e As System.EventArgs) Handles fam3.Click
         ' A t_pu3 value of "1" marks a fixed-price family. Clicking it adds a sale line at once,
         ' and the line's code is "fcu" plus the family id instead of an article id. Pu is shown
-        ' only for such families.
+        ' only for such families. grupo is set first, so that line carries this family's group.
+        grupo.Text = grupo_f3.Text
         If t_pu3.Text = "1" Then
             Pu.Visible = True
             If Cantidad.Text = "" Or Cantidad.Text = "0" Then
@@ -132,9 +133,6 @@ Partial Public Class TPV
         ' Article paging starts again at page 1 for every family click, so "previous" is disabled
         ' and "next" is enabled.
         Npagart.Text = "1"
-        ' The sale line above takes grupo.Text before this assignment, so it carries the group of
-        ' the previous selection. Moving this line above the If block would change that.
-        grupo.Text = grupo_f3.Text
         If Npagart.Text = "1" Then antart.Enabled = False
         sigart.Enabled = True
         ' A usf3 value of "1" means the family is browsed through subfamilies. Articles are
@@ -154,6 +152,7 @@ Partial Public Class TPV
     ''' Same steps as fam3_Click, using the slot-4 controls.
     ''' </summary>
     Private Sub fam4_Click(sender As System.Object, e As System.EventArgs) Handles fam4.Click
+        grupo.Text = grupo_f4.Text
         If t_pu4.Text = "1" Then
             Pu.Visible = True
             If Cantidad.Text = "" Or Cantidad.Text = "0" Then
@@ -165,7 +164,6 @@ Partial Public Class TPV
             Pu.Visible = False
         End If
         Npagart.Text = "1"
-        grupo.Text = grupo_f4.Text
         If Npagart.Text = "1" Then antart.Enabled = False
         sigart.Enabled = True
         If usf4.Text = "1" Then
@@ -182,6 +180,7 @@ Partial Public Class TPV
     ''' Same steps as fam3_Click, using the slot-5 controls.
     ''' </summary>
     Private Sub fam5_Click(sender As System.Object, e As System.EventArgs) Handles fam5.Click
+        grupo.Text = grupo_f5.Text
         If t_pu5.Text = "1" Then
             Pu.Visible = True
             If Cantidad.Text = "" Or Cantidad.Text = "0" Then
@@ -193,7 +192,6 @@ Partial Public Class TPV
             Pu.Visible = False
         End If
         Npagart.Text = "1"
-        grupo.Text = grupo_f5.Text
         If Npagart.Text = "1" Then antart.Enabled = False
         sigart.Enabled = True
         If usf5.Text = "1" Then
@@ -210,6 +208,7 @@ Partial Public Class TPV
     ''' Same steps as fam3_Click, using the slot-6 controls.
     ''' </summary>
     Private Sub fam6_Click(sender As System.Object, e As System.EventArgs) Handles fam6.Click
+        grupo.Text = grupo_f6.Text
         If t_pu6.Text = "1" Then
             Pu.Visible = True
             If Cantidad.Text = "" Or Cantidad.Text = "0" Then
@@ -221,7 +220,6 @@ Partial Public Class TPV
             Pu.Visible = False
         End If
         Npagart.Text = "1"
-        grupo.Text = grupo_f6.Text
         If Npagart.Text = "1" Then antart.Enabled = False
         sigart.Enabled = True
         If usf6.Text = "1" Then
@@ -238,6 +236,7 @@ Partial Public Class TPV
     ''' Same steps as fam3_Click, using the slot-7 controls.
     ''' </summary>
     Private Sub fam7_Click(sender As System.Object, e As System.EventArgs) Handles fam7.Click
+        grupo.Text = grupo_f7.Text
         If t_pu7.Text = "1" Then
             Pu.Visible = True
             If Cantidad.Text = "" Or Cantidad.Text = "0" Then
@@ -249,7 +248,6 @@ Partial Public Class TPV
             Pu.Visible = False
         End If
         Npagart.Text = "1"
-        grupo.Text = grupo_f7.Text
         If Npagart.Text = "1" Then antart.Enabled = False
         sigart.Enabled = True
         If usf7.Text = "1" Then
@@ -266,6 +264,7 @@ Partial Public Class TPV
     ''' Same steps as fam3_Click, using the slot-8 controls.
     ''' </summary>
     Private Sub fam8_Click(sender As System.Object, e As System.EventArgs) Handles fam8.Click
+        grupo.Text = grupo_f8.Text
         If t_pu8.Text = "1" Then
             Pu.Visible = True
             If Cantidad.Text = "" Or Cantidad.Text = "0" Then
@@ -277,7 +276,6 @@ Partial Public Class TPV
             Pu.Visible = False
         End If
         Npagart.Text = "1"
-        grupo.Text = grupo_f8.Text
         If Npagart.Text = "1" Then antart.Enabled = False
         sigart.Enabled = True
         If usf8.Text = "1" Then
@@ -294,6 +292,7 @@ Partial Public Class TPV
     ''' Same steps as fam3_Click, using the slot-9 controls.
     ''' </summary>
     Private Sub fam9_Click(sender As System.Object, e As System.EventArgs) Handles fam9.Click
+        grupo.Text = grupo_f9.Text
         If t_pu9.Text = "1" Then
             Pu.Visible = True
             If Cantidad.Text = "" Or Cantidad.Text = "0" Then
@@ -305,7 +304,6 @@ Partial Public Class TPV
             Pu.Visible = False
         End If
         Npagart.Text = "1"
-        grupo.Text = grupo_f9.Text
         If Npagart.Text = "1" Then antart.Enabled = False
         sigart.Enabled = True
         If usf9.Text = "1" Then
@@ -360,6 +358,8 @@ Partial Public Class TPV
         Try
             tabla.Fill(ds)
         Catch
+            Form1.dbCon3.Close()
+            Throw
         End Try
 
         With select_lote
@@ -425,6 +425,8 @@ Partial Public Class TPV
         Try
             tabla.Fill(ds)
         Catch
+            Form1.dbCon3.Close()
+            Throw
         End Try
 
         With Select_tratamiento
@@ -449,12 +451,12 @@ Partial Public Class TPV
     End Sub
 
     Private Sub art1_Click(sender As System.Object, e As System.EventArgs) Handles art1.Click
-        ' Exceptions from loading article 1 are discarded here. The other article buttons let them
-        ' propagate.
+        ' Exceptions from loading article 1 are shown to staff here. The other article buttons let
+        ' them propagate.
         Try
             Call cargar_Datos_art(idart1.Text, "TPV")
-        Catch
-
+        Catch ex As Exception
+            MsgBox(ex.Message)
         End Try
 
     End Sub
