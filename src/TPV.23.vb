@@ -268,6 +268,8 @@ Partial Public Class TPV
                 End If
             Catch
                 Form1.Conexion()
+                Form1.dbCon.Open()
+                comando2.Connection = Form1.dbCon
             End Try
         Catch
             Form1.Conexion()
@@ -455,10 +457,15 @@ Partial Public Class TPV
         Catch myerror As Exception
 
             If My.Settings.impr_num_ped = True Then
-                Form1.recuperar_CONFIGURACION(32)
-                ped_n.Text = Int(Form1.tvalor) + 1
-                Form1.UPDATE_CONFIGURACION(ped_n.Text, 32)
+                If de_apar = False Then
+                    Form1.recuperar_CONFIGURACION(32)
+                    ped_n.Text = Int(Form1.tvalor) + 1
+                    Form1.UPDATE_CONFIGURACION(ped_n.Text, 32)
 
+                Else
+                    de_apar = False
+
+                End If
             End If
 
         End Try
