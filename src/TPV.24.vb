@@ -164,10 +164,8 @@ Partial Public Class TPV
 
         Try
             sql_1 = "ALTER TABLE `" & Form1.nbd.Text & "`.`" & sql_add & "` ADD COLUMN `DR` varchar(10) NULL DEFAULT 0;"
-            cmd = New MySqlCommand
             cmd.CommandText = sql_1
             cmd.CommandType = CommandType.Text
-            cmd.Connection = Form1.dbCon
             cmd.ExecuteNonQuery()
         Catch ex As Exception
         End Try
@@ -393,6 +391,7 @@ Partial Public Class TPV
                 End If
             Catch
                 Form1.Conexion()
+                Exit Sub
 
             End Try
 
@@ -453,6 +452,7 @@ Partial Public Class TPV
                 End If
             Catch
                 Form1.Conexion()
+                Exit Sub
 
             End Try
 
