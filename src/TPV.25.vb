@@ -188,8 +188,10 @@ Partial Public Class TPV
 
                 Try
                     actualizar_lineas_factura_nuevo()
-                Catch
-
+                Catch ex As Exception
+                    Form1.Msg_temp(5, "Error ", ex.ToString, 2)
+                    Form1.gestion_de_error(ex.ToString)
+                    Exit Sub
                 End Try
 
                 alta_FACTURAS_A_CLIENTES_TPV.comedor.Text = comedor.Text
@@ -218,7 +220,10 @@ Partial Public Class TPV
                 alta_FACTURAS_A_CLIENTES_TPV.N_CLI.Text = Ncliente.Text
                 Try
                     Form1.Modificar_Factura_nuevo(alta_FACTURAS_A_CLIENTES_TPV.n_fact.Text)
-                Catch
+                Catch ex As Exception
+                    Form1.Msg_temp(5, "Error ", ex.ToString, 2)
+                    Form1.gestion_de_error(ex.ToString)
+                    Exit Sub
                 End Try
 
 
