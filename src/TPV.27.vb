@@ -146,7 +146,7 @@ Partial Public Class TPV
                 If ncli.Text = "None" Then
                     e.Graphics.DrawString("Client: Cash", font, System.Drawing.Brushes.Black, 10, partex)
                 Else
-                    e.Graphics.DrawString("Client:" & ncli.Text & APEL_CLI.Text, font, System.Drawing.Brushes.Black, 10, partex)
+                    e.Graphics.DrawString("Client: " & ncli.Text & " " & APEL_CLI.Text, font, System.Drawing.Brushes.Black, 10, partex)
                 End If
             Case Else
                 If ncli.Text = "Ninguno" Then
@@ -262,19 +262,18 @@ Partial Public Class TPV
         comando.CommandText = "SELECT * FROM " & Cadena & " where impr_coci <>'1' ORDER BY id DESC"
         comando.CommandType = CommandType.Text
         Try
+            lector = comando.ExecuteReader()
 
-
-        Catch myerror As MySqlException
+        Catch myerror As Exception
             MsgBox(myerror.Message.ToString)
             Form1.insertar_notificacion(" Error " & myerror.Message.ToString)
             Form1.gestion_de_error(myerror.Message.ToString)
         End Try
 
-        lector = comando.ExecuteReader()
         Dim partido As String
 
         'BUCLE DONDE MANDAMOS A IMPRIMIR LINEAS 
-        While lector.Read
+        While lector IsNot Nothing AndAlso lector.Read
 
             ' An empty quantity or an "I-" item code marks a sub-line. It is printed with a "-> "
             ' prefix and moved two units right. It is cut to 26 characters, so only 23 characters
@@ -303,7 +302,7 @@ Partial Public Class TPV
         End While
         ' The reader must be closed before anything else runs a command on Form1.dbCon, because
         ' the connection allows only one open reader at a time.
-        lector.Close()
+        If lector IsNot Nothing Then lector.Close()
 
         partex = partex + 15
 
@@ -346,6 +345,11 @@ Partial Public Class TPV
         ' The ticket is a single page. Rows that fall below the bottom of the page are not
         ' printed.
         e.HasMorePages = False
+        font.Dispose()
+        font2.Dispose()
+        fontEstadding.Dispose()
+        fontestandmin.Dispose()
+        fontbig.Dispose()
     End Sub
 
     ''' <summary>
