@@ -136,7 +136,7 @@ Partial Public Class TPV
                 If ncli.Text = "None" Then
                     e.Graphics.DrawString("Client: Cash", font1, Brushes.Black, 10, pos)
                 Else
-                    e.Graphics.DrawString("Client:" & ncli.Text & APEL_CLI.Text, font1, Brushes.Black, 10, pos)
+                    e.Graphics.DrawString("Client: " & ncli.Text & " " & APEL_CLI.Text, font1, Brushes.Black, 10, pos)
                 End If
             Case Else
                 If ncli.Text = "Ninguno" Then
@@ -304,6 +304,12 @@ Partial Public Class TPV
         ' The whole slip is a single page, so rows drawn past the bottom edge are not carried onto
         ' another page.
         e.HasMorePages = False
+
+        font_titulo.Dispose()
+        font_cabecera.Dispose()
+        Font_tipo.Dispose()
+        Font_pedido.Dispose()
+        Font_letra_punto.Dispose()
 
     End Sub
 
