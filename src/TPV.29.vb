@@ -141,7 +141,7 @@ Partial Public Class TPV
                 If Me.ncli.Text = "None" Then
                     e.Graphics.DrawString("Client: Cash", fuente1, Brushes.Black, 10, fila)
                 Else
-                    e.Graphics.DrawString("Client:" & Me.ncli.Text & Me.APEL_CLI.Text, fuente1, Brushes.Black, 10, fila)
+                    e.Graphics.DrawString("Client: " & Me.ncli.Text & " " & Me.APEL_CLI.Text, fuente1, Brushes.Black, 10, fila)
                 End If
             Case Else
                 If Me.ncli.Text = "Ninguno" Then
@@ -244,12 +244,6 @@ Partial Public Class TPV
         cmd.CommandText = "SELECT * FROM " & nom_temp & " where impr_coci ='2' ORDER BY id DESC"
         cmd.CommandType = CommandType.Text
         Try
-
-        Catch myerror As MySqlException
-            MsgBox(myerror.Message.ToString)
-            Form1.insertar_notificacion(" Error " + myerror.Message.ToString)
-            Form1.gestion_de_error(myerror.Message.ToString)
-        End Try
         readerObj = cmd.ExecuteReader
         Do While readerObj.Read()
             ' Rows with an empty quantity, or a code starting with "I-", print indented by 2 units
@@ -272,7 +266,13 @@ Partial Public Class TPV
 
             fila = fila + 15
         Loop
-        readerObj.Close()
+        Catch myerror As MySqlException
+            MsgBox(myerror.Message.ToString)
+            Form1.insertar_notificacion(" Error " + myerror.Message.ToString)
+            Form1.gestion_de_error(myerror.Message.ToString)
+        Finally
+            If Not readerObj Is Nothing Then readerObj.Close()
+        End Try
 
         fila = fila + 15
         ' seguimos con el  Ticket de cocina doble  ....
@@ -313,6 +313,11 @@ Partial Public Class TPV
         ' Only one page is ever printed. Lines that run past the bottom of the page are not
         ' carried onto another page.
         e.HasMorePages = False
+        fuente1.Dispose()
+        fuente_codigo.Dispose()
+        fuente2.Dispose()
+        fuente5.Dispose()
+        fuente3.Dispose()
     End Sub
 
 #End Region
