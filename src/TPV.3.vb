@@ -29,6 +29,8 @@ Partial Public Class TPV
                 ' blocks that leave a control unchanged when its column is missing. Without the
                 ' reset, the previous article's values would carry over.
                 .lote.Checked = False
+                .MR.Text = "0"
+                .DR.SelectedIndex = 0
                 ' art30 and art31 stay hidden unless this article sets the chupito or copa flag
                 ' further down.
                 ventcomb.art30.Visible = False
@@ -1031,18 +1033,20 @@ Partial Public Class TPV
                                 tot_uni = Math.Round(CDbl(tot_uni), 2)
                                 tot_uni = Form1.poner_ceros_importes(tot_uni)
                             Else
+                                imp_sdto.Text = tot_uni
                             End If
                     End Select
                     ' Minute-billed articles get the start time prefixed as [HH:mm], with both
                     ' parts zero-padded: 9:05 becomes "[09:05] ".
                     If dat_Art_temp.tari_minutos.Checked = True Then
+                        Dim ahora As Date = Now
                         Dim aw As String
-                        aw = Now.Minute
+                        aw = ahora.Minute
                         If Len(aw) = 1 Then
                             aw = "0" & aw
                         End If
                         Dim awa As String
-                        awa = Now.Hour
+                        awa = ahora.Hour
                         If Len(awa) = 1 Then
                             awa = "0" & awa
                         End If
