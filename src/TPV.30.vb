@@ -386,7 +386,7 @@ Partial Public Class TPV
                             ' Unit price is the line amount divided by the quantity. For example,
                             ' "12,50" / 5 = 2,5, which is padded below to "2,50". Double division
                             ' by a quantity of 0 gives infinity rather than an exception.
-                            importe_uni1 = (direc / CDbl(dataReadtickets.Item("cant")))
+                            importe_uni1 = Math.Round(direc / CDbl(dataReadtickets.Item("cant")), 2)
                             Dim fila1 As Integer
                             fila1 = 0
                             Dim codigo1 As String
@@ -500,7 +500,7 @@ Partial Public Class TPV
                         yy = dataReadtickets.Item("num_art")
                         If yy <> "" Then
                             Dim importe_uni1 As String
-                            importe_uni1 = (direc / CDbl(dataReadtickets.Item("Num_art")))
+                            importe_uni1 = Math.Round(direc / CDbl(dataReadtickets.Item("Num_art")), 2)
                             Dim fila1 As Integer
                             fila1 = 0
                             Dim codigo1 As String
@@ -838,6 +838,9 @@ Partial Public Class TPV
         ' There is no continuation page. Anything drawn below the printable area is not carried to
         ' a second page.
         e.HasMorePages = False
+        fuenterin.Dispose()
+        fuenteEncabezado.Dispose()
+        fuente.Dispose()
 
     End Sub
 End Class
