@@ -98,7 +98,7 @@ Partial Public Class TPV
                 Case "3"
                     If ncli.Text = "None" Then
                     Else
-                        e.Graphics.DrawString(.N_CLI.Text + .APE_CLI.Text, f_font, Brushes.Black, 300, 95)
+                        e.Graphics.DrawString(.N_CLI.Text + " " + .APE_CLI.Text, f_font, Brushes.Black, 300, 95)
                         pos_Y += altofont
                         e.Graphics.DrawString(.DNI_CLI.Text, f_font, Brushes.Black, 300, 110)
                         pos_Y += altofont
@@ -321,11 +321,10 @@ sigo:
                             Dim cantpuntos As String = sqldr2("cant")
                             If cantpuntos <> "" Then
 
-                                ' The unit price is the row amount divided by the quantity, with
-                                ' all the decimals Double produces. For example, 10,00 / 3 gives
-                                ' "3,33333333333333", which the padding below leaves as it is. A
+                                ' The unit price is the row amount divided by the quantity, rounded
+                                ' to 2 decimals. For example, 10,00 / 3 gives "3,33". A
                                 ' quantity of 0 gives a non-finite Double, not an exception.
-                                Dim cantpuntos1 As String = CDbl(total1) / CDbl(sqldr2("cant"))
+                                Dim cantpuntos1 As String = Math.Round(CDbl(total1) / CDbl(sqldr2("cant")), 2)
 
                                 Dim coma1cant As Integer
                                 Dim txt1cant As String
@@ -423,7 +422,7 @@ sigocantpuntos:
                             cont2_a = Len(total2r)
                             nombre = sqldr2("num_art")
                             If nombre <> "" Then
-                                Dim cantpuntos1 As String = CDbl(total2r) / CDbl(sqldr2("Num_art"))
+                                Dim cantpuntos1 As String = Math.Round(CDbl(total2r) / CDbl(sqldr2("Num_art")), 2)
                                 Dim coma_r As Integer
                                 Dim txt_r As String
                                 Dim cont_r As Integer
@@ -524,7 +523,7 @@ sigo20:
                 ' The group subtotal is the sum of the row amounts, each rounded to 2 decimals,
                 ' turned into text with the current culture. For example, 4,25 + 3,25 gives 7,5,
                 ' which is printed as "7,50".
-                total_sin_cent = TOTALTICKET
+                total_sin_cent = Math.Round(TOTALTICKET, 2)
                 coma = 0
                 total_sin_cent2 = ""
                 cont3 = 0
@@ -673,7 +672,11 @@ sigo8:
             total = total + 10
             e.HasMorePages = False
             Form1.dbCon2.Close()
+            drawFont3.Dispose()
+            drawFont4.Dispose()
         End With
+        drawFont.Dispose()
+        drawFont2.Dispose()
     End Sub
 
 
