@@ -369,7 +369,7 @@ Partial Public Class TPV
                         ' Unit price is amount divided by quantity, so 7,50 for 3 units gives 2,5.
                         ' Lines with an empty quantity take the "" branch and never reach the
                         ' division.
-                        Dim stotal2 As String = CStr(CDbl(importetotal) / CDbl(registro_buscar_lin("cant")))
+                        Dim stotal2 As String = CStr(Math.Round(CDbl(importetotal) / CDbl(registro_buscar_lin("cant")), 2))
                         Dim j2 As Integer = 0
                         Dim digito2 As String = ""
                         Dim cs2 As Integer = 0
@@ -529,35 +529,6 @@ Partial Public Class TPV
 
         End If
 
-        If Me.ndto.Text <> "0" Then
-
-            Select Case My.Settings.idioma
-
-                Case "1"
-
-                    e.Graphics.DrawString("Dto: " & Me.ndto.Text & "%", Font1, Brushes.Black, 10, posicion_lin)
-
-                Case "2"
-
-                    e.Graphics.DrawString("Rabais: " & Me.ndto.Text & "%", Font1, Brushes.Black, 10, posicion_lin)
-
-                Case "3"
-
-                    e.Graphics.DrawString("Discount: " & Me.ndto.Text & "%", Font1, Brushes.Black, 10, posicion_lin)
-
-                Case Else
-
-                    e.Graphics.DrawString("Dto: " & Me.ndto.Text & "%", Font1, Brushes.Black, 10, posicion_lin)
-
-            End Select
-
-            posicion_lin = posicion_lin + 15
-
-        Else
-
-        End If
-
-
         Select Case My.Settings.idioma
 
             Case "1"
@@ -636,12 +607,49 @@ Partial Public Class TPV
 
                 End If
 
-                e.Graphics.DrawString("Assiette fiscale: " & total_base_i_siva & " " & Form1.simbolo_moneda.Text, Font1, Brushes.Black, 10, posicion_lin)
-                posicion_lin = posicion_lin + 15
-                base_iva1 = total_base_i - total_base_i_siva
+                If total_base_i_siva <> 0 Then
+                    e.Graphics.DrawString("Assiette fiscale: " & total_base_i_siva & " " & Form1.simbolo_moneda.Text, Font1, Brushes.Black, 10, posicion_lin)
+                    posicion_lin = posicion_lin + 15
+                    base_iva1 = total_base_i - total_base_i_siva
 
-                e.Graphics.DrawString("Impôt (" & opciones.iva.Items.Item(1).ToString & " %): " & base_iva1 & " " & Form1.simbolo_moneda.Text, Font1, Brushes.Black, 10, posicion_lin)
-                posicion_lin = posicion_lin + 15
+                    e.Graphics.DrawString("Impôt (" & opciones.iva.Items.Item(1).ToString & " %): " & base_iva1 & " " & Form1.simbolo_moneda.Text, Font1, Brushes.Black, 10, posicion_lin)
+                    posicion_lin = posicion_lin + 15
+                End If
+                If total_base_ii_siva <> 0 Then
+                    e.Graphics.DrawString("Assiette fiscale: " & total_base_ii_siva & " " & Form1.simbolo_moneda.Text, Font1, Brushes.Black, 10, posicion_lin)
+                    posicion_lin = posicion_lin + 15
+                    base_iva2 = total_base_ii - total_base_ii_siva
+                    e.Graphics.DrawString("Impôt (" & opciones.iva.Items.Item(2).ToString & " %): " & base_iva2 & " " & Form1.simbolo_moneda.Text, Font1, Brushes.Black, 10, posicion_lin)
+                    posicion_lin = posicion_lin + 15
+                End If
+                If total_base_iii_siva <> 0 Then
+                    e.Graphics.DrawString("Assiette fiscale: " & total_base_iii_siva & " " & Form1.simbolo_moneda.Text, Font1, Brushes.Black, 10, posicion_lin)
+                    posicion_lin = posicion_lin + 15
+                    base_iva3 = total_base_iii - total_base_iii_siva
+                    e.Graphics.DrawString("Impôt (" & opciones.iva.Items.Item(3).ToString & " %): " & base_iva3 & " " & Form1.simbolo_moneda.Text, Font1, Brushes.Black, 10, posicion_lin)
+                    posicion_lin = posicion_lin + 15
+                End If
+                If total_base_iv_siva <> 0 Then
+                    e.Graphics.DrawString("Assiette fiscale: " & total_base_iv_siva & " " & Form1.simbolo_moneda.Text, Font1, Brushes.Black, 10, posicion_lin)
+                    posicion_lin = posicion_lin + 15
+                    base_iva4 = total_base_iv - total_base_iv_siva
+                    e.Graphics.DrawString("Impôt (" & opciones.iva.Items.Item(4).ToString & " %): " & base_iva4 & " " & Form1.simbolo_moneda.Text, Font1, Brushes.Black, 10, posicion_lin)
+                    posicion_lin = posicion_lin + 15
+                End If
+                If total_base_v_siva <> 0 Then
+                    e.Graphics.DrawString("Assiette fiscale: " & total_base_v_siva & " " & Form1.simbolo_moneda.Text, Font1, Brushes.Black, 10, posicion_lin)
+                    posicion_lin = posicion_lin + 15
+                    base_iva5 = total_base_v - total_base_v_siva
+                    e.Graphics.DrawString("Impôt (" & opciones.iva.Items.Item(5).ToString & " %): " & base_iva5 & " " & Form1.simbolo_moneda.Text, Font1, Brushes.Black, 10, posicion_lin)
+                    posicion_lin = posicion_lin + 15
+                End If
+                If total_base_vi_siva <> 0 Then
+                    e.Graphics.DrawString("Assiette fiscale: " & total_base_vi_siva & " " & Form1.simbolo_moneda.Text, Font1, Brushes.Black, 10, posicion_lin)
+                    posicion_lin = posicion_lin + 15
+                    base_iva6 = total_base_vi - total_base_vi_siva
+                    e.Graphics.DrawString("Impôt (" & opciones.iva.Items.Item(6).ToString & " %): " & base_iva6 & " " & Form1.simbolo_moneda.Text, Font1, Brushes.Black, 10, posicion_lin)
+                    posicion_lin = posicion_lin + 15
+                End If
 
 
             Case "3"
@@ -654,12 +662,49 @@ Partial Public Class TPV
 
                 End If
 
-                e.Graphics.DrawString("Taxable: " & total_base_i_siva & " " & Form1.simbolo_moneda.Text, Font1, Brushes.Black, 10, posicion_lin)
-                posicion_lin = posicion_lin + 15
-                base_iva1 = total_base_i - total_base_i_siva
+                If total_base_i_siva <> 0 Then
+                    e.Graphics.DrawString("Taxable: " & total_base_i_siva & " " & Form1.simbolo_moneda.Text, Font1, Brushes.Black, 10, posicion_lin)
+                    posicion_lin = posicion_lin + 15
+                    base_iva1 = total_base_i - total_base_i_siva
 
-                e.Graphics.DrawString("VAT (" & opciones.iva.Items.Item(1).ToString & "%): " & base_iva1 & " " & Form1.simbolo_moneda.Text, Font1, Brushes.Black, 10, posicion_lin)
-                posicion_lin = posicion_lin + 15
+                    e.Graphics.DrawString("VAT (" & opciones.iva.Items.Item(1).ToString & "%): " & base_iva1 & " " & Form1.simbolo_moneda.Text, Font1, Brushes.Black, 10, posicion_lin)
+                    posicion_lin = posicion_lin + 15
+                End If
+                If total_base_ii_siva <> 0 Then
+                    e.Graphics.DrawString("Taxable: " & total_base_ii_siva & " " & Form1.simbolo_moneda.Text, Font1, Brushes.Black, 10, posicion_lin)
+                    posicion_lin = posicion_lin + 15
+                    base_iva2 = total_base_ii - total_base_ii_siva
+                    e.Graphics.DrawString("VAT (" & opciones.iva.Items.Item(2).ToString & "%): " & base_iva2 & " " & Form1.simbolo_moneda.Text, Font1, Brushes.Black, 10, posicion_lin)
+                    posicion_lin = posicion_lin + 15
+                End If
+                If total_base_iii_siva <> 0 Then
+                    e.Graphics.DrawString("Taxable: " & total_base_iii_siva & " " & Form1.simbolo_moneda.Text, Font1, Brushes.Black, 10, posicion_lin)
+                    posicion_lin = posicion_lin + 15
+                    base_iva3 = total_base_iii - total_base_iii_siva
+                    e.Graphics.DrawString("VAT (" & opciones.iva.Items.Item(3).ToString & "%): " & base_iva3 & " " & Form1.simbolo_moneda.Text, Font1, Brushes.Black, 10, posicion_lin)
+                    posicion_lin = posicion_lin + 15
+                End If
+                If total_base_iv_siva <> 0 Then
+                    e.Graphics.DrawString("Taxable: " & total_base_iv_siva & " " & Form1.simbolo_moneda.Text, Font1, Brushes.Black, 10, posicion_lin)
+                    posicion_lin = posicion_lin + 15
+                    base_iva4 = total_base_iv - total_base_iv_siva
+                    e.Graphics.DrawString("VAT (" & opciones.iva.Items.Item(4).ToString & "%): " & base_iva4 & " " & Form1.simbolo_moneda.Text, Font1, Brushes.Black, 10, posicion_lin)
+                    posicion_lin = posicion_lin + 15
+                End If
+                If total_base_v_siva <> 0 Then
+                    e.Graphics.DrawString("Taxable: " & total_base_v_siva & " " & Form1.simbolo_moneda.Text, Font1, Brushes.Black, 10, posicion_lin)
+                    posicion_lin = posicion_lin + 15
+                    base_iva5 = total_base_v - total_base_v_siva
+                    e.Graphics.DrawString("VAT (" & opciones.iva.Items.Item(5).ToString & "%): " & base_iva5 & " " & Form1.simbolo_moneda.Text, Font1, Brushes.Black, 10, posicion_lin)
+                    posicion_lin = posicion_lin + 15
+                End If
+                If total_base_vi_siva <> 0 Then
+                    e.Graphics.DrawString("Taxable: " & total_base_vi_siva & " " & Form1.simbolo_moneda.Text, Font1, Brushes.Black, 10, posicion_lin)
+                    posicion_lin = posicion_lin + 15
+                    base_iva6 = total_base_vi - total_base_vi_siva
+                    e.Graphics.DrawString("VAT (" & opciones.iva.Items.Item(6).ToString & "%): " & base_iva6 & " " & Form1.simbolo_moneda.Text, Font1, Brushes.Black, 10, posicion_lin)
+                    posicion_lin = posicion_lin + 15
+                End If
 
 
             Case Else
@@ -917,10 +962,13 @@ Partial Public Class TPV
 
 
             Catch ex As Exception
+                Me.ImgQR.Image = Nothing
                 MsgBox(ex.Message, MsgBoxStyle.Critical)
             End Try
 
-            e.Graphics.DrawImage(Me.ImgQR.Image, 70, posicion_lin)
+            If Me.ImgQR.Image IsNot Nothing Then
+                e.Graphics.DrawImage(Me.ImgQR.Image, 70, posicion_lin)
+            End If
 
             ' This skips the vertical space the QR image takes so the following footer lines print
             ' below it.
@@ -958,6 +1006,10 @@ Partial Public Class TPV
 
         ' Only the line connection is closed here. The group connection dbCon is left as it is.
         Form1.dbCon2.Close()
+        Font1.Dispose()
+        Font1_bloc.Dispose()
+        titulo_Font.Dispose()
+        Font_QR.Dispose()
 
     End Sub
 
