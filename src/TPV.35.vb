@@ -34,14 +34,15 @@ Partial Public Class TPV
     Public Function getrequest_24(targetURI As Uri) As String
         Try
             Dim _httpWebRequest As HttpWebRequest = WebRequest.Create(targetURI)
-            Dim _httpWReponse As HttpWebResponse = _httpWebRequest.GetResponse()
+            Using _httpWReponse As HttpWebResponse = _httpWebRequest.GetResponse()
 
-            If _httpWReponse.ContentLength > 0 Then
-                Dim _streamReader As New StreamReader(_httpWebRequest.GetResponse().GetResponseStream())
-                Dim sResponseData As String = _streamReader.ReadToEnd()
-                _streamReader.Close()
-                Return sResponseData
-            End If
+                If _httpWReponse.ContentLength > 0 Then
+                    Dim _streamReader As New StreamReader(_httpWebRequest.GetResponse().GetResponseStream())
+                    Dim sResponseData As String = _streamReader.ReadToEnd()
+                    _streamReader.Close()
+                    Return sResponseData
+                End If
+            End Using
         Catch ex As WebException
         End Try
     End Function
@@ -174,7 +175,9 @@ Partial Public Class TPV
 
             Try
                 ' Encoding or saving errors are only shown to the user, not rethrown.
+                Dim anterior As System.Drawing.Image = ImgQR.Image
                 ImgQR.Image = codificador.Encode(trama_qr)
+                If anterior IsNot Nothing Then anterior.Dispose()
                 ImgQR.Image.Save(ruta)
             Catch ex As Exception
                 MsgBox(ex.Message, MsgBoxStyle.Critical)
