@@ -123,7 +123,7 @@ Partial Public Class TPV
                 YP = YP + ALTURA
                 If ncli.Text = "None" Then
                 Else
-                    e.Graphics.DrawString(ALTA_F.N_CLI.Text & ALTA_F.APE_CLI.Text, fntEmp1, System.Drawing.Brushes.Black, 300, 95)
+                    e.Graphics.DrawString(ALTA_F.N_CLI.Text & " " & ALTA_F.APE_CLI.Text, fntEmp1, System.Drawing.Brushes.Black, 300, 95)
                     YP = YP + ALTURA
                     e.Graphics.DrawString(ALTA_F.DNI_CLI.Text, fntEmp1, System.Drawing.Brushes.Black, 300, 110)
                     YP = YP + ALTURA
@@ -312,11 +312,11 @@ Partial Public Class TPV
                             IMPO2 = IMPO2 + ",00"
                         End If
                         Dim T1 As String = MR4.Item("cant")
-                        If T1 <> "" Then
-                            ' The unit price is the line amount divided by the quantity, e.g.
-                            ' amount 9 with quantity 3 gives 3. A quantity of "0" divides a Double
-                            ' by zero and yields no exception.
-                            Dim PC As String = CDbl(IMPO2) / CDbl(MR4.Item("cant"))
+                        If T1 <> "" AndAlso CDbl(T1) <> 0 Then
+                            ' The unit price is the line amount divided by the quantity, rounded
+                            ' to 2 decimals, e.g. amount 9 with quantity 3 gives 3. A quantity of
+                            ' "0" gets no unit price.
+                            Dim PC As String = Math.Round(CDbl(IMPO2) / CDbl(MR4.Item("cant")), 2)
 
                             Dim I6 As Integer = 0
                             Dim cadena6 As String = ""
@@ -416,8 +416,8 @@ Partial Public Class TPV
                         cuenta = Len(Int(IMPO2))
 
                         Dim T1 As String = MR4.Item("num_art")
-                        If T1 <> "" Then
-                            Dim PC As String = CDbl(IMPO2) / CDbl(MR4.Item("Num_art"))
+                        If T1 <> "" AndAlso CDbl(T1) <> 0 Then
+                            Dim PC As String = Math.Round(CDbl(IMPO2) / CDbl(MR4.Item("Num_art")), 2)
 
                             Dim I6 As Integer = 0
                             Dim cadena6 As String = ""
@@ -489,19 +489,19 @@ Partial Public Class TPV
                         End If
 
 
-                        ' Stored lines align their amount against 800: "1,00" goes to 708,
-                        ' "123,00" to 695. A length outside 4 to 8 keeps XL at 445.
+                        ' Stored lines align their amount against 608: "1,00" goes to 588,
+                        ' "123,00" to 575. A length outside 4 to 8 keeps XL at 445.
                         Select Case Len(IMPO2)
                             Case 4
-                                XL = 800 - 92
+                                XL = 608 - 20
                             Case 5
-                                XL = 800 - 98
+                                XL = 608 - 26
                             Case 6
-                                XL = 800 - 105
+                                XL = 608 - 33
                             Case 7
-                                XL = 800 - 110
+                                XL = 608 - 38
                             Case 8
-                                XL = 800 - 115
+                                XL = 608 - 43
                         End Select
                         e.Graphics.DrawString(IMPO2, fntEmp1, System.Drawing.Brushes.Black, XL, x)
                         x = x + 15
@@ -774,6 +774,11 @@ Partial Public Class TPV
 
         ' This clears only the local reference. The invoice form and its values are untouched.
         ALTA_F = Nothing
+
+        fntEmp1.Dispose()
+        fntEmp2.Dispose()
+        fntPeq.Dispose()
+        fntPeq2.Dispose()
 
     End Sub
 
