@@ -34,7 +34,7 @@ Partial Public Class TPV
             If (My.Settings.tama_fuen_direcc_empre = "" OrElse My.Settings.tama_fuen_direcc_empre = 0) Then My.Settings.tama_fuen_direcc_empre = 10
             If (My.Settings.tama_fuen_nom_cli = "" OrElse My.Settings.tama_fuen_nom_cli = 0) Then My.Settings.tama_fuen_nom_cli = 10
             If (My.Settings.tama_fuen_cif_clie = "" OrElse My.Settings.tama_fuen_cif_clie = 0) Then My.Settings.tama_fuen_cif_clie = 10
-            If (My.Settings.tama_fuen_nom_cli = "" OrElse My.Settings.tama_fuen_nom_cli = 0) Then My.Settings.tama_fuen_nom_cli = 10
+            If (My.Settings.tama_fuen_telefono_cli = "" OrElse My.Settings.tama_fuen_telefono_cli = 0) Then My.Settings.tama_fuen_telefono_cli = 10
             If (My.Settings.tama_fuen_direcc_cli = "" OrElse My.Settings.tama_fuen_direcc_cli = 0) Then My.Settings.tama_fuen_direcc_cli = 10
             If (My.Settings.tama_fuen_fecha_hora = "" OrElse My.Settings.tama_fuen_fecha_hora = 0) Then My.Settings.tama_fuen_fecha_hora = 10
             If (My.Settings.tama_fuen_n_fact = "" OrElse My.Settings.tama_fuen_n_fact = 0) Then My.Settings.tama_fuen_n_fact = 10
@@ -47,9 +47,7 @@ Partial Public Class TPV
             Dim fuente_direcc_empresa As New System.Drawing.Font(My.Settings.t_fuen_direcc_empre, My.Settings.tama_fuen_direcc_empre)
             Dim fuente_nom_cli As New System.Drawing.Font(My.Settings.t_fuen_nom_cli, My.Settings.tama_fuen_nom_cli)
             Dim fuente_cif_clie As New System.Drawing.Font(My.Settings.t_fuen_cif_clie, My.Settings.tama_fuen_cif_clie)
-            ' The client phone font takes its size from the client-name setting, so that one
-            ' setting sizes both fields.
-            Dim fuente_telefono_cli As New System.Drawing.Font(My.Settings.t_fuen_telefono_cli, My.Settings.tama_fuen_nom_cli)
+            Dim fuente_telefono_cli As New System.Drawing.Font(My.Settings.t_fuen_telefono_cli, My.Settings.tama_fuen_telefono_cli)
             Dim fuente_direcc_cli As New System.Drawing.Font(My.Settings.t_fuen_direcc_cli, My.Settings.tama_fuen_direcc_cli)
             Dim fuente_fecha_hora As New System.Drawing.Font(My.Settings.t_fuen_fecha_hora, My.Settings.tama_fuen_fecha_hora)
             Dim fuente_n_fact As New System.Drawing.Font(My.Settings.t_fuen_n_fact, My.Settings.tama_fuen_n_fact)
@@ -136,7 +134,7 @@ Partial Public Class TPV
                     If ncli.Text = "None" Then
                     Else
                         If My.Settings.visi_nom_cli = True Then
-                            e.Graphics.DrawString(.N_CLI.Text + .APE_CLI.Text, fuente_nom_cli, Brushes.Black, My.Settings.nombre_cli_x, My.Settings.Nombre_cli_y)
+                            e.Graphics.DrawString(.N_CLI.Text + " " + .APE_CLI.Text, fuente_nom_cli, Brushes.Black, My.Settings.nombre_cli_x, My.Settings.Nombre_cli_y)
                             v1 += fuente_nom_cli.GetHeight(e.Graphics)
                             v1 += interlineado
                         End If
@@ -441,14 +439,14 @@ Partial Public Class TPV
                                 valor_d1 = (valor_d1 + ",00")
                             End If
                             Dim cant_lin As String = miReader("cant")
-                            ' Only a non-empty quantity gets a unit price, so an empty quantity is
-                            ' never converted or divided by.
-                            If Not cant_lin = "" Then
+                            ' Only a non-empty, non-zero quantity gets a unit price, so an empty
+                            ' or zero quantity is never divided by.
+                            If Not cant_lin = "" AndAlso CDbl(cant_lin) <> 0 Then
                                 Dim total_unit As String
                                 ' The unit price is the line amount divided by the quantity, both
-                                ' converted from text. For example, 7,50 over 3 gives 2,5, which
-                                ' is padded below to 2,50.
-                                total_unit = valor_d1 / CDbl(miReader("cant"))
+                                ' converted from text, rounded to 2 decimals. For example, 7,50
+                                ' over 3 gives 2,5, which is padded below to 2,50.
+                                total_unit = Math.Round(valor_d1 / CDbl(miReader("cant")), 2)
                                 Dim ii_dos As Integer
                                 Dim valor_f_dos As String = ""
                                 Dim tama_ent_dos As Integer = 0
@@ -533,9 +531,9 @@ Partial Public Class TPV
                             Dim valor_f_dec As String = ""
                             tama_ent = Len(Int(valor_d1))
                             Dim cant_lin As String = miReader("num_art")
-                            If Not cant_lin = "" Then
+                            If Not cant_lin = "" AndAlso CDbl(cant_lin) <> 0 Then
                                 Dim total_unit As String
-                                total_unit = valor_d1 / CDbl(miReader("num_art"))
+                                total_unit = Math.Round(valor_d1 / CDbl(miReader("num_art")), 2)
                                 Dim ii_dos As Integer
                                 Dim valor_f_dos As String = ""
                                 Dim tama_ent_dos As Integer = 0
@@ -720,7 +718,7 @@ Partial Public Class TPV
                     End If
                     ' English, like French, prints only the first tax base and VAT,
                     ' unconditionally.
-                    e.Graphics.DrawString("Taxable" + .base_i.Text + Form1.simbolo_moneda.Text, fuente_individual, Brushes.Black, 10, v)
+                    e.Graphics.DrawString("Taxable: " + .base_i.Text + " " + Form1.simbolo_moneda.Text, fuente_individual, Brushes.Black, 10, v)
                     v = v + 15
                     e.Graphics.DrawString("VAT (" + .iva.Text + "%) " + .imp_iva.Text + " " + Form1.simbolo_moneda.Text, fuente_individual, Brushes.Black, 10, v)
                 Case Else
@@ -812,6 +810,23 @@ Partial Public Class TPV
             ' The job always ends after this single page.
             e.HasMorePages = False
             Form1.dbCon2.Close()
+            fuente_empresa.Dispose()
+            fuente_cif_empresa.Dispose()
+            fuente_telefono_empresa.Dispose()
+            fuente_direcc_empresa.Dispose()
+            fuente_nom_cli.Dispose()
+            fuente_cif_clie.Dispose()
+            fuente_telefono_cli.Dispose()
+            fuente_direcc_cli.Dispose()
+            fuente_fecha_hora.Dispose()
+            fuente_n_fact.Dispose()
+            fuente_loc.Dispose()
+            fuente_mesa.Dispose()
+            fuente_n_comen.Dispose()
+            fuente_descripcion_art.Dispose()
+            fuente_firma_comienzo.Dispose()
+            fuente_albaran.Dispose()
+            fuente_firma.Dispose()
         End With
     End Sub
 
