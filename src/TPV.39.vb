@@ -80,8 +80,8 @@ Partial Public Class TPV
         If My.Settings.tama_fuen_cif_clie = "" OrElse CDbl(My.Settings.tama_fuen_cif_clie) = 0 Then
             My.Settings.tama_fuen_cif_clie = 10
         End If
-        If My.Settings.tama_fuen_nom_cli = "" OrElse CDbl(My.Settings.tama_fuen_nom_cli) = 0 Then
-            My.Settings.tama_fuen_nom_cli = 10
+        If My.Settings.tama_fuen_telefono_cli = "" OrElse CDbl(My.Settings.tama_fuen_telefono_cli) = 0 Then
+            My.Settings.tama_fuen_telefono_cli = 10
         End If
         If My.Settings.tama_fuen_direcc_cli = "" OrElse CDbl(My.Settings.tama_fuen_direcc_cli) = 0 Then
             My.Settings.tama_fuen_direcc_cli = 10
@@ -115,7 +115,7 @@ Partial Public Class TPV
 
         Dim pdf_factur_nombre_clie As New Font(My.Settings.t_fuen_nom_cli, CSng(My.Settings.tama_fuen_nom_cli))
         Dim pdf_factur_cif_clie As New Font(My.Settings.t_fuen_cif_clie, CSng(My.Settings.tama_fuen_cif_clie))
-        Dim pdf_factur_telefono_clie As New Font(My.Settings.t_fuen_telefono_cli, CSng(My.Settings.tama_fuen_nom_cli))
+        Dim pdf_factur_telefono_clie As New Font(My.Settings.t_fuen_telefono_cli, CSng(My.Settings.tama_fuen_telefono_cli))
         Dim pdf_factur_direccion_clie As New Font(My.Settings.t_fuen_direcc_cli, CSng(My.Settings.tama_fuen_direcc_cli))
 
         Dim pdf_fecha_hora As New Font(My.Settings.t_fuen_fecha_hora, CSng(My.Settings.tama_fuen_fecha_hora))
@@ -234,7 +234,7 @@ Partial Public Class TPV
                 If ncli.Text = "None" Then
                 Else
                     If My.Settings.visi_nom_cli = True Then
-                        e.Graphics.DrawString(f.N_CLI.Text + f.APE_CLI.Text, pdf_factur_nombre_clie, Brushes.Black, My.Settings.nombre_cli_x, My.Settings.Nombre_cli_y)
+                        e.Graphics.DrawString(f.N_CLI.Text + " " + f.APE_CLI.Text, pdf_factur_nombre_clie, Brushes.Black, My.Settings.nombre_cli_x, My.Settings.Nombre_cli_y)
                         top = top + pdf_factur_nombre_clie.GetHeight(e.Graphics)
                         top = top + espaciado
                     End If
@@ -679,14 +679,12 @@ Partial Public Class TPV
 
                         Dim vl_ud As String
                         unidad = data_reader_tickets("num_art")
-                        If unidad <> "" Then
+                        If unidad <> "" AndAlso CDbl(unidad) <> 0 Then
 
                             ' valor_linea and the quantity are converted from text with the
                             ' current culture, so "12,50" reads as 12.5 only under a comma-decimal
-                            ' culture. The division is floating point: a quantity of 0 gives an
-                            ' infinite or NaN result, which goes on to the page rather than
-                            ' raising an exception.
-                            vl_ud = valor_linea / CDbl(data_reader_tickets("num_art"))
+                            ' culture. A quantity of 0 gets no unit price.
+                            vl_ud = Math.Round(valor_linea / CDbl(data_reader_tickets("num_art")), 2)
 
                             Dim Linea_n25 As Integer ' dando formato a la linea del importe que sean 2 digitos
                             Linea_n25 = 0
@@ -819,9 +817,9 @@ Partial Public Class TPV
 
                         Dim vl_ud As String
                         unidad = data_reader_tickets("num_art")
-                        If unidad <> "" Then
+                        If unidad <> "" AndAlso CDbl(unidad) <> 0 Then
 
-                            vl_ud = valor_linea / CDbl(data_reader_tickets("num_art"))
+                            vl_ud = Math.Round(valor_linea / CDbl(data_reader_tickets("num_art")), 2)
 
                             Dim Linea_n25 As Integer ' dando formato a la linea del importe que sean 2 digitos
                             Linea_n25 = 0
@@ -1073,7 +1071,7 @@ Partial Public Class TPV
                     y = y + 15
                 End If
 
-                e.Graphics.DrawString(("Taxable" + f.base_i.Text) & Form1.simbolo_moneda.Text, printfont, Brushes.Black, 10, y)
+                e.Graphics.DrawString(("Taxable: " + f.base_i.Text) & " " & Form1.simbolo_moneda.Text, printfont, Brushes.Black, 10, y)
                 y = y + 15
 
                 ' IMP IVA
@@ -1195,6 +1193,10 @@ Partial Public Class TPV
         ' Close on a connection that is already closed does nothing. When the invoice has no
         ' tickets, dbCon2 was never opened here and this call has no effect.
         Form1.dbCon2.Close()
+
+        For Each fuente As System.Drawing.Font In New System.Drawing.Font() {f2, fpeke, pdf_factur_nombre_empre, pdf_factur_nif_empre, pdf_factur_telefono_empre, pdf_factur_direccion_empre, pdf_factur_nombre_clie, pdf_factur_cif_clie, pdf_factur_telefono_clie, pdf_factur_direccion_clie, pdf_fecha_hora, pdf_n_fact, pdf_loc, pdf_mesa, pdf_n_comen, Font, Font2}
+            fuente.Dispose()
+        Next
 
         ' Clears only this local reference. The default form instance and the values in its
         ' controls remain.
