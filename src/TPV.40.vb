@@ -34,44 +34,44 @@ Partial Public Class TPV
             ' A Font cannot be built with size 0, so an empty or zero size becomes 10 before any
             ' header font is created. These checks must stay above the constructors. The 10 is
             ' written back into My.Settings, so later reads in this session also see 10.
-            If My.Settings.tama_fuen_empre = "" Or My.Settings.tama_fuen_empre = 0 Then
+            If My.Settings.tama_fuen_empre = "" OrElse My.Settings.tama_fuen_empre = 0 Then
                 My.Settings.tama_fuen_empre = 10
             End If
-            If My.Settings.tama_fuen_cif_empre = "" Or My.Settings.tama_fuen_cif_empre = 0 Then
+            If My.Settings.tama_fuen_cif_empre = "" OrElse My.Settings.tama_fuen_cif_empre = 0 Then
                 My.Settings.tama_fuen_cif_empre = 10
             End If
-            If My.Settings.tama_fuen_telefono_empre = "" Or My.Settings.tama_fuen_telefono_empre = 0 Then
+            If My.Settings.tama_fuen_telefono_empre = "" OrElse My.Settings.tama_fuen_telefono_empre = 0 Then
                 My.Settings.tama_fuen_telefono_empre = 10
             End If
-            If My.Settings.tama_fuen_direcc_empre = "" Or My.Settings.tama_fuen_direcc_empre = 0 Then
+            If My.Settings.tama_fuen_direcc_empre = "" OrElse My.Settings.tama_fuen_direcc_empre = 0 Then
                 My.Settings.tama_fuen_direcc_empre = 10
             End If
-            If My.Settings.tama_fuen_nom_cli = "" Or My.Settings.tama_fuen_nom_cli = 0 Then
+            If My.Settings.tama_fuen_nom_cli = "" OrElse My.Settings.tama_fuen_nom_cli = 0 Then
                 My.Settings.tama_fuen_nom_cli = 10
             End If
-            If My.Settings.tama_fuen_cif_clie = "" Or My.Settings.tama_fuen_cif_clie = 0 Then
+            If My.Settings.tama_fuen_cif_clie = "" OrElse My.Settings.tama_fuen_cif_clie = 0 Then
                 My.Settings.tama_fuen_cif_clie = 10
             End If
-            If My.Settings.tama_fuen_nom_cli = "" Or My.Settings.tama_fuen_nom_cli = 0 Then
-                My.Settings.tama_fuen_nom_cli = 10
+            If My.Settings.tama_fuen_telefono_cli = "" OrElse My.Settings.tama_fuen_telefono_cli = 0 Then
+                My.Settings.tama_fuen_telefono_cli = 10
             End If
-            If My.Settings.tama_fuen_direcc_cli = "" Or My.Settings.tama_fuen_direcc_cli = 0 Then
+            If My.Settings.tama_fuen_direcc_cli = "" OrElse My.Settings.tama_fuen_direcc_cli = 0 Then
                 My.Settings.tama_fuen_direcc_cli = 10
             End If
-            If My.Settings.tama_fuen_fecha_hora = "" Or My.Settings.tama_fuen_fecha_hora = 0 Then
+            If My.Settings.tama_fuen_fecha_hora = "" OrElse My.Settings.tama_fuen_fecha_hora = 0 Then
                 My.Settings.tama_fuen_fecha_hora = 10
             End If
-            If My.Settings.tama_fuen_n_fact = "" Or My.Settings.tama_fuen_n_fact = 0 Then
+            If My.Settings.tama_fuen_n_fact = "" OrElse My.Settings.tama_fuen_n_fact = 0 Then
                 My.Settings.tama_fuen_n_fact = 10
             End If
 
-            If My.Settings.tama_fuen_loc = "" Or My.Settings.tama_fuen_loc = 0 Then
+            If My.Settings.tama_fuen_loc = "" OrElse My.Settings.tama_fuen_loc = 0 Then
                 My.Settings.tama_fuen_loc = 10
             End If
-            If My.Settings.tama_fuen_mesa = "" Or My.Settings.tama_fuen_mesa = 0 Then
+            If My.Settings.tama_fuen_mesa = "" OrElse My.Settings.tama_fuen_mesa = 0 Then
                 My.Settings.tama_fuen_mesa = 10
             End If
-            If My.Settings.tama_fuen_n_comen = "" Or My.Settings.tama_fuen_n_comen = 0 Then
+            If My.Settings.tama_fuen_n_comen = "" OrElse My.Settings.tama_fuen_n_comen = 0 Then
                 My.Settings.tama_fuen_n_comen = 10
             End If
 
@@ -81,9 +81,7 @@ Partial Public Class TPV
             Dim f_direcc_empre As Font = New Font(My.Settings.t_fuen_direcc_empre, My.Settings.tama_fuen_direcc_empre)
             Dim f_nombre_cli As Font = New Font(My.Settings.t_fuen_nom_cli, My.Settings.tama_fuen_nom_cli)
             Dim f_cif_clie As Font = New Font(My.Settings.t_fuen_cif_clie, My.Settings.tama_fuen_cif_clie)
-            ' The customer phone font takes its size from the customer-name size setting,
-            ' tama_fuen_nom_cli.
-            Dim f_telefono_cli As Font = New Font(My.Settings.t_fuen_telefono_cli, My.Settings.tama_fuen_nom_cli)
+            Dim f_telefono_cli As Font = New Font(My.Settings.t_fuen_telefono_cli, My.Settings.tama_fuen_telefono_cli)
             Dim f_direcc_cli As Font = New Font(My.Settings.t_fuen_direcc_cli, My.Settings.tama_fuen_direcc_cli)
             Dim f_fecha_hora As Font = New Font(My.Settings.t_fuen_fecha_hora, My.Settings.tama_fuen_fecha_hora)
             Dim f_n_fact As Font = New Font(My.Settings.t_fuen_n_fact, My.Settings.tama_fuen_n_fact)
@@ -596,14 +594,13 @@ Partial Public Class TPV
 
                             'calcular precio unitario solo si es distinto de 0
                             t_t2 = dr2("cant")
-                            ' The unit price is skipped only when the quantity text is empty, so
-                            ' "->" lines have none. The test is on empty text, so a quantity of 0
-                            ' still reaches the division.
-                            If (t_t2 <> "") Then
-                                ' The quotient is not rounded. 7,50/3 becomes "2,5" and is padded
-                                ' to "2,50". 10,00/3 becomes "3,33333333333333", which gets no
-                                ' padding and is too long for any alignment case.
-                                t_t = CStr(CDbl(importe) / CDbl(dr2("cant")))
+                            ' The unit price is skipped when the quantity text is empty, so
+                            ' "->" lines have none. A quantity of 0 is also skipped, so it
+                            ' never reaches the division.
+                            If (t_t2 <> "") AndAlso (CDbl(t_t2) <> 0) Then
+                                ' The quotient is rounded to 2 decimals. 7,50/3 becomes "2,5" and
+                                ' is padded to "2,50". 10,00/3 becomes "3,33".
+                                t_t = CStr(Math.Round(CDbl(importe) / CDbl(dr2("cant")), 2))
 
                                 '-----validar importe
                                 Dim xu = 0
@@ -712,8 +709,8 @@ Partial Public Class TPV
                             c_t = Len(Int(copia_t))
 
                             t_t = dr2("num_art")
-                            If (t_t <> "") Then
-                                t_t = CStr(CDbl(importe) / CDbl(dr2("num_art")))
+                            If (t_t <> "") AndAlso (CDbl(t_t) <> 0) Then
+                                t_t = CStr(Math.Round(CDbl(importe) / CDbl(dr2("num_art")), 2))
 
                                 '-----validar importe
                                 Dim xu = 0
@@ -928,7 +925,7 @@ Partial Public Class TPV
                     End If
                     e.Graphics.DrawString("Taxable: " & .base_i.Text & " " & Form1.simbolo_moneda.Text, fuente, Brushes.Black, 10, ys)
                     ys = ys + 15
-                    e.Graphics.DrawString("VAT (" & .iva.Text & "%)" & .imp_iva.Text & Form1.simbolo_moneda.Text, fuente, Brushes.Black, 10, ys)
+                    e.Graphics.DrawString("VAT (" & .iva.Text & " %): " & .imp_iva.Text & " " & Form1.simbolo_moneda.Text, fuente, Brushes.Black, 10, ys)
 
                 Case Else
                     If ndto.Text <> "0" Then
@@ -998,7 +995,7 @@ Partial Public Class TPV
                 Case "2"
                     e.Graphics.DrawString("MONTANT TOTAL: " & total & " " & Form1.simbolo_moneda.Text, fuente_negrita, Brushes.Black, 10, ys)
                 Case "3"
-                    e.Graphics.DrawString("TOTAL AMOUNT" & total & Form1.simbolo_moneda.Text, fuente_negrita, Brushes.Black, 10, ys)
+                    e.Graphics.DrawString("TOTAL AMOUNT: " & total & " " & Form1.simbolo_moneda.Text, fuente_negrita, Brushes.Black, 10, ys)
 
                 Case Else
                     e.Graphics.DrawString("TOTAL IMPORTE: " & total & " " & Form1.simbolo_moneda.Text, fuente_negrita, Brushes.Black, 10, ys)
@@ -1028,6 +1025,23 @@ Partial Public Class TPV
             ' page.
             e.HasMorePages = False
             Form1.dbCon2.Close()
+            f_empre.Dispose()
+            f_cif_empre.Dispose()
+            f_telefono_empre.Dispose()
+            f_direcc_empre.Dispose()
+            f_nombre_cli.Dispose()
+            f_cif_clie.Dispose()
+            f_telefono_cli.Dispose()
+            f_direcc_cli.Dispose()
+            f_fecha_hora.Dispose()
+            f_n_fact.Dispose()
+            f_loc.Dispose()
+            f_mesa.Dispose()
+            f_n_comen.Dispose()
+            fuente_negrita.Dispose()
+            fuente_negrita_2.Dispose()
+            fuente.Dispose()
+            fuente_2.Dispose()
         End With
     End Sub
 
