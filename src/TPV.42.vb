@@ -39,44 +39,44 @@ Partial Public Class TPV
             End If
             ' New Font throws for a size of zero, so blank or zero sizes fall back to 10
             ' before the fonts below are built.
-            If My.Settings.tama_fuen_empre = "" Or My.Settings.tama_fuen_empre = 0 Then
+            If My.Settings.tama_fuen_empre = "" OrElse My.Settings.tama_fuen_empre = 0 Then
                 My.Settings.tama_fuen_empre = 10
             End If
-            If My.Settings.tama_fuen_cif_empre = "" Or My.Settings.tama_fuen_cif_empre = 0 Then
+            If My.Settings.tama_fuen_cif_empre = "" OrElse My.Settings.tama_fuen_cif_empre = 0 Then
                 My.Settings.tama_fuen_cif_empre = 10
             End If
-            If My.Settings.tama_fuen_telefono_empre = "" Or My.Settings.tama_fuen_telefono_empre = 0 Then
+            If My.Settings.tama_fuen_telefono_empre = "" OrElse My.Settings.tama_fuen_telefono_empre = 0 Then
                 My.Settings.tama_fuen_telefono_empre = 10
             End If
-            If My.Settings.tama_fuen_direcc_empre = "" Or My.Settings.tama_fuen_direcc_empre = 0 Then
+            If My.Settings.tama_fuen_direcc_empre = "" OrElse My.Settings.tama_fuen_direcc_empre = 0 Then
                 My.Settings.tama_fuen_direcc_empre = 10
             End If
-            If My.Settings.tama_fuen_nom_cli = "" Or My.Settings.tama_fuen_nom_cli = 0 Then
+            If My.Settings.tama_fuen_nom_cli = "" OrElse My.Settings.tama_fuen_nom_cli = 0 Then
                 My.Settings.tama_fuen_nom_cli = 10
             End If
-            If My.Settings.tama_fuen_cif_clie = "" Or My.Settings.tama_fuen_cif_clie = 0 Then
+            If My.Settings.tama_fuen_cif_clie = "" OrElse My.Settings.tama_fuen_cif_clie = 0 Then
                 My.Settings.tama_fuen_cif_clie = 10
             End If
-            If My.Settings.tama_fuen_nom_cli = "" Or My.Settings.tama_fuen_nom_cli = 0 Then
-                My.Settings.tama_fuen_nom_cli = 10
+            If My.Settings.tama_fuen_telefono_cli = "" OrElse My.Settings.tama_fuen_telefono_cli = 0 Then
+                My.Settings.tama_fuen_telefono_cli = 10
             End If
-            If My.Settings.tama_fuen_direcc_cli = "" Or My.Settings.tama_fuen_direcc_cli = 0 Then
+            If My.Settings.tama_fuen_direcc_cli = "" OrElse My.Settings.tama_fuen_direcc_cli = 0 Then
                 My.Settings.tama_fuen_direcc_cli = 10
             End If
 
-            If My.Settings.tama_fuen_fecha_hora = "" Or My.Settings.tama_fuen_fecha_hora = 0 Then
+            If My.Settings.tama_fuen_fecha_hora = "" OrElse My.Settings.tama_fuen_fecha_hora = 0 Then
                 My.Settings.tama_fuen_fecha_hora = 10
             End If
-            If My.Settings.tama_fuen_n_fact = "" Or My.Settings.tama_fuen_n_fact = 0 Then
+            If My.Settings.tama_fuen_n_fact = "" OrElse My.Settings.tama_fuen_n_fact = 0 Then
                 My.Settings.tama_fuen_n_fact = 10
             End If
-            If My.Settings.tama_fuen_loc = "" Or My.Settings.tama_fuen_loc = 0 Then
+            If My.Settings.tama_fuen_loc = "" OrElse My.Settings.tama_fuen_loc = 0 Then
                 My.Settings.tama_fuen_loc = 10
             End If
-            If My.Settings.tama_fuen_mesa = "" Or My.Settings.tama_fuen_mesa = 0 Then
+            If My.Settings.tama_fuen_mesa = "" OrElse My.Settings.tama_fuen_mesa = 0 Then
                 My.Settings.tama_fuen_mesa = 10
             End If
-            If My.Settings.tama_fuen_n_comen = "" Or My.Settings.tama_fuen_n_comen = 0 Then
+            If My.Settings.tama_fuen_n_comen = "" OrElse My.Settings.tama_fuen_n_comen = 0 Then
                 My.Settings.tama_fuen_n_comen = 10
             End If
 
@@ -88,7 +88,7 @@ Partial Public Class TPV
             Dim fuente_direcc_empre As Font = New Font(My.Settings.t_fuen_direcc_empre, My.Settings.tama_fuen_direcc_empre)
             Dim fuente_nom_cli As Font = New Font(My.Settings.t_fuen_nom_cli, My.Settings.tama_fuen_nom_cli)
             Dim fuente_cif_clie As Font = New Font(My.Settings.t_fuen_cif_clie, My.Settings.tama_fuen_cif_clie)
-            Dim fuente_telefono_cli As Font = New Font(My.Settings.t_fuen_telefono_cli, My.Settings.tama_fuen_nom_cli)
+            Dim fuente_telefono_cli As Font = New Font(My.Settings.t_fuen_telefono_cli, My.Settings.tama_fuen_telefono_cli)
             Dim fuente_direcc_cli As Font = New Font(My.Settings.t_fuen_direcc_cli, My.Settings.tama_fuen_direcc_cli)
 
             Dim fuente_fecha_hora As Font = New Font(My.Settings.t_fuen_fecha_hora, My.Settings.tama_fuen_fecha_hora)
@@ -585,13 +585,13 @@ Partial Public Class TPV
 
                             num_art1 = dbReader2.Item("num_art")
 
-                            If num_art1 <> "" Then
+                            If num_art1 <> "" AndAlso CDbl(num_art1) <> 0 Then
 
                                 ' The unit price is derived as amount divided by quantity,
-                                ' e.g. 12,50 / 2 = 6,25. The Double result becomes text
-                                ' through the current culture, so the comma scan below relies
-                                ' on a comma decimal separator.
-                                e_uni = CDbl(imp1) / CDbl(dbReader2.Item("num_art"))
+                                ' rounded to 2 decimals, e.g. 12,50 / 2 = 6,25. The Double result
+                                ' becomes text through the current culture, so the comma scan
+                                ' below relies on a comma decimal separator.
+                                e_uni = Math.Round(CDbl(imp1) / CDbl(dbReader2.Item("num_art")), 2)
 
                                 Dim posic6 As Integer = 0
                                 Dim cadena6 As String = ""
@@ -700,9 +700,9 @@ Partial Public Class TPV
 
                             num_art1 = dbReader2!num_art
 
-                            If num_art1 <> "" Then
+                            If num_art1 <> "" AndAlso CDbl(num_art1) <> 0 Then
 
-                                e_uni = CDbl(imp1) / CDbl(dbReader2.Item("num_art"))
+                                e_uni = Math.Round(CDbl(imp1) / CDbl(dbReader2.Item("num_art")), 2)
 
                                 Dim posic6 As Integer = 0
                                 Dim cadena6 As String = ""
@@ -1036,6 +1036,24 @@ Partial Public Class TPV
             e.HasMorePages = False
 
             Form1.dbCon2.Close()
+
+            fuente1.Dispose()
+            fuente2.Dispose()
+            font1.Dispose()
+            font2.Dispose()
+            fuente_empre.Dispose()
+            fuente_cif_empre.Dispose()
+            fuente_telefono_empre.Dispose()
+            fuente_direcc_empre.Dispose()
+            fuente_nom_cli.Dispose()
+            fuente_cif_clie.Dispose()
+            fuente_telefono_cli.Dispose()
+            fuente_direcc_cli.Dispose()
+            fuente_fecha_hora.Dispose()
+            fuente_n_fact.Dispose()
+            fuente_loc.Dispose()
+            fuente_mesa.Dispose()
+            fuente_n_comen.Dispose()
 
             ' Fin de ticket
         End With
