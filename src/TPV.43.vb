@@ -297,6 +297,7 @@ Partial Public Class TPV
         ' Rows are tested in the order the query returns them. The first range that contains the
         ' amount issues a voucher and ends the method, so overlapping ranges never give two
         ' vouchers.
+        Try
         While ReadCliente.Read
             importe_desde = ReadCliente.Item("importe_desde")
             importe_hasta = ReadCliente.Item("importe_hasta")
@@ -319,9 +320,11 @@ Partial Public Class TPV
                 Exit Sub
             End If
         End While
-        ReadCliente.Close()
+        Finally
+            ReadCliente.Close()
+            Form1.dbCon.Close()
+        End Try
         ReadCliente = Nothing
-        Form1.dbCon.Close()
 
 
     End Sub
