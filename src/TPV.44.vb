@@ -74,14 +74,6 @@ Partial Public Class TPV
 
         Dim Cmd As MySqlCommand
         Dim Reader As IDataReader
-        Try
-
-        Catch myerror As MySqlException
-            MsgBox(myerror.Message.ToString)
-            Form1.insertar_notificacion(" Error " & myerror.Message.ToString)
-            Form1.gestion_de_error(myerror.Message.ToString)
-            coneccion_ok = False
-        End Try
 
         Cmd = New MySqlCommand
         Cmd.Connection = Form1.dbCon
@@ -91,7 +83,18 @@ Partial Public Class TPV
         Cmd.Parameters.AddWithValue("@n_ticket", el_ant_ticket)
         Cmd.Parameters.AddWithValue("@tpv", id_TPV_ant)
         Cmd.CommandType = CommandType.Text
-        Reader = Cmd.ExecuteReader()
+        Try
+            Reader = Cmd.ExecuteReader()
+        Catch myerror As MySqlException
+            MsgBox(myerror.Message.ToString)
+            Form1.insertar_notificacion(" Error " & myerror.Message.ToString)
+            Form1.gestion_de_error(myerror.Message.ToString)
+            coneccion_ok = False
+            uno.Dispose()
+            pf.Dispose()
+            pie.Dispose()
+            Exit Sub
+        End Try
 
         ' The header uses fixed y positions (20 to 140). If more than one row matches, the rows
         ' draw over each other, and total_importe and firma keep the last row's values. If no row
@@ -322,15 +325,6 @@ Partial Public Class TPV
             Form1.Conexion()
         End Try
 
-        Try
-
-        Catch myerror As MySqlException
-            MsgBox(myerror.Message.ToString)
-            Form1.insertar_notificacion(" Error " & myerror.Message.ToString)
-            Form1.gestion_de_error(myerror.Message.ToString)
-            coneccion_ok = False
-        End Try
-
         Dim Cmd1 As MySqlCommand
         Dim Cmd2 As MySqlCommand
         Cmd1 = New MySqlCommand
@@ -345,14 +339,16 @@ Partial Public Class TPV
         Dim Reader1 As IDataReader
 
         Try
-
+            Reader1 = Cmd1.ExecuteReader()
         Catch myerror As MySqlException
             MsgBox(myerror.Message.ToString)
             Form1.insertar_notificacion(" Error " & myerror.Message.ToString)
             Form1.gestion_de_error(myerror.Message.ToString)
+            uno.Dispose()
+            pf.Dispose()
+            pie.Dispose()
+            Exit Sub
         End Try
-
-        Reader1 = Cmd1.ExecuteReader()
 
 
         While Reader1.Read
@@ -424,7 +420,7 @@ Partial Public Class TPV
         'Centrar el importe.
         Select Case My.Settings.impr_ticket_enri
             Case False
-                Select Case Len(total_importe)
+                Select Case Len(CStr(total_importe))
                     Case 4
                         dtotal_importe = 345
                     Case 5
@@ -437,7 +433,7 @@ Partial Public Class TPV
                         dtotal_importe = 320
                 End Select
             Case pagina
-                Select Case Len(total_importe)
+                Select Case Len(CStr(total_importe))
                     Case 4
                         dtotal_importe = 210
                     Case 5
@@ -508,7 +504,13 @@ Partial Public Class TPV
                 ' Any failure while loading or drawing, such as a missing file, is caught and
                 ' ignored. The gap below is still reserved, so the footer lands in the same place
                 ' either way.
-                PictureBox4.Image = System.Drawing.Image.FromFile("c:\infodTPV2\firmas\" + firma)
+                If PictureBox4.Image IsNot Nothing Then
+                    PictureBox4.Image.Dispose()
+                    PictureBox4.Image = Nothing
+                End If
+                Using img As System.Drawing.Image = System.Drawing.Image.FromFile("c:\infodTPV2\firmas\" + firma)
+                    PictureBox4.Image = New System.Drawing.Bitmap(img)
+                End Using
 
                 Dim ancho As Integer = PictureBox4.Image.Width
                 Dim alto As Integer = PictureBox4.Image.Height
@@ -545,6 +547,10 @@ Partial Public Class TPV
 
         ' The receipt always fits on a single page and is never continued.
         e.HasMorePages = False
+
+        uno.Dispose()
+        pf.Dispose()
+        pie.Dispose()
 
     End Sub
 #End Region
