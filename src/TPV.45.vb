@@ -117,6 +117,7 @@ Partial Public Class TPV
         sSQL.CommandType = CommandType.Text
         Dim result As IDataReader
         result = sSQL.ExecuteReader()
+        Try
         While result.Read()
             total_ticket = result.Item("importe_total")
             firm = result.Item("firma")
@@ -237,9 +238,11 @@ Partial Public Class TPV
                     End If
             End Select
         End While
+        Finally
         ' MySQL Connector allows one open reader per connection, so this reader must be closed
         ' before the line query runs.
         result.Close()
+        End Try
         result = Nothing
 
         Form1.dbCon.Close()
@@ -271,7 +274,7 @@ Partial Public Class TPV
                     e.Graphics.DrawString("Cant", fFont, Brushes.Black, 250, intY)
                     e.Graphics.DrawString("Importe", fFont, Brushes.Black, 330, intY)
                     intY = intY + intHeight
-                    e.Graphics.DrawLine(Pens.Black, 5, 185, 160, intY)
+                    e.Graphics.DrawLine(Pens.Black, 5, intY, 160, intY)
                 ElseIf My.Settings.impr_ticket_enri = True Then
                     e.Graphics.DrawString("Cant", fFont, Brushes.Black, 175, intY)
                     e.Graphics.DrawString("Importe", fFont, Brushes.Black, 210, intY)
@@ -298,16 +301,16 @@ Partial Public Class TPV
             Case "3"
 
                 If My.Settings.impr_ticket_enri = False Then
-                    e.Graphics.DrawString("Qty", fFont, Brushes.Black, 250, 165)
-                    e.Graphics.DrawString("Amount", fFont, Brushes.Black, 330, 165)
+                    e.Graphics.DrawString("Qty", fFont, Brushes.Black, 250, intY)
+                    e.Graphics.DrawString("Amount", fFont, Brushes.Black, 330, intY)
                     intY = intY + intHeight
-                    e.Graphics.DrawLine(Pens.Black, 5, 185, 160, intY)
+                    e.Graphics.DrawLine(Pens.Black, 5, intY, 160, intY)
                 ElseIf My.Settings.impr_ticket_enri = True Then
-                    e.Graphics.DrawString("Qty", fFont, Brushes.Black, 175, 165)
-                    e.Graphics.DrawString("Amount", fFont, Brushes.Black, 210, 165)
+                    e.Graphics.DrawString("Qty", fFont, Brushes.Black, 175, intY)
+                    e.Graphics.DrawString("Amount", fFont, Brushes.Black, 210, intY)
                     intY = intY + intHeight
                     intY_env = intY_env + 15
-                    e.Graphics.DrawLine(Pens.Black, 5, 185, 270, intY)
+                    e.Graphics.DrawLine(Pens.Black, 5, intY, 270, intY)
                 End If
 
             Case Else
@@ -601,7 +604,7 @@ Partial Public Class TPV
                 e.Graphics.DrawString("Taxable: " & base_imp_mas21 & " " & Form1.simbolo_moneda.Text, fFont, Brushes.Black, 10, intY_env)
                 intY_env = intY_env + 15
                 final_iva_21 = iva_factura_21 - base_imp_mas21
-                e.Graphics.DrawString("VAT (" & opciones.iva.Items(2).ToString & "%): " & final_iva_21 & " " & Form1.simbolo_moneda.Text, fFont, Brushes.Black, 10, intY_env)
+                e.Graphics.DrawString("VAT (" & opciones.iva.Items(1).ToString & "%): " & final_iva_21 & " " & Form1.simbolo_moneda.Text, fFont, Brushes.Black, 10, intY_env)
                 intY_env = intY_env + 15
 
             Case Else
@@ -781,7 +784,8 @@ Partial Public Class TPV
             End Select
 
             ' Only the caption and the encoding are guarded. If Encode fails, a message is shown
-            ' and ImgQR.Image keeps whatever it held before, which is still drawn below.
+            ' and no code is drawn below.
+            ImgQR.Image = Nothing
             Try
                 intY_env = intY_env + 30
                 e.Graphics.DrawString(tbai & result_qr_2, fFont, Brushes.Black, 10, intY_env)
@@ -790,7 +794,7 @@ Partial Public Class TPV
             Catch dexc As Exception
                 MsgBox(dexc.Message, MsgBoxStyle.Critical)
             End Try
-            e.Graphics.DrawImage(ImgQR.Image, 70, intY_env)
+            If ImgQR.Image IsNot Nothing Then e.Graphics.DrawImage(ImgQR.Image, 70, intY_env)
             ' Reserves 220 px below the code before the signature block.
             intY_env = intY_env + 220
         End If
@@ -805,7 +809,11 @@ Partial Public Class TPV
                 e.Graphics.DrawString(opciones.Text_firma.Text, fFont, Brushes.Black, 5, intY_env)
                 intY_env = intY_env + 15
 
-                PictureBox4.Image = System.Drawing.Bitmap.FromFile("c:\infodTPV2\firmas\" & firm)
+                Dim firma_previa As Image = PictureBox4.Image
+                Using firma_archivo As Image = System.Drawing.Bitmap.FromFile("c:\infodTPV2\firmas\" & firm)
+                    PictureBox4.Image = New Bitmap(firma_archivo)
+                End Using
+                If firma_previa IsNot Nothing Then firma_previa.Dispose()
                 Dim ancho_firma As Integer
                 Dim alto_firma As Integer
                 ancho_firma = PictureBox4.Image.Width
@@ -841,6 +849,11 @@ Partial Public Class TPV
         intY_env = intY_env + 10
         ' Everything is drawn on one page; anything past the page bounds is not printed.
         e.HasMorePages = False
+
+        font_0.Dispose()
+        font_1.Dispose()
+        font_2.Dispose()
+        font_3.Dispose()
 
 
     End Sub
