@@ -48,8 +48,16 @@ Partial Public Class TPV
             Form1.Conexion()
         End Try
 
+        Dim sel1 As New MySqlCommand
+        Dim myReader As IDataReader
+        Dim total_pagar As String
         Try
-        Catch ex As MySqlException
+            sel1.Connection = Form1.dbCon
+            sel1.CommandText = "SELECT * FROM `TICKETS` WHERE `n_ticket`=@n_ticket;"
+            sel1.Parameters.AddWithValue("@n_ticket", ultitick.id_t.Text)
+            sel1.CommandType = CommandType.Text
+            myReader = sel1.ExecuteReader
+        Catch ex As Exception
             MsgBox(ex.Message.ToString)
             Form1.insertar_notificacion(" Error " & ex.Message.ToString)
 
@@ -57,14 +65,12 @@ Partial Public Class TPV
             Form1.gestion_de_error(ex.Message.ToString)
             comprobantedb = False
         End Try
-        Dim sel1 As New MySqlCommand
-        sel1.Connection = Form1.dbCon
-        sel1.CommandText = "SELECT * FROM `TICKETS` WHERE `n_ticket`=@n_ticket;"
-        sel1.Parameters.AddWithValue("@n_ticket", ultitick.id_t.Text)
-        sel1.CommandType = CommandType.Text
-        Dim myReader As IDataReader
-        Dim total_pagar As String
-        myReader = sel1.ExecuteReader
+        If Not comprobantedb Then
+            fuente4.Dispose()
+            fuente_per.Dispose()
+            fuente2.Dispose()
+            Exit Sub
+        End If
         ' Every row found draws at the same fixed positions. With no matching row, none of the
         ' header is drawn and the total later prints as 0.
         Do While myReader.Read
@@ -286,15 +292,14 @@ Partial Public Class TPV
         Dim myReader5APP As IDataReader
         Dim fecha_cadu As String
         Try
-
-        Catch ex As MySqlException
+            myReader5APP = cuentaArticulos.ExecuteReader
+        Catch ex As Exception
             MsgBox(ex.Message.ToString)
             Form1.insertar_notificacion(" Error " & ex.Message.ToString)
 
             Form1.gestion_de_error(ex.Message.ToString)
         End Try
-        myReader5APP = cuentaArticulos.ExecuteReader
-        Do While myReader5APP.Read
+        Do While myReader5APP IsNot Nothing AndAlso myReader5APP.Read
             ' When num_art is empty, the description is prefixed with "-> " before being cut to 14
             ' characters, so the arrow counts toward the limit. For example, "Camiseta azul"
             ' prints as "-> Camiseta az".
@@ -357,7 +362,7 @@ Partial Public Class TPV
             End If
 
         Loop
-        myReader5APP.Close()
+        If myReader5APP IsNot Nothing Then myReader5APP.Close()
 
 
         ' One blank row separates the last item from the total.
@@ -368,7 +373,7 @@ Partial Public Class TPV
         ' sit under the amount column.
         If My.Settings.impr_ticket_enri = False Then
 
-            Select Case Len(totalimpo)
+            Select Case Len(CStr(totalimpo))
                 Case 4
                     x = 345
                 Case 5
@@ -381,7 +386,7 @@ Partial Public Class TPV
                     x = 320
             End Select
         ElseIf My.Settings.impr_ticket_enri = True Then
-            Select Case Len(totalimpo)
+            Select Case Len(CStr(totalimpo))
                 Case 4
                     x = 210
                 Case 5
@@ -465,6 +470,9 @@ Partial Public Class TPV
         ' The whole receipt is one page, so anything drawn below the page bottom is not printed.
         e.HasMorePages = False
 
+        fuente4.Dispose()
+        fuente_per.Dispose()
+        fuente2.Dispose()
 
     End Sub
 
