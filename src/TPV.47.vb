@@ -34,8 +34,8 @@ Partial Public Class TPV
         Dim cmd3 As MySqlCommand
 
         ' The logo is drawn at 100×100, or 200×100 when impri_image_200 is "1", and centred using
-        ' the image's own width. The next Y comes from the image's own height plus 20, not from
-        ' the drawn size. Example: 270 px paper and a 150 px wide image give X = 60.
+        ' the drawn width. The next Y comes from the drawn height plus 20. Example: 270 px paper
+        ' and the 100 px drawn width give X = 85.
         If impri_image.Text = "1" Then
             Dim ancho_img As Integer
             Dim Alto_img As Integer
@@ -43,13 +43,13 @@ Partial Public Class TPV
             Alto_img = PictureBox3.Image.Height
 
             If impri_image_200.Text <> "1" Then
-                Dim posicionX As Integer = (ancho_papel - ancho_img) / 2
+                Dim posicionX As Integer = (ancho_papel - 100) / 2
                 e.Graphics.DrawImage(PictureBox3.Image, posicionX, 10, 100, 100)
             Else
-                Dim posicionX As Integer = (ancho_papel - ancho_img) / 2
+                Dim posicionX As Integer = (ancho_papel - 200) / 2
                 e.Graphics.DrawImage(PictureBox3.Image, posicionX, 10, 200, 100)
             End If
-            Ypos = Alto_img + 20
+            Ypos = 100 + 20
         Else
             Ypos = 10
         End If
@@ -174,7 +174,7 @@ Partial Public Class TPV
                 If ncli.Text = "None" Then
                     e.Graphics.DrawString("Client: Cash", MyFont_Ticket, Brushes.Black, 10, Ypos)
                 Else
-                    e.Graphics.DrawString("Client:" + ncli.Text + APEL_CLI.Text, MyFont_Ticket, Brushes.Black, 10, Ypos)
+                    e.Graphics.DrawString("Client:" + ncli.Text + " " + APEL_CLI.Text, MyFont_Ticket, Brushes.Black, 10, Ypos)
                 End If
                 If comedor.Text <> "0" Then
                     Ypos += 15
@@ -550,7 +550,7 @@ Partial Public Class TPV
             ' String minus string: both texts are converted with the current culture, and the
             ' difference is turned back into text. The padding below expects a comma as decimal
             ' mark.
-            impdtocompra = total.Text - imp_sdto.Text
+            impdtocompra = imp_sdto.Text - total.Text
             Dim cont3 As Integer = 0
             Dim comerror As Boolean
             Dim Long_array4 As Integer = Len(Int(impdtocompra))
@@ -1130,7 +1130,11 @@ Partial Public Class TPV
                 Ypos += 15
                 ' The signature image is loaded from the fixed firmas folder plus
                 ' MainWindow.nombre_img and drawn at 200×80. Any failure only shows a message.
-                PictureBox4.Image = Image.FromFile("c:\infodTPV2\firmas\" & MainWindow.nombre_img)
+                Dim firma_anterior As Image = PictureBox4.Image
+                Using firma_archivo As Image = Image.FromFile("c:\infodTPV2\firmas\" & MainWindow.nombre_img)
+                    PictureBox4.Image = New Bitmap(firma_archivo)
+                End Using
+                If firma_anterior IsNot Nothing Then firma_anterior.Dispose()
 
                 Dim ancho_img As Integer
                 Dim Alto_img As Integer
@@ -1229,6 +1233,8 @@ Partial Public Class TPV
                         XCoord += Multiplica
                     Next
                 Next
+                whitePen.Dispose()
+                blackPen.Dispose()
                 Ypos += 40
                 ' The digits printed under the bars are exactly the encoded number.
                 e.Graphics.DrawString(local_barcode + pos_barcode + sesion_barcode + ticket_barcode, MyFont_Ticket, Brushes.Black, 80, Ypos)
@@ -1307,21 +1313,25 @@ Partial Public Class TPV
                         e.Graphics.DrawString(TBAI_data + result, MyFont_Ticket, Brushes.Black, 10, Ypos)
                         Ypos += 30
 
-                        ' On an encoding error the message is shown and printing carries on. The
-                        ' DrawImage after this block then uses whatever image ImgQR already holds.
+                        ' On an encoding error the message is shown and printing carries on
+                        ' without a QR.
                         ImgQR.Image = qrEncoder.Encode(ruta_qr)
 
+                        e.Graphics.DrawImage(ImgQR.Image, 70, Ypos)
                     Catch ex As Exception
                         MsgBox(ex.Message, MsgBoxStyle.Critical)
                     End Try
 
-                    e.Graphics.DrawImage(ImgQR.Image, 70, Ypos)
                     Ypos += 220
                 End If
         End Select
 
         Ypos += 10
         ' Everything goes on one page; anything drawn beyond the page bounds is cut off.
+        MyFont_Ticket.Dispose()
+        MyFont_Ticket_small.Dispose()
+        TipoLetra.Dispose()
+        TPV_ticket.Dispose()
         e.HasMorePages = False
     End Sub
 
