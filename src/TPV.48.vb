@@ -60,20 +60,18 @@ Partial Public Class TPV
             'con calcular la coordenadas x
 
             If impri_image_200.Text <> "1" Then
-                ' Centring uses the logo's own pixel width, even though the logo is drawn 100 (or
-                ' 200) wide. A width of 151 on 270-wide paper gives 59.5, which is rounded to 60
-                ' when stored in the Integer.
-                Dim localizacionX As Integer = (scale - imageWidth) / 2
+                ' Centring uses the width the logo is drawn at, 100 (or 200). On 270-wide paper a
+                ' 100-wide logo gives 85.
+                Dim localizacionX As Integer = (scale - 100) / 2
                 e.Graphics.DrawImage(Me.PictureBox3.Image, localizacionX, 10, 100, 100)
             Else
-                Dim localizacionX As Integer = (scale - imageWidth) / 2
+                Dim localizacionX As Integer = (scale - 200) / 2
                 e.Graphics.DrawImage(Me.PictureBox3.Image, localizacionX, 10, 200, 100)
             End If
 
 
-            ' The text starts below the logo's own pixel height plus 20, not below the 100 units
-            ' it is drawn at.
-            ypos = imageHeight + 20
+            ' The text starts below the 100 units the logo is drawn at, plus 20.
+            ypos = 100 + 20
         Else
 
             ypos = 10
@@ -201,7 +199,7 @@ Partial Public Class TPV
                     e.Graphics.DrawString("Client: Cash", prFont, Brushes.Black, 10, ypos)
 
                 Else
-                    e.Graphics.DrawString("Client:" + ncli.Text + APEL_CLI.Text, prFont, Brushes.Black, 10, ypos)
+                    e.Graphics.DrawString("Client:" + ncli.Text + " " + APEL_CLI.Text, prFont, Brushes.Black, 10, ypos)
 
                 End If
                 If comedor.Text <> "0" Then
@@ -636,6 +634,9 @@ Partial Public Class TPV
 
 
 
+        linea_C.Close()
+        Form1.dbCon2.Close()
+
         '#############################################
 
 
@@ -676,9 +677,9 @@ Partial Public Class TPV
             End Select
 
             Dim cadena As String ' para calcular el total de lo ahorrado en los descuentos
-            ' The saved amount is total minus the undiscounted amount imp_sdto. It is turned into
+            ' The saved amount is the undiscounted amount imp_sdto minus total. It is turned into
             ' text in the current culture before padding.
-            cadena = CStr(CDbl(total.Text) - CDbl(imp_sdto.Text))
+            cadena = CStr(CDbl(imp_sdto.Text) - CDbl(total.Text))
             Dim cont As Integer = 0
             Dim dec As Integer
             Dim n_tot As Integer
@@ -1273,7 +1274,13 @@ Partial Public Class TPV
                 ' The signature image is read from the fixed folder plus MainWindow.nombre_img on
                 ' every print. Any failure shows a message box, and the rest of the ticket still
                 ' prints.
-                PictureBox4.Image = Image.FromFile("c:\infodTPV2\firmas\" + MainWindow.nombre_img)
+                Dim firmaNueva As Image
+                Using firmaArchivo As Image = Image.FromFile("c:\infodTPV2\firmas\" + MainWindow.nombre_img)
+                    firmaNueva = New Bitmap(firmaArchivo)
+                End Using
+                Dim firmaAnterior As Image = PictureBox4.Image
+                PictureBox4.Image = firmaNueva
+                If firmaAnterior IsNot Nothing Then firmaAnterior.Dispose()
                 Dim imageWidth As Integer = Me.PictureBox3.Image.Width
                 Dim imageHeight As Integer = Me.PictureBox3.Image.Height
                 Dim localizacionX As Integer = (scale - imageWidth) / 2
@@ -1341,6 +1348,8 @@ Partial Public Class TPV
                         xnum = xnum + control
                     Next
                 Next
+                pBlanco.Dispose()
+                pNegro.Dispose()
                 ' The readable form of the barcode number is printed 40 units lower, at x 80.
                 ypos = ypos + 40
                 e.Graphics.DrawString(_Local & _tpv & _sesion & _ticket, prFont, Brushes.Black, 80, ypos)
@@ -1434,15 +1443,13 @@ Partial Public Class TPV
                         ypos = ypos + 30
                         ' An encoding failure is shown in a message box and printing continues.
                         ImgQR.Image = encoder.Encode(url_qr)
+                        ' The QR is drawn at x 70, and 220 units are reserved whatever the image's
+                        ' real size.
+                        e.Graphics.DrawImage(ImgQR.Image, 70, ypos) 'imagen QR
+                        ypos = ypos + 220
                     Catch ex As Exception
                         MsgBox(ex.Message, MsgBoxStyle.Critical)
                     End Try
-
-
-                    ' The QR is drawn at x 70, and 220 units are reserved whatever the image's
-                    ' real size.
-                    e.Graphics.DrawImage(ImgQR.Image, 70, ypos) 'imagen QR
-                    ypos = ypos + 220
                 End If
 
         End Select
@@ -1450,6 +1457,10 @@ Partial Public Class TPV
         ' The whole receipt is drawn on a single page. Anything below the page's printable height
         ' is not carried to another page.
         e.HasMorePages = False
+        prFont.Dispose()
+        pequ.Dispose()
+        tamArial.Dispose()
+        pequeno.Dispose()
     End Sub
 
 
