@@ -61,7 +61,7 @@ Partial Public Class TPV
             End If
             pos += 25
             e.Graphics.DrawString("Unidades: " & DataGridView1.Rows(0).Cells(2).Value & "      Lote:" & select_lote.n_lote.Text, fnt, Brushes.Black, 25, pos)
-            e.Graphics.DrawString("Razon Social: " & ncli.Text & APEL_CLI.Text, fnt, Brushes.Black, 400, pos)
+            e.Graphics.DrawString("Razon Social: " & ncli.Text & " " & APEL_CLI.Text, fnt, Brushes.Black, 400, pos)
             pos += 25
             e.Graphics.DrawString("Tiempo de espera: ", fnt, Brushes.Black, 25, pos)
             e.Graphics.DrawString("Domicilio: " & direc_Cli.Text, fnt, Brushes.Black, 400, pos)
@@ -112,6 +112,10 @@ Partial Public Class TPV
             e.HasMorePages = False
             pos += 55
         Next
+        fnt1.Dispose()
+        fnt3.Dispose()
+        fnt4.Dispose()
+        fnt5.Dispose()
 
     End Sub
 
