@@ -194,7 +194,9 @@ Partial Public Class TPV
         End Try
 
 
+        Dim lineas_pendientes As Boolean = False
         While readr13.Read()
+            Dim insertado As Boolean = False
             Try
                 Dim consulta1 As String
                 ' The first insert writes the full column set, including tipo_iva. If it throws,
@@ -239,6 +241,7 @@ Partial Public Class TPV
                     objcmd_L_ticket.Parameters.AddWithValue("@tipo_iva", readr13("tipo_iva"))
                     objcmd_L_ticket.Connection = Form1.dbCon2
                     objcmd_L_ticket.ExecuteNonQuery()
+                    insertado = True
 
                     ' The per-rate totals are added only when the first insert succeeds. Lines
                     ' stored by either fallback insert are not counted in any bucket.
@@ -283,6 +286,7 @@ Partial Public Class TPV
 
 
                 Catch ex As Exception
+                    If Not insertado Then
                     Try
 
                         consulta1 = "INSERT INTO " _
@@ -319,6 +323,7 @@ Partial Public Class TPV
                         objcmd_L_ticket.Parameters.AddWithValue("@lote", readr13("lote"))
                         objcmd_L_ticket.Connection = Form1.dbCon2
                         objcmd_L_ticket.ExecuteNonQuery()
+                        insertado = True
 
 
                     Catch
@@ -351,7 +356,11 @@ Partial Public Class TPV
                         objcmd_L_ticket.Parameters.AddWithValue("@tpv", Ntpv.Text)
                         objcmd_L_ticket.Connection = Form1.dbCon2
                         objcmd_L_ticket.ExecuteNonQuery()
+                        insertado = True
                     End Try
+                    Else
+                        Form1.gestion_de_error(ex.ToString)
+                    End If
                 End Try
 
                 ' A serial tag is registered only when both its id and its value differ from "0".
@@ -362,6 +371,7 @@ Partial Public Class TPV
                 End If
             Catch ex As Exception
                 ' A failure on one line is logged, and the remaining lines are still copied.
+                If Not insertado Then lineas_pendientes = True
                 Form1.gestion_de_error(ex.ToString)
             End Try
 
@@ -428,11 +438,17 @@ Partial Public Class TPV
         End Try
 
         ' The temp table is dropped only after every line has been read and copied. Once dropped,
-        ' the lines cannot be copied again, even if some inserts failed.
+        ' the lines cannot be copied again, so it is kept when any line could not be stored.
         consultaSQL_Tem = "drop table " + consultaSQL_Tem + ";"
         objcmd10.CommandText = consultaSQL_Tem
         objcmd10.CommandType = CommandType.Text
-        objcmd10.ExecuteNonQuery()
+        If Not lineas_pendientes Then
+            Try
+                objcmd10.ExecuteNonQuery()
+            Catch ex As Exception
+                Form1.gestion_de_error(ex.ToString)
+            End Try
+        End If
         If Form1.server.Text <> "Localhost" And Form1.server.Text <> "localhost" And Form1.server.Text <> "LOCALHOST" And My.Settings.op_line = "1" And Form1.server2.Text <> "" Then
             Form1.dbCon6.Close()
         Else
