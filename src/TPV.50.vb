@@ -61,18 +61,16 @@ Partial Public Class TPV
             ancho_img = PictureBox3.Image.Width
 
             If impri_image_200.Text <> "1" Then
-                ' The logo is centred in a 270-wide band using its source width, then drawn
-                ' stretched to 100x100, or 200x100 when impri_image_200 is "1". For example a
-                ' 150-wide image starts at (270-150)/2 = 60.
-                ancho_borde_iz = (270 - ancho_img) / 2
+                ' The logo is drawn stretched to 100x100, or 200x100 when impri_image_200 is
+                ' "1", and centred in a 270-wide band by that drawn width: (270-100)/2 = 85.
+                ancho_borde_iz = (270 - 100) / 2
                 e.Graphics.DrawImage(PictureBox3.Image, ancho_borde_iz, 10, 100, 100)
             Else
-                ancho_borde_iz = (270 - ancho_img) / 2
+                ancho_borde_iz = (270 - 200) / 2
                 e.Graphics.DrawImage(PictureBox3.Image, ancho_borde_iz, 10, 200, 100)
             End If
-            ' The gap below the logo follows the source image's height plus 20, not the drawn
-            ' height of 100.
-            posy = alto_img + 20
+            ' The text starts 20 below the drawn height of 100.
+            posy = 100 + 20
         Else
             posy = 10
         End If
@@ -196,7 +194,7 @@ Partial Public Class TPV
                 If ncli.Text = "None" Then
                     e.Graphics.DrawString("Client: Cash", font, Brushes.Black, 10, posy)
                 Else
-                    e.Graphics.DrawString("Client:" + ncli.Text + APEL_CLI.Text, font, Brushes.Black, 10, posy)
+                    e.Graphics.DrawString("Client:" + ncli.Text + " " + APEL_CLI.Text, font, Brushes.Black, 10, posy)
                 End If
 
 
@@ -369,16 +367,16 @@ Partial Public Class TPV
         comsel_t.CommandType = CommandType.Text
         Dim lectortick As System.Data.IDataReader
         Try
+            lectortick = comsel_t.ExecuteReader
         Catch myerror As MySqlException
             MsgBox(myerror.Message.ToString)
             Form1.insertar_notificacion(" Error " + myerror.Message.ToString)
             Form1.gestion_de_error(myerror.Message.ToString)
 
         End Try
-        lectortick = comsel_t.ExecuteReader
         Dim TORRE_PUBLI As String
 
-        While lectortick.Read
+        While lectortick IsNot Nothing AndAlso lectortick.Read
 
             ' An empty CANT marks a sub-line, which is printed with "-> " and cut to 26
             ' characters, leaving 23 of the article text. Codes starting with "I-" get the same
@@ -448,7 +446,7 @@ Partial Public Class TPV
         End While
 
         ' The reader is closed here, before anything else uses the shared connection.
-        lectortick.Close()
+        If lectortick IsNot Nothing Then lectortick.Close()
 
         '************* VER SI ES NECESARIO PONER EL DESCUANTO TOTAL
         posy = posy + 15
@@ -943,6 +941,8 @@ Partial Public Class TPV
                         x1 += Opx
                     Next
                 Next
+                myPen.Dispose()
+                myPen1.Dispose()
 
                 posy = posy + 40
                 ' The readable form of the barcode text is printed 40 below the top of the bars.
@@ -953,6 +953,10 @@ Partial Public Class TPV
         posy = posy + 10
         ' The whole receipt is one page, so anything drawn below the page bounds is not printed.
         e.HasMorePages = False
+        fontBLETO.Dispose()
+        fontTXT_PR.Dispose()
+        font_header.Dispose()
+        m_head.Dispose()
 
 
     End Sub
