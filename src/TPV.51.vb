@@ -60,9 +60,9 @@ Partial Public Class TPV
             alto_1 = PictureBox3.Image.Height
 
             If impri_image_200.Text <> "1" Then
-                ' Centring uses the logo's own pixel width, while the image is drawn scaled to 100
-                ' × 100. For example, ancho 270 and a 70-pixel-wide logo give x = 100.
-                centrado_x = CInt((ancho - ancho_1) / 2)
+                ' Centring uses the drawn width of 100, since the image is drawn scaled to 100
+                ' × 100. For example, ancho 270 gives x = 85.
+                centrado_x = CInt((ancho - 100) / 2)
                 e.Graphics.DrawImage(PictureBox3.Image, centrado_x, 10, 100, 100)
             Else
                 ' The 200-wide logo is centred against 270 whatever the paper width.
@@ -70,9 +70,8 @@ Partial Public Class TPV
                 e.Graphics.DrawImage(PictureBox3.Image, centrado_x_200, 10, 200, 100)
             End If
 
-            ' Header text starts 20 units below the logo's own pixel height, not below the drawn
-            ' height of 100.
-            altura_img = alto_1 + 20
+            ' Header text starts 20 units below the drawn height of 100.
+            altura_img = 100 + 20
         Else
             altura_img = 10
         End If
@@ -219,7 +218,7 @@ Partial Public Class TPV
                 If ncli.Text = "None" Then
                     e.Graphics.DrawString("Client: Cash", font, Brushes.Black, 10, altura_img)
                 Else
-                    e.Graphics.DrawString("Client:" + ncli.Text + APEL_CLI.Text, font, Brushes.Black, 10, altura_img)
+                    e.Graphics.DrawString("Client:" + ncli.Text + " " + APEL_CLI.Text, font, Brushes.Black, 10, altura_img)
                 End If
                 If comedor.Text <> "0" Then
                     altura_img = altura_img + 15
@@ -458,6 +457,12 @@ Partial Public Class TPV
                 End If
             Catch
                 Form1.Conexion()
+                If Form1.server.Text <> "Localhost" And Form1.server.Text <> "localhost" And Form1.server.Text <> "LOCALHOST" And My.Settings.op_line = "1" And Form1.server2.Text <> "" Then
+                    cmd31.Connection = Form1.dbCon6
+                Else
+                    cmd31.Connection = Form1.dbCon
+                End If
+                If cmd31.Connection.State <> ConnectionState.Open Then cmd31.Connection.Open()
             End Try
             Try
 
@@ -644,6 +649,8 @@ Partial Public Class TPV
             End Try
             altura_img = altura_img + 15
         End While
+        rdr.Close()
+        Form1.dbCon2.Close()
 
         ' ndto is the whole-ticket discount percentage; "0" suppresses this block.
         If ndto.Text <> "0" Then
@@ -1356,12 +1363,15 @@ Partial Public Class TPV
             altura_img = altura_img + 20
         End If
 
-        ' For index 5 no rate is divided out: the base is the whole amount, so the tax line is the
-        ' amount minus its own two-decimal rounding.
         If imp_se > 0 Then
             indice_iva = Form1.tipo_iva_indice(6)
-            iva = ceros
-            tas = Form1.poner_ceros_importes(Math.Round(CDbl(imp_se), 2))
+            If Len(indice_iva) = 1 Then
+                ceros = "0" + indice_iva
+            Else
+                ceros = indice_iva
+            End If
+            iva = "1," + ceros
+            tas = Form1.poner_ceros_importes(Math.Round(CDbl(imp_se) / iva, 2))
             Select Case My.Settings.idioma
 
                 Case "1"
@@ -1384,12 +1394,16 @@ Partial Public Class TPV
             altura_img = altura_img + 20
         End If
 
-        ' IGIC lines are handled like index 5: the base is the full amount, and the line is
-        ' printed the same way in every language.
+        ' IGIC lines are printed the same way in every language.
         If imp_igic > 0 Then
             indice_iva = Form1.tipo_iva_indice(7)
-            iva = ceros
-            tas = Form1.poner_ceros_importes(Math.Round(CDbl(imp_igic), 2))
+            If Len(indice_iva) = 1 Then
+                ceros = "0" + indice_iva
+            Else
+                ceros = indice_iva
+            End If
+            iva = "1," + ceros
+            tas = Form1.poner_ceros_importes(Math.Round(CDbl(imp_igic) / iva, 2))
             e.Graphics.DrawString("Base Imponible IGIC " + indice_iva + " % = " + tas + " " + Form1.simbolo_moneda.Text, font_2, Brushes.Black, 10, altura_img)
             altura_img = altura_img + 15
             e.Graphics.DrawString("IGIC " + indice_iva + " % = " + Form1.poner_ceros_importes(Math.Round(CDbl(imp_igic) - tas, 2)) + " " + Form1.simbolo_moneda.Text, font_2, Brushes.Black, 10, altura_img)
@@ -1475,7 +1489,11 @@ Partial Public Class TPV
                 altura_img = altura_img + 15
                 ' The signature is read from the fixed firmas folder using MainWindow.nombre_img.
                 ' Any failure only shows a message, and printing continues.
-                PictureBox4.Image = Image.FromFile("c:\infodTPV2\firmas\" + MainWindow.nombre_img)
+                Dim img_anterior As Image = PictureBox4.Image
+                Using img_firma As Image = Image.FromFile("c:\infodTPV2\firmas\" + MainWindow.nombre_img)
+                    PictureBox4.Image = New Bitmap(img_firma)
+                End Using
+                If img_anterior IsNot Nothing Then img_anterior.Dispose()
                 ancho_img1 = PictureBox3.Image.Width
                 alto_img1 = PictureBox3.Image.Height
                 centrado_x1 = CInt((ancho - ancho_img1) / 2)
@@ -1563,6 +1581,8 @@ Partial Public Class TPV
                     Next
 
                 Next
+                oli1.Dispose()
+                oli2.Dispose()
 
                 altura_img = altura_img + 40
                 ' The same text is printed under the bars so it can be read without scanning.
@@ -1640,14 +1660,13 @@ Partial Public Class TPV
 
                         altura_img = altura_img + 30
                         ImgQR.Image = QR.Encode(COD_QR)
+                        e.Graphics.DrawImage(ImgQR.Image, 70, altura_img)
 
                     Catch ex As Exception
                         MsgBox(ex.Message, MsgBoxStyle.Critical)
                     End Try
 
-                    ' DrawImage is outside the Try, so after a failed Encode it draws whatever
-                    ' ImgQR.Image already holds.
-                    e.Graphics.DrawImage(ImgQR.Image, 70, altura_img)
+                    ' DrawImage is inside the Try, so after a failed Encode no QR image is drawn.
 
                     ' 220 units are reserved below the QR image before the final margin is added.
                     altura_img = altura_img + 220
@@ -1659,6 +1678,10 @@ Partial Public Class TPV
 
         ' Everything is drawn on this one page; no second page is requested.
         e.HasMorePages = False
+        font_El.Dispose()
+        font_2.Dispose()
+        font_Arial_Bold_10.Dispose()
+        font_Arial_8.Dispose()
     End Sub
 
 End Class
