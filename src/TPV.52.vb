@@ -78,21 +78,19 @@ Partial Public Class TPV
             Dim width As Integer = PictureBox3.Image.Width
             Dim height As Integer = PictureBox3.Image.Height
             If impri_image_200.Text <> "1" Then
-                ' Centring uses the image's own pixel width, not the 100 units drawn. The
-                ' Double from / is rounded to the nearest even integer on assignment, so (270
-                ' - 75) / 2 = 97,5 becomes 98.
-                Dim xp As Integer = ((ancho_papel - width) / 2)
+                ' Centring uses the 100 units drawn, so 270 wide paper gives (270 - 100) / 2
+                ' = 85.
+                Dim xp As Integer = ((ancho_papel - 100) / 2)
                 e.Graphics.DrawImage(PictureBox3.Image, xp, 10, 100, 100)
             Else
-                Dim xp As Integer = ((ancho_papel - width) / 2)
+                Dim xp As Integer = ((ancho_papel - 200) / 2)
                 ' Same centring, with the image stretched to 200 by 100 when impri_image_200
                 ' is "1".
                 e.Graphics.DrawImage(PictureBox3.Image, xp, 10, 200, 100)
             End If
 
-            ' Text starts 20 units below the source image's pixel height, whatever size the
-            ' image was drawn at.
-            r = height + 20
+            ' Text starts 20 units below the 100 units the logo is drawn at.
+            r = 100 + 20
 
         Else
             ' Without a logo the first line sits at 10.
@@ -281,7 +279,7 @@ Partial Public Class TPV
                 If ncli.Text = "None" Then
                     e.Graphics.DrawString("Client: Cash", printfont, Brushes.Black, 10, r)
                 Else
-                    e.Graphics.DrawString("Client:" & ncli.Text & APEL_CLI.Text, printfont, Brushes.Black, 10, r)
+                    e.Graphics.DrawString("Client:" & ncli.Text & " " & APEL_CLI.Text, printfont, Brushes.Black, 10, r)
                 End If
 
                 If comedor.Text <> "0" Then
@@ -403,8 +401,8 @@ Partial Public Class TPV
                 Select Case My.Settings.impr_ticket_enri
                     Case False
                         If My.Settings.impr_58mm Then
-                            columnas = 110
-                            valor = 155
+                            columnas = 210
+                            valor = 270
                         Else
                             columnas = 250
                             valor = 330
@@ -1696,12 +1694,14 @@ Partial Public Class TPV
         End If
         If base_5_ped > 0 Then
 
-            ' Index 5 is not divided by any rate. The base is the gross rounded to cents, so
-            ' the tax line shows only the rounding difference: 10,004 gives a base of 10,00
-            ' and a tax of 0,00.
             tipo_iva = Form1.tipo_iva_indice(5)
-            base1 = baseO
-            base2 = Form1.poner_ceros_importes(CStr(Math.Round((CDbl(base_5_ped)), 2)))
+            If Len(tipo_iva) = 1 Then
+                baseO = "0" & tipo_iva
+            Else
+                baseO = tipo_iva
+            End If
+            base1 = "1," & baseO
+            base2 = Form1.poner_ceros_importes(CStr(Math.Round((CDbl(base_5_ped) / CDbl(base1)), 2)))
 
             '-----------------------------------
             'IDIOMA 1 - CASTELLANO
@@ -1743,11 +1743,15 @@ Partial Public Class TPV
         '             IGIC IMPRESION TICKET
         If base_6_ped > 0 Then
 
-            ' Index 6 is labelled IGIC and follows the same no-divisor rule as index 5. Its
-            ' labels stay in Spanish whatever the language setting.
+            ' Index 6 is labelled IGIC. Its labels stay in Spanish whatever the language setting.
             tipo_iva = Form1.tipo_iva_indice(6)
-            base1 = baseO
-            base2 = Form1.poner_ceros_importes(CStr(Math.Round((CDbl(base_6_ped)), 2)))
+            If Len(tipo_iva) = 1 Then
+                baseO = "0" & tipo_iva
+            Else
+                baseO = tipo_iva
+            End If
+            base1 = "1," & baseO
+            base2 = Form1.poner_ceros_importes(CStr(Math.Round((CDbl(base_6_ped) / CDbl(base1)), 2)))
 
             e.Graphics.DrawString("Base Imponible IGIC " & tipo_iva & " % = " & base2 & " " & Form1.simbolo_moneda.Text, printfontiva, Brushes.Black, 10, r)
             r = r + 15
@@ -1832,9 +1836,13 @@ Partial Public Class TPV
 
             Try
                 ' If loading fails, a message box is shown and PictureBox4 keeps whatever
-                ' image it held, which is then printed. Image.FromFile keeps the file open
-                ' while the image is alive.
-                PictureBox4.Image = Image.FromFile("c:\infodTPV2\firmas\" & MainWindow.nombre_img)
+                ' image it held, which is then printed. The file is copied into a new bitmap,
+                ' so it is not kept open, and the previous image is released.
+                Using firma_archivo As Image = Image.FromFile("c:\infodTPV2\firmas\" & MainWindow.nombre_img)
+                    Dim firma_anterior As Image = PictureBox4.Image
+                    PictureBox4.Image = New Bitmap(firma_archivo)
+                    If firma_anterior IsNot Nothing Then firma_anterior.Dispose()
+                End Using
             Catch error_f As Exception
                 Try
                     MsgBox("Error imprimiendo firma Picturebox:" & error_f.ToString & " - c:\infodTPV2\firmas\" & MainWindow.nombre_img)
@@ -1947,6 +1955,9 @@ Partial Public Class TPV
                 Next
             Next
 
+            bolígrafoBlanco.Dispose()
+            bolígrafoNegro.Dispose()
+
             r = r + 40
             e.Graphics.DrawString(llave_ticket_b & cadcod & cadena_qr_tbai & cadena_qr_hash_prod, printfont, Brushes.Black, 80, r)
 
@@ -2036,14 +2047,13 @@ Partial Public Class TPV
                     e.Graphics.DrawString(carac & resp, printfont, Brushes.Black, 10, r)
                     r = r + 30
 
-                    ' If encoding fails, a message is shown and ImgQR keeps its previous
-                    ' image, which DrawImage below still prints.
+                    ' If encoding fails, a message is shown and no QR is drawn.
                     ImgQR.Image = qrEncoder.Encode(qr_cadena_url)
+                    e.Graphics.DrawImage(ImgQR.Image, 70, r)
                 Catch error_tik As Exception
                     MsgBox(error_tik.Message, MsgBoxStyle.Critical)
                 End Try
 
-                e.Graphics.DrawImage(ImgQR.Image, 70, r)
                 ' A fixed 220 units is reserved for the QR, whatever size the encoder
                 ' produced.
                 r = r + 220
@@ -2057,6 +2067,11 @@ Partial Public Class TPV
         ' The receipt is a single page. Anything drawn below the page's height is lost, not
         ' carried over to a next page.
         e.HasMorePages = False
+
+        printfont_8.Dispose()
+        printfont_dir.Dispose()
+        printfontimp.Dispose()
+        printfontiva.Dispose()
     End Sub
 
 
