@@ -47,6 +47,7 @@ Partial Public Class TPV
 
         ' Ends the job after this single page.
         e.HasMorePages = False
+        vLetra09.Dispose()
     End Sub
 
     ''' <summary>
@@ -270,8 +271,8 @@ Partial Public Class TPV
         End Select
 
 
-        ' Starting y for the item row, just below the column headings drawn at y 175.
-        linea_imp = 180
+        ' Starting y for the item row, just below the rule drawn at y 195.
+        linea_imp = 200
 
         fecha = Format(Now.Date, "yyyy/MM/dd")
 
@@ -355,6 +356,9 @@ Partial Public Class TPV
         linea_imp = linea_imp + 10
         ' A split part always fits on one page.
         e.HasMorePages = False
+        vLetra09.Dispose()
+        vLetra09_tit.Dispose()
+        vLetra09_art.Dispose()
 
     End Sub
 
