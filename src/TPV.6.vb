@@ -45,7 +45,8 @@ Partial Public Class TPV
         Dim oscuro As Boolean
         Dim consulta As String
         ' In this format the "/" becomes the current culture's date separator.
-        fecha = Format(Now.Date, "yyyy/MM/dd")
+        Dim ahora As Date = Now
+        fecha = Format(ahora.Date, "yyyy/MM/dd")
 
         ' Both connection modes use the same parked-lines table. Any other value leaves
         ' tabla_temporal unset.
@@ -58,9 +59,9 @@ Partial Public Class TPV
         End Select
 
         ' Each part is padded to two digits, so 9:05:07 becomes "09:05:07".
-        hora0 = Now.Hour.ToString
-        minutos0 = Now.Minute.ToString
-        segundos0 = Now.Second.ToString
+        hora0 = ahora.Hour.ToString
+        minutos0 = ahora.Minute.ToString
+        segundos0 = ahora.Second.ToString
         If Len(hora0) = 1 Then hora0 = "0" & hora0
         If Len(minutos0) = 1 Then minutos0 = "0" & minutos0
         If Len(segundos0) = 1 Then segundos0 = "0" & segundos0
