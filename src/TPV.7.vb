@@ -50,7 +50,8 @@ Partial Public Class TPV
                 End If
         End Select
 
-        Dim fecha = Format(Now.Date, "yyyy/MM/dd")
+        Dim ahora As Date = Now
+        Dim fecha = Format(ahora.Date, "yyyy/MM/dd")
         Dim hora As String
         Dim minuto As String
         Dim segundo As String
@@ -63,9 +64,9 @@ Partial Public Class TPV
                 tabla_tick_aparcados = "L_TICKETS_APAR"
         End Select
 
-        hora = Now.Hour.ToString
-        minuto = Now.Minute.ToString
-        segundo = Now.Second.ToString
+        hora = ahora.Hour.ToString
+        minuto = ahora.Minute.ToString
+        segundo = ahora.Second.ToString
 
         If Len(hora) = 1 Then
             hora = "0" & hora
