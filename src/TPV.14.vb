@@ -362,7 +362,8 @@ Partial Public Class TPV
         End Select
 
         Dim fch As String
-        fch = Format(Now.Date, "yyyy/MM/dd")
+        Dim ahora As Date = Now
+        fch = Format(ahora.Date, "yyyy/MM/dd")
 
 
         tabla_venta_aparcamiento = "TICKETS_APAR"
@@ -381,9 +382,9 @@ Partial Public Class TPV
         Dim minutos, segundos, horaCompleta As String
 
         'creamos variables para hora, minuto, y segundo
-        hora = Now.Hour.ToString
-        minutos = Now.Minute.ToString
-        segundos = Now.Second.ToString
+        hora = ahora.Hour.ToString
+        minutos = ahora.Minute.ToString
+        segundos = ahora.Second.ToString
 
         'le agregamos ceros a la izquierda en caso de ser necesario
         If Len(hora) = 1 Then hora = "0" & hora
