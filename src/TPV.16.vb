@@ -42,8 +42,9 @@ Partial Public Class TPV
 
         ' Two formats are used: yyyy/MM/dd for the database column and dd-MM-yyyy for the fiscal
         ' record dates.
-        mit_Ano = Format(Now.Date, "yyyy/MM/dd")
-        mit_fecha = Format(Now.Date, "dd-MM-yyyy")
+        Dim ahora As Date = Now
+        mit_Ano = Format(ahora.Date, "yyyy/MM/dd")
+        mit_fecha = Format(ahora.Date, "dd-MM-yyyy")
 
         ' conn selects the target table: "1" writes to TICKETS and "2" writes to TICKETS_TEMP.
         Select Case Form1.conn.Text
@@ -53,9 +54,9 @@ Partial Public Class TPV
                 nomt = "TICKETS_TEMP"
         End Select
 
-        mit_h = Now.Hour.ToString
-        mit_m = Now.Minute.ToString
-        mit_s = Now.Second.ToString
+        mit_h = ahora.Hour.ToString
+        mit_m = ahora.Minute.ToString
+        mit_s = ahora.Second.ToString
         ' Each part is padded to two digits, so 9:5:7 becomes "09:05:07".
         If Len(mit_h) = 1 Then mit_h = "0" & mit_h
         If Len(mit_m) = 1 Then mit_m = "0" & mit_m
