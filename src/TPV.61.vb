@@ -80,13 +80,14 @@ Partial Public Class TPV
         Dim fecha As String
         ' In this format "/" is the culture's date separator, so the stored text follows the
         ' machine's regional settings.
-        fecha = Format(Date.Now.Date, "yyyy/MM/dd")
+        Dim ahora As Date = Now
+        fecha = Format(ahora.Date, "yyyy/MM/dd")
 
         Dim valhor(3) As String
         Dim lahora As String
-        valhor(0) = Now.Hour.ToString
-        valhor(1) = Now.Minute.ToString
-        valhor(2) = Now.Second.ToString
+        valhor(0) = ahora.Hour.ToString
+        valhor(1) = ahora.Minute.ToString
+        valhor(2) = ahora.Second.ToString
 
 
         ' Pads single digits so the time is always hh:mm:ss; 9:5:7 becomes "09:05:07".
