@@ -483,15 +483,16 @@ Partial Public Class TPV
         Dim table As String = "ANOTACIONES_DE_CAJA"
         ' A "/" in a custom format pattern becomes the current culture's date separator, so the
         ' stored date text follows the machine's regional settings.
-        Dim fechamovimiento As String = Format((Now.Date), "yyyy/MM/dd")
+        Dim ahora As Date = Now
+        Dim fechamovimiento As String = Format((ahora.Date), "yyyy/MM/dd")
         Dim Hora As String
         Dim Minuto As String
         Dim Segundo As String
         Dim HoraCompleta As String
         Dim lnghora As Integer
-        Hora = Now.Hour.ToString
-        Minuto = Now.Minute.ToString
-        Segundo = Now.Second.ToString
+        Hora = ahora.Hour.ToString
+        Minuto = ahora.Minute.ToString
+        Segundo = ahora.Second.ToString
         lnghora = Len(Hora)
         If lnghora = 1 Then
             Hora = "0" + Hora
@@ -565,15 +566,16 @@ Partial Public Class TPV
         Dim consulta As String
         Dim comando As MySqlCommand
         Dim table As String = "ANOTACIONES_DE_CAJA"
-        Dim fechamovimiento As String = Format((Now.Date), "yyyy/MM/dd")
+        Dim ahora As Date = Now
+        Dim fechamovimiento As String = Format((ahora.Date), "yyyy/MM/dd")
         Dim Hora As String
         Dim Minuto As String
         Dim Segundo As String
         Dim HoraCompleta As String
         Dim lnghora As Integer
-        Hora = Now.Hour.ToString
-        Minuto = Now.Minute.ToString
-        Segundo = Now.Second.ToString
+        Hora = ahora.Hour.ToString
+        Minuto = ahora.Minute.ToString
+        Segundo = ahora.Second.ToString
         lnghora = Len(Hora)
         If lnghora = 1 Then
             Hora = "0" + Hora
