@@ -74,9 +74,10 @@ inicio:
                 l_pen_hora = sacar_h_desde(desc)
                 ' Hour and minute are padded to two digits so the current time has the same HH:mm
                 ' form as the stored start.
-                hora_pen = DateAndTime.Now.Minute
+                Dim ahora As Date = Now
+                hora_pen = ahora.Minute
                 If Len(hora_pen) = 1 Then hora_pen = "0" & hora_pen
-                zero = DateAndTime.Now.Hour
+                zero = ahora.Hour
                 If Len(zero) = 1 Then zero = "0" & zero
                 minutos = zero & ":" & hora_pen
                 dif_min = DateDiff("n", l_pen_hora, minutos)
