@@ -81,9 +81,10 @@ Partial Public Class TPV
                 ' m is the start time taken from the article text. n, built below, is the current
                 ' time padded to HH:mm, for example 9:05 gives "09:05".
                 m = sacar_h_desde(ARt)
-                Dim minuto As String = Now.Minute
+                Dim ahora As Date = Now
+                Dim minuto As String = ahora.Minute
                 If Len(minuto) = 1 Then minuto = "0" + minuto
-                Dim hora As String = Now.Hour
+                Dim hora As String = ahora.Hour
                 If Len(hora) = 1 Then hora = "0" + hora
                 n = hora + ":" + minuto
                 ' Both times are taken as times of the same day. A span from "23:50" to "00:10"
@@ -193,9 +194,10 @@ insert_a_temp:
                 ARt = myreader41("Articulo")
                 prec_uniarti = Math.Round(CDbl(myreader41("importe")) / CDbl(myreader41("cant")), 2)
                 m = sacar_h_desde(ARt)
-                Dim minuto As String = Now.Minute
+                Dim ahora As Date = Now
+                Dim minuto As String = ahora.Minute
                 If Len(minuto) = 1 Then minuto = "0" + minuto
-                Dim hora As String = Now.Hour
+                Dim hora As String = ahora.Hour
                 If Len(hora) = 1 Then hora = "0" + hora
                 n = hora + ":" + minuto
                 cant = DateDiff("n", m, n)
