@@ -126,7 +126,7 @@ Partial Public Class TPV
 
                 Else
 
-                    e.Graphics.DrawString(factura.N_CLI.Text & factura.APE_CLI.Text, fuente_descri, Brushes.Black, 300, 95)
+                    e.Graphics.DrawString(factura.N_CLI.Text & " " & factura.APE_CLI.Text, fuente_descri, Brushes.Black, 300, 95)
                     distancia += fue_cofra
 
                     e.Graphics.DrawString(factura.DNI_CLI.Text, fuente_descri, Brushes.Black, 300, 110)
@@ -322,11 +322,10 @@ Partial Public Class TPV
 
                         End If
 
-                        If CStr(reader2("cant")) <> "" Then
-                            ' The unit price is the amount divided by the quantity and is not
-                            ' rounded, so 10 / 3 gives a text far longer than eight characters. A
-                            ' quantity of 0 gives an infinite Double, not an exception.
-                            Dim imp As String = CDbl(importe) / CDbl(reader2("cant"))
+                        If CStr(reader2("cant")) <> "" AndAlso CDbl(reader2("cant")) <> 0 Then
+                            ' The unit price is the amount divided by the quantity, rounded to 2
+                            ' decimals, so 10 / 3 gives 3,33. A quantity of 0 gets none.
+                            Dim imp As String = Math.Round(CDbl(importe) / CDbl(reader2("cant")), 2)
                             '-------------------------------------------------------
                             long_importe_percent = 0
                             long_irpf_percent = 0
@@ -431,10 +430,10 @@ Partial Public Class TPV
                         ver_c5 = ""
                         total_porcen_c2 = ""
                         Select Case CStr(reader2("num_art"))
-                            Case ""
+                            Case "", "0"
 
                             Case Else
-                                Dim imp As String = CDbl(importe) / CDbl(reader2("Num_art"))
+                                Dim imp As String = Math.Round(CDbl(importe) / CDbl(reader2("Num_art")), 2)
                                 '-------------------------------------------------------
                                 Dim long_imp_percent, long_imp_pos, imp_c2 As Integer
                                 Dim imp_x1 As Boolean
