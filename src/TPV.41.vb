@@ -47,7 +47,7 @@ Partial Public Class TPV
 
             If My.Settings.tama_fuen_cif_clie = "" OrElse My.Settings.tama_fuen_cif_clie = 0 Then My.Settings.tama_fuen_cif_clie = 10
 
-            If My.Settings.tama_fuen_nom_cli = "" OrElse My.Settings.tama_fuen_nom_cli = 0 Then My.Settings.tama_fuen_nom_cli = 10
+            If My.Settings.tama_fuen_telefono_cli = "" OrElse My.Settings.tama_fuen_telefono_cli = 0 Then My.Settings.tama_fuen_telefono_cli = 10
 
             If My.Settings.tama_fuen_direcc_cli = "" OrElse My.Settings.tama_fuen_direcc_cli = 0 Then My.Settings.tama_fuen_direcc_cli = 10
 
@@ -67,7 +67,7 @@ Partial Public Class TPV
             Dim fuen_direcc_empre As System.Drawing.Font = New Font(My.Settings.t_fuen_direcc_empre, My.Settings.tama_fuen_direcc_empre)
             Dim fuen_nom_cli As System.Drawing.Font = New Font(My.Settings.t_fuen_nom_cli, My.Settings.tama_fuen_nom_cli)
             Dim fuen_cif_clie As System.Drawing.Font = New Font(My.Settings.t_fuen_cif_clie, My.Settings.tama_fuen_cif_clie)
-            Dim fuen_telefono_cli As System.Drawing.Font = New Font(My.Settings.t_fuen_telefono_cli, My.Settings.tama_fuen_nom_cli)
+            Dim fuen_telefono_cli As System.Drawing.Font = New Font(My.Settings.t_fuen_telefono_cli, My.Settings.tama_fuen_telefono_cli)
             Dim fuen_direcc_cli As System.Drawing.Font = New Font(My.Settings.t_fuen_direcc_cli, My.Settings.tama_fuen_direcc_cli)
             Dim fuen_fecha_hora As System.Drawing.Font = New Font(My.Settings.t_fuen_fecha_hora, My.Settings.tama_fuen_fecha_hora)
             Dim fuen_n_fact As System.Drawing.Font = New Font(My.Settings.t_fuen_n_fact, My.Settings.tama_fuen_n_fact)
@@ -170,7 +170,7 @@ Partial Public Class TPV
                     Else
 
                         If My.Settings.visi_nom_cli = True Then
-                            e.Graphics.DrawString(.N_CLI.Text + .APE_CLI.Text, fuen_nom_cli, Brushes.Black, Int(My.Settings.nombre_cli_x) * 1.4, Int(My.Settings.Nombre_cli_y) + Int(My.Settings.Sep_superior))
+                            e.Graphics.DrawString(.N_CLI.Text + " " + .APE_CLI.Text, fuen_nom_cli, Brushes.Black, Int(My.Settings.nombre_cli_x) * 1.4, Int(My.Settings.Nombre_cli_y) + Int(My.Settings.Sep_superior))
                             posY += fuen_nom_cli.GetHeight(e.Graphics)
                             posY += lenght
 
@@ -571,12 +571,12 @@ Partial Public Class TPV
                             Dim tot As String
                             tot = dr1("cant")
 
-                            If tot <> "" Then
+                            If tot <> "" AndAlso CDbl(tot) <> 0 Then
                                 ' The unit price is the line amount divided by the quantity,
-                                ' both parsed with CDbl in the current culture. Rows with an
-                                ' empty quantity get no unit price. For example, "7,50" over
-                                ' "3" gives "2,5", which is padded to "2,50".
-                                unidad = CDbl(im) / CDbl(dr1("cant"))
+                                ' both parsed with CDbl in the current culture, rounded to 2
+                                ' decimals. Rows with an empty or zero quantity get no unit price.
+                                ' For example, "7,50" over "3" gives "2,5", which is padded to "2,50".
+                                unidad = Math.Round(CDbl(im) / CDbl(dr1("cant")), 2)
 
                                 Dim j_b As Integer
                                 Dim k_b As String
@@ -712,11 +712,11 @@ Partial Public Class TPV
                             Dim tot As String
                             tot = dr1("num_art")
 
-                            If tot <> "" Then
+                            If tot <> "" AndAlso CDbl(tot) <> 0 Then
                                 ' The unit price is computed from t_imp before it is padded
                                 ' below. Padding only appends zeros, so CDbl reads the same
                                 ' value either way.
-                                unidad = CDbl(t_imp) / CDbl(dr1("num_art"))
+                                unidad = Math.Round(CDbl(t_imp) / CDbl(dr1("num_art")), 2)
 
                                 Dim j_b As Integer
                                 Dim k_b As String
