@@ -66,8 +66,8 @@ Partial Public Class TPV
         If My.Settings.tama_fuen_cif_clie = "" OrElse My.Settings.tama_fuen_cif_clie = 0 Then
             My.Settings.tama_fuen_cif_clie = 10
         End If
-        If My.Settings.tama_fuen_nom_cli = "" OrElse My.Settings.tama_fuen_nom_cli = 0 Then
-            My.Settings.tama_fuen_nom_cli = 10
+        If My.Settings.tama_fuen_telefono_cli = "" OrElse My.Settings.tama_fuen_telefono_cli = 0 Then
+            My.Settings.tama_fuen_telefono_cli = 10
         End If
         If My.Settings.tama_fuen_direcc_cli = "" OrElse My.Settings.tama_fuen_direcc_cli = 0 Then
             My.Settings.tama_fuen_direcc_cli = 10
@@ -93,7 +93,7 @@ Partial Public Class TPV
         Dim fuente_direcc_empre As Font = New Font(My.Settings.t_fuen_direcc_empre, My.Settings.tama_fuen_direcc_empre)
         Dim fuente_nom_cli As Font = New Font(My.Settings.t_fuen_nom_cli, My.Settings.tama_fuen_nom_cli)
         Dim fuente_cif_clie As Font = New Font(My.Settings.t_fuen_cif_clie, My.Settings.tama_fuen_cif_clie)
-        Dim fuente_telefono_cli As Font = New Font(My.Settings.t_fuen_telefono_cli, My.Settings.tama_fuen_nom_cli)
+        Dim fuente_telefono_cli As Font = New Font(My.Settings.t_fuen_telefono_cli, My.Settings.tama_fuen_telefono_cli)
         Dim fuente_direcc_cli As Font = New Font(My.Settings.t_fuen_direcc_cli, My.Settings.tama_fuen_direcc_cli)
         Dim fuente_fecha_hora As Font = New Font(My.Settings.t_fuen_fecha_hora, My.Settings.tama_fuen_fecha_hora)
         Dim fuente_n_fact As Font = New Font(My.Settings.t_fuen_n_fact, My.Settings.tama_fuen_n_fact)
@@ -180,7 +180,7 @@ Partial Public Class TPV
                 If ncli.Text = "None" Then
                 Else
                     If My.Settings.visi_nom_cli = True Then
-                        e.Graphics.DrawString(datos_factura.N_CLI.Text + datos_factura.APE_CLI.Text, fuente_nom_cli, Brushes.Black, My.Settings.nombre_cli_x, My.Settings.Nombre_cli_y)
+                        e.Graphics.DrawString(datos_factura.N_CLI.Text + " " + datos_factura.APE_CLI.Text, fuente_nom_cli, Brushes.Black, My.Settings.nombre_cli_x, My.Settings.Nombre_cli_y)
                         anchura = anchura + fuente_nom_cli.GetHeight(e.Graphics)
                         anchura = anchura + interlineado
                     End If
@@ -490,12 +490,11 @@ Partial Public Class TPV
                         If cant_importe1 = 0 Then importe = importe + ",00"
 
                         Dim cant_text As String = Reader_temp2_2("cant")
-                        If cant_text <> "" Then
+                        If cant_text <> "" AndAlso CDbl(cant_text) <> 0 Then
                             ' The unit price is derived rather than read: importe divided by
-                            ' quantity, so 7,50 / 3 gives 2,5, printed as "2,50". An amount that
-                            ' does not split evenly, such as 10 / 3, yields many decimals; the
-                            ' padding then appends nothing and the full string is printed.
-                            Dim PVP As String = CStr(CDbl(importe) / CDbl(Reader_temp2_2("cant")))
+                            ' quantity, rounded to 2 decimals, so 7,50 / 3 gives 2,5, printed as
+                            ' "2,50", and 10 / 3 gives 3,33. A quantity of 0 gets none.
+                            Dim PVP As String = CStr(Math.Round(CDbl(importe) / CDbl(Reader_temp2_2("cant")), 2))
                             Dim contador_PVP As Integer = 0
                             Dim PVP_split As String = ""
                             Dim long_PVP As Integer = 0
@@ -582,8 +581,8 @@ Partial Public Class TPV
 
                         long_importe_1n = Len(Int(importe))
                         Dim num_art As String = Reader_temp2_2("num_art")
-                        If num_art <> "" Then
-                            Dim PVP As String = CStr(CDbl(importe) / CDbl(Reader_temp2_2("num_art")))
+                        If num_art <> "" AndAlso CDbl(num_art) <> 0 Then
+                            Dim PVP As String = CStr(Math.Round(CDbl(importe) / CDbl(Reader_temp2_2("num_art")), 2))
                             Dim contador_PVP As Integer = 0
                             Dim PVP_split As String = ""
                             Dim long_PVP As Integer = 0
@@ -745,9 +744,9 @@ Partial Public Class TPV
                     pos1 = pos1 + 15
                 Else
                 End If
-                e.Graphics.DrawString("Taxable: " + alta_FACTURAS_A_CLIENTES_TPV.base_i.Text + "" + Form1.simbolo_moneda.Text, fuente6, Brushes.Black, 10, pos1)
+                e.Graphics.DrawString("Taxable: " + alta_FACTURAS_A_CLIENTES_TPV.base_i.Text + " " + Form1.simbolo_moneda.Text, fuente6, Brushes.Black, 10, pos1)
                 pos1 = pos1 + 15
-                e.Graphics.DrawString("VAT (" + alta_FACTURAS_A_CLIENTES_TPV.iva.Text + "%):" + alta_FACTURAS_A_CLIENTES_TPV.imp_iva.Text + "" + Form1.simbolo_moneda.Text, fuente6, Brushes.Black, 10, pos1)
+                e.Graphics.DrawString("VAT (" + alta_FACTURAS_A_CLIENTES_TPV.iva.Text + "%): " + alta_FACTURAS_A_CLIENTES_TPV.imp_iva.Text + " " + Form1.simbolo_moneda.Text, fuente6, Brushes.Black, 10, pos1)
                 pos1 = pos1 + 15
 
             Case Else
@@ -798,7 +797,7 @@ Partial Public Class TPV
             Case "2"
                 e.Graphics.DrawString("MONTANT TOTAL: " + imp_total_fact + " " + Form1.simbolo_moneda.Text, fuente_articulos, Brushes.Black, 10, pos1)
             Case "3"
-                e.Graphics.DrawString("TOTAL AMOUNT: " + imp_total_fact + "" + Form1.simbolo_moneda.Text, fuente_articulos, Brushes.Black, 10, pos1)
+                e.Graphics.DrawString("TOTAL AMOUNT: " + imp_total_fact + " " + Form1.simbolo_moneda.Text, fuente_articulos, Brushes.Black, 10, pos1)
             Case Else
                 e.Graphics.DrawString("TOTAL IMPORTE: " + imp_total_fact + " " + Form1.simbolo_moneda.Text, fuente_articulos, Brushes.Black, 10, pos1)
         End Select
