@@ -976,12 +976,30 @@ Partial Public Class TPV
 
                     End If
 
-                    ' French prints only the first tax base and its VAT, whether or not that
-                    ' base is empty or zero.
-                    e.Graphics.DrawString("Assiette fiscale: " + .base_i.Text + " " + Form1.simbolo_moneda.Text, miFuentecab, Brushes.Black, 10, rowfin)
-                    rowfin += 15
-                    e.Graphics.DrawString("Impôt (" + .iva.Text + " %): " + .imp_iva.Text + " " + Form1.simbolo_moneda.Text, miFuentecab, Brushes.Black, 10, rowfin)
-                    rowfin += 15
+                    If .base_i.Text <> "" And .base_i.Text <> "0" Then
+                        e.Graphics.DrawString("Assiette fiscale: " + .base_i.Text + " " + Form1.simbolo_moneda.Text, miFuentecab, Brushes.Black, 10, rowfin)
+                        rowfin += 15
+                        e.Graphics.DrawString("Impôt (" + .iva.Text + " %): " + .imp_iva.Text + " " + Form1.simbolo_moneda.Text, miFuentecab, Brushes.Black, 10, rowfin)
+                        rowfin += 15
+                    End If
+                    If .base_i2.Text <> "" And .base_i2.Text <> "0" Then
+                        e.Graphics.DrawString("Assiette fiscale: " + .base_i2.Text + " " + Form1.simbolo_moneda.Text, miFuentecab, Brushes.Black, 10, rowfin)
+                        rowfin += 15
+                        e.Graphics.DrawString("Impôt (" + .iva2.Text + " %): " + .imp_iva2.Text + " " + Form1.simbolo_moneda.Text, miFuentecab, Brushes.Black, 10, rowfin)
+                        rowfin += 15
+                    End If
+                    If .base_i3.Text <> "" And .base_i3.Text <> "0" Then
+                        e.Graphics.DrawString("Assiette fiscale: " + .base_i3.Text + " " + Form1.simbolo_moneda.Text, miFuentecab, Brushes.Black, 10, rowfin)
+                        rowfin += 15
+                        e.Graphics.DrawString("Impôt (" + .iva3.Text + " %): " + .imp_iva3.Text + " " + Form1.simbolo_moneda.Text, miFuentecab, Brushes.Black, 10, rowfin)
+                        rowfin += 15
+                    End If
+                    If .base_i4.Text <> "" And .base_i4.Text <> "0" Then
+                        e.Graphics.DrawString("Assiette fiscale: " + .base_i4.Text + " " + Form1.simbolo_moneda.Text, miFuentecab, Brushes.Black, 10, rowfin)
+                        rowfin += 15
+                        e.Graphics.DrawString("Impôt (" + .iva4.Text + " %): " + .imp_iva4.Text + " " + Form1.simbolo_moneda.Text, miFuentecab, Brushes.Black, 10, rowfin)
+                        rowfin += 15
+                    End If
                 Case "3"
                     If ndto.Text <> "0" Then
                         e.Graphics.DrawString("Discount:" + ndto.Text + "%", miFuentecab, Brushes.Black, 10, rowfin)
@@ -990,12 +1008,30 @@ Partial Public Class TPV
 
                     End If
 
-                    ' English also prints only the first tax base and its VAT, without the
-                    ' empty or zero check.
-                    e.Graphics.DrawString("Taxable: " + .base_i.Text + " " + Form1.simbolo_moneda.Text, miFuentecab, Brushes.Black, 10, rowfin)
-                    rowfin += 15
-                    e.Graphics.DrawString("VAT (" + .iva.Text + "%): " + .imp_iva.Text + " " + Form1.simbolo_moneda.Text, miFuentecab, Brushes.Black, 10, rowfin)
-                    rowfin += 15
+                    If .base_i.Text <> "" And .base_i.Text <> "0" Then
+                        e.Graphics.DrawString("Taxable: " + .base_i.Text + " " + Form1.simbolo_moneda.Text, miFuentecab, Brushes.Black, 10, rowfin)
+                        rowfin += 15
+                        e.Graphics.DrawString("VAT (" + .iva.Text + "%): " + .imp_iva.Text + " " + Form1.simbolo_moneda.Text, miFuentecab, Brushes.Black, 10, rowfin)
+                        rowfin += 15
+                    End If
+                    If .base_i2.Text <> "" And .base_i2.Text <> "0" Then
+                        e.Graphics.DrawString("Taxable: " + .base_i2.Text + " " + Form1.simbolo_moneda.Text, miFuentecab, Brushes.Black, 10, rowfin)
+                        rowfin += 15
+                        e.Graphics.DrawString("VAT (" + .iva2.Text + "%): " + .imp_iva2.Text + " " + Form1.simbolo_moneda.Text, miFuentecab, Brushes.Black, 10, rowfin)
+                        rowfin += 15
+                    End If
+                    If .base_i3.Text <> "" And .base_i3.Text <> "0" Then
+                        e.Graphics.DrawString("Taxable: " + .base_i3.Text + " " + Form1.simbolo_moneda.Text, miFuentecab, Brushes.Black, 10, rowfin)
+                        rowfin += 15
+                        e.Graphics.DrawString("VAT (" + .iva3.Text + "%): " + .imp_iva3.Text + " " + Form1.simbolo_moneda.Text, miFuentecab, Brushes.Black, 10, rowfin)
+                        rowfin += 15
+                    End If
+                    If .base_i4.Text <> "" And .base_i4.Text <> "0" Then
+                        e.Graphics.DrawString("Taxable: " + .base_i4.Text + " " + Form1.simbolo_moneda.Text, miFuentecab, Brushes.Black, 10, rowfin)
+                        rowfin += 15
+                        e.Graphics.DrawString("VAT (" + .iva4.Text + "%): " + .imp_iva4.Text + " " + Form1.simbolo_moneda.Text, miFuentecab, Brushes.Black, 10, rowfin)
+                        rowfin += 15
+                    End If
                 Case Else
                     If ndto.Text <> "0" Then
 
