@@ -261,19 +261,18 @@ Partial Public Class TPV
 
             If impri_image_200.Text <> "1" Then
                 Dim inicio_x_image As Integer
-                ' Centering uses the bitmap's own width in a 270-unit strip, though the logo is
-                ' drawn 100 or 200 wide; a 150-wide bitmap starts at (270 - 150) / 2 = 60.
-                inicio_x_image = (270 - ancho_image) / 2
+                ' Centering uses the drawn width in a 270-unit strip: (270 - 100) / 2 = 85.
+                inicio_x_image = (270 - 100) / 2
                 e.Graphics.DrawImage(PictureBox3.Image, inicio_x_image, 10, 100, 100)
             Else
                 Dim inicio_x_image As Integer
-                inicio_x_image = (270 - ancho_image) / 2
+                inicio_x_image = (270 - 200) / 2
                 e.Graphics.DrawImage(PictureBox3.Image, inicio_x_image, 10, 200, 100)
             End If
 
-            ' Text starts below the bitmap's own height plus 20, not below the drawn height of
-            ' 100; a 300-high bitmap puts the first text line at 300 + 20 + 15 = 335.
-            linea_h = alto_image + 20
+            ' Text starts below the drawn height of 100 plus 20, so the first text line is at
+            ' 100 + 20 + 15 = 135.
+            linea_h = 100 + 20
         Else
             linea_h = 10
 
