@@ -39,20 +39,17 @@ Partial Public Class TPV
 
             ' Any value other than "1" draws the logo at 100x100; "1" stretches it to 200x100.
             If impri_image_200.Text <> "1" Then
-                ' Centres the logo on its natural width inside 270 units, e.g. width 70 gives
-                ' (270-70)/2 = 100. The "/" yields a Double that VB rounds to even when stored in
-                ' the Integer, so 99.5 becomes 100.
-                x_start = (270 - WidthImage) / 2
+                ' Centres the logo on its drawn width of 100 inside 270 units: (270-100)/2 = 85.
+                x_start = (270 - 100) / 2
                 e.Graphics.DrawImage(PictureBox3.Image, x_start, 10, 100, 100)
             Else
-                x_end = (270 - WidthImage) / 2
+                x_end = (270 - 200) / 2
                 e.Graphics.DrawImage(PictureBox3.Image, x_end, 10, 200, 100)
             End If
 
-            ' Text starts below the logo's natural height plus 20, not below the 100 units it is
-            ' drawn at. A logo 80 high puts the first line at 80+20+15 = 115; with no logo it sits
-            ' at 10+15 = 25.
-            sepa = HeightImage + 20
+            ' Text starts below the 100 units the logo is drawn at plus 20, so the first line is
+            ' at 100+20+15 = 135; with no logo it sits at 10+15 = 25.
+            sepa = 100 + 20
         Else
             sepa = 10
         End If
