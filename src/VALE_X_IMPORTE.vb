@@ -304,24 +304,22 @@ Public Class Vale_x_importe
         Dim num_impre As Integer
         Dim num As String
         num = Me.n_vale.Text
-        ' When the logo is enabled, it is centred across a 270-unit width. For example, an image
-        ' 100 wide gives (270 - 100) / 2 = 85. Text then starts 20 units below the image's own
-        ' height, so a height of 80 starts text at 100.
+        ' When the logo is enabled, it is centred across a 270-unit width by its drawn width, so
+        ' 100 wide gives (270 - 100) / 2 = 85. Text then starts 20 units below its drawn height
+        ' of 100.
         If TPV.impri_image.Text = "1" Then
             Dim imagen__ As Integer
             Dim alto_img As Integer
             imagen__ = TPV.PictureBox3.Image.Width
             alto_img = TPV.PictureBox3.Image.Height
             If TPV.impri_image_200.Text <> "1" Then
-                ' "/" yields a Double, and the Integer conversion rounds halves to even. For
-                ' example, (270 - 101) / 2 = 84.5 becomes 84.
-                Dim centex As Integer = (270 - imagen__) / 2
+                Dim centex As Integer = (270 - 100) / 2
                 e.Graphics.DrawImage(TPV.PictureBox3.Image, centex, 10, 100, 100)
             Else
-                Dim centex As Integer = (270 - imagen__) / 2
+                Dim centex As Integer = (270 - 200) / 2
                 e.Graphics.DrawImage(TPV.PictureBox3.Image, centex, 10, 200, 100)
             End If
-            num_impre = alto_img + 20
+            num_impre = 100 + 20
         Else
             num_impre = 10
         End If
