@@ -585,19 +585,19 @@ Public Class vale_X_ticket
             bitmap_ancho = TPV.PictureBox3.Image.Width
             bitmap_alto = TPV.PictureBox3.Image.Height
             If TPV.impri_image_200.Text <> "1" Then
-                ' Centers the image's own width on a 270-unit line, so width 70 gives x = 100. The
-                ' image is drawn at 100x100, or at 200x100 when impri_image_200 is "1". Text then
-                ' starts at the bitmap's height plus 20.
-                Dim x As Integer = (270 - bitmap_ancho) / 2
+                ' Centers the drawn width on a 270-unit line, so x = 85. The image is drawn at
+                ' 100x100, or at 200x100 when impri_image_200 is "1". Text then starts at the
+                ' drawn height plus 20.
+                Dim x As Integer = (270 - 100) / 2
 
                 e.Graphics.DrawImage(TPV.PictureBox3.Image, x, 10, 100, 100)
             Else
-                Dim x As Integer = (270 - bitmap_ancho) / 2
+                Dim x As Integer = (270 - 200) / 2
 
                 e.Graphics.DrawImage(TPV.PictureBox3.Image, x, 10, 200, 100)
             End If
 
-            y = bitmap_alto + 20
+            y = 100 + 20
         Else
             y = 10
         End If
