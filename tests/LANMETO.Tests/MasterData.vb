@@ -161,6 +161,14 @@ Public Class MasterData
     End Sub
 
     <Fact>
+    Sub Lista_de_provincias_con_codigo_de_pais_que_empieza_por_letra()
+        Menu("Provincias")
+        Ui(Sub() F.PROVINCIAS.cod_pais.Text = "E034")
+        Assert.Equal(0, Ui(Function() F.PROVINCIAS.DataGrid4.Rows.Count))
+        Ui(Sub() F.PROVINCIAS.cod_pais.Text = "")
+    End Sub
+
+    <Fact>
     Sub Paises_se_dan_de_alta_cambian_y_borran()
         Ejecutar("DELETE FROM PAISES WHERE descripcion LIKE 'MD Pais _%' AND descripcion <> 'MD Pais de provincias'")
         Menu("Paises")
