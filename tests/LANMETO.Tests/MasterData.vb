@@ -360,6 +360,23 @@ Public Class MasterData
     End Sub
 
     <Fact>
+    Sub Talla_borrada_deja_de_estar_elegida()
+        Ejecutar("DELETE FROM TALLAS WHERE descripcion LIKE 'MD %'")
+        Ejecutar("INSERT INTO TALLAS (id, descripcion) SELECT COALESCE(MAX(id), 0) + 1, 'MD S' FROM TALLAS")
+        Menu("Tallas")
+        Ui(Sub() Pulsar(F.TALLAS.DataGrid4, "MD S"))
+        ConfirmandoSi(Sub() Clic(F.TALLAS.Button3))
+        Assert.Equal(0L, Cuenta("SELECT COUNT(*) FROM TALLAS WHERE descripcion='MD S'"))
+        SyncLock Mensajes
+            Mensajes.Clear()
+        End SyncLock
+        Ui(Sub() Clic(F.TALLAS.Button3))
+        SyncLock Mensajes
+            Assert.Contains(Mensajes, Function(m) m.Contains("Seleccione talla a Eliminar"))
+        End SyncLock
+    End Sub
+
+    <Fact>
     Sub Colores_se_dan_de_alta_cambian_y_borran()
         Ejecutar("DELETE FROM COLORES WHERE descripcion LIKE 'MD %'")
         Menu("Colores")
