@@ -281,4 +281,17 @@ Public Class Venta
         Dim fila = Valor("SELECT CONCAT_WS('|', importe_total, f_pago, f_pago_2, importe_entregado_fp1, importe_entregado_fp2) FROM TICKETS WHERE n_ticket = @p0", nticket).ToString
         Assert.Equal("4,84|Contado|TC|1,84|3", fila)
     End Sub
+
+    <Fact>
+    Sub Familia_de_precio_unico_vende_con_su_grupo()
+        AbrirTPV()
+        Ejecutar("UPDATE FAMILIAS SET cobro_unico = '1', precio_c_iva = '1,50', GRUPO = '3' WHERE id = 9701")
+        Ui(Sub()
+               GetType(LANMETO.TPV).GetMethod("actualizar_FAMILIAS", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(F.TPV, Nothing)
+               Clic(F.TPV.fam7)
+           End Sub)
+        Dim tabla = Ui(Function() "temp_linea_" & F.TPV.Ntpv.Text & "_" & F.TPV.Nsesion.Text & "_" & F.TPV.Nticket.Text)
+        Assert.Equal("FamVT|3", Valor("SELECT CONCAT_WS('|', Articulo, GRUPO) FROM `" & tabla & "`").ToString)
+    End Sub
+
 End Class
