@@ -294,4 +294,22 @@ Public Class Venta
         Assert.Equal("FamVT|3", Valor("SELECT CONCAT_WS('|', Articulo, GRUPO) FROM `" & tabla & "`").ToString)
     End Sub
 
+    <Fact>
+    Sub Tarifa_de_excepcion_de_otra_hora_no_para_el_reloj()
+        AbrirTPV()
+        Dim tpv = Ui(Function() F.Form1.ntpv.Text)
+        Ejecutar("DELETE FROM EXCEPCIONES WHERE TPV = @p0", tpv)
+        Ejecutar("INSERT INTO EXCEPCIONES (fecha, TPV, tramo_horario, Tarifa, dto) VALUES (CURDATE(), @p0, @p1, '2', '10')", tpv, CStr((Now.Hour + 12) Mod 24))
+        Try
+            Ui(Sub()
+                   F.TPV.fecha.Text = ""
+                   F.TPV.d_semana.Text = ""
+                   GetType(LANMETO.TPV).GetMethod("Timer1_Tick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(F.TPV, {Nothing, EventArgs.Empty})
+               End Sub)
+            Assert.NotEqual("", Ui(Function() F.TPV.d_semana.Text))
+        Finally
+            Ejecutar("DELETE FROM EXCEPCIONES WHERE TPV = @p0", tpv)
+            Ui(Sub() F.TPV.fecha.Text = "")
+        End Try
+    End Sub
 End Class
