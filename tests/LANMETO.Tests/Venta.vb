@@ -239,6 +239,20 @@ Public Class Venta
               End Sub)
         Assert.Equal({"ArtVT Cafe|1|2,42"}, Lineas())
     End Sub
+
+    <Fact>
+    Sub Articulo_tras_uno_de_pirotecnia_sin_su_materia()
+        AbrirTPV()
+        ' A firework with 0,5 of regulated matter per unit and division 1.3, beside the coffee.
+        Ejecutar("INSERT INTO ARTICULOS (codigo, descripcion, iva, familia, pagina, posicion, pc1, ps1, pc2, ps2, pc3, ps3, pirotecnia, mr, DR) VALUES ('VT2', 'ArtVT Petardo', '1', '9701', '1', '3', '1,21', '1,00', '1,21', '1,00', '1,21', '1,00', '1', '0,5', '3')")
+        Ui(Sub()
+               Clic(F.TPV.fam7)
+               Clic(F.TPV.art3)
+               Clic(F.TPV.art2)
+           End Sub)
+        Dim tabla = Ui(Function() "temp_linea_" & F.TPV.Ntpv.Text & "_" & F.TPV.Nsesion.Text & "_" & F.TPV.Nticket.Text)
+        Assert.Equal("ArtVT Petardo 0,5 3|ArtVT Cafe 0 0", Valor("SELECT GROUP_CONCAT(CONCAT_WS(' ', articulo, MR, DR) ORDER BY id SEPARATOR '|') FROM `" & tabla & "`").ToString)
+    End Sub
     ''' <summary>In the cash window: the cash handed over, then Aceptar, which closes the ticket and asks for the seller.</summary>
     Private Shared Sub CobrarEnMetalico(efectivo As String)
         EsperarA(Function() F.metalico.Visible)
