@@ -66,4 +66,36 @@ Public Class FacturaImpresora
             Assert.Empty(Mensajes)
         End SyncLock
     End Sub
+
+    <Fact>
+    Sub Factura_en_impresora_ticket_con_precio_unitario_de_dos_decimales()
+        ' The toast of FacturaAbierta, in its family whose group the invoice lists.
+        Ejecutar("DELETE FROM FAMILIAS WHERE id = 9721")
+        Ejecutar("INSERT INTO FAMILIAS (id, descripcion, pagina, posicion, iva, usa_sub_fam, GRUPO) VALUES (9721, 'FamFI', '1', '9', '1', '0', '9721')")
+        Ejecutar("INSERT INTO GRUPO (id, descripcion) VALUES (9721, 'GrupoFI') ON DUPLICATE KEY UPDATE descripcion = 'GrupoFI'")
+        Ejecutar("DELETE FROM ARTICULOS WHERE codigo = 'FI1'")
+        Ejecutar("INSERT INTO ARTICULOS (codigo, descripcion, iva, familia, pagina, posicion, pc1, ps1, pc2, ps2, pc3, ps3) VALUES ('FI1', 'ArtFI Tostada', '1', '9721', '1', '4', '1,82', '1,50', '1,82', '1,50', '1,82', '1,50')")
+        Ui(Sub()
+               LANMETO.My.Settings.impresora_facturas = "PDF"
+               F.Form1.MenuStrip1.Items("OpcionesToolStripMenuItem").PerformClick()
+               F.opciones.ComboBox2.SelectedItem = "Impresora Ticket"
+               F.opciones.Close()
+           End Sub)
+        AbrirTPV()
+        ' 0,3 units of the 1,82 toast come to 0,55, whose unit price 1,8333… prints as 1,83.
+        Ui(Sub()
+               Clic(F.TPV.fam9)
+               F.TPV.Cantidad.Text = "0,3"
+               Clic(F.TPV.art4)
+           End Sub)
+        Ejecutar("DELETE FROM FACTURAS WHERE ticket = @p0", Ui(Function() F.TPV.Nticket.Text))
+        Posponer(Sub() Clic(F.TPV.Button6))
+        EsperarA(Function() F.alta_FACTURAS_A_CLIENTES_TPV.Visible)
+        Dim antes = Directory.GetFiles(PDFS)
+        Ui(Sub()
+               Clic(F.alta_FACTURAS_A_CLIENTES_TPV.Button10)
+               Clic(F.alta_FACTURAS_A_CLIENTES_TPV.Button8)
+           End Sub)
+        Assert.Matches("ArtFI Tostada +0,3 +1,83 +0,55", PdfNuevo(antes, "ArtFI Tostada"))
+    End Sub
 End Class
