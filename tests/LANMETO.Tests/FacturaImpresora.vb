@@ -98,4 +98,26 @@ Public Class FacturaImpresora
            End Sub)
         Assert.Matches("ArtFI Tostada +0,3 +1,83 +0,55", PdfNuevo(antes, "ArtFI Tostada"))
     End Sub
+
+    <Fact>
+    Sub Factura_A4_en_ingles_con_nombre_y_apellidos_del_cliente_separados()
+        FacturaAbierta("Factura A4")
+        ' The invoice's customer, chosen in its window by its six-digit code.
+        Ejecutar("DELETE FROM CLIENTES WHERE id = 9721")
+        Ejecutar("INSERT INTO CLIENTES (id, nombre, apellidos, fechaalta) VALUES (9721, 'ClienteFI', 'Apellido', CURDATE())")
+        Ui(Sub() F.alta_FACTURAS_A_CLIENTES_TPV.cod_prove.Text = "009721")
+        Dim antes = Directory.GetFiles(PDFS)
+        Dim idioma = Ui(Function() LANMETO.My.Settings.idioma)
+        Try
+            Ui(Sub()
+                   LANMETO.My.Settings.idioma = "3"
+                   Clic(F.alta_FACTURAS_A_CLIENTES_TPV.Button10)
+               End Sub)
+        Finally
+            Ui(Sub() LANMETO.My.Settings.idioma = idioma)
+        End Try
+        Dim texto = PdfNuevo(antes, "ArtFI Zumo")
+        Ui(Sub() Clic(F.alta_FACTURAS_A_CLIENTES_TPV.Button8))
+        Assert.Contains("ClienteFI Apellido", texto)
+    End Sub
 End Class
