@@ -110,6 +110,29 @@ Public Class Venta
         Assert.Contains("4,84", texto)
     End Sub
 
+    <Fact>
+    Sub Ticket_con_logo_alto_imprime_sus_lineas()
+        AbrirTPV()
+        Dim antes = Directory.GetFiles(PDFS)
+        Dim logo = Ui(Function() Tuple.Create(F.TPV.impri_image.Text, F.TPV.PictureBox3.Image))
+        Try
+            ' A logo picture taller than the page: it is drawn at 100 × 100 and the lines follow it.
+            Ui(Sub()
+                   F.TPV.impri_image.Text = "1"
+                   F.TPV.PictureBox3.Image = New Bitmap(300, 1300)
+                   LANMETO.My.MySettings.Default.impr_ticket_auto = "1"
+               End Sub)
+            VenderArticulo()
+            Identificar(Sub() Clic(F.TPV.BUTTONCR))
+        Finally
+            Ui(Sub()
+                   F.TPV.impri_image.Text = logo.Item1
+                   F.TPV.PictureBox3.Image = logo.Item2
+               End Sub)
+        End Try
+        Assert.Contains("ArtVT Cafe", PdfNuevo(antes, "ArtVT Cafe"))
+    End Sub
+
     ''' <summary>The test article sold once on the open ticket.</summary>
     Friend Shared Sub VenderArticulo()
         Ui(Sub()
