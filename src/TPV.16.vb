@@ -126,9 +126,8 @@ Partial Public Class TPV
         inserta_directo.ExecuteNonQuery()
         If My.Settings.usa_Ticketbai = "1" Then
 
-            ' The test is on the literal "Ninguno". Other display languages set ncli to their own
-            ' word, which takes the named-customer branch.
-            If ncli.Text = "Ninguno" Then
+            ' The recipient is left blank when ncli reads "Ninguno", "Aucun" or "None".
+            If ncli.Text = "Ninguno" Or ncli.Text = "Aucun" Or ncli.Text = "None" Then
                 Form1.el_NIF_destinatario = ""
                 Form1.el_codigopais_destinatario = ""
                 Form1.el_IDtype_destinatario = ""
