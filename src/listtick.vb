@@ -722,10 +722,9 @@ Public Class listtick
             iva6 = Form1.tipo_iva_indice(6)
 
             Dim texto1 As String = iva6
+            If Len(iva6) = 1 Then texto1 = "0" & iva6
 
-            ' Codes "5" and "6" are reported with the whole amount as base, so their VAT line
-            ' always shows 0.
-            biva = Math.Round(totiva6, 2)
+            biva = Math.Round(totiva6 / ("1," & texto1), 2)
 
             Select Case My.Settings.idioma
 
@@ -766,8 +765,9 @@ Public Class listtick
             iva6 = Form1.tipo_iva_indice(7)
 
             Dim texto1 As String = iva6
+            If Len(iva6) = 1 Then texto1 = "0" & iva6
 
-            biva = Math.Round(totiva7, 2)
+            biva = Math.Round(totiva7 / ("1," & texto1), 2)
 
             Select Case My.Settings.idioma
 
