@@ -128,8 +128,8 @@ Partial Public Class Form1
 
     ''' <summary>
     ''' Totals of a session for its cash count and the count's preview, from its tickets by payment
-    ''' as the ticket list sums them (a card or fingerprint payment's second amount is cash, a
-    ''' second payment "TC" is credit card; top-ups are counted apart, cash or "TC", with the gift
+    ''' as the ticket list sums them (a card or fingerprint payment's second amount is cash unless it
+    ''' is paid "TC", a second payment "TC" is credit card; top-ups are counted apart, cash or "TC", with the gift
     ''' credit they gave), the invoices by the payment of their ticket, the regulated matter (M.R.)
     ''' of the lines by division and the till's cash balance: every box the count prints. Without
     ''' tickets there is nothing to count and realizar_Arqueo_con_tickers is cleared.
@@ -144,9 +144,9 @@ Partial Public Class Form1
                 Case "Contado"
                     If recarga Then recargas += total Else contado += fp1
                 Case "Tarjeta"
-                    tarjeta += fp1 : contado += fp2
+                    tarjeta += fp1 : If r("f_pago_2").ToString <> "TC" Then contado += fp2
                 Case "Huella"
-                    huella += fp1 : contado += fp2
+                    huella += fp1 : If r("f_pago_2").ToString <> "TC" Then contado += fp2
                 Case "TC"
                     If recarga Then recargas_tc += total Else credito += fp1
             End Select
