@@ -483,11 +483,11 @@ Partial Public Class Form1
                 Case "Contado"
                     If r("tipo").ToString <> "Recarga" Then contado += fp1
                 Case "Tarjeta"
-                    tarjeta += fp1 : contado += fp2
+                    tarjeta += fp1 : If r("f_pago_2").ToString <> "TC" Then contado += fp2
                 Case "Huella"
-                    huella += fp1 : contado += fp2
+                    huella += fp1 : If r("f_pago_2").ToString <> "TC" Then contado += fp2
                 Case "TC"
-                    credito += fp1
+                    If r("tipo").ToString <> "Recarga" Then credito += fp1
             End Select
             If r("f_pago_2").ToString = "TC" Then credito += fp2
             Select Case r("tipo").ToString
