@@ -82,6 +82,30 @@ Public Class TicketsArqueos
         Assert.Equal({"97001", "97002", "97003"}, Ui(Function() Filas(F.TICKETS_ventas_de_CLIENTES.DataGrid4, "n_ticket")))
     End Sub
 
+    <Fact>
+    Sub Totales_de_tickets_con_segundo_pago_y_recarga_a_credito()
+        Ejecutar("DELETE FROM TICKETS WHERE n_ticket IN ('97021', '97022')")
+        ' A card sale whose remaining 2,00 went on credit, and a top-up paid on credit.
+        Ejecutar("INSERT INTO TICKETS (n_ticket, local, TPV, sesion, vendedor, cliente, f_pago, f_pago_2, fecha, hora, importe_entregado_fp1, importe_entregado_fp2, importe_total, tipo, anulado) VALUES " &
+                 "('97021', '1', '1', '9721', '0', '0', 'Tarjeta', 'TC', '2031-06-02', '10:00:00', '8,00', '2,00', '10,00', 'Venta', '0'), " &
+                 "('97022', '1', '1', '9721', '0', '0', 'TC', '', '2031-06-03', '11:00:00', '20,00', '0', '20,00', 'Recarga', '0')")
+        Ui(Sub() Menu("Tickets de venta").PerformClick())
+        AbrirModal(Sub() F.TICKETS_ventas_de_CLIENTES.Button5.PerformClick(), Function() F.Filtro_busqueda_ALBARANES_TICKETS_de_CLIENTES)
+        Ui(Sub()
+               With F.Filtro_busqueda_ALBARANES_TICKETS_de_CLIENTES
+                   .fechalistados1.Text = "2031-06-01" : .fechalistados2.Text = "2031-06-09" : .CheckBox1.Checked = True
+                   .Button1.PerformClick()
+               End With
+           End Sub)
+        Esperar(300)
+        ' Cash, credit, top-ups and the grand total each count every amount once.
+        Assert.Equal("0|2|20|30", Ui(Function()
+                                         With F.TICKETS_ventas_de_CLIENTES
+                                             Return .totvc.Text & "|" & .totvtc.Text & "|" & .totr.Text & "|" & .totv.Text
+                                         End With
+                                     End Function))
+    End Sub
+
     ''' <summary>Lists the tickets of the test days in TICKETS_ventas_de_CLIENTES, cancelled ones too.</summary>
     Private Shared Sub Listar()
         Ui(Sub() Menu("Tickets de venta").PerformClick())
