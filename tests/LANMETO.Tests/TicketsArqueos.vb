@@ -106,6 +106,47 @@ Public Class TicketsArqueos
                                      End Function))
     End Sub
 
+    <Fact>
+    Sub Informe_de_IVA_de_un_vendedor_en_una_tienda()
+        Ejecutar("INSERT INTO LOCALES (id, descripcion) VALUES (1, 'Local uno') ON DUPLICATE KEY UPDATE id = id")
+        Ejecutar("INSERT INTO CAMAREROS (id, nombre, activo) VALUES (9731, 'VendedorTA', '1') ON DUPLICATE KEY UPDATE activo = '1'")
+        Ejecutar("DELETE FROM L_TICKETS WHERE n_ticket IN ('97031', '97032')")
+        Ejecutar("DELETE FROM TICKETS WHERE n_ticket IN ('97031', '97032')")
+        ' Store 1: a ticket of the first seller in the list, one of the second.
+        Ejecutar("INSERT INTO TICKETS (n_ticket, local, TPV, sesion, vendedor, f_pago, fecha, hora, importe_entregado_fp1, importe_total, tipo, anulado) VALUES " &
+                 "('97031', '1', '1', '9731', '1', 'Contado', '2031-06-10', '10:00:00', '11,00', '11,00', 'Venta', '0'), " &
+                 "('97032', '1', '1', '9731', '2', 'Contado', '2031-06-11', '10:00:00', '7,70', '7,70', 'Venta', '0')")
+        ' The first line has the sixth VAT type (iva_art 5), the second the second type.
+        Ejecutar("INSERT INTO L_TICKETS (n_ticket, local, TPV, cod_art, Desc_art, num_art, Precio_CIVA, total_importe, iva_art) VALUES " &
+                 "('97031', '1', '1', 'TC1', 'Cafe prueba', '1', '11,00', '11,00', '5'), ('97032', '1', '1', 'TC1', 'Cafe prueba', '1', '7,70', '7,70', '1')")
+        Dim antes = Ui(Function() F.Form1.tipo_iva_indice(6))
+        Try
+            Ui(Sub() F.Form1.tipo_iva_indice(6) = "10")
+            Ui(Sub() Menu("Tickets de venta").PerformClick())
+            AbrirModal(Sub() F.TICKETS_ventas_de_CLIENTES.Button5.PerformClick(), Function() F.Filtro_busqueda_ALBARANES_TICKETS_de_CLIENTES)
+            Ui(Sub()
+                   With F.Filtro_busqueda_ALBARANES_TICKETS_de_CLIENTES
+                       .fechalistados1.Text = "2031-06-10" : .fechalistados2.Text = "2031-06-19" : .CheckBox1.Checked = True
+                       .ComboBox1.SelectedIndex = 1
+                       .vendedor.SelectedIndex = 1
+                       .Button1.PerformClick()
+                   End With
+               End Sub)
+            Esperar(300)
+            Assert.Equal({"97031"}, Ui(Function() Filas(F.TICKETS_ventas_de_CLIENTES.DataGrid4, "n_ticket")))
+            ' The breakdown by VAT holds the chosen seller's line only, its base without the 10 %.
+            Dim texto = ImprimirPdf(Sub() F.TICKETS_ventas_de_CLIENTES.Button8.PerformClick(), "Base Imponible IVA 10 % = 10,00")
+            Assert.Contains("IVA 10 % = 1,00", texto)
+            Assert.DoesNotContain("7,70", texto)
+        Finally
+            Ui(Sub()
+                   F.Form1.tipo_iva_indice(6) = antes
+                   F.Filtro_busqueda_ALBARANES_TICKETS_de_CLIENTES.ComboBox1.SelectedIndex = 0
+                   F.Filtro_busqueda_ALBARANES_TICKETS_de_CLIENTES.vendedor.SelectedIndex = 0
+               End Sub)
+        End Try
+    End Sub
+
     ''' <summary>Lists the tickets of the test days in TICKETS_ventas_de_CLIENTES, cancelled ones too.</summary>
     Private Shared Sub Listar()
         Ui(Sub() Menu("Tickets de venta").PerformClick())
