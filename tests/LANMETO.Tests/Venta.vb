@@ -349,4 +349,20 @@ Public Class Venta
             Ui(Sub() F.TPV.fecha.Text = "")
         End Try
     End Sub
+
+    <Fact>
+    Sub Promocion_3x2_con_dos_unidades_sin_regalo()
+        AbrirTPV()
+        Ejecutar("UPDATE ARTICULOS SET promo3x2 = '1', cant_promo3x2 = '3' WHERE codigo = 'VT1'")
+        Dim antes = Ui(Function() LANMETO.My.Settings.usar_promo3x2)
+        Try
+            Ui(Sub() LANMETO.My.Settings.usar_promo3x2 = "1")
+            VenderArticulo()
+            VenderArticulo()
+            ' Two units of a 3x2 article: none is free yet, so no gift line is added.
+            Assert.Equal({"ArtVT Cafe|2|4,84"}, Lineas())
+        Finally
+            Ui(Sub() LANMETO.My.Settings.usar_promo3x2 = antes)
+        End Try
+    End Sub
 End Class
