@@ -301,14 +301,13 @@ Public Class Cobro_Paytef
             Mi_Logo_tick_alto_contactless = (PictureBox3.Image.Height)
 
 
-            ' Centres the logo on a 270-unit line. For a 35-pixel-wide image, (270 - 35) / 2 =
-            ' 117.5, which the Integer stores as 118.
-            Margen_horizontal_logo_contactless = ((270 - Mi_Logo_tick_ancho_contactless) / 2)
+            ' Centres the logo on a 270-unit line by its drawn width: (270 - 35) / 2 = 117.5,
+            ' which the Integer stores as 118.
+            Margen_horizontal_logo_contactless = ((270 - 35) / 2)
 
             e.Graphics.DrawImage(PictureBox3.Image, Margen_horizontal_logo_contactless, 10, 35, 45)
-            ' The text starts 10 units below the logo's native height, even though the logo is
-            ' drawn scaled to 35x45.
-            i_salto = Mi_Logo_tick_alto_contactless + 10
+            ' The text starts 10 units below the logo's drawn height of 45.
+            i_salto = 45 + 10
         End If
 
         ' The translation is done in place. Codes not listed print as the two letters received. A
