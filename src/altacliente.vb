@@ -259,14 +259,19 @@ Public Class altacliente
 
     ''' <summary>Opened from an invoice (Form1.modo_rellenar_dat_fact): the new customer becomes the invoice's customer.</summary>
     Private Sub rellenar_factura()
-        For Each f As Object In Application.OpenForms.Cast(Of Form)().Where(Function(v) TypeOf v Is alta_FACTURAS_A_CLIENTES_TPV OrElse TypeOf v Is crear_factura).ToList()
-            f.ID_CLI.Text = ncod.Text
-            f.N_CLI.Text = nombrealta.Text
-            f.APE_CLI.Text = Trim(apellidosalta.Text & " " & apellidosalta2.Text)
-            f.DNI_CLI.Text = DNI.Text
-            f.DIRECC_CLI.Text = direccion.Text
-            f.tel_cli.Text = telefonoalta.Text
+        For Each f As Form In Application.OpenForms.Cast(Of Form)().Where(Function(v) TypeOf v Is alta_FACTURAS_A_CLIENTES_TPV OrElse TypeOf v Is crear_factura).ToList()
+            poner(f, "ID_CLI", ncod.Text)
+            poner(f, "N_CLI", nombrealta.Text)
+            poner(f, "APE_CLI", Trim(apellidosalta.Text & " " & apellidosalta2.Text))
+            poner(f, "DNI_CLI", DNI.Text)
+            poner(f, "DIRECC_CLI", direccion.Text)
+            poner(f, "tel_cli", telefonoalta.Text)
         Next
+    End Sub
+
+    ''' <summary>The invoice windows' fields are Friend, which late binding can't reach: they are found by name.</summary>
+    Private Shared Sub poner(f As Form, nombre As String, valor As String)
+        f.Controls.Find(nombre, True)(0).Text = valor
     End Sub
 
     Private Shared Function fecha(texto As String) As Object

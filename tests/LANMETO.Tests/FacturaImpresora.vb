@@ -120,4 +120,20 @@ Public Class FacturaImpresora
         Ui(Sub() Clic(F.alta_FACTURAS_A_CLIENTES_TPV.Button8))
         Assert.Contains("ClienteFI Apellido", texto)
     End Sub
+
+    <Fact>
+    Sub Cliente_nuevo_desde_la_factura_pasa_a_la_factura()
+        FacturaAbierta("Factura A4")
+        Posponer(Sub() Clic(F.alta_FACTURAS_A_CLIENTES_TPV.Button3))
+        EsperarA(Function() F.altacliente.Visible)
+        Ui(Sub()
+               F.altacliente.nombrealta.Text = "ClienteFI Nuevo"
+               F.altacliente.impr_hoja.Checked = False
+               Clic(F.altacliente.guar)
+           End Sub)
+        EsperarA(Function() Not F.altacliente.Visible)
+        Dim nombre = Ui(Function() F.alta_FACTURAS_A_CLIENTES_TPV.N_CLI.Text)
+        Ui(Sub() Clic(F.alta_FACTURAS_A_CLIENTES_TPV.Button8))
+        Assert.Equal("ClienteFI Nuevo", nombre)
+    End Sub
 End Class
