@@ -91,8 +91,7 @@ Partial Public Class TPV
                 yPos += stringSize
                 e.Graphics.DrawString("Telephone: " & telefono.Text, printFont, Brushes.Black, 10, 110)
                 yPos += stringSize
-                e.Graphics.DrawString("Saldo", pageFooter_extra, Brushes.Black, 170, y)
-                e.Graphics.DrawString("S. Reg.", pageFooter_extra, Brushes.Black, 200, y)
+                e.Graphics.DrawString("Réalisé par: " & Nvend.Text, printFont, Brushes.Black, 10, 125)
 
                 y = 125
                 y = y + 15
@@ -195,32 +194,37 @@ Partial Public Class TPV
             Form1.insertar_notificacion(" Error " & ex.Message.ToString)
             Form1.gestion_de_error(ex.Message.ToString)
         End Try
-        Dim myData As MySqlDataReader
-        ' ExecuteReader runs outside any Try, so a query error propagates out of this print
-        ' handler.
-        myData = mySqlCommand.ExecuteReader
-        'Recorremos el resultado de la consulta
+        Dim myData As MySqlDataReader = Nothing
+        ' ExecuteReader has no Catch here, so a query error propagates out of this print
+        ' handler after the Finally below has closed the reader and the connection.
         Dim font_body As System.Drawing.Font = pageFooter_extra
-        While myData.Read
-            ' Column values are Objects passed where DrawString expects a String. This relies on
-            ' implicit conversion with Option Strict off.
-            e.Graphics.DrawString(myData("id"), font_body, Brushes.Black, 10, y)
+        Try
+            myData = mySqlCommand.ExecuteReader
+            'Recorremos el resultado de la consulta
+            While myData.Read
+                ' Column values are Objects passed where DrawString expects a String. This relies on
+                ' implicit conversion with Option Strict off.
+                e.Graphics.DrawString(myData("id"), font_body, Brushes.Black, 10, y)
 
-            ' Name and surname are joined with one space and cut to 50 characters. Shorter names
-            ' print unchanged.
-            e.Graphics.DrawString(Mid(myData("nombre") & " " & myData("apellidos"), 1, 50), font_body, Brushes.Black, 30, y)
+                ' Name and surname are joined with one space and cut to 50 characters. Shorter names
+                ' print unchanged.
+                e.Graphics.DrawString(Mid(myData("nombre") & " " & myData("apellidos"), 1, 50), font_body, Brushes.Black, 30, y)
 
-            e.Graphics.DrawString(myData("saldo"), font_body, Brushes.Black, 170, y)
-            e.Graphics.DrawString(myData("saldo_regalo"), font_body, Brushes.Black, 200, y)
-            ' Rows are 10 apart, so with n members the last row sits at 170 + 10 × (n − 1).
-            y = y + 10
+                e.Graphics.DrawString(myData("saldo"), font_body, Brushes.Black, 170, y)
+                e.Graphics.DrawString(myData("saldo_regalo"), font_body, Brushes.Black, 200, y)
+                ' Rows are 10 apart, so with n members the last row sits at 170 + 10 × (n − 1).
+                y = y + 10
 
-        End While
-        ' The reader is closed before the shared connection so the connection is released in
-        ' order.
-        myData.Close()
+            End While
+        Finally
+            ' The reader is closed before the shared connection so the connection is released in
+            ' order.
+            If myData IsNot Nothing Then
+                myData.Close()
+            End If
 
-        Form1.dbCon.Close()
+            Form1.dbCon.Close()
+        End Try
         y = y + 10
         ' The footer follows the last row. With no members it prints at 170 + 10 = 180.
         e.Graphics.DrawString("D-TPV " & Form1.ver.Text, font_body, Brushes.Black, 10, y)
@@ -236,6 +240,9 @@ Partial Public Class TPV
         y = y + 10
 
         e.HasMorePages = False
+        pageHeader.Dispose()
+        pageFooter.Dispose()
+        pageFooter_extra.Dispose()
     End Sub
 
 End Class
