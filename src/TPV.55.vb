@@ -281,13 +281,13 @@ Partial Public Class TPV
         While registros_tir.Read()
 
             Try
-                ' If reading "hora" fails, the message is shown and fecha_in keeps its previous
-                ' row's value. On the first row that is DateTime's default, hour 0. The ticket is
-                ' still added to that hour's bucket below.
+                ' If reading "hora" fails, the message is shown and the row is skipped, so the
+                ' ticket is not added to any hour's bucket below.
                 fecha_in = registros_tir.Item("hora")
 
             Catch mErr As Exception
                 Form1.Msg_temp(5, "Error de CONFIGURACION de fecha/hora. ", mErr.ToString, 2)
+                Continue While
             End Try
 
 
@@ -1082,6 +1082,9 @@ Partial Public Class TPV
         ' The whole receipt is a single page. Anything drawn below the page bottom is cut off, not
         ' carried to another page.
         e.HasMorePages = False 'solo queremos un ticket
+        font7.Dispose()
+        font9.Dispose()
+        peque.Dispose()
 
     End Sub
 
