@@ -336,9 +336,8 @@ Partial Public Class TPV
         Dr = comando.ExecuteReader
         Dim hora_t As DateTime
 
-        ' hora_t is declared outside the loop. When reading "hora" throws, the row keeps the
-        ' previous row's hour, or hour 0 of DateTime.MinValue on the first row. Its amount is
-        ' still added to that bucket after the message is shown.
+        ' hora_t is declared outside the loop. When reading "hora" throws, the message is shown
+        ' and the row is skipped, so its amount enters no bucket.
         While Dr.Read()
             Try
 
@@ -346,6 +345,7 @@ Partial Public Class TPV
             Catch ex As Exception
 
                 Form1.Msg_temp(5, "Error de CONFIGURACION de fecha/hora. ", ex.ToString, 2)
+                Continue While
             End Try
 
             ' Hour is always 0 to 23, so each row lands in exactly one case, with bucket number =
@@ -905,6 +905,9 @@ Partial Public Class TPV
         ' off the page.
         e.HasMorePages = False
 
+        fnt.Dispose()
+        fntt.Dispose()
+        fntTitulo.Dispose()
 
     End Sub
 
