@@ -810,6 +810,10 @@ Partial Public Class TPV
         ' continued on another page.
         e.HasMorePages = False
 
+        tamaño.Dispose()
+        bfont.Dispose()
+        tamaño2.Dispose()
+
     End Sub
 
 End Class
