@@ -12,6 +12,8 @@ Imports System.Management
 Partial Public Class TPV
     Inherits System.Windows.Forms.Form
 
+    Private lineasTicket As Integer = 0
+
     ''' <summary>
     ''' Prints a test page: a bold header, then the same fixed string once per line until the bottom
     ''' margin or ten lines, whichever comes first.
@@ -37,7 +39,7 @@ Partial Public Class TPV
         ' One line's height in the body font is the step added to yPos for each printed line.
         linesPerPage = printFont.GetHeight(e.Graphics)
 
-        count = 0
+        count = lineasTicket
         Dim limit As Boolean
         e.Graphics.DrawString(header, headerFont, Brushes.Black, leftMargin, yPos)
         yPos += headerFont.GetHeight(e.Graphics)
@@ -52,10 +54,14 @@ Partial Public Class TPV
         ' Stopping on the margin before ten lines sets HasMorePages, so the print engine calls
         ' this handler again for another page.
         If count < 10 Then
+            lineasTicket = count
             e.HasMorePages = True
         Else
+            lineasTicket = 0
             e.HasMorePages = False
         End If
+        printFont.Dispose()
+        headerFont.Dispose()
     End Sub
 
     ''' <summary>
@@ -324,7 +330,7 @@ Partial Public Class TPV
     ''' label prepares the tables for the current ticket.
     ''' </summary>
     Private Sub Nsesion_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Nsesion.TextChanged
-        If Nticket.Text = "---" Or Nsesion.Text = "---" Or Ntpv.Text = "---" Or Nticket.Text = "----" Or Nsesion.Text = "----" Or Ntpv.Text = "----" Then
+        If Nticket.Text = "---" Or Nsesion.Text = "---" Or Ntpv.Text = "" Or Ntpv.Text = "---" Or Nticket.Text = "----" Or Nsesion.Text = "----" Or Ntpv.Text = "----" Then
             Exit Sub
         End If
         Dim sql As String
