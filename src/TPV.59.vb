@@ -322,6 +322,9 @@ Partial Public Class TPV
         ' Only one page is ever produced. A ticket with more lines than fit on it runs off the
         ' page instead of continuing.
         e.HasMorePages = False
+        fuente.Dispose()
+        fuente2.Dispose()
+        fuente_piede.Dispose()
 
     End Sub
 
@@ -461,7 +464,7 @@ Partial Public Class TPV
                 hPort = CreateFile(LPTPORT, GENERIC_WRITE, 2, SA, 3, 0, 0)
                 hPortP = New System.IntPtr(hPort)
 
-                Safe = New SafeFileHandle(hPortP, True)
+                Safe = New SafeFileHandle(hPortP, False)
 
 
                 If Not Safe.IsInvalid Then
@@ -589,11 +592,13 @@ Partial Public Class TPV
     End Sub
     ''' <summary>
     ''' Flips the sign: "3" becomes "-3" and "-3" becomes "3". An empty box gets a lone "-" so
-    ''' digits can follow it. Any non-numeric text, including that lone "-", raises
+    ''' digits can follow it, and a lone "-" goes back to empty. Any other non-numeric text raises
     ''' InvalidCastException when the unary minus converts it.
     ''' </summary>
     Private Sub Button50_Click(sender As Object, e As EventArgs) Handles Button50.Click
-        If Cantidad.Text <> "" Then
+        If Cantidad.Text = "-" Then
+            Cantidad.Text = ""
+        ElseIf Cantidad.Text <> "" Then
             Cantidad.Text = -Cantidad.Text
         Else
             Cantidad.Text = "-"
