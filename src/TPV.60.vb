@@ -91,7 +91,12 @@ Partial Public Class TPV
         dbCmd.Parameters.AddWithValue("@id", Me.seleccion)
 
         dbCmd.CommandType = CommandType.Text
-        dbCmd.ExecuteNonQuery()
+        Try
+            dbCmd.ExecuteNonQuery()
+        Catch ex6 As Exception
+            Form1.Msg_temp(5, "Error ", ex6.ToString, 2)
+            Form1.gestion_de_error(ex6.ToString)
+        End Try
         Try
             If Form1.server.Text <> "Localhost" And Form1.server.Text <> "localhost" And Form1.server.Text <> "LOCALHOST" And My.Settings.op_line = "1" And Form1.server2.Text <> "" Then
                 Form1.dbCon6.Close()
@@ -239,7 +244,12 @@ Partial Public Class TPV
         dbCmd.Parameters.AddWithValue("@precio_civa", importe)
         dbCmd.Parameters.AddWithValue("@id", id)
         dbCmd.CommandType = CommandType.Text
-        dbCmd.ExecuteNonQuery()
+        Try
+            dbCmd.ExecuteNonQuery()
+        Catch ex6 As Exception
+            Form1.Msg_temp(5, "Error ", ex6.ToString, 2)
+            Form1.gestion_de_error(ex6.ToString)
+        End Try
         Try
             If Form1.server.Text <> "Localhost" And Form1.server.Text <> "localhost" And Form1.server.Text <> "LOCALHOST" And My.Settings.op_line = "1" And Form1.server2.Text <> "" Then
                 Form1.dbCon6.Close()
