@@ -73,7 +73,7 @@ Partial Public Class TPV
             Dim texto As String = Cantidad.Text
             Dim letra As String
             Dim i As Integer
-            Dim longitud As Integer = Len(Int(texto))
+            Dim longitud As Integer = Len(texto)
             Dim coma As Boolean
             Dim num_coma As Integer
             Dim a_restar_centimo As String
@@ -168,6 +168,7 @@ Partial Public Class TPV
 
         Catch
             Form1.Conexion()
+            Exit Sub
         End Try
 
         Dim str1 = "truncate table " & uu
