@@ -67,6 +67,7 @@ Partial Public Class TPV
         sqlcom20.Parameters.Clear()
         sqlcom20.Parameters.AddWithValue("@id", seleccion)
         Dim myreader41 As IDataReader
+        Dim error_lectura As Boolean = False
         Try
             myreader41 = sqlcom20.ExecuteReader()
 
@@ -76,7 +77,7 @@ Partial Public Class TPV
                 ARt = myreader41("Articulo")
                 ' Unit price is the stored charge divided by the stored minutes. For example, 3.00
                 ' over 60 gives 0.05.
-                prec_uniarti = Math.Round(CDbl(myreader41("importe")) / CDbl(myreader41("cant")), 2)
+                prec_uniarti = CDbl(myreader41("importe")) / CDbl(myreader41("cant"))
 
                 ' m is the start time taken from the article text. n, built below, is the current
                 ' time padded to HH:mm, for example 9:05 gives "09:05".
@@ -88,8 +89,9 @@ Partial Public Class TPV
                 If Len(hora) = 1 Then hora = "0" + hora
                 n = hora + ":" + minuto
                 ' Both times are taken as times of the same day. A span from "23:50" to "00:10"
-                ' therefore gives -1420, which the minimum below then raises.
+                ' therefore gives -1420, which is moved forward one day to 20.
                 cant = DateDiff("n", m, n)
+                If cant < 0 Then cant = cant + 1440
                 solo_sacar_Dat_art(cod_Art)
                 Dim min_gra As Integer = dat_Art_temp.min_gratu.Text
                 Dim min_min As Integer = dat_Art_temp.min_min.Text
@@ -102,13 +104,15 @@ Partial Public Class TPV
                 importe = Form1.poner_ceros_importes(importe)
             End While
         Catch
+            error_lectura = True
         End Try
         If Form1.server.Text <> "Localhost" And Form1.server.Text <> "localhost" And Form1.server.Text <> "LOCALHOST" And My.Settings.op_line = "1" And Form1.server2.Text <> "" Then
             Form1.dbCon6_2.Close()
         Else
             Form1.dbCon3.Close()
         End If
-        ' A failed or empty read leaves ID_elej as Nothing, which VB compares equal to "". The
+        If error_lectura Then Exit Sub
+        ' An empty read leaves ID_elej as Nothing, which VB compares equal to "". The
         ' line is then looked for in the other state.
         If ID_elej = "" Then
             GoTo insert_a_temp
@@ -192,7 +196,7 @@ insert_a_temp:
                 ID_elej = myreader41("id")
                 cod_Art = myreader41("cod_Articulo")
                 ARt = myreader41("Articulo")
-                prec_uniarti = Math.Round(CDbl(myreader41("importe")) / CDbl(myreader41("cant")), 2)
+                prec_uniarti = CDbl(myreader41("importe")) / CDbl(myreader41("cant"))
                 m = sacar_h_desde(ARt)
                 Dim ahora As Date = Now
                 Dim minuto As String = ahora.Minute
@@ -201,6 +205,7 @@ insert_a_temp:
                 If Len(hora) = 1 Then hora = "0" + hora
                 n = hora + ":" + minuto
                 cant = DateDiff("n", m, n)
+                If cant < 0 Then cant = cant + 1440
                 solo_sacar_Dat_art(cod_Art)
                 Dim min_gra As Integer = dat_Art_temp.min_gratu.Text
                 Dim min_min As Integer = dat_Art_temp.min_min.Text
@@ -210,7 +215,7 @@ insert_a_temp:
                 importe = Form1.poner_ceros_importes(importe)
             End While
         Catch
-
+            error_lectura = True
         End Try
 
         If Form1.server.Text <> "Localhost" And Form1.server.Text <> "localhost" And Form1.server.Text <> "LOCALHOST" And My.Settings.op_line = "1" And Form1.server2.Text <> "" Then
@@ -218,6 +223,7 @@ insert_a_temp:
         Else
             Form1.dbCon3.Close()
         End If
+        If error_lectura Then Exit Sub
 
         Try
             If Form1.server.Text <> "Localhost" And Form1.server.Text <> "localhost" And Form1.server.Text <> "LOCALHOST" And My.Settings.op_line = "1" And Form1.server2.Text <> "" Then
@@ -396,6 +402,7 @@ fin_art_temp:
             Control_pago_Cash_Cube.Show()
         Else
             Form1.Msg_temp(5, "Reintentelo por favor.", "", 2)
+            Form1.Timer7.Enabled = True
 
             ' After a failed BEGINPAY, ENDPAY is sent and then RELEASEDEVICE, each only if the
             ' previous reply is a success.
