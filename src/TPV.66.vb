@@ -45,6 +45,7 @@ Partial Public Class TPV
                 End If
             Catch
                 Form1.Conexion()
+                Exit Sub
             End Try
 
             Dim sql As String = "uPDAte " & t & " set articulo = @articulo where id = @id"
@@ -95,6 +96,7 @@ Partial Public Class TPV
                 End If
             Catch
                 Form1.Conexion()
+                Exit Sub
             End Try
 
             Dim sql As String = "uPDAte " & t & " set articulo = @articulo where id = @id"
@@ -141,6 +143,7 @@ Partial Public Class TPV
                 End If
             Catch
                 Form1.Conexion()
+                Exit Sub
             End Try
 
             Dim sql As String = "uPDAte " & t & " set articulo = @articulo where id = @id"
@@ -185,6 +188,7 @@ Partial Public Class TPV
                 End If
             Catch
                 Form1.Conexion()
+                Exit Sub
             End Try
 
             Dim sql As String = "uPDAte " & t & " set articulo = @articulo where id = @id"
@@ -231,6 +235,7 @@ Partial Public Class TPV
                 End If
             Catch
                 Form1.Conexion()
+                Exit Sub
             End Try
             ' The length is taken once, before either strip, and both offsets are based on it.
             Dim le As Integer = Len(desc_Ar_seleccion)
