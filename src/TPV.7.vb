@@ -130,6 +130,7 @@ Partial Public Class TPV
         dataread = comando.ExecuteReader()
 
         Dim sql_cadena_penultima_parte As String
+        Try
         While dataread.Read()
 
             comando3 = New MySqlCommand()
@@ -208,6 +209,17 @@ Partial Public Class TPV
 
 
         End While
+        Catch exLinea As Exception
+            dataread.Close()
+            Form1.dbCon.Close()
+            If Not Form1.dbCon6_2 Is Nothing Then
+                Form1.dbCon6_2.Close()
+            End If
+            If Not Form1.dbCon2 Is Nothing Then
+                Form1.dbCon2.Close()
+            End If
+            Throw
+        End Try
 
         dataread.Close()
         dataread = Nothing
