@@ -91,6 +91,8 @@ Partial Public Class TPV
             End Try
 
             Dim cod, dolores, cant As String
+            Dim codigos As New System.Collections.Generic.List(Of String)
+            Dim cantidades As New System.Collections.Generic.List(Of String)
             Dim cons As String
             Dim resultado As Boolean
             Dim mySQLCommand, mySQLCommand2, mySQLCommand3 As MySqlCommand
@@ -160,7 +162,7 @@ Partial Public Class TPV
                 Select Case Nlocal.Text
                     Case "1"
                         Do While dr3.Read
-                            dolores = CDbl(dr3.Item("STOCK"))
+                            dolores = If(IsDBNull(dr3.Item("STOCK")), "", CStr(CDbl(dr3.Item("STOCK"))))
 
                             If dolores = "" Then
                                 dolores = "0"
@@ -175,7 +177,7 @@ Partial Public Class TPV
                     Case "2"
 
                         Do While dr3.Read
-                            dolores = CDbl(dr3.Item("STOCK2"))
+                            dolores = If(IsDBNull(dr3.Item("STOCK2")), "", CStr(CDbl(dr3.Item("STOCK2"))))
 
                             If dolores = "" Then
                                 dolores = "0"
@@ -187,7 +189,7 @@ Partial Public Class TPV
                     Case "3"
 
                         Do While dr3.Read
-                            dolores = CDbl(dr3.Item("STOCK3"))
+                            dolores = If(IsDBNull(dr3.Item("STOCK3")), "", CStr(CDbl(dr3.Item("STOCK3"))))
 
                             If dolores = "" Then
                                 dolores = "0"
@@ -199,7 +201,7 @@ Partial Public Class TPV
                     Case "4"
 
                         Do While dr3.Read
-                            dolores = CDbl(dr3.Item("STOCK4"))
+                            dolores = If(IsDBNull(dr3.Item("STOCK4")), "", CStr(CDbl(dr3.Item("STOCK4"))))
 
                             If dolores = "" Then
                                 dolores = "0"
@@ -210,7 +212,7 @@ Partial Public Class TPV
                         cons = "uPDAte INGREDIENTES set STOCK4 = @stock where id = @id;"
                     Case "5"
                         Do While dr3.Read
-                            dolores = CDbl(dr3.Item("STOCK5"))
+                            dolores = If(IsDBNull(dr3.Item("STOCK5")), "", CStr(CDbl(dr3.Item("STOCK5"))))
 
                             If dolores = "" Then
                                 dolores = "0"
@@ -221,7 +223,7 @@ Partial Public Class TPV
                         cons = "uPDAte INGREDIENTES set STOCK5 = @stock where id = @id;"
                     Case "6"
                         Do While dr3.Read
-                            dolores = CDbl(dr3.Item("STOCK6"))
+                            dolores = If(IsDBNull(dr3.Item("STOCK6")), "", CStr(CDbl(dr3.Item("STOCK6"))))
 
                             If dolores = "" Then
                                 dolores = "0"
@@ -232,7 +234,7 @@ Partial Public Class TPV
                         cons = "uPDAte INGREDIENTES set STOCK6 = @stock where id = @id;"
                     Case "7"
                         Do While dr3.Read
-                            dolores = CDbl(dr3.Item("STOCK7"))
+                            dolores = If(IsDBNull(dr3.Item("STOCK7")), "", CStr(CDbl(dr3.Item("STOCK7"))))
 
                             If dolores = "" Then
                                 dolores = "0"
@@ -243,7 +245,7 @@ Partial Public Class TPV
                         cons = "uPDAte INGREDIENTES set STOCK7 = @stock where id = @id;"
                     Case "8"
                         Do While dr3.Read
-                            dolores = CDbl(dr3.Item("STOCK8"))
+                            dolores = If(IsDBNull(dr3.Item("STOCK8")), "", CStr(CDbl(dr3.Item("STOCK8"))))
 
                             If dolores = "" Then
                                 dolores = "0"
@@ -254,7 +256,7 @@ Partial Public Class TPV
                         cons = "uPDAte INGREDIENTES set STOCK8 = @stock where id = @id;"
                     Case "9"
                         Do While dr3.Read
-                            dolores = CDbl(dr3.Item("STOCK9"))
+                            dolores = If(IsDBNull(dr3.Item("STOCK9")), "", CStr(CDbl(dr3.Item("STOCK9"))))
 
                             If dolores = "" Then
                                 dolores = "0"
@@ -279,21 +281,29 @@ Partial Public Class TPV
                 mySQLCommand2.Parameters.AddWithValue("@id", dr2.Item("cod"))
 
                 mySQLCommand2.ExecuteNonQuery()
+                codigos.Add(cod)
+                cantidades.Add(cant)
 
             Loop
             dr2.Close()
             Form1.dbCon2.Close()
-            Try
+            For i As Integer = 0 To codigos.Count - 1
+                Try
 
-                ' This runs once, after the loop, using cod and cant from the last scanned line
-                ' and the lot shown in select_lote. Failures are ignored so the table drop still
-                ' runs.
-                uPDAte_incrementos_STOCK(cod, select_lote.n_lote.Text, cant)
-            Catch
-
-            End Try
+                    ' This runs once per scanned line, after the loop, using that line's cod and
+                    ' cant and the lot shown in select_lote. Failures are logged so the table drop
+                    ' still runs.
+                    uPDAte_incrementos_STOCK(codigos(i), select_lote.n_lote.Text, cantidades(i))
+                Catch ex As Exception
+                    Form1.insertar_notificacion(" Error " & ex.Message.ToString)
+                    Form1.gestion_de_error(ex.Message.ToString)
+                End Try
+            Next
             ' The table is dropped only after dr2 is closed, because dbCon2 was closed and dbCon
             ' is free again.
+            If Form1.dbCon.State <> ConnectionState.Open Then
+                Form1.dbCon.Open()
+            End If
             cons = "drop table " & table & ";"
             mySQLCommand2 = New MySqlCommand
 
