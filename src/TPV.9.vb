@@ -70,7 +70,7 @@ inicio:
                 id = DR("id")
                 cod = DR("cod_Articulo")
                 desc = DR("Articulo")
-                t_min = Math.Round(CDbl(DR("importe")) / CDbl(DR("cant")), 2)
+                t_min = CDbl(DR("importe")) / CDbl(DR("cant"))
                 l_pen_hora = sacar_h_desde(desc)
                 ' Hour and minute are padded to two digits so the current time has the same HH:mm
                 ' form as the stored start.
@@ -81,6 +81,7 @@ inicio:
                 If Len(zero) = 1 Then zero = "0" & zero
                 minutos = zero & ":" & hora_pen
                 dif_min = DateDiff("n", l_pen_hora, minutos)
+                If dif_min < 0 Then dif_min = dif_min + 1440
                 'buscamos los minutos gratis y minimo
                 solo_sacar_Dat_art(cod)
                 ' These fields are filled by solo_sacar_Dat_art for this line's code. An empty or
@@ -90,8 +91,8 @@ inicio:
                 min_min = dat_Art_temp.min_min.Text
                 ' Free minutes come off first, then the result is raised to the minimum. With 0,05
                 ' a minute, 10 free and a 30 minute minimum, 50 elapsed minutes bill 40 (2,00),
-                ' and 15 elapsed minutes bill 30. A negative difference, when the start reads
-                ' later than the current time, is also raised to the minimum.
+                ' and 15 elapsed minutes bill 30. A start that reads later than the current time
+                ' was taken before midnight and is moved back one day.
                 dif_min = dif_min - min_grat
                 If dif_min < min_min Then
                     dif_min = min_min
@@ -415,7 +416,7 @@ inicio:
 
         Dim j As Integer
         For j = 0 To alta_FACTURAS_A_CLIENTES_TPV.DataGridView1.RowCount - 1
-            alta_FACTURAS_A_CLIENTES_TPV.total.Text = CDbl(alta_FACTURAS_A_CLIENTES_TPV.total.Text) + CDbl(DataGridView1.Item(3, j).Value)
+            alta_FACTURAS_A_CLIENTES_TPV.total.Text = CDbl(alta_FACTURAS_A_CLIENTES_TPV.total.Text) + CDbl(alta_FACTURAS_A_CLIENTES_TPV.DataGridView1.Item(3, j).Value)
         Next
         If alta_FACTURAS_A_CLIENTES_TPV.total.Text = "" Then
             alta_FACTURAS_A_CLIENTES_TPV.total.Text = "0"
