@@ -53,13 +53,13 @@ Partial Public Class TPV_MESAS_2
             ' already open throws, so each call starts from a closed state.
             Form1.dbCon.Close()
         End If
-        Form1.dbCon.Open() 'Nos conectamos a la base de datos
         Try
-
-        Catch ex As MySqlException
+            Form1.dbCon.Open() 'Nos conectamos a la base de datos
+        Catch ex As Exception
             MsgBox(ex.Message.ToString)
             Form1.gestion_de_error(ex.Message.ToString)
             perfecto = False
+            Exit Sub
         End Try
         Dim dbcmd As New MySqlCommand
         dbcmd.Connection = Form1.dbCon
@@ -296,12 +296,12 @@ Partial Public Class TPV_MESAS_2
         If Not Form1.dbCon Is Nothing Then
             Form1.dbCon.Close()
         End If
-        Form1.dbCon.Open() 'Nos conectamos a la base de datos
         Try
-
-        Catch ex As MySqlException
+            Form1.dbCon.Open() 'Nos conectamos a la base de datos
+        Catch ex As Exception
             MsgBox(ex.Message.ToString)
             perfecto = False
+            Exit Sub
         End Try
         Dim dbcmd As New MySqlCommand
         dbcmd.Connection = Form1.dbCon
@@ -332,7 +332,8 @@ Partial Public Class TPV_MESAS_2
                     Exit Sub
                 End Try
             End While
-        Catch
+        Catch ex As Exception
+            MessageBox.Show(ex.Message)
         End Try
         ' The connection is closed after the reader loop whether a row was found or not.
         Form1.dbCon.Close()
