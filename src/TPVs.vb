@@ -36,7 +36,7 @@ Public Class TPVs
         a_modificar = Str(id_del)
         a_modificar = a_modificar.Trim()
 
-        desc_a_modificar = DataGrid4.Rows(e.RowIndex).Cells(1).Value
+        desc_a_modificar = Convert.ToString(DataGrid4.Rows(e.RowIndex).Cells(1).Value)
         desc_a_modificar = desc_a_modificar.Trim
 
     End Sub
@@ -51,7 +51,7 @@ Public Class TPVs
         Dim id_del As Object = DataGrid4.Rows(e.RowIndex).Cells(0).Value
         a_modificar = Str(id_del)
         a_modificar = a_modificar.Trim()
-        desc_a_modificar = DataGrid4.Rows(e.RowIndex).Cells(1).Value
+        desc_a_modificar = Convert.ToString(DataGrid4.Rows(e.RowIndex).Cells(1).Value)
         desc_a_modificar = desc_a_modificar.Trim
 
     End Sub
