@@ -55,23 +55,22 @@ Public Class Tipos_relaciones
                         If Form1.dbCon IsNot Nothing Then Form1.dbCon.Close()
                         ' Opening an ADO.NET connection that is already open throws, so the shared
                         ' connection is closed first and then opened again for this delete.
-                        Form1.dbCon.Open()
                         Try
+                            Form1.dbCon.Open()
+                            Dim query As String = "DELETE FROM RELACIONES WHERE id = @id;"
+                            Dim command0 As New MySql.Data.MySqlClient.MySqlCommand
+                            command0.CommandText = query
+                            command0.CommandType = CommandType.Text
+                            command0.Connection = Form1.dbCon
+                            ' The ID goes in as a parameter rather than being joined into the SQL
+                            ' text.
+                            command0.Parameters.AddWithValue("@id", a_modificar)
+                            command0.ExecuteNonQuery()
 
+                            MsgBox("Datos Borrados.")
                         Catch ex As MySql.Data.MySqlClient.MySqlException
                             MsgBox(ex.Message.ToString)
                         End Try
-                        Dim query As String = "DELETE FROM RELACIONES WHERE id = @id;"
-                        Dim command0 As New MySql.Data.MySqlClient.MySqlCommand
-                        command0.CommandText = query
-                        command0.CommandType = CommandType.Text
-                        command0.Connection = Form1.dbCon
-                        ' The ID goes in as a parameter rather than being joined into the SQL
-                        ' text.
-                        command0.Parameters.AddWithValue("@id", a_modificar)
-                        command0.ExecuteNonQuery()
-
-                        MsgBox("Datos Borrados.")
 
 
                         Form1.dbCon.Close()
@@ -83,22 +82,20 @@ Public Class Tipos_relaciones
                     If MessageBox.Show("Etes-vous sûr que vous voulez supprimer " + desc_a_modificar + " ID con " + cod_aux + " ?", "D-TPV - Suppression des données", MessageBoxButtons.YesNo, MessageBoxIcon.Exclamation) = Windows.Forms.DialogResult.Yes Then
                         ' Cerramos conexión.
                         If Form1.dbCon IsNot Nothing Then Form1.dbCon.Close()
-                        Form1.dbCon.Open()
                         Try
+                            Form1.dbCon.Open()
+                            Dim query As String = "DELETE FROM RELACIONES WHERE id = @id;"
+                            Dim command0 As New MySql.Data.MySqlClient.MySqlCommand
+                            command0.CommandText = query
+                            command0.CommandType = CommandType.Text
+                            command0.Connection = Form1.dbCon
+                            command0.Parameters.AddWithValue("@id", a_modificar)
+                            command0.ExecuteNonQuery()
 
+                            MsgBox("Supprimé des données.")
                         Catch ex As MySql.Data.MySqlClient.MySqlException
                             MsgBox(ex.Message.ToString)
                         End Try
-                        Dim query As String = "DELETE FROM RELACIONES WHERE id = @id;"
-                        Dim command0 As New MySql.Data.MySqlClient.MySqlCommand
-                        command0.CommandText = query
-                        command0.CommandType = CommandType.Text
-                        command0.Connection = Form1.dbCon
-                        command0.Parameters.AddWithValue("@id", a_modificar)
-                        command0.ExecuteNonQuery()
-
-
-                        MsgBox("Supprimé des données.")
 
                         Form1.dbCon.Close()
 
@@ -109,22 +106,20 @@ Public Class Tipos_relaciones
                     If MessageBox.Show("Are you sure you want to delete " + desc_a_modificar + " with ID " + cod_aux + "?", "D-TPV - Deleting data", MessageBoxButtons.YesNo, MessageBoxIcon.Exclamation) = Windows.Forms.DialogResult.Yes Then
                         ' Cerramos conexión.
                         If Form1.dbCon IsNot Nothing Then Form1.dbCon.Close()
-                        Form1.dbCon.Open()
                         Try
+                            Form1.dbCon.Open()
+                            Dim query As String = "DELETE FROM RELACIONES WHERE id = @id;"
+                            Dim command0 As New MySql.Data.MySqlClient.MySqlCommand
+                            command0.CommandText = query
+                            command0.CommandType = CommandType.Text
+                            command0.Connection = Form1.dbCon
+                            command0.Parameters.AddWithValue("@id", a_modificar)
+                            command0.ExecuteNonQuery()
 
+                            MsgBox("deleted data.")
                         Catch ex As MySql.Data.MySqlClient.MySqlException
                             MsgBox(ex.Message.ToString)
                         End Try
-
-                        Dim query As String = "DELETE FROM RELACIONES WHERE id = @id;"
-                        Dim command0 As New MySql.Data.MySqlClient.MySqlCommand
-                        command0.CommandText = query
-                        command0.CommandType = CommandType.Text
-                        command0.Connection = Form1.dbCon
-                        command0.Parameters.AddWithValue("@id", a_modificar)
-                        command0.ExecuteNonQuery()
-
-                        MsgBox("deleted data.")
 
                         Form1.dbCon.Close()
 
@@ -135,21 +130,20 @@ Public Class Tipos_relaciones
                     If MessageBox.Show("¿Esta seguro de que desea eliminar " + desc_a_modificar + " con ID " + cod_aux + " ?", "D-TPV - Eliminacion de Datos", MessageBoxButtons.YesNo, MessageBoxIcon.Exclamation) = Windows.Forms.DialogResult.Yes Then
                         ' Cerramos conexión.
                         If Form1.dbCon IsNot Nothing Then Form1.dbCon.Close()
-                        Form1.dbCon.Open()
                         Try
+                            Form1.dbCon.Open()
+                            Dim query As String = "DELETE FROM RELACIONES WHERE id = @id;"
+                            Dim command0 As New MySql.Data.MySqlClient.MySqlCommand
+                            command0.CommandText = query
+                            command0.CommandType = CommandType.Text
+                            command0.Connection = Form1.dbCon
+                            command0.Parameters.AddWithValue("@id", a_modificar)
+                            command0.ExecuteNonQuery()
 
+                            MsgBox("Datos Borrados.")
                         Catch ex As MySql.Data.MySqlClient.MySqlException
                             MsgBox(ex.Message.ToString)
                         End Try
-                        Dim query As String = "DELETE FROM RELACIONES WHERE id = @id;"
-                        Dim command0 As New MySql.Data.MySqlClient.MySqlCommand
-                        command0.CommandText = query
-                        command0.CommandType = CommandType.Text
-                        command0.Connection = Form1.dbCon
-                        command0.Parameters.AddWithValue("@id", a_modificar)
-                        command0.ExecuteNonQuery()
-
-                        MsgBox("Datos Borrados.")
 
 
                         Form1.dbCon.Close()
@@ -302,21 +296,20 @@ Public Class Tipos_relaciones
                     If MessageBox.Show("¿Esta seguro de que desea eliminar " + desc_a_modificar + " con ID " + cod_aux + " ?", "D-TPV - Eliminacion de Datos", MessageBoxButtons.YesNo, MessageBoxIcon.Exclamation) = Windows.Forms.DialogResult.Yes Then
                         ' Cerramos conexión.
                         If Form1.dbCon IsNot Nothing Then Form1.dbCon.Close()
-                        Form1.dbCon.Open()
                         Try
+                            Form1.dbCon.Open()
+                            Dim query As String = "DELETE FROM RELACIONES WHERE id = @id;"
+                            Dim command0 As New MySql.Data.MySqlClient.MySqlCommand
+                            command0.CommandText = query
+                            command0.CommandType = CommandType.Text
+                            command0.Connection = Form1.dbCon
+                            command0.Parameters.AddWithValue("@id", a_modificar)
+                            command0.ExecuteNonQuery()
 
+                            MsgBox("Datos Borrados.")
                         Catch ex As MySql.Data.MySqlClient.MySqlException
                             MsgBox(ex.Message.ToString)
                         End Try
-                        Dim query As String = "DELETE FROM RELACIONES WHERE id = @id;"
-                        Dim command0 As New MySql.Data.MySqlClient.MySqlCommand
-                        command0.CommandText = query
-                        command0.CommandType = CommandType.Text
-                        command0.Connection = Form1.dbCon
-                        command0.Parameters.AddWithValue("@id", a_modificar)
-                        command0.ExecuteNonQuery()
-
-                        MsgBox("Datos Borrados.")
 
 
                         Form1.dbCon.Close()
@@ -328,22 +321,20 @@ Public Class Tipos_relaciones
                     If MessageBox.Show("Etes-vous sûr que vous voulez supprimer " + desc_a_modificar + " ID con " + cod_aux + " ?", "D-TPV - Suppression des données", MessageBoxButtons.YesNo, MessageBoxIcon.Exclamation) = Windows.Forms.DialogResult.Yes Then
                         ' Cerramos conexión.
                         If Form1.dbCon IsNot Nothing Then Form1.dbCon.Close()
-                        Form1.dbCon.Open()
                         Try
+                            Form1.dbCon.Open()
+                            Dim query As String = "DELETE FROM RELACIONES WHERE id = @id;"
+                            Dim command0 As New MySql.Data.MySqlClient.MySqlCommand
+                            command0.CommandText = query
+                            command0.CommandType = CommandType.Text
+                            command0.Connection = Form1.dbCon
+                            command0.Parameters.AddWithValue("@id", a_modificar)
+                            command0.ExecuteNonQuery()
 
+                            MsgBox("Supprimé des données.")
                         Catch ex As MySql.Data.MySqlClient.MySqlException
                             MsgBox(ex.Message.ToString)
                         End Try
-                        Dim query As String = "DELETE FROM RELACIONES WHERE id = @id;"
-                        Dim command0 As New MySql.Data.MySqlClient.MySqlCommand
-                        command0.CommandText = query
-                        command0.CommandType = CommandType.Text
-                        command0.Connection = Form1.dbCon
-                        command0.Parameters.AddWithValue("@id", a_modificar)
-                        command0.ExecuteNonQuery()
-
-
-                        MsgBox("Supprimé des données.")
 
                         Form1.dbCon.Close()
 
@@ -354,23 +345,20 @@ Public Class Tipos_relaciones
                     If MessageBox.Show("Are you sure you want to delete " + desc_a_modificar + " with ID " + cod_aux + "?", "D-TPV - Deleting data", MessageBoxButtons.YesNo, MessageBoxIcon.Exclamation) = Windows.Forms.DialogResult.Yes Then
                         ' Cerramos conexión.
                         If Form1.dbCon IsNot Nothing Then Form1.dbCon.Close()
-                        Form1.dbCon.Open()
                         Try
+                            Form1.dbCon.Open()
+                            Dim query As String = "DELETE FROM RELACIONES WHERE id = @id;"
+                            Dim command0 As New MySql.Data.MySqlClient.MySqlCommand
+                            command0.CommandText = query
+                            command0.CommandType = CommandType.Text
+                            command0.Connection = Form1.dbCon
+                            command0.Parameters.AddWithValue("@id", a_modificar)
+                            command0.ExecuteNonQuery()
 
+                            MsgBox("deleted data.")
                         Catch ex As MySql.Data.MySqlClient.MySqlException
                             MsgBox(ex.Message.ToString)
                         End Try
-
-
-                        Dim query As String = "DELETE FROM RELACIONES WHERE id = @id;"
-                        Dim command0 As New MySql.Data.MySqlClient.MySqlCommand
-                        command0.CommandText = query
-                        command0.CommandType = CommandType.Text
-                        command0.Connection = Form1.dbCon
-                        command0.Parameters.AddWithValue("@id", a_modificar)
-                        command0.ExecuteNonQuery()
-
-                        MsgBox("deleted data.")
 
                         Form1.dbCon.Close()
 
@@ -381,21 +369,20 @@ Public Class Tipos_relaciones
                     If MessageBox.Show("¿Esta seguro de que desea eliminar " + desc_a_modificar + " con ID " + cod_aux + " ?", "D-TPV - Eliminacion de Datos", MessageBoxButtons.YesNo, MessageBoxIcon.Exclamation) = Windows.Forms.DialogResult.Yes Then
                         ' Cerramos conexión.
                         If Form1.dbCon IsNot Nothing Then Form1.dbCon.Close()
-                        Form1.dbCon.Open()
                         Try
+                            Form1.dbCon.Open()
+                            Dim query As String = "DELETE FROM RELACIONES WHERE id = @id;"
+                            Dim command0 As New MySql.Data.MySqlClient.MySqlCommand
+                            command0.CommandText = query
+                            command0.CommandType = CommandType.Text
+                            command0.Connection = Form1.dbCon
+                            command0.Parameters.AddWithValue("@id", a_modificar)
+                            command0.ExecuteNonQuery()
 
+                            MsgBox("Datos Borrados.")
                         Catch ex As MySql.Data.MySqlClient.MySqlException
                             MsgBox(ex.Message.ToString)
                         End Try
-                        Dim query As String = "DELETE FROM RELACIONES WHERE id = @id;"
-                        Dim command0 As New MySql.Data.MySqlClient.MySqlCommand
-                        command0.CommandText = query
-                        command0.CommandType = CommandType.Text
-                        command0.Connection = Form1.dbCon
-                        command0.Parameters.AddWithValue("@id", a_modificar)
-                        command0.ExecuteNonQuery()
-
-                        MsgBox("Datos Borrados.")
 
 
                         Form1.dbCon.Close()
