@@ -16,14 +16,15 @@ Module UploadObject
     Public filePath As String = "*** absolute path to a sample file to upload ***"
 
     ''' <summary>
-    ''' The bare Catch swallows every exception, so callers get no sign of failure.
+    ''' The Catch shows any failure in a message, so the user is told nothing was uploaded.
     ''' </summary>
     Public Sub Main()
         Try
             RegistrarPerfil("default", "YOUR_ACCESS_KEY_ID", "YOUR_SECRET_ACCESS_KEY")
             client = New AmazonS3Client(ConfigS3(Amazon.RegionEndpoint.EUWest1))
             WritingAnObject()
-        Catch
+        Catch ex As Exception
+            MsgBox(ex.Message)
         End Try
 
     End Sub
@@ -33,7 +34,8 @@ Module UploadObject
             RegistrarPerfil("default", "YOUR_ACCESS_KEY_ID", "YOUR_SECRET_ACCESS_KEY")
             client = New AmazonS3Client(ConfigS3(Amazon.RegionEndpoint.EUWest1))
             deleteAnObject2()
-        Catch
+        Catch ex As Exception
+            MsgBox(ex.Message)
         End Try
 
     End Sub
