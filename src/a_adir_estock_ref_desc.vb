@@ -55,8 +55,8 @@ Public Class añadir_estock_ref_desc
             End If
         End If
         ' Clearing TextBox1 raises its TextChanged only when it held a reference search. That
-        ' handler empties TextBox2 and the grids, so the refresh at the end then runs with an
-        ' empty description.
+        ' handler empties the article grid, and the refresh at the end then runs with the
+        ' description, which the reference search had emptied.
         TextBox1.Text = ""
         ' With CheckBox1 ticked, the delivery note stays for the next article of the same
         ' delivery. Batch, expiry and quantity are always cleared.
@@ -274,7 +274,7 @@ Public Class añadir_estock_ref_desc
             ' Drops up to five leading zeros one at a time. "000123" becomes "123", "000005"
             ' becomes "5" and "000000" becomes "0". A code that does not start with zero goes
             ' through unchanged.
-            If Mid(id_proveed, 1, 1) = 0 Then
+            If Mid(id_proveed, 1, 1) = "0" Then
                 ' Comparing a character with 0 converts it to a number, so an empty or non-digit
                 ' character inside this Try ends in "0".
                 Try
@@ -595,7 +595,9 @@ Public Class añadir_estock_ref_desc
     ''' it leaves "-", which Button2 reads as minus one.
     ''' </summary>
     Private Sub Button7_Click(sender As Object, e As EventArgs) Handles Button7.Click
-        If cantidad.Text <> "" Then
+        If cantidad.Text = "-" Then
+            cantidad.Text = ""
+        ElseIf cantidad.Text <> "" Then
             cantidad.Text = -cantidad.Text
         Else
             cantidad.Text = "-"
@@ -608,14 +610,14 @@ Public Class añadir_estock_ref_desc
 
     ''' <summary>
     ''' The three search boxes exclude each other: typing in one empties the other two. Clearing a
-    ''' box raises its TextChanged only if it held text, and that handler then empties this box as
-    ''' well. A description search fills both grids; reference and manufacturer searches fill only
+    ''' box raises its TextChanged only if it held text; a cleared box leaves the other boxes alone.
+    ''' A description search fills both grids; reference and manufacturer searches fill only
     ''' the article grid.
     ''' </summary>
     Private Sub TextBox2_TextChanged(sender As Object, e As EventArgs) Handles TextBox2.TextChanged
-        TextBox1.Text = ""
-        TextBox3.Text = ""
         If TextBox2.Text <> "" Then
+            TextBox1.Text = ""
+            TextBox3.Text = ""
             Form1.showgridbus_art_STOCK_Aña_desc(TextBox2.Text)
             Form1.showgridbus_ing_STOCK_Aña_desc(TextBox2.Text)
         Else
@@ -629,9 +631,9 @@ Public Class añadir_estock_ref_desc
     End Sub
 
     Private Sub TextBox3_TextChanged(sender As Object, e As EventArgs) Handles TextBox3.TextChanged
-        TextBox2.Text = ""
-        TextBox1.Text = ""
         If TextBox3.Text <> "" Then
+            TextBox2.Text = ""
+            TextBox1.Text = ""
             Form1.showgridbus_art_STOCK_Aña_fabri(TextBox3.Text)
         Else
             DataGrid1.DataSource = Nothing
@@ -645,8 +647,8 @@ Public Class añadir_estock_ref_desc
 
     ''' <summary>
     ''' Column 0 of the article grid holds the article ID and column 2 the value passed to the
-    ''' ingredient search. Row index -1 is the header row. Unlike the content-click handler, this
-    ''' one leaves vet and iding as they were.
+    ''' ingredient search. Row index -1 is the header row. Like the content-click handler, this
+    ''' one resets vet and iding for the chosen article.
     ''' </summary>
     Private Sub DataGrid1_CellClick(sender As Object, e As DataGridViewCellEventArgs) Handles DataGrid1.CellClick
         If e.RowIndex < 0 Then
@@ -677,6 +679,8 @@ Public Class añadir_estock_ref_desc
         ' Str gives non-negative numbers a leading space, e.g. 5 becomes " 5".
         cmd.Parameters.AddWithValue("@id", Str(devolutionID))
         cmd.CommandType = CommandType.Text
+        vet.Text = "0"
+        iding.Text = "-"
         Dim dr As IDataReader = cmd.ExecuteReader()
         While dr.Read
             ID.Text = dr("id")
@@ -684,6 +688,11 @@ Public Class añadir_estock_ref_desc
             referencia.Text = dr("codigo")
             fabricante.Text = dr("fabricante")
             Button2.Enabled = True
+            Try
+                vet.Text = dr("veterinaria")
+            Catch
+
+            End Try
             ' A missing or unreadable supplier is ignored, so the previous supplier code stays on
             ' screen.
             Try
@@ -900,9 +909,9 @@ Public Class añadir_estock_ref_desc
     End Sub
 
     Private Sub TextBox1_TextChanged(sender As Object, e As EventArgs) Handles TextBox1.TextChanged
-        TextBox2.Text = ""
-        TextBox3.Text = ""
         If TextBox1.Text <> "" Then
+            TextBox2.Text = ""
+            TextBox3.Text = ""
             Form1.showgridbus_art_STOCK_Aña_ref(TextBox1.Text)
         Else
             DataGrid1.DataSource = Nothing
@@ -1041,17 +1050,17 @@ Public Class añadir_estock_ref_desc
         If Len(id_proveedor.Text) = 6 And id_proveedor.Text <> "000000" Then
             Dim id_proveed As String = id_proveedor.Text
             ' Leading zeros are dropped before the lookup, e.g. "000042" becomes "42".
-            If Mid(id_proveed, 1, 1) = 0 Then
+            If Mid(id_proveed, 1, 1) = "0" Then
                 id_proveed = Mid(id_proveed, 2, 5)
-                If Mid(id_proveed, 1, 1) = 0 Then
+                If Mid(id_proveed, 1, 1) = "0" Then
                     id_proveed = Mid(id_proveed, 2, 4)
-                    If Mid(id_proveed, 1, 1) = 0 Then
+                    If Mid(id_proveed, 1, 1) = "0" Then
                         id_proveed = Mid(id_proveed, 2, 3)
-                        If Mid(id_proveed, 1, 1) = 0 Then
+                        If Mid(id_proveed, 1, 1) = "0" Then
                             id_proveed = Mid(id_proveed, 2, 2)
-                            If Mid(id_proveed, 1, 1) = 0 Then
+                            If Mid(id_proveed, 1, 1) = "0" Then
                                 id_proveed = Mid(id_proveed, 2, 1)
-                                If Mid(id_proveed, 1, 1) = 0 Then
+                                If Mid(id_proveed, 1, 1) = "0" Then
                                     Select Case My.Settings.idioma
                                         Case "1"
                                             MsgBox("Introduzca un codigo de Proveedor valido")
