@@ -246,7 +246,7 @@ Public Class alta_FACTURAS_A_CLIENTES_TPV
         Dim puntitos As Integer
         Dim i As Integer
         Dim coma As Integer
-        If dto.Text <> "" Then
+        If IsNumeric(dto.Text) And IsNumeric(imp_sdto.Text) Then
             ' Conversions here follow the current culture. The comma search below and CDbl("0,01")
             ' expect a comma as the decimal separator.
             total.Text = Form1.poner_ceros_importes(imp_sdto.Text - (imp_sdto.Text * dto.Text / 100))
@@ -297,7 +297,7 @@ Public Class alta_FACTURAS_A_CLIENTES_TPV
         Dim puntitos As Integer
         Dim i As Integer
         Dim coma As Integer
-        If dto.Text <> "" Then
+        If IsNumeric(dto.Text) And IsNumeric(imp_sdto.Text) Then
             total.Text = Form1.poner_ceros_importes(imp_sdto.Text - (imp_sdto.Text * dto.Text / 100))
             puntuacion = total.Text
             puntitos = Len(puntuacion)
@@ -337,17 +337,17 @@ Public Class alta_FACTURAS_A_CLIENTES_TPV
             cod_pro_dev = Me.cod_prove.Text
             ' Strips up to five leading zeros, for example "000120" becomes "120", before
             ' searching by code.
-            If Mid(cod_pro_dev, 1, 1) = 0 Then
+            If Mid(cod_pro_dev, 1, 1) = "0" Then
                 cod_pro_dev = Mid(cod_pro_dev, 2, 5)
-                If Mid(cod_pro_dev, 1, 1) = 0 Then
+                If Mid(cod_pro_dev, 1, 1) = "0" Then
                     cod_pro_dev = Mid(cod_pro_dev, 2, 4)
-                    If Mid(cod_pro_dev, 1, 1) = 0 Then
+                    If Mid(cod_pro_dev, 1, 1) = "0" Then
                         cod_pro_dev = Mid(cod_pro_dev, 2, 3)
-                        If Mid(cod_pro_dev, 1, 1) = 0 Then
+                        If Mid(cod_pro_dev, 1, 1) = "0" Then
                             cod_pro_dev = Mid(cod_pro_dev, 2, 2)
-                            If Mid(cod_pro_dev, 1, 1) = 0 Then
+                            If Mid(cod_pro_dev, 1, 1) = "0" Then
                                 cod_pro_dev = Mid(cod_pro_dev, 2, 1)
-                                If Mid(cod_pro_dev, 1, 1) = 0 Then
+                                If Mid(cod_pro_dev, 1, 1) = "0" Then
                                     Select Case My.Settings.idioma
                                         Case "1"
                                             MsgBox("Introduzca un codigo de cliente valido")
@@ -390,9 +390,9 @@ Public Class alta_FACTURAS_A_CLIENTES_TPV
     End Sub
 
     Private Sub prove_SelectedIndexChanged(sender As Object, e As EventArgs) Handles prove.SelectedIndexChanged
-        ' Compares only with the Spanish placeholder, so the French and English placeholders set
-        ' in cod_prove_TextChanged still trigger a name search.
-        If prove.Text <> "Seleccione Cliente" Then
+        ' Compares with the Spanish, French and English placeholders set in
+        ' cod_prove_TextChanged, so none of them triggers a name search.
+        If prove.Text <> "Seleccione Cliente" And prove.Text <> "Sélectionnez Client" And prove.Text <> "Select Client" Then
             Form1.busqu_añad_fact_cliente_nombre(prove.Text)
         Else
             cod_prove.Text = "000000"
