@@ -135,6 +135,10 @@ Public Class alta_albaran_de_clientes
         ' Reacts only once all four digits are present and not "0000". This keeps half-typed codes
         ' and the reset value from triggering a lookup.
         If Len(COD_DIV.Text) = 4 And COD_DIV.Text <> "0000" Then
+            If Not (COD_DIV.Text Like "####") Then
+                MsgBox("Introduzca un codigo de divisa valido")
+                Exit Sub
+            End If
             Dim cod_div_con_cero_a_la_izda As String = COD_DIV.Text
             ' Strips up to three leading zeros before the lookup, for example "0042" becomes "42"
             ' and "0100" becomes "100". If the code is all zeros, the user gets a message instead.
@@ -247,6 +251,7 @@ Public Class alta_albaran_de_clientes
             cerrar_cmd.Connection = Form1.dbCon
             cerrar_cmd.ExecuteNonQuery()
             Form1.dbCon.Close()
+            a_modificar = ""
             ' The form is hidden, not closed, so the same instance and its field values survive
             ' for the next use.
             Me.Hide()
@@ -344,11 +349,11 @@ Public Class alta_albaran_de_clientes
         If a_modificar = "" Then
             MsgBox("Seleccione Linea a Modificar")
         Else
-            modificar_linea_de_pedido_de_Cliente.proviene_de = "Alta"
+            modificar_linea_de_albaran_de_Cliente.proviene_de = "Alta"
             modificar_linea_de_albaran_de_Cliente.n_pedido.Text = Me.cod_pedido.Text
             modificar_linea_de_albaran_de_Cliente.id_linea.Text = a_modificar
             modificar_linea_de_albaran_de_Cliente.Timer1.Enabled = True
-            modificar_linea_de_pedido_de_Cliente.ShowDialog()
+            modificar_linea_de_albaran_de_Cliente.ShowDialog()
 
         End If
     End Sub
@@ -390,6 +395,7 @@ Public Class alta_albaran_de_clientes
             serieX = (serie.SelectedIndex)
             ' Reloads the grid so the deleted line disappears from view.
             Form1.llenar_lineas_albaran_de_CLIENTES(cod_pedido.Text, serieX)
+            a_modificar = ""
         Else
 
         End If
@@ -412,7 +418,7 @@ Public Class alta_albaran_de_clientes
                     If COD_DIV.Text = "0000" Then
                         ' With no currency chosen, code 0001 is filled in here.
                         COD_DIV.Text = "0001"
-                    Else
+                    End If
 
 
                         If cod_prove.Text = "0" Then
@@ -511,13 +517,13 @@ Public Class alta_albaran_de_clientes
                         dbCmd.ExecuteNonQuery()
                         Form1.dbCon.Close()
                         MsgBox("Datos Guardados")
+                        a_modificar = ""
                         Me.Hide()
                         ' Refreshes the main list of customer delivery notes so it shows the one
                         ' just saved.
                         Form1.llenar_ALBARANES_DE_CLIENTES()
 
 
-                    End If
                 End If
             End If
         Else
