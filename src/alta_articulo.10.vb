@@ -95,14 +95,9 @@ Partial Public Class alta_articulo
             If Not Form1.dbCon Is Nothing Then
                 Form1.dbCon.Close()
             End If
+            Try
             Form1.dbCon.Open()
 
-            Try
-
-            Catch myerror As MySqlException
-
-                MsgBox(myerror.Message.ToString)
-            End Try
             Query = "uPDAte LOTES set cant_articulo_lote=@cant where id = @id;"
 
             Dim myCommand As New MySqlCommand()
@@ -127,6 +122,11 @@ Partial Public Class alta_articulo
             id_Art.Text = "-"
             desc_art.Text = "-"
             cant_Art.Text = ""
+            Catch myerror As MySqlException
+
+                MsgBox(myerror.Message.ToString)
+                Form1.dbCon.Close()
+            End Try
         Else
 
         End If
@@ -328,14 +328,9 @@ Partial Public Class alta_articulo
             If Not Form1.dbCon Is Nothing Then
                 Form1.dbCon.Close()
             End If
+            Try
             Form1.dbCon.Open()
 
-            Try
-
-            Catch myerror As MySqlException
-
-                MsgBox(myerror.Message.ToString)
-            End Try
             ' All four treatment fields are written at once, so values left empty in the edit
             ' fields overwrite the stored ones with empty text.
             Query = "uPDAte TRATAMIENTOS set carne_huevos =@carne_huevos, leche =@leche, especie =@especie, tratamiento =@tratamiento where id = @id;"
@@ -364,6 +359,11 @@ Partial Public Class alta_articulo
             t_e_l.Text = ""
             p_tratamiento.Text = ""
             especie.Text = ""
+            Catch myerror As MySqlException
+
+                MsgBox(myerror.Message.ToString)
+                Form1.dbCon.Close()
+            End Try
 
         Else
 
@@ -401,14 +401,9 @@ Partial Public Class alta_articulo
             If Not Form1.dbCon Is Nothing Then
                 Form1.dbCon.Close()
             End If
+            Try
             Form1.dbCon.Open()
 
-            Try
-
-            Catch myerror As MySqlException
-
-                MsgBox(myerror.Message.ToString)
-            End Try
             ' Deletes the single treatment row whose id is id_tra, after the user confirms.
             Query = "DELETE FROM TRATAMIENTOS WHERE id = @id;"
 
@@ -431,6 +426,11 @@ Partial Public Class alta_articulo
             t_e_l.Text = ""
             p_tratamiento.Text = ""
             especie.Text = ""
+            Catch myerror As MySqlException
+
+                MsgBox(myerror.Message.ToString)
+                Form1.dbCon.Close()
+            End Try
         Else
 
         End If
@@ -485,6 +485,9 @@ Partial Public Class alta_articulo
 
 
 
+        If ttalla.SelectedItem Is Nothing OrElse ccolor.SelectedItem Is Nothing Then
+            Exit Sub
+        End If
         ' The new variant takes its code from Form1.ulting, and Guardar_ingrediente is then called
         ' with the parent's cod.Text.
         altaINGREDIENTES.cod.Text = Form1.ulting
@@ -584,6 +587,9 @@ Partial Public Class alta_articulo
 
         ' Reads SelectedItem on ttallam and ccolorm, so both need a selection; the text set from
         ' DataGridView2 has to match an entry in their lists.
+        If ttallam.SelectedItem Is Nothing OrElse ccolorm.SelectedItem Is Nothing Then
+            Exit Sub
+        End If
         Form1.Modificar_talla_Color_ingrediente(c_ingtc.Text, ttallam.SelectedItem.ToString, ccolorm.SelectedItem.ToString, cbpm.Text)
 
         ' The binding is dropped before the reload so the grid picks up the changed size and
