@@ -73,12 +73,8 @@ Partial Public Class alta_articulo
                     If Form1.dbCon IsNot Nothing Then
                         Form1.dbCon.Close()
                     End If
-                    Form1.dbCon.Open()
                     Try
-
-                    Catch myerror As MySqlException
-                        MsgBox(myerror.Message.ToString)
-                    End Try
+                    Form1.dbCon.Open()
                     ' The id goes in as the @id parameter instead of being concatenated into the
                     ' SQL text. The label text is bound as a string.
                     Dim sqlBusqueda As String = "DELETE FROM INGREDIENTES" & " WHERE " & "id" & " = " & "@id" & ";"
@@ -92,8 +88,11 @@ Partial Public Class alta_articulo
                     ' The list is reloaded while dbCon is still open, and only then is the
                     ' connection closed.
                     Form1.llenarCLIENTES_nuevo()
-
-                    Form1.dbCon.Close()
+                    Catch myerror As MySqlException
+                        MsgBox(myerror.Message.ToString)
+                    Finally
+                        Form1.dbCon.Close()
+                    End Try
 
 
                 Else
@@ -103,12 +102,8 @@ Partial Public Class alta_articulo
                     If Form1.dbCon IsNot Nothing Then
                         Form1.dbCon.Close()
                     End If
-                    Form1.dbCon.Open()
                     Try
-
-                    Catch myerror As MySqlException
-                        MsgBox(myerror.Message.ToString)
-                    End Try
+                    Form1.dbCon.Open()
                     Dim sqlBusqueda As String = "DELETE FROM INGREDIENTES" & " WHERE " & "id" & " = " & "@id" & ";"
                     Dim cmdBusca As New MySqlCommand
                     cmdBusca.CommandText = sqlBusqueda
@@ -118,8 +113,11 @@ Partial Public Class alta_articulo
                     cmdBusca.ExecuteNonQuery()
                     MsgBox("Supprimé de données.")
                     Form1.llenarCLIENTES_nuevo()
-
-                    Form1.dbCon.Close()
+                    Catch myerror As MySqlException
+                        MsgBox(myerror.Message.ToString)
+                    Finally
+                        Form1.dbCon.Close()
+                    End Try
 
 
                 Else
@@ -129,12 +127,8 @@ Partial Public Class alta_articulo
                     If Form1.dbCon IsNot Nothing Then
                         Form1.dbCon.Close()
                     End If
-                    Form1.dbCon.Open()
                     Try
-
-                    Catch myerror As MySqlException
-                        MsgBox(myerror.Message.ToString)
-                    End Try
+                    Form1.dbCon.Open()
                     Dim sqlBusqueda As String = "DELETE FROM INGREDIENTES" & " WHERE " & "id" & " = " & "@id" & ";"
                     Dim cmdBusca As New MySqlCommand
                     cmdBusca.CommandText = sqlBusqueda
@@ -144,8 +138,11 @@ Partial Public Class alta_articulo
                     cmdBusca.ExecuteNonQuery()
                     MsgBox("deleted data.")
                     Form1.llenarCLIENTES_nuevo()
-
-                    Form1.dbCon.Close()
+                    Catch myerror As MySqlException
+                        MsgBox(myerror.Message.ToString)
+                    Finally
+                        Form1.dbCon.Close()
+                    End Try
 
 
                 Else
@@ -157,12 +154,8 @@ Partial Public Class alta_articulo
                     If Form1.dbCon IsNot Nothing Then
                         Form1.dbCon.Close()
                     End If
-                    Form1.dbCon.Open()
                     Try
-
-                    Catch myerror As MySqlException
-                        MsgBox(myerror.Message.ToString)
-                    End Try
+                    Form1.dbCon.Open()
                     Dim sqlBusqueda As String = "DELETE FROM INGREDIENTES" & " WHERE " & "id" & " = " & "@id" & ";"
                     Dim cmdBusca As New MySqlCommand
                     cmdBusca.CommandText = sqlBusqueda
@@ -172,8 +165,11 @@ Partial Public Class alta_articulo
                     cmdBusca.ExecuteNonQuery()
                     MsgBox("Datos Borrados.")
                     Form1.llenarARTICULOS_nuevo()
-
-                    Form1.dbCon.Close()
+                    Catch myerror As MySqlException
+                        MsgBox(myerror.Message.ToString)
+                    Finally
+                        Form1.dbCon.Close()
+                    End Try
 
 
                 Else
