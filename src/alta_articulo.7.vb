@@ -694,9 +694,8 @@ Partial Public Class alta_articulo
             pc1.Text = "0"
         End If
 
-        ' A one-digit rate is padded to two digits, so 4 becomes "04" and the factor "1,04".
-        ' Without the pad it would read "1,4", a 40 percent rate. This rule holds only for rates
-        ' of one or two digits.
+        ' A one-digit rate is padded to two digits, so 4 becomes "04" and the text factor "1,04".
+        ' The divisor below is computed from the rate as a number, so any rate length works.
         If Len(iva.Text) = 1 Then
 
             valor2 = "0" & iva.Text
@@ -704,12 +703,11 @@ Partial Public Class alta_articulo
 
             valor2 = iva.Text
         End If
-        ' The factor is built as text, "1," plus the two-digit rate, and then read by CDbl with
-        ' the current culture. It only means 1 + rate/100 where the comma is the decimal
-        ' separator. Example: rate 21 gives "1,21", and a gross of 12.10 then yields a net of
-        ' 10.00.
+        ' valor keeps the factor as text, "1," plus the two-digit rate. The divisor itself is
+        ' 1 + rate/100, computed numerically so it does not depend on the decimal separator.
+        ' Example: rate 21 gives 1.21, and a gross of 12.10 then yields a net of 10.00.
         valor = "1," & valor2
-        ps1.Text = Math.Round((CDbl(pc1.Text) / CDbl(valor)), 2)
+        ps1.Text = Math.Round((CDbl(pc1.Text) / (1 + CDbl(valor2) / 100)), 2)
         ps1.Text = Form1.poner_ceros_importes(ps1.Text)
     End Sub
 
