@@ -61,9 +61,9 @@ Partial Public Class alta_articulo
             Case Is = "1"
                 OpenFileDialog1.Filter = "Archivos Jpg|*.jpg|Archivos Bmp|*.bmp|Archivos Gif|*.gif|Archivos de íconos|*.ico"
             Case Is = "2"
-                OpenFileDialog1.Filter = "fichiers JPG | JPG | * | *. Bmp Bmp. | Fichiers GIF | * | Gif. Icône des fichiers | *. Ico"
+                OpenFileDialog1.Filter = "Fichiers Jpg|*.jpg|Fichiers Bmp|*.bmp|Fichiers Gif|*.gif|Fichiers d'icônes|*.ico"
             Case Is = "3"
-                OpenFileDialog1.Filter = "Jpg Files | *. Jpg | bmp | *. Bmp | gif files | *. Gif | icon files | *. Ico"
+                OpenFileDialog1.Filter = "Jpg Files|*.jpg|Bmp Files|*.bmp|Gif Files|*.gif|Icon Files|*.ico"
             Case Else
                 OpenFileDialog1.Filter = "Archivos Jpg|*.jpg|Archivos Bmp|*.bmp|Archivos Gif|*.gif|Archivos de íconos|*.ico"
         End Select
@@ -146,8 +146,9 @@ Partial Public Class alta_articulo
             End Select
 
 
-        Catch
-
+        Catch ex As Exception
+            Form1.gestion_de_error(ex.ToString)
+            Form1.Msg_temp(5, "No se pudo buscar el Proveedor", "", 2)
         End Try
 
 
@@ -204,7 +205,14 @@ Partial Public Class alta_articulo
             ' The code is passed without its leading zeros.
             Form1.busqu_provee_alta_art(cod)
         Else
-            prove.Text = "Seleccione Proveedor"
+            Select Case My.Settings.idioma
+                Case Is = "2"
+                    prove.Text = "Sélectionnez Fournisseur"
+                Case Is = "3"
+                    prove.Text = "Select Provider"
+                Case Else
+                    prove.Text = "Seleccione Proveedor"
+            End Select
 
 
         End If
@@ -297,6 +305,7 @@ Partial Public Class alta_articulo
 
         ' The sale prices are recalculated only for a positive margin. With a zero margin, a sale
         ' price typed by hand is kept.
+        If Beneficio.Text = "" Then Beneficio.Text = "0,00"
         If CDbl(Beneficio.Text) > 0 Then
             ' The margin is applied to the price without VAT, and VAT is added afterwards. For
             ' example, 10,00 with a 30 margin gives 13,00, and at 21 VAT gives 15,73.
@@ -313,9 +322,9 @@ Partial Public Class alta_articulo
     Private Sub pcp_Validated(sender As Object, e As EventArgs) Handles pcp.Validated
         If pcp.Text = "" Then pcp.Text = "0,00"
 
-        ' The divisor is built as text: the rate is padded to two digits and put after "1,". Rate
-        ' 21 gives "1,21" and rate 4 gives "1,04". This only holds for whole rates from 0 to 99
-        ' and for a culture where the comma is the decimal separator.
+        ' valor keeps the factor as text: the rate is padded to two digits and put after "1,". Rate
+        ' 21 gives "1,21" and rate 4 gives "1,04". The divisor below is 1 + rate/100, computed
+        ' numerically so it does not depend on the decimal separator.
         If Len(iva.Text) = 1 Then
             valor2 = "0" + iva.Text
         Else
@@ -327,11 +336,12 @@ Partial Public Class alta_articulo
         ' This strips VAT from the price with VAT. For example, 12,10 / 1,21 = 10,00. Because of
         ' rounding to two decimals, going back through psp_Validated can differ from the typed
         ' value by a cent.
-        psp.Text = Math.Round(CDbl(pcp.Text) / CDbl(valor), 2)
+        psp.Text = Math.Round(CDbl(pcp.Text) / (1 + CDbl(valor2) / 100), 2)
         psp.Text = Form1.poner_ceros_importes(psp.Text)
 
         If psp.Text = "" Then psp.Text = "0,00"
 
+        If Beneficio.Text = "" Then Beneficio.Text = "0,00"
         If CDbl(Beneficio.Text) > 0 Then
             ps1.Text = Math.Round(CDbl(psp.Text) + CDbl(psp.Text) / 100 * CDbl(Beneficio.Text), 2)
             ps1.Text = Form1.poner_ceros_importes(ps1.Text)
@@ -349,6 +359,7 @@ Partial Public Class alta_articulo
 
     Private Sub TextBox5_Validated1(sender As Object, e As EventArgs) Handles Beneficio.Validated
         If psp.Text = "" Then psp.Text = "0,00"
+        If Beneficio.Text = "" Then Beneficio.Text = "0,00"
 
         ' Unlike the price handlers, this always recalculates. A zero margin makes ps1 equal to
         ' psp.
