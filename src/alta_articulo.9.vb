@@ -25,13 +25,14 @@ Partial Public Class alta_articulo
             ' in.
             Form1.dbCon.Close()
         End If
-        Form1.dbCon.Open()        ' Abrimos la conexion con la BBDD
 
         Try
+            Form1.dbCon.Open()        ' Abrimos la conexion con la BBDD
         Catch ex As MySql.Data.MySqlClient.MySqlException
             ' En caso de error.... (conexion no disponible)
             MsgBox(ex.Message.ToString)
             valorComprovado = False
+            Return
         End Try
 
         Dim MycomandoBBDD_articulos As MySql.Data.MySqlClient.MySqlCommand
@@ -71,6 +72,7 @@ Partial Public Class alta_articulo
             End While
         Catch ex As Exception
             ' En caso de error.... (conexion no disponible)
+            MessageBox.Show(ex.Message)
         End Try
 
         ' Cerramos la conexion con la BBDD 
@@ -96,13 +98,14 @@ Partial Public Class alta_articulo
         If Not Form1.dbCon Is Nothing Then
             Form1.dbCon.Close()
         End If
-        Form1.dbCon.Open()        ' Abrimos la conexion con la BBDD
 
         Try
+            Form1.dbCon.Open()        ' Abrimos la conexion con la BBDD
         Catch ex As MySql.Data.MySqlClient.MySqlException
             ' En caso de error.... (conexion no disponible)
             MsgBox(ex.Message.ToString)
             valorComprovado = False
+            Return
         End Try
 
         Dim MycomandoBBDD_articulos As MySql.Data.MySqlClient.MySqlCommand
@@ -132,6 +135,7 @@ Partial Public Class alta_articulo
             End While
         Catch ex As Exception
             ' En caso de error.... (conexion no disponible)
+            MessageBox.Show(ex.Message)
         End Try
 
         ' Cerramos la conexion con la BBDD 
@@ -157,13 +161,14 @@ Partial Public Class alta_articulo
         If Not Form1.dbCon Is Nothing Then
             Form1.dbCon.Close()
         End If
-        Form1.dbCon.Open()        ' Abrimos la conexion con la BBDD
 
         Try
+            Form1.dbCon.Open()        ' Abrimos la conexion con la BBDD
         Catch ex As MySql.Data.MySqlClient.MySqlException
             ' En caso de error.... (conexion no disponible)
             MsgBox(ex.Message.ToString)
             valorComprovado = False
+            Return
         End Try
 
         Dim MycomandoBBDD_articulos As MySql.Data.MySqlClient.MySqlCommand
@@ -193,6 +198,7 @@ Partial Public Class alta_articulo
             End While
         Catch ex As Exception
             ' En caso de error.... (conexion no disponible)
+            MessageBox.Show(ex.Message)
         End Try
 
         ' Cerramos la conexion con la BBDD 
@@ -218,13 +224,14 @@ Partial Public Class alta_articulo
         If Not Form1.dbCon Is Nothing Then
             Form1.dbCon.Close()
         End If
-        Form1.dbCon.Open()        ' Abrimos la conexion con la BBDD
 
         Try
+            Form1.dbCon.Open()        ' Abrimos la conexion con la BBDD
         Catch ex As MySql.Data.MySqlClient.MySqlException
             ' En caso de error.... (conexion no disponible)
             MsgBox(ex.Message.ToString)
             valorComprovado = False
+            Return
         End Try
 
         Dim MycomandoBBDD_articulos As MySql.Data.MySqlClient.MySqlCommand
@@ -254,6 +261,7 @@ Partial Public Class alta_articulo
             End While
         Catch ex As Exception
             ' En caso de error.... (conexion no disponible)
+            MessageBox.Show(ex.Message)
         End Try
 
         ' Cerramos la conexion con la BBDD 
@@ -305,13 +313,14 @@ Partial Public Class alta_articulo
                 ' Same close-before-open as in the grid handlers.
                 Form1.dbCon.Close()
             End If
-            Form1.dbCon.Open()        ' Abrimos la conexion con la BBDD
 
             Try
+                Form1.dbCon.Open()        ' Abrimos la conexion con la BBDD
             Catch ex As MySql.Data.MySqlClient.MySqlException
                 ' En caso de error.... (conexion no disponible)
                 MsgBox(ex.Message.ToString)
                 Form1.gestion_de_error(ex.Message.ToString)
+                Return
             End Try
 
             'borrar tag o numero
@@ -323,8 +332,15 @@ Partial Public Class alta_articulo
             commandDatabase.Parameters.AddWithValue("@id", id_tag_m.Text)
             commandDatabase.CommandType = CommandType.Text
             commandDatabase.Connection = Form1.dbCon
-            commandDatabase.ExecuteNonQuery()
-            Form1.dbCon.Close()
+            Try
+                commandDatabase.ExecuteNonQuery()
+            Catch ex As Exception
+                MsgBox(ex.Message.ToString)
+                Form1.gestion_de_error(ex.Message.ToString)
+                Return
+            Finally
+                Form1.dbCon.Close()
+            End Try
             'borrar tag o numero
 
             'mostrar grid
@@ -622,12 +638,13 @@ Partial Public Class alta_articulo
             If Not Form1.dbCon Is Nothing Then
                 Form1.dbCon.Close()
             End If
-            Form1.dbCon.Open()        ' Abrimos la conexion con la BBDD
 
             Try
+                Form1.dbCon.Open()        ' Abrimos la conexion con la BBDD
             Catch ex As MySql.Data.MySqlClient.MySqlException
                 ' En caso de error.... (conexion no disponible)
                 MsgBox(ex.Message.ToString)
+                Return
             End Try
 
             'borrar
@@ -637,8 +654,14 @@ Partial Public Class alta_articulo
             commandDatabase.Parameters.AddWithValue("@id", id_bor)
             commandDatabase.CommandType = CommandType.Text
             commandDatabase.Connection = Form1.dbCon
-            commandDatabase.ExecuteNonQuery()
-            Form1.dbCon.Close()
+            Try
+                commandDatabase.ExecuteNonQuery()
+            Catch ex As Exception
+                MsgBox(ex.Message.ToString)
+                Return
+            Finally
+                Form1.dbCon.Close()
+            End Try
             'borrar
 
             Form1.Msg_temp(5, "Datos Borrados.", "", 1)
