@@ -220,6 +220,10 @@ Public Class alta_pedido_a_proveedores
     ''' </summary>
     Private Sub COD_DIV_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles COD_DIV.TextChanged
         If Len(COD_DIV.Text) = 4 And Not COD_DIV.Text = "0000" Then
+            If Not (COD_DIV.Text Like "####") Then
+                MsgBox("Introduzca un codigo de divisa valido")
+                Exit Sub
+            End If
             Dim xrefe As String = COD_DIV.Text
             If CDbl(Mid(xrefe, 1, 1)) = 0 Then
                 xrefe = Mid(xrefe, 2, 3)
@@ -373,6 +377,7 @@ Public Class alta_pedido_a_proveedores
                 Dim result1 As DialogResult
                 result1 = MessageBox.Show("¿Esta seguro de que desea salir sin guardar el Pedido?", "D-TPV - Confirmacion", MessageBoxButtons.YesNo, MessageBoxIcon.Exclamation)
                 If result1 = Windows.Forms.DialogResult.Yes Then
+                    a_modificar = ""
                     ' The shared connection is closed first so that Open never runs on a
                     ' connection that is already open.
                     If Not Form1.dbCon Is Nothing Then
@@ -398,6 +403,7 @@ Public Class alta_pedido_a_proveedores
                 Dim result1 As DialogResult
                 result1 = MessageBox.Show("Etes-vous sûr de vouloir quitter sans sauvegarder l'Ordre?", "D-TPV - Confirmation", MessageBoxButtons.YesNo, MessageBoxIcon.Exclamation)
                 If result1 = Windows.Forms.DialogResult.Yes Then
+                    a_modificar = ""
                     If Not Form1.dbCon Is Nothing Then
                         Form1.dbCon.Close()
                     End If
@@ -419,6 +425,7 @@ Public Class alta_pedido_a_proveedores
                 Dim result1 As DialogResult
                 result1 = MessageBox.Show("¿Esta seguro de que desea salir sin guardar el Pedido?", "D-TPV - Confirmacion", MessageBoxButtons.YesNo, MessageBoxIcon.Exclamation)
                 If result1 = Windows.Forms.DialogResult.Yes Then
+                    a_modificar = ""
                     If Not Form1.dbCon Is Nothing Then
                         Form1.dbCon.Close()
                     End If
@@ -624,6 +631,7 @@ Public Class alta_pedido_a_proveedores
                     MsgBox("Datos Borrados.")
                     Form1.dbCon.Close()
                     Form1.llenar_lineas_pedido_A_Proveedores(cod_pedido.Text)
+                    a_modificar = ""
                 Else
 
                 End If
@@ -646,6 +654,7 @@ Public Class alta_pedido_a_proveedores
                     MsgBox("supprimé des données.")
                     Form1.dbCon.Close()
                     Form1.llenar_lineas_pedido_A_Proveedores(cod_pedido.Text)
+                    a_modificar = ""
                 Else
 
                 End If
@@ -669,6 +678,7 @@ Public Class alta_pedido_a_proveedores
                     MsgBox("deleted data.")
                     Form1.dbCon.Close()
                     Form1.llenar_lineas_pedido_A_Proveedores(cod_pedido.Text)
+                    a_modificar = ""
                 Else
 
                 End If
@@ -692,6 +702,7 @@ Public Class alta_pedido_a_proveedores
                     MsgBox("Datos Borrados.")
                     Form1.dbCon.Close()
                     Form1.llenar_lineas_pedido_A_Proveedores(cod_pedido.Text)
+                    a_modificar = ""
                 Else
 
                 End If
@@ -908,6 +919,7 @@ Public Class alta_pedido_a_proveedores
             End Select
             ' The form is hidden before the order list on Form1 is refreshed, so the list shows
             ' the order just inserted.
+            a_modificar = ""
             Me.Hide()
             Form1.llenar_PEDIDOS_A_Proveedores()
             Exit Sub
