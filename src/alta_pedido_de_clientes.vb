@@ -122,6 +122,10 @@ Public Class alta_pedido_De_clientes
         ' Each leading character is compared with the number 0, so the code must be all digits.
         ' Leading zeros are stripped before the lookup, for example "0042" becomes "42".
         If Len(COD_DIV.Text) = 4 And COD_DIV.Text <> "0000" Then
+            If Not (COD_DIV.Text Like "####") Then
+                MsgBox("Introduzca un codigo de divisa valido")
+                Exit Sub
+            End If
             Dim depuracion As String = COD_DIV.Text
             If Mid(depuracion, 1, 1) = 0 Then
 
@@ -245,6 +249,7 @@ Public Class alta_pedido_De_clientes
             command1.Connection = Form1.dbCon
             command1.ExecuteNonQuery()
             Form1.dbCon.Close()
+            a_modificar = ""
             ' The form is hidden rather than closed, so the same instance and its field values
             ' survive until the next use.
             Me.Hide()
@@ -386,6 +391,7 @@ Public Class alta_pedido_De_clientes
                 ' The grid is reloaded for this order and for the series index, so the deleted
                 ' line disappears.
                 Form1.llenar_lineas_pedido_de_CLIENTES(cod_pedido.Text, CStr(serie.SelectedIndex))
+                a_modificar = ""
 
             Else
 
@@ -408,12 +414,12 @@ Public Class alta_pedido_De_clientes
 
                 MsgBox("Por favor seleccione Forma de Pago.")
             Else
-                ' A currency still at "0000" is set to "0001" on this click, and nothing is
-                ' inserted. The insert runs on the next click, once the currency is no longer
-                ' "0000".
+                ' A currency still at "0000" is set to "0001" on this click, and the insert
+                ' goes on with it.
                 If COD_DIV.Text = "0000" Then
                     COD_DIV.Text = "0001"
-                ElseIf cod_prove.Text = "0" Then
+                End If
+                If cod_prove.Text = "0" Then
                     MsgBox("Por favor seleccione Cliente.")
                 Else
                     Dim cod_prov As String = cod_prove.Text
@@ -521,6 +527,7 @@ Public Class alta_pedido_De_clientes
                     Form1.dbCon.Close()
 
                     MsgBox("Datos Guardados")
+                    a_modificar = ""
                     Me.Hide()
                     ' The order list is refilled after the form is hidden, so the new order
                     ' appears in it.
