@@ -277,7 +277,7 @@ Public Class altaINGREDIENTES
         ' with-VAT price of 12.10 becomes 12.10 / 1.21 = 10.00 without VAT. Val reads only a
         ' period as the decimal point, so the factor does not depend on the regional settings.
         valor = "1." & valor2
-        ps1.Text = Math.Round(Val(pc1.Text) / Val(valor), 2)
+        ps1.Text = Math.Round(Val(pc1.Text.Replace(",", ".")) / Val(valor), 2)
     End Sub
 
     Private Sub ps1_Validated(sender As Object, e As EventArgs) Handles ps1.Validated
@@ -288,7 +288,7 @@ Public Class altaINGREDIENTES
         ' gives 10 + 10 / 100 * 21 = 12.1. Math.Round with no mode rounds a midpoint to the even
         ' digit. Val stops at the first character it cannot read, so any text after a digit run is
         ' ignored.
-        pc1.Text = Math.Round(Val(ps1.Text) + (Val(ps1.Text) / 100 * Val(iva.Text)), 2)
+        pc1.Text = Math.Round(Val(ps1.Text.Replace(",", ".")) + (Val(ps1.Text.Replace(",", ".")) / 100 * Val(iva.Text)), 2)
 
     End Sub
 
@@ -302,7 +302,7 @@ Public Class altaINGREDIENTES
             valor2 = iva.Text
         End If
         valor = "1." & valor2
-        ps2.Text = Math.Round(Val(pc2.Text) / Val(valor), 2)
+        ps2.Text = Math.Round(Val(pc2.Text.Replace(",", ".")) / Val(valor), 2)
     End Sub
 
     Private Sub TextBox3_Validated(sender As Object, e As EventArgs) Handles pc3.Validated
@@ -315,7 +315,7 @@ Public Class altaINGREDIENTES
             valor2 = iva.Text
         End If
         valor = "1." & valor2
-        ps3.Text = Math.Round(Val(pc3.Text) / Val(valor), 2)
+        ps3.Text = Math.Round(Val(pc3.Text.Replace(",", ".")) / Val(valor), 2)
     End Sub
 
     Private Sub TextBox5_Validated(sender As Object, e As EventArgs) Handles pc4.Validated
@@ -328,7 +328,7 @@ Public Class altaINGREDIENTES
             valor2 = iva.Text
         End If
         valor = "1." & valor2
-        ps4.Text = Math.Round(Val(pc4.Text) / Val(valor), 2)
+        ps4.Text = Math.Round(Val(pc4.Text.Replace(",", ".")) / Val(valor), 2)
     End Sub
 
     Private Sub TextBox7_Validated(sender As Object, e As EventArgs) Handles pc5.Validated
@@ -341,7 +341,7 @@ Public Class altaINGREDIENTES
             valor2 = iva.Text
         End If
         valor = "1." & valor2
-        ps5.Text = Math.Round(Val(pc5.Text) / Val(valor), 2)
+        ps5.Text = Math.Round(Val(pc5.Text.Replace(",", ".")) / Val(valor), 2)
     End Sub
 
     Private Sub TextBox9_Validated(sender As Object, e As EventArgs) Handles pc6.Validated
@@ -354,7 +354,7 @@ Public Class altaINGREDIENTES
             valor2 = iva.Text
         End If
         valor = "1." & valor2
-        ps6.Text = Math.Round(Val(pc6.Text) / Val(valor), 2)
+        ps6.Text = Math.Round(Val(pc6.Text.Replace(",", ".")) / Val(valor), 2)
     End Sub
 
     Private Sub TextBox11_Validated(sender As Object, e As EventArgs) Handles pc7.Validated
@@ -367,7 +367,7 @@ Public Class altaINGREDIENTES
             valor2 = iva.Text
         End If
         valor = "1." & valor2
-        ps7.Text = Math.Round(Val(pc7.Text) / Val(valor), 2)
+        ps7.Text = Math.Round(Val(pc7.Text.Replace(",", ".")) / Val(valor), 2)
     End Sub
 
     Private Sub TextBox13_Validated(sender As Object, e As EventArgs) Handles pc8.Validated
@@ -380,7 +380,7 @@ Public Class altaINGREDIENTES
             valor2 = iva.Text
         End If
         valor = "1." & valor2
-        ps8.Text = Math.Round(Val(pc8.Text) / Val(valor), 2)
+        ps8.Text = Math.Round(Val(pc8.Text.Replace(",", ".")) / Val(valor), 2)
     End Sub
 
     Private Sub TextBox15_Validated(sender As Object, e As EventArgs) Handles pc9.Validated
@@ -393,63 +393,63 @@ Public Class altaINGREDIENTES
             valor2 = iva.Text
         End If
         valor = "1." & valor2
-        ps9.Text = Math.Round(Val(pc9.Text) / Val(valor), 2)
+        ps9.Text = Math.Round(Val(pc9.Text.Replace(",", ".")) / Val(valor), 2)
     End Sub
 
     Private Sub ps2_Validated(sender As Object, e As EventArgs) Handles ps2.Validated
         If ps2.Text = "" Then
             ps2.Text = "0"
         End If
-        pc2.Text = Math.Round(Val(ps2.Text) + (Val(ps2.Text) / 100 * Val(iva.Text)), 2)
+        pc2.Text = Math.Round(Val(ps2.Text.Replace(",", ".")) + (Val(ps2.Text.Replace(",", ".")) / 100 * Val(iva.Text)), 2)
     End Sub
 
     Private Sub ps3_Validated(sender As Object, e As EventArgs) Handles ps3.Validated
         If ps3.Text = "" Then
             ps3.Text = "0"
         End If
-        pc3.Text = Math.Round(Val(ps3.Text) + (Val(ps3.Text) / 100 * Val(iva.Text)), 2)
+        pc3.Text = Math.Round(Val(ps3.Text.Replace(",", ".")) + (Val(ps3.Text.Replace(",", ".")) / 100 * Val(iva.Text)), 2)
     End Sub
 
     Private Sub ps4_Validated(sender As Object, e As EventArgs) Handles ps4.Validated
         If ps4.Text = "" Then
             ps4.Text = "0"
         End If
-        pc4.Text = Math.Round(Val(ps4.Text) + (Val(ps4.Text) / 100 * Val(iva.Text)), 2)
+        pc4.Text = Math.Round(Val(ps4.Text.Replace(",", ".")) + (Val(ps4.Text.Replace(",", ".")) / 100 * Val(iva.Text)), 2)
     End Sub
 
     Private Sub ps7_Validated(sender As Object, e As EventArgs) Handles ps7.Validated
         If ps7.Text = "" Then
             ps7.Text = "0"
         End If
-        pc7.Text = Math.Round(Val(ps7.Text) + (Val(ps7.Text) / 100 * Val(iva.Text)), 2)
+        pc7.Text = Math.Round(Val(ps7.Text.Replace(",", ".")) + (Val(ps7.Text.Replace(",", ".")) / 100 * Val(iva.Text)), 2)
     End Sub
 
     Private Sub ps8_Validated(sender As Object, e As EventArgs) Handles ps8.Validated
         If ps8.Text = "" Then
             ps8.Text = "0"
         End If
-        pc8.Text = Math.Round(Val(ps8.Text) + (Val(ps8.Text) / 100 * Val(iva.Text)), 2)
+        pc8.Text = Math.Round(Val(ps8.Text.Replace(",", ".")) + (Val(ps8.Text.Replace(",", ".")) / 100 * Val(iva.Text)), 2)
     End Sub
 
     Private Sub ps9_Validated(sender As Object, e As EventArgs) Handles ps9.Validated
         If ps9.Text = "" Then
             ps9.Text = "0"
         End If
-        pc9.Text = Math.Round(Val(ps9.Text) + (Val(ps9.Text) / 100 * Val(iva.Text)), 2)
+        pc9.Text = Math.Round(Val(ps9.Text.Replace(",", ".")) + (Val(ps9.Text.Replace(",", ".")) / 100 * Val(iva.Text)), 2)
     End Sub
 
     Private Sub ps5_Validated(sender As Object, e As EventArgs) Handles ps5.Validated
         If ps5.Text = "" Then
             ps5.Text = "0"
         End If
-        pc5.Text = Math.Round(Val(ps5.Text) + (Val(ps5.Text) / 100 * Val(iva.Text)), 2)
+        pc5.Text = Math.Round(Val(ps5.Text.Replace(",", ".")) + (Val(ps5.Text.Replace(",", ".")) / 100 * Val(iva.Text)), 2)
     End Sub
 
     Private Sub ps6_Validated(sender As Object, e As EventArgs) Handles ps6.Validated
         If ps6.Text = "" Then
             ps6.Text = "0"
         End If
-        pc6.Text = Math.Round(Val(ps6.Text) + (Val(ps6.Text) / 100 * Val(iva.Text)), 2)
+        pc6.Text = Math.Round(Val(ps6.Text.Replace(",", ".")) + (Val(ps6.Text.Replace(",", ".")) / 100 * Val(iva.Text)), 2)
     End Sub
 
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
@@ -585,8 +585,9 @@ Public Class altaINGREDIENTES
             Ncod.Text = "0"
         End If
         ' Form1 reads the rest of the data itself. The path passed in is whatever the dialog last
-        ' held, even if no picture was chosen on this pass.
+        ' held, and it is cleared after each save so it does not carry over to the next one.
         Form1.Guardar_ingrediente(cod.Text, OpenFileDialog1.FileName, "0")
+        OpenFileDialog1.FileName = ""
         Ncod.Text = ""
         desc.Text = ""
         ps1.Text = "0"
