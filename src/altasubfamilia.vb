@@ -117,6 +117,7 @@ Public Class altasubfamilia
         pag.Text = ""
         Label1.Text = "---"
         PictureBox1.Image = Nothing
+        OpenFileDialog1.FileName = ""
         cod.Text = Form1.ultfam()
 
         If fam1.SelectedIndex <> 0 Then
