@@ -39,14 +39,17 @@ Public Class analisis_Saldos
                 Form1.dbCon.Close()
             End If
 
-            Form1.dbCon.Open()
             Try
-
+                Form1.dbCon.Open()
             Catch myerror As MySqlException
                 MsgBox(myerror.Message.ToString)
                 Form1.gestion_de_error(myerror.Message.ToString)
                 salir = False
             End Try
+            If Not salir Then
+                pb1.Visible = False
+                Exit Sub
+            End If
 
             Dim conta As New MySqlCommand
             conta.Connection = Form1.dbCon
@@ -104,15 +107,18 @@ Public Class analisis_Saldos
         If Not Form1.dbCon Is Nothing Then
             Form1.dbCon.Close()
         End If
-        Form1.dbCon.Open()
         Try
-
+            Form1.dbCon.Open()
         Catch myerror As MySqlException
             MsgBox(myerror.Message.ToString)
             Form1.gestion_de_error(myerror.Message.ToString)
 
             salir = False
         End Try
+        If Not salir Then
+            pb1.Visible = False
+            Exit Sub
+        End If
 
         Dim conta As New MySqlCommand
         conta.Connection = Form1.dbCon
@@ -129,6 +135,8 @@ Public Class analisis_Saldos
             totsaldos += reader("saldo")
             num_cli += 1
         End While
+        reader.Close()
+        Form1.dbCon.Close()
 
         ncli.Text = num_cli
         impsal.Text = totsaldos
@@ -145,9 +153,9 @@ Public Class analisis_Saldos
                 If descu.Text = 0 Then
                     como.Text = "¡¡ Perfecto !!"
                 Else
-                    ' Any nonzero value below 1, negatives included, gets the "possible" message,
-                    ' e.g. -3 as well as 0.4.
-                    If descu.Text < 1 Then
+                    ' Any nonzero value below 1 in size gets the "possible" message,
+                    ' e.g. -0.4 as well as 0.4.
+                    If Math.Abs(CDbl(descu.Text)) < 1 Then
                         como.Text = "¡¡ Posible error en el redondeo de decimales !!"
                     Else
                         como.Text = "¡¡ Error en el redondeo de decimales !!"
@@ -158,7 +166,7 @@ Public Class analisis_Saldos
                 If descu.Text = 0 Then
                     como.Text = "Parfait!"
                 Else
-                    If descu.Text < 1 Then
+                    If Math.Abs(CDbl(descu.Text)) < 1 Then
                         como.Text = "Erreur possible en décimales d'arrondi!"
                     Else
                         como.Text = "Erreur en décimales d'arrondi!"
@@ -168,7 +176,7 @@ Public Class analisis_Saldos
                 If descu.Text = 0 Then
                     como.Text = "Perfect!"
                 Else
-                    If descu.Text < 1 Then
+                    If Math.Abs(CDbl(descu.Text)) < 1 Then
                         como.Text = "Possible error in rounding decimals!"
                     Else
                         como.Text = "Error in rounding decimals!"
@@ -181,7 +189,7 @@ Public Class analisis_Saldos
                 If descu.Text = 0 Then
                     como.Text = "¡¡ Perfecto !!"
                 Else
-                    If descu.Text < 1 Then
+                    If Math.Abs(CDbl(descu.Text)) < 1 Then
                         como.Text = "¡¡ Posible error en el redondeo de decimales !!"
                     Else
                         como.Text = "¡¡ Error en el redondeo de decimales !!"
