@@ -45,7 +45,7 @@ Module apertura_cajon
     ''' output and keep the other bits.
     ''' </summary>
     Public Const Cash1OutMASK = &HFE
-    Public Const Cash2OutMASK = &HFB
+    Public Const Cash2OutMASK = &HFD
 
 #End Region
 
@@ -72,8 +72,8 @@ Module apertura_cajon
     "Inp32" (ByVal PortAddress As Integer) As Integer
     Declare Sub Out Lib "inpout32.dll" Alias _
     "Out32" (ByVal PortAddress As Integer, ByVal Value As Integer)
-    Declare Function Sleep Lib "kernel32" _
-    (ByVal dwMilliseconds As Long) As Long
+    Declare Sub Sleep Lib "kernel32" _
+    (ByVal dwMilliseconds As Integer)
 
 #End Region
 
