@@ -90,7 +90,6 @@ Public Class art_catalogo
         If Not Form1.dbCon Is Nothing Then
             Form1.dbCon.Close()
         End If
-        Form1.dbCon.Open()
         Dim cmd1 As New MySqlCommand
         Dim imageBytes As Byte()
 
@@ -99,6 +98,7 @@ Public Class art_catalogo
         cmd1.Parameters.AddWithValue("@id", idr)
         cmd1.CommandType = CommandType.Text
         Try
+            Form1.dbCon.Open()
             Dim objReader1 As IDataReader
             objReader1 = cmd1.ExecuteReader()
             ' When no row matches the ID, the loop body never runs and the edit fields keep their
@@ -141,7 +141,8 @@ Public Class art_catalogo
                     Exit Sub
                 End Try
             End While
-        Catch
+        Catch ex As Exception
+            MessageBox.Show(ex.Message)
         End Try
         Form1.dbCon.Close()
     End Sub
@@ -157,7 +158,6 @@ Public Class art_catalogo
         If Not Form1.dbCon Is Nothing Then
             Form1.dbCon.Close()
         End If
-        Form1.dbCon.Open()
         Dim cmd1 As New MySqlCommand
         Dim imageBytes As Byte()
 
@@ -166,6 +166,7 @@ Public Class art_catalogo
         cmd1.Parameters.AddWithValue("@id", idr)
         cmd1.CommandType = CommandType.Text
         Try
+            Form1.dbCon.Open()
             Dim objReader1 As IDataReader
             objReader1 = cmd1.ExecuteReader()
             While objReader1.Read()
@@ -198,7 +199,8 @@ Public Class art_catalogo
                     Exit Sub
                 End Try
             End While
-        Catch
+        Catch ex As Exception
+            MessageBox.Show(ex.Message)
         End Try
         Form1.dbCon.Close()
     End Sub
@@ -214,7 +216,6 @@ Public Class art_catalogo
         If Not Form1.dbCon Is Nothing Then
             Form1.dbCon.Close()
         End If
-        Form1.dbCon.Open()
         Dim cmd1 As New MySqlCommand
         Dim imageBytes As Byte()
 
@@ -223,6 +224,7 @@ Public Class art_catalogo
         cmd1.Parameters.AddWithValue("@id", idr)
         cmd1.CommandType = CommandType.Text
         Try
+            Form1.dbCon.Open()
             Dim objReader1 As IDataReader
             objReader1 = cmd1.ExecuteReader()
             While objReader1.Read()
@@ -254,7 +256,8 @@ Public Class art_catalogo
                     Exit Sub
                 End Try
             End While
-        Catch
+        Catch ex As Exception
+            MessageBox.Show(ex.Message)
         End Try
         Form1.dbCon.Close()
     End Sub
@@ -270,7 +273,6 @@ Public Class art_catalogo
         If Not Form1.dbCon Is Nothing Then
             Form1.dbCon.Close()
         End If
-        Form1.dbCon.Open()
         Dim cmd1 As New MySqlCommand
         Dim imageBytes As Byte()
 
@@ -279,6 +281,7 @@ Public Class art_catalogo
         cmd1.Parameters.AddWithValue("@id", idr)
         cmd1.CommandType = CommandType.Text
         Try
+            Form1.dbCon.Open()
             Dim objReader1 As IDataReader
             objReader1 = cmd1.ExecuteReader()
             While objReader1.Read()
@@ -311,7 +314,8 @@ Public Class art_catalogo
                     Exit Sub
                 End Try
             End While
-        Catch
+        Catch ex As Exception
+            MessageBox.Show(ex.Message)
         End Try
         Form1.dbCon.Close()
     End Sub
@@ -329,9 +333,8 @@ Public Class art_catalogo
                 OpenFileDialog1.Filter = "Archivos Jpg|*.jpg|Archivos Bmp|*.bmp|Archivos Gif|*.gif|Archivos de íconos|*.ico"
         End Select
 
-        ' The dialog result is not checked. On cancel, FileName keeps its previous value and the
-        ' steps below run on that value.
-        OpenFileDialog1.ShowDialog()
+        ' On cancel, nothing is loaded and the fields keep their current values.
+        If OpenFileDialog1.ShowDialog() <> DialogResult.OK Then Exit Sub
         Try
             PictureBox2.Load(OpenFileDialog1.FileName)
             PictureBox2.Width = 200
@@ -375,6 +378,8 @@ Public Class art_catalogo
                     MsgBox("Introduzca Nombre del Articulo, por favor")
                 Case "2"
                     MsgBox("Entrez le nom du produit, s'il vous plaît")
+                Case "3"
+                    MsgBox("Enter item name, please")
                 Case Else
                     MsgBox("Introduzca Nombre del Articulo, por favor")
             End Select
@@ -391,7 +396,7 @@ Public Class art_catalogo
             End Select
         Else
 
-            ' Button1 empties FileName after each add. While FileName is empty, the save passes
+            ' FileName is emptied after each add and each save. While FileName is empty, the save passes
             ' the stored file name from Label12 with "No". Otherwise it passes the newly picked
             ' file with "Si".
             If OpenFileDialog1.FileName = "" Then
@@ -400,6 +405,7 @@ Public Class art_catalogo
                 Form1.guardarARTICULOS(codseccionn.Text, OpenFileDialog1.FileName, "Si")
 
             End If
+            OpenFileDialog1.FileName = ""
             Form1.showgridART_PUNTOS()
         End If
     End Sub
