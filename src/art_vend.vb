@@ -155,6 +155,7 @@ Public Class art_vend
         ' The page handler reads these fields rather than the grid's current state, so they must
         ' be set before Print() is called.
         datgr = DataGrid4
+        pagina = 1
         Filas = datgr.RowCount
         Columnas = datgr.ColumnCount
 
@@ -191,7 +192,7 @@ Public Class art_vend
     Dim datgr As DataGridView
     Dim pagina As Integer
     Private Sub prt_PrintPage(ByVal sender As System.Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs)
-        Dim pag As Integer = 1
+        Dim pag As Integer = pagina
         Dim lineposition As Single = e.MarginBounds.Top
         Dim margenizq As Single = e.MarginBounds.Left
         Dim coordenadaimagen As New Drawing.PointF
@@ -329,11 +330,17 @@ Public Class art_vend
         ' Another page is requested only while rows remain; otherwise the print job ends.
         If f < Filas Then
             e.HasMorePages = True
-            pag = pag + 1
+            pagina = pagina + 1
         Else
             e.HasMorePages = False
 
         End If
+        If LogotipoEmpresaImg IsNot Nothing Then
+            LogotipoEmpresaImg.Dispose()
+        End If
+        PrintFont.Dispose()
+        PrintFont2.Dispose()
+        PrintFont3.Dispose()
 
     End Sub
 
@@ -468,15 +475,21 @@ Public Class art_vend
         lineposition = lineposition + PrintFont3.GetHeight(e.Graphics)
         lineposition = lineposition + UnaLinea
 
-        ' The decision uses the position after the footer, not the remaining rows. A page filled
-        ' down to 770 asks for another page, and pagina counts the pages for the footer.
-        If lineposition >= 770 Then
+        ' The decision uses the remaining rows. A page is requested only while rows remain, and
+        ' pagina counts the pages for the footer.
+        If f < Filas Then
             e.HasMorePages = True
             pagina = pagina + 1
         Else
             e.HasMorePages = False
 
         End If
+        If LogotipoEmpresaImg IsNot Nothing Then
+            LogotipoEmpresaImg.Dispose()
+        End If
+        PrintFont.Dispose()
+        PrintFont2.Dispose()
+        PrintFont3.Dispose()
 
     End Sub
     Private Sub Button6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
