@@ -211,6 +211,7 @@ Public Class canjeO_puntos
     Private Sub Button16_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button16.Click
         ' Called before the fields are cleared, because it reads the customer id from ids.Text.
         ' ids must hold a number at this point, or Int throws.
+        If Not IsNumeric(ids.Text) Then Exit Sub
         Form1.anotar_Canjeo(Int(ids.Text))
 
         Button16.Enabled = False
@@ -265,12 +266,19 @@ Public Class canjeO_puntos
                         ' A value that cannot become text shows its message and stops reading
                         ' without filling the rest of the labels.
                         MessageBox.Show(ex.Message)
+                        dbR.Close()
+                        Form1.dbCon.Close()
                         Return
                     End Try
 
                 End While
 
-            Catch
+            Catch ex As Exception
+                MessageBox.Show(ex.Message)
+                cart.Text = ""
+                dart.Text = ""
+                rart.Text = ""
+                Button16.Enabled = False
             End Try
             Form1.dbCon.Close()
         End If
@@ -304,6 +312,8 @@ Public Class canjeO_puntos
 
                     Catch ex As Exception
                         MessageBox.Show(ex.Message)
+                        dbR.Close()
+                        Form1.dbCon.Close()
                         Return
                     End Try
 
@@ -345,6 +355,8 @@ Public Class canjeO_puntos
 
                     Catch ex As Exception
                         MessageBox.Show(ex.Message)
+                        dbR.Close()
+                        Form1.dbCon.Close()
                         Return
                     End Try
 
@@ -385,6 +397,8 @@ Public Class canjeO_puntos
 
                     Catch ex As Exception
                         MessageBox.Show(ex.Message)
+                        dbR.Close()
+                        Form1.dbCon.Close()
                         Return
                     End Try
 
