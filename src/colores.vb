@@ -249,19 +249,19 @@ Public Class colores
                         Form1.dbCon.Open()
                         Try
                             ' Procedemos al borrado
+                            Dim borrar As String = "DELETE FROM COLORES WHERE id = @id;"
+                            Dim comando_borrar = New MySqlCommand
+                            comando_borrar.CommandText = borrar
+                            comando_borrar.CommandType = CommandType.Text
+                            comando_borrar.Connection = Form1.dbCon
+                            ' The id is bound as a parameter, matching the value the grid click
+                            ' stored.
+                            comando_borrar.Parameters.AddWithValue("@id", a_modificar)
+                            comando_borrar.ExecuteNonQuery() 'Ejecutamos el comando de borrado
+                            MsgBox("Datos Borrados.")
                         Catch ex As MySqlException
                             MsgBox(ex.Message.ToString)
                         End Try
-                        Dim borrar As String = "DELETE FROM COLORES WHERE id = @id;"
-                        Dim comando_borrar = New MySqlCommand
-                        comando_borrar.CommandText = borrar
-                        comando_borrar.CommandType = CommandType.Text
-                        comando_borrar.Connection = Form1.dbCon
-                        ' The id is bound as a parameter, matching the value the grid click
-                        ' stored.
-                        comando_borrar.Parameters.AddWithValue("@id", a_modificar)
-                        comando_borrar.ExecuteNonQuery() 'Ejecutamos el comando de borrado
-                        MsgBox("Datos Borrados.")
                         Form1.dbCon.Close()
                     Else
                         ' no hay problema
@@ -275,17 +275,17 @@ Public Class colores
                         Form1.dbCon.Open()
                         Try
                             ' Procedemos al borrado
+                            Dim borrar As String = "DELETE FROM COLORES WHERE id = @id;"
+                            Dim comando_borrar = New MySqlCommand
+                            comando_borrar.CommandText = borrar
+                            comando_borrar.CommandType = CommandType.Text
+                            comando_borrar.Connection = Form1.dbCon
+                            comando_borrar.Parameters.AddWithValue("@id", a_modificar)
+                            comando_borrar.ExecuteNonQuery() 'Ejecutamos el comando de borrado
+                            MsgBox("Supprimé des données.")
                         Catch ex As MySqlException
                             MsgBox(ex.Message.ToString)
                         End Try
-                        Dim borrar As String = "DELETE FROM COLORES WHERE id = @id;"
-                        Dim comando_borrar = New MySqlCommand
-                        comando_borrar.CommandText = borrar
-                        comando_borrar.CommandType = CommandType.Text
-                        comando_borrar.Connection = Form1.dbCon
-                        comando_borrar.Parameters.AddWithValue("@id", a_modificar)
-                        comando_borrar.ExecuteNonQuery() 'Ejecutamos el comando de borrado
-                        MsgBox("Supprimé des données.")
                         Form1.dbCon.Close()
                     Else
                         ' no hay problema
@@ -300,17 +300,17 @@ Public Class colores
                         Form1.dbCon.Open()
                         Try
                             ' Procedemos al borrado
+                            Dim borrar As String = "DELETE FROM COLORES WHERE id = @id;"
+                            Dim comando_borrar = New MySqlCommand
+                            comando_borrar.CommandText = borrar
+                            comando_borrar.CommandType = CommandType.Text
+                            comando_borrar.Connection = Form1.dbCon
+                            comando_borrar.Parameters.AddWithValue("@id", a_modificar)
+                            comando_borrar.ExecuteNonQuery() 'Ejecutamos el comando de borrado
+                            MsgBox("deleted data.")
                         Catch ex As MySqlException
                             MsgBox(ex.Message.ToString)
                         End Try
-                        Dim borrar As String = "DELETE FROM COLORES WHERE id = @id;"
-                        Dim comando_borrar = New MySqlCommand
-                        comando_borrar.CommandText = borrar
-                        comando_borrar.CommandType = CommandType.Text
-                        comando_borrar.Connection = Form1.dbCon
-                        comando_borrar.Parameters.AddWithValue("@id", a_modificar)
-                        comando_borrar.ExecuteNonQuery() 'Ejecutamos el comando de borrado
-                        MsgBox("deleted data.")
                         Form1.dbCon.Close()
                     Else
                         ' no hay problema
@@ -324,17 +324,17 @@ Public Class colores
                         Form1.dbCon.Open()
                         Try
                             ' Procedemos al borrado
+                            Dim borrar As String = "DELETE FROM COLORES WHERE id = @id;"
+                            Dim comando_borrar = New MySqlCommand
+                            comando_borrar.CommandText = borrar
+                            comando_borrar.CommandType = CommandType.Text
+                            comando_borrar.Connection = Form1.dbCon
+                            comando_borrar.Parameters.AddWithValue("@id", a_modificar)
+                            comando_borrar.ExecuteNonQuery() 'Ejecutamos el comando de borrado
+                            MsgBox("Datos Borrados.")
                         Catch ex As MySqlException
                             MsgBox(ex.Message.ToString)
                         End Try
-                        Dim borrar As String = "DELETE FROM COLORES WHERE id = @id;"
-                        Dim comando_borrar = New MySqlCommand
-                        comando_borrar.CommandText = borrar
-                        comando_borrar.CommandType = CommandType.Text
-                        comando_borrar.Connection = Form1.dbCon
-                        comando_borrar.Parameters.AddWithValue("@id", a_modificar)
-                        comando_borrar.ExecuteNonQuery() 'Ejecutamos el comando de borrado
-                        MsgBox("Datos Borrados.")
                         Form1.dbCon.Close()
                     Else
                         ' no hay problema
@@ -342,6 +342,7 @@ Public Class colores
             End Select
             ' Una vez eliminado, cargamos los registros que quedan
             Form1.showgrid_COLORES()
+            a_modificar = ""
         End If
     End Sub
 
@@ -377,17 +378,17 @@ Public Class colores
                         Form1.dbCon.Open()
                         Try
                             ' Procedemos al borrado
+                            Dim borrar As String = "DELETE FROM COLORES WHERE id = @id;"
+                            Dim comando_borrar = New MySqlCommand
+                            comando_borrar.CommandText = borrar
+                            comando_borrar.CommandType = CommandType.Text
+                            comando_borrar.Connection = Form1.dbCon
+                            comando_borrar.Parameters.AddWithValue("@id", a_modificar)
+                            comando_borrar.ExecuteNonQuery() 'Ejecutamos el comando de borrado
+                            MsgBox("Datos Borrados.")
                         Catch ex As MySqlException
                             MsgBox(ex.Message.ToString)
                         End Try
-                        Dim borrar As String = "DELETE FROM COLORES WHERE id = @id;"
-                        Dim comando_borrar = New MySqlCommand
-                        comando_borrar.CommandText = borrar
-                        comando_borrar.CommandType = CommandType.Text
-                        comando_borrar.Connection = Form1.dbCon
-                        comando_borrar.Parameters.AddWithValue("@id", a_modificar)
-                        comando_borrar.ExecuteNonQuery() 'Ejecutamos el comando de borrado
-                        MsgBox("Datos Borrados.")
                         Form1.dbCon.Close()
                     Else
                         ' no hay problema
@@ -401,17 +402,17 @@ Public Class colores
                         Form1.dbCon.Open()
                         Try
                             ' Procedemos al borrado
+                            Dim borrar As String = "DELETE FROM COLORES WHERE id = @id;"
+                            Dim comando_borrar = New MySqlCommand
+                            comando_borrar.CommandText = borrar
+                            comando_borrar.CommandType = CommandType.Text
+                            comando_borrar.Connection = Form1.dbCon
+                            comando_borrar.Parameters.AddWithValue("@id", a_modificar)
+                            comando_borrar.ExecuteNonQuery() 'Ejecutamos el comando de borrado
+                            MsgBox("Supprimé des données.")
                         Catch ex As MySqlException
                             MsgBox(ex.Message.ToString)
                         End Try
-                        Dim borrar As String = "DELETE FROM COLORES WHERE id = @id;"
-                        Dim comando_borrar = New MySqlCommand
-                        comando_borrar.CommandText = borrar
-                        comando_borrar.CommandType = CommandType.Text
-                        comando_borrar.Connection = Form1.dbCon
-                        comando_borrar.Parameters.AddWithValue("@id", a_modificar)
-                        comando_borrar.ExecuteNonQuery() 'Ejecutamos el comando de borrado
-                        MsgBox("Supprimé des données.")
                         Form1.dbCon.Close()
                     Else
                         ' no hay problema
@@ -426,17 +427,17 @@ Public Class colores
                         Form1.dbCon.Open()
                         Try
                             ' Procedemos al borrado
+                            Dim borrar As String = "DELETE FROM COLORES WHERE id = @id;"
+                            Dim comando_borrar = New MySqlCommand
+                            comando_borrar.CommandText = borrar
+                            comando_borrar.CommandType = CommandType.Text
+                            comando_borrar.Connection = Form1.dbCon
+                            comando_borrar.Parameters.AddWithValue("@id", a_modificar)
+                            comando_borrar.ExecuteNonQuery() 'Ejecutamos el comando de borrado
+                            MsgBox("deleted data.")
                         Catch ex As MySqlException
                             MsgBox(ex.Message.ToString)
                         End Try
-                        Dim borrar As String = "DELETE FROM COLORES WHERE id = @id;"
-                        Dim comando_borrar = New MySqlCommand
-                        comando_borrar.CommandText = borrar
-                        comando_borrar.CommandType = CommandType.Text
-                        comando_borrar.Connection = Form1.dbCon
-                        comando_borrar.Parameters.AddWithValue("@id", a_modificar)
-                        comando_borrar.ExecuteNonQuery() 'Ejecutamos el comando de borrado
-                        MsgBox("deleted data.")
                         Form1.dbCon.Close()
                     Else
                         ' no hay problema
@@ -450,17 +451,17 @@ Public Class colores
                         Form1.dbCon.Open()
                         Try
                             ' Procedemos al borrado
+                            Dim borrar As String = "DELETE FROM COLORES WHERE id = @id;"
+                            Dim comando_borrar = New MySqlCommand
+                            comando_borrar.CommandText = borrar
+                            comando_borrar.CommandType = CommandType.Text
+                            comando_borrar.Connection = Form1.dbCon
+                            comando_borrar.Parameters.AddWithValue("@id", a_modificar)
+                            comando_borrar.ExecuteNonQuery() 'Ejecutamos el comando de borrado
+                            MsgBox("Datos Borrados.")
                         Catch ex As MySqlException
                             MsgBox(ex.Message.ToString)
                         End Try
-                        Dim borrar As String = "DELETE FROM COLORES WHERE id = @id;"
-                        Dim comando_borrar = New MySqlCommand
-                        comando_borrar.CommandText = borrar
-                        comando_borrar.CommandType = CommandType.Text
-                        comando_borrar.Connection = Form1.dbCon
-                        comando_borrar.Parameters.AddWithValue("@id", a_modificar)
-                        comando_borrar.ExecuteNonQuery() 'Ejecutamos el comando de borrado
-                        MsgBox("Datos Borrados.")
                         Form1.dbCon.Close()
                     Else
                         ' no hay problema
@@ -468,6 +469,7 @@ Public Class colores
             End Select
             ' Una vez eliminado, cargamos los registros que quedan
             Form1.showgrid_COLORES()
+            a_modificar = ""
         End If
 
     End Sub
