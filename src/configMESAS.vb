@@ -44,14 +44,13 @@ Public Class configMESAS
         ' on a connection that is already open.
         If Not Form1.dbCon Is Nothing Then Form1.dbCon.Close()
 
-        Form1.dbCon.Open()
-
         Try
-
+            Form1.dbCon.Open()
         Catch myerror As MySql.Data.MySqlClient.MySqlException
             MsgBox(myerror.Message.ToString)
             todoOK = False
         End Try
+        If Not todoOK Then Exit Sub
 
         Dim cmd As New MySql.Data.MySqlClient.MySqlCommand
         Dim reader As System.Data.IDataReader
@@ -72,10 +71,12 @@ Public Class configMESAS
                 guardep.Enabled = True
             Catch ex As Exception
                 MessageBox.Show(ex.Message)
-                Exit Sub
+                Exit While
             End Try
         End While
 
+        reader.Close()
+        cmd.Dispose()
         Form1.dbCon.Close()
     End Sub
 
@@ -89,14 +90,13 @@ Public Class configMESAS
 
         If Not Form1.dbCon Is Nothing Then Form1.dbCon.Close()
 
-        Form1.dbCon.Open()
-
         Try
-
+            Form1.dbCon.Open()
         Catch myerror As MySql.Data.MySqlClient.MySqlException
             MsgBox(myerror.Message.ToString)
             todoOK = False
         End Try
+        If Not todoOK Then Exit Sub
 
         Dim cmd As New MySql.Data.MySqlClient.MySqlCommand
         Dim reader As System.Data.IDataReader
@@ -114,10 +114,12 @@ Public Class configMESAS
                 guardep.Enabled = True
             Catch ex As Exception
                 MessageBox.Show(ex.Message)
-                Exit Sub
+                Exit While
             End Try
         End While
 
+        reader.Close()
+        cmd.Dispose()
         Form1.dbCon.Close()
     End Sub
 
@@ -149,14 +151,13 @@ Public Class configMESAS
 
         If Not Form1.dbCon Is Nothing Then Form1.dbCon.Close()
 
-        Form1.dbCon.Open()
-
         Try
-
+            Form1.dbCon.Open()
         Catch myerror As MySql.Data.MySqlClient.MySqlException
             MsgBox(myerror.Message.ToString)
             todoOK = False
         End Try
+        If Not todoOK Then Exit Sub
 
         Dim cmd As New MySql.Data.MySqlClient.MySqlCommand
         Dim reader As System.Data.IDataReader
@@ -174,10 +175,12 @@ Public Class configMESAS
                 guardep.Enabled = True
             Catch ex As Exception
                 MessageBox.Show(ex.Message)
-                Exit Sub
+                Exit While
             End Try
         End While
 
+        reader.Close()
+        cmd.Dispose()
         Form1.dbCon.Close()
     End Sub
 
@@ -191,14 +194,13 @@ Public Class configMESAS
 
         If Not Form1.dbCon Is Nothing Then Form1.dbCon.Close()
 
-        Form1.dbCon.Open()
-
         Try
-
+            Form1.dbCon.Open()
         Catch myerror As MySql.Data.MySqlClient.MySqlException
             MsgBox(myerror.Message.ToString)
             todoOK = False
         End Try
+        If Not todoOK Then Exit Sub
 
         Dim cmd As New MySql.Data.MySqlClient.MySqlCommand
         Dim reader As System.Data.IDataReader
@@ -216,10 +218,12 @@ Public Class configMESAS
                 guardep.Enabled = True
             Catch ex As Exception
                 MessageBox.Show(ex.Message)
-                Exit Sub
+                Exit While
             End Try
         End While
 
+        reader.Close()
+        cmd.Dispose()
         Form1.dbCon.Close()
     End Sub
 
