@@ -5,6 +5,7 @@ Public Class cons_stock
     ''' where the last one stopped.
     ''' </summary>
     Dim f, c, ft, ct As Integer
+    Dim pag As Integer = 1
     Dim Filas, Columnas As Object
     Dim datgr As DataGridView
     Private Sub Button22_Click(sender As Object, e As EventArgs) Handles Button22.Click
@@ -17,7 +18,6 @@ Public Class cons_stock
 
     End Sub
     Private Sub prt_PrintPage(ByVal sender As System.Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs)
-        Dim pag As Integer = 1
         Dim y As Single = e.MarginBounds.Top
         Dim x As Single = e.MarginBounds.Left
         Dim nl As Single
@@ -143,6 +143,12 @@ Public Class cons_stock
         Else
             e.HasMorePages = False
         End If
+        If imag IsNot Nothing Then
+            imag.Dispose()
+        End If
+        fuente_titulo.Dispose()
+        fuente_subtitulo.Dispose()
+        fuente.Dispose()
     End Sub
 
     Private Sub Button2_Click(sender As Object, e As EventArgs) Handles Button2.Click
@@ -189,6 +195,7 @@ Public Class cons_stock
         ' Print returns only after every page has been produced, so resetting the row cursor here
         ' makes the next printout start from the first row. It also runs when printing failed.
         f = 0
+        pag = 1
     End Sub
 
     Private Sub cons_STOCK_Load(sender As Object, e As EventArgs) Handles MyBase.Load
