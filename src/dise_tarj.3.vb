@@ -176,7 +176,7 @@ Partial Class dise_tarj
         End Try
         Try
             nom_apel_cli.Visible = My.Settings.visi_nom_cli
-            ToolStripMenuItem1c.Checked = My.Settings.visi_nom_cli
+            ToolStripMenuItem2c.Checked = My.Settings.visi_nom_cli
         Catch
 
         End Try
@@ -202,7 +202,7 @@ Partial Class dise_tarj
         Try
 
             Fecha_hora.Visible = My.Settings.visi_fecha_hora
-            ToolStripMenuItem1f.Checked = My.Settings.visi_fecha_hora
+            ToolStripMenuItem2f.Checked = My.Settings.visi_fecha_hora
         Catch
 
         End Try
@@ -404,6 +404,9 @@ Partial Class dise_tarj
         'carga en una lista los tipos de fuentes de windows independientemente del S.O.
 
         ToolStripComboBox2.Items.Clear()
+        For Each lista As ToolStripComboBox In New ToolStripComboBox() {ToolStripComboBox3, ToolStripComboBox5, ToolStripComboBox7, ToolStripComboBox2c, ToolStripComboBox3c, ToolStripComboBox5c, ToolStripComboBox7c, ToolStripComboBox2f, ToolStripComboBox3f, ToolStripComboBox5f, ToolStripComboBox7f, ToolStripComboBox9}
+            lista.Items.Clear()
+        Next
         Dim InsFonts As InstalledFontCollection
 
         InsFonts = New InstalledFontCollection
