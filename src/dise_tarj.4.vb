@@ -125,7 +125,7 @@ Partial Public Class dise_tarj
 
         Dim fuente_nom_cli As Font = New Font(My.Settings.t_fuen_nom_cli, My.Settings.tama_fuen_nom_cli)
         Dim fuente_cif_cli As Font = New Font(My.Settings.t_fuen_cif_clie, My.Settings.tama_fuen_cif_clie)
-        Dim fuente_telefono_cli As Font = New Font(My.Settings.t_fuen_telefono_cli, My.Settings.tama_fuen_nom_cli)
+        Dim fuente_telefono_cli As Font = New Font(My.Settings.t_fuen_telefono_cli, My.Settings.tama_fuen_telefono_cli)
         Dim fuente_direcc_cli As Font = New Font(My.Settings.t_fuen_direcc_cli, My.Settings.tama_fuen_direcc_cli)
 
         Dim fuente_fecha_hora As Font = New Font(My.Settings.t_fuen_fecha_hora, My.Settings.tama_fuen_fecha_hora)
@@ -231,6 +231,12 @@ Partial Public Class dise_tarj
 
         ' Everything is drawn on one page; the document ends after this call.
         e.HasMorePages = False 'No más páginas - cerramos el documento.
+
+        For Each fuente As Font In New Font() {fuenteempre, fuente_cif_empre, fuente_telefono_empre, fuente_direcc_empre, _
+                fuente_nom_cli, fuente_cif_cli, fuente_telefono_cli, fuente_direcc_cli, fuente_fecha_hora, fuente_n_fact, _
+                fuente_loc_tpv, fuente_mesa, fuente_n_comen}
+            fuente.Dispose()
+        Next
 
     End Sub
 
