@@ -348,9 +348,17 @@ Partial Public Class dise_tarj2
     End Sub
 
     Public Sub cargar_fuentes()
-        ' Only this list is cleared. The other nine keep their old items, so a second call adds
-        ' every family to them again.
+        ' Every list is cleared first, so a second call does not add the families again.
         ToolStripComboBox2.Items.Clear()
+        ToolStripComboBox3.Items.Clear()
+        ToolStripComboBox5.Items.Clear()
+        ToolStripComboBox7.Items.Clear()
+        ToolStripComboBox9.Items.Clear()
+        ToolStripComboBox11.Items.Clear()
+        ToolStripComboBox13.Items.Clear()
+        ToolStripComboBox15.Items.Clear()
+        ToolStripComboBox17.Items.Clear()
+        ToolStripComboBox19.Items.Clear()
         ' Lists the font families installed on this machine, so the choices can differ between
         ' machines.
         Dim families As New Drawing.Text.InstalledFontCollection()
