@@ -314,6 +314,18 @@ Partial Public Class dise_tarj2
 
 
         End Try
+        Try
+
+            If My.Settings.visi_t_cli Then
+                e.Graphics.DrawString(t_cliente.Text, font_t_socio, Brushes.Black, My.Settings.t_cli_x, My.Settings.t_cli_y)
+                topMargin += font_t_socio.GetHeight(e.Graphics)
+                topMargin += espace
+            End If
+
+        Catch
+
+
+        End Try
 
         ' Imagen
         Try
@@ -363,6 +375,17 @@ Partial Public Class dise_tarj2
         End Try
 
 
+
+        If font_nom IsNot Nothing Then font_nom.Dispose()
+        If font_apell IsNot Nothing Then font_apell.Dispose()
+        If font_id_cli IsNot Nothing Then font_id_cli.Dispose()
+        If font_n_socia IsNot Nothing Then font_n_socia.Dispose()
+        If font_f_alta IsNot Nothing Then font_f_alta.Dispose()
+        If font_email IsNot Nothing Then font_email.Dispose()
+        If font_tele IsNot Nothing Then font_tele.Dispose()
+        If font_t_socio IsNot Nothing Then font_t_socio.Dispose()
+        If font_empresa IsNot Nothing Then font_empresa.Dispose()
+        If font_establecimiento IsNot Nothing Then font_establecimiento.Dispose()
 
         ' Always one page: each print job produces a single card.
         e.HasMorePages = False
