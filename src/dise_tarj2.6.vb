@@ -139,11 +139,13 @@ Partial Public Class dise_tarj2
                     cargar_posiciones()
                 Catch ex As Exception
                     MessageBox.Show(ex.Message)
+                    reader.Close()
+                    Form1.dbCon.Close()
                     Exit Sub
                 End Try
             End While
-        Catch
-
+        Catch ex As Exception
+            MessageBox.Show(ex.Message)
         End Try
         Form1.dbCon.Close()
 
