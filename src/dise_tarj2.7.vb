@@ -3,14 +3,16 @@ Partial Public Class dise_tarj2
 
     Private Sub Button1_Click(sender As System.Object, e As System.EventArgs) Handles Button1.Click
         OpenFileDialog1.Filter = "Archivos Jpg|*.jpg|Archivos Bmp|*.bmp|Archivos Gif|*.gif|Archivos de íconos|*.ico"
-        OpenFileDialog1.ShowDialog()
+        If OpenFileDialog1.ShowDialog() <> System.Windows.Forms.DialogResult.OK Then Exit Sub
         ' Any failure from loading, resizing or saving below ends in the message box, and the
         ' setting is then left unchanged.
         Try
             PictureBox1.Load(OpenFileDialog1.FileName)
             PictureBox1.Width = 332
             PictureBox1.Height = 212
+            Dim imagenAnterior As System.Drawing.Image = imagenred.Image
             imagenred.Image = Form1.resizeImage_332_212(OpenFileDialog1.FileName)
+            If imagenAnterior IsNot Nothing Then imagenAnterior.Dispose()
             Label11.Text = OpenFileDialog1.FileName
             Dim c As Integer = Len(Label11.Text)
             Dim d As String
