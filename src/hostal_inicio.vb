@@ -246,14 +246,14 @@ Public Class hostal_inicio
     End Sub
 
     ''' <summary>
-    ''' h_sel stays "101" until n_ha_pre is edited, so leaving the box untouched parks or closes
-    ''' under room 101.
+    ''' h_sel takes the current text of n_ha_pre, so leaving the box empty parks or closes
+    ''' under slot 10.
     ''' </summary>
     Private Sub Button9_Click(sender As Object, e As EventArgs) Handles Button9.Click
         inicializar_Ticket()
-        h_sel.Text = "101"
+        h_sel.Text = n_ha_pre.Text
         n_ha_pre.Visible = True
-        listtickapar.CARGAR_T_aPAR_MESA("1")
+        listtickapar.CARGAR_T_aPAR_MESA("10")
     End Sub
 
     ''' <summary>
@@ -341,15 +341,18 @@ Public Class hostal_inicio
 
         ' With no match, the typed fields are kept. With several matches, the last row wins. The
         ' dni box itself is never overwritten.
-        While reader.Read
+        Try
+            While reader.Read
 
-            nombre.Text = reader("nombre")
-            apellidos.Text = reader("apellidos")
-            email.Text = reader("email")
-            telefono.Text = reader("telefono")
-        End While
-        reader.Close()
-        reader = Nothing
-        Form1.dbCon3.Close()
+                nombre.Text = reader("nombre")
+                apellidos.Text = reader("apellidos")
+                email.Text = reader("email")
+                telefono.Text = reader("telefono")
+            End While
+        Finally
+            reader.Close()
+            reader = Nothing
+            Form1.dbCon3.Close()
+        End Try
     End Sub
 End Class
