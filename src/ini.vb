@@ -35,7 +35,8 @@ Public Class ini
         Try
             Form1.iniciar_todo()
         Catch ex As Exception
-
+            MsgBox(ex.Message, MsgBoxStyle.Critical, "Error al iniciar la aplicación")
+            End
         End Try
 
     End Sub
