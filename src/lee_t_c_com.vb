@@ -59,7 +59,7 @@ Public Class lee_t_c_com
                 Dim num_tar As String
                 Dim num_sn1 As String
                 Dim cadena As String
-                Dim punto As Integer
+                Dim punto As Integer = e_ve + 1
                 ' The number runs up to the first "^" (19 for 16 digits), padded or cut to 16.
                 Dim ini As Integer = InStr(3, XXX, "^") + 1
                 If ini = 1 Then ini = 20
@@ -134,6 +134,7 @@ Public Class lee_t_c_com
                 End If
                 temp_ddd_rec_4 = ""
             End With
+            RemoveHandler sppuerto4.DataReceived, AddressOf DataReceviedHandler_4
             AddHandler sppuerto4.DataReceived, AddressOf DataReceviedHandler_4
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical)
@@ -164,10 +165,10 @@ Public Class lee_t_c_com
         coments2 = Chr(13)
         coments3 = Chr(27)
 
-        ' Strips STX, LF, ESC and every space before the "%B" check.
+        ' Strips STX, LF, CR, ESC and every space before the "%B" check.
         temp_ddd_rec_4 = Replace(temp_ddd_rec_4, coments, "")
         temp_ddd_rec_4 = Replace(temp_ddd_rec_4, coments1, "")
-        temp_ddd_rec_4 = Replace(temp_ddd_rec_4, Chr(10), "")
+        temp_ddd_rec_4 = Replace(temp_ddd_rec_4, coments2, "")
         temp_ddd_rec_4 = Replace(temp_ddd_rec_4, coments3, "")
         temp_ddd_rec_4 = Replace(temp_ddd_rec_4, " ", "")
 
@@ -175,7 +176,7 @@ Public Class lee_t_c_com
         xxxxxxxxxxxxx = Mid(temp_ddd_rec_4, 1, 2)
 
         Select Case xxxxxxxxxxxxx
-            Case "%B"
+            Case "%B", "%", ""
             Case Else
 
                 temp_ddd_rec_4 = ""
