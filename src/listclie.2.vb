@@ -36,6 +36,8 @@ Partial Public Class listclie
             prt.Print()
         Catch ex As Exception
             MsgBox(ex.ToString)
+        Finally
+            prt.Dispose()
         End Try
     End Sub
 
@@ -250,6 +252,8 @@ Partial Public Class listclie
                 Next n_pen2
 
             Next n_pen1
+            pen1.Dispose()
+            pen2.Dispose()
 
             ' The card number is drawn 30 units below the bar top, while the bars run 32 units
             ' down, so the text starts 2 units above the bar bottom.
@@ -259,6 +263,9 @@ Partial Public Class listclie
 
         ' One page per print, so each print job produces a single card.
         e.HasMorePages = False
+        For Each f As Font In New Font() {font1, font2, font3, font4, font5, font6, font7, font8, font9, font10}
+            If f IsNot Nothing Then f.Dispose()
+        Next
     End Sub
 
     Private Sub OpenFileDialog1_FileOk(ByVal sender As System.Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles OpenFileDialog1.FileOk
@@ -398,13 +405,13 @@ Partial Public Class listclie
             Dim codi As String
             codi = cod_fp.Text
 
-            If Mid(codi, 1, 1) = 0 Then
+            If Mid(codi, 1, 1) = "0" Then
                 codi = Mid(codi, 2, 3)
-                If Mid(codi, 1, 1) = 0 Then
+                If Mid(codi, 1, 1) = "0" Then
                     codi = Mid(codi, 2, 2)
-                    If Mid(codi, 1, 1) = 0 Then
+                    If Mid(codi, 1, 1) = "0" Then
                         codi = Mid(codi, 2, 1)
-                        If Mid(codi, 1, 1) = 0 Then
+                        If Mid(codi, 1, 1) = "0" Then
                             Select Case My.Settings.idioma
                                 Case "1"
                                     MsgBox("Introduzca un codigo de Forma de Pago valida")
