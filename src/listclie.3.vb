@@ -134,6 +134,7 @@ Partial Public Class listclie
                             apell_2 = Mid(todo_nom_app, p1, p2)
                             apell_2 = apell_2.Trim()
                             num = 2
+                            If p2 = 0 Then num = 3
                             p1 = p1 + p2 + 2
                         End If
 
@@ -159,11 +160,11 @@ Partial Public Class listclie
                     TIPO_DOC_L = "2"
 
 
-                    pais_exp = Mid(ddd_recib_1, 55, 3)
+                    pais_exp = Mid(ddd_recib_1, 3, 3)
                     pais_exp = Replace(pais_exp, "<", "")
 
                     ' Offsets from 45 on assume a 44-character first line followed directly by the
-                    ' second. Here pais_exp comes from 55-57 and nacionalidad from 3-5.
+                    ' second. Here pais_exp comes from 3-5 and nacionalidad from 55-57.
                     ELdni = Mid(ddd_recib_1, 45, 9)
                     ELdni = Replace(ELdni, "<", "")
 
@@ -187,7 +188,7 @@ Partial Public Class listclie
                     d_ca = Mid(ddd_recib_1, 70, 2)
 
 
-                    nacionalidad = Mid(ddd_recib_1, 3, 3)
+                    nacionalidad = Mid(ddd_recib_1, 55, 3)
                     nacionalidad = Replace(nacionalidad, "<", "")
 
 
@@ -234,6 +235,7 @@ Partial Public Class listclie
                             apell_2 = Mid(todo_nom_app, p1, p2)
                             apell_2 = apell_2.Trim()
                             num = 2
+                            If p2 = 0 Then num = 3
                             p1 = p1 + p2 + 2
 
                         End If
@@ -287,8 +289,9 @@ Partial Public Class listclie
                 End If
             End With
 
-            ' The handler is added on every successful call and not removed here, so each call
-            ' adds another subscription.
+            ' Any earlier subscription is removed before the handler is added, so only one
+            ' remains.
+            RemoveHandler sppuerto3.DataReceived, AddressOf DataReceviedHandler_3
             AddHandler sppuerto3.DataReceived, AddressOf DataReceviedHandler_3
 
         Catch ex As Exception
@@ -323,9 +326,10 @@ Partial Public Class listclie
         esc = Chr(27)
 
 
-        ' Carriage returns are not removed by these replacements. The Trim below only drops them
-        ' at either end.
+        ' Carriage returns are removed by these replacements along with the other control
+        ' characters.
         temp_ddd_rec_2 = Replace(temp_ddd_rec_2, stx, "")
+        temp_ddd_rec_2 = Replace(temp_ddd_rec_2, quit, "")
         temp_ddd_rec_2 = Replace(temp_ddd_rec_2, etx, "")
         temp_ddd_rec_2 = Replace(temp_ddd_rec_2, Chr(10), "")
         temp_ddd_rec_2 = Replace(temp_ddd_rec_2, esc, "")
@@ -516,7 +520,9 @@ Partial Public Class listclie
             MsgBox("Primero introduzca el numero de documento de identidad")
         Else
             OpenFileDialog1.Filter = "Archivos jpg|*.jpg"
-            OpenFileDialog1.ShowDialog()
+            If OpenFileDialog1.ShowDialog() <> System.Windows.Forms.DialogResult.OK Then
+                Exit Sub
+            End If
 
             Try
 
