@@ -41,7 +41,7 @@ Partial Public Class listclie
 
         ' Rows with an empty first column are ignored, leaving the previous selection in
         ' ti_doc_data, A_VER and a_eli.
-        If valor_columna_6.ToString() = "" Then
+        If valor_columna_6 Is Nothing OrElse valor_columna_6.ToString() = "" Then
             Exit Sub
         End If
         ' Column 6 holds the document type, column 7 the stored file key and column 0 the record
@@ -153,6 +153,7 @@ Partial Public Class listclie
                 End Try
             End If
         Catch ex As Exception
+            MsgBox("No se pudo abrir el documento: " & ex.Message)
 
         End Try
     End Sub
@@ -187,6 +188,9 @@ Partial Public Class listclie
                 fexpedicion.Text = e.Start.ToString("dd-MM-yyyy")
             Case "expedicion_doc"
                 f_ex_doc.Text = e.Start.ToString("dd-MM-yyyy")
+                If Me.tipo_doc.SelectedIndex = 3 Or Me.tipo_doc.SelectedIndex = 4 Then
+                    f_cad_doc.Text = e.Start.AddMonths(6).ToString("dd-MM-yyyy")
+                End If
             Case "caducidad_doc"
                 f_cad_doc.Text = e.Start.ToString("dd-MM-yyyy")
         End Select
@@ -393,13 +397,13 @@ Partial Public Class listclie
                 cod_p = cod_pais.Text
 
                 ' Leading zeros are stripped before the lookup; "0042" becomes "42".
-                If Mid(cod_p, 1, 1) = 0 Then
+                If Mid(cod_p, 1, 1) = "0" Then
                     cod_p = Mid(cod_p, 2, 3)
-                    If Mid(cod_p, 1, 1) = 0 Then
+                    If Mid(cod_p, 1, 1) = "0" Then
                         cod_p = Mid(cod_p, 2, 2)
-                        If Mid(cod_p, 1, 1) = 0 Then
+                        If Mid(cod_p, 1, 1) = "0" Then
                             cod_p = Mid(cod_p, 2, 1)
-                            If Mid(cod_p, 1, 1) = 0 Then
+                            If Mid(cod_p, 1, 1) = "0" Then
                                 Select Case My.Settings.idioma
                                     Case "1"
                                         MsgBox("Introduzca un codigo de pais valido")
