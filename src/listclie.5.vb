@@ -97,7 +97,7 @@ Partial Public Class listclie
         ' document type and column 2 the description.
         Dim ddd As Object = DataGridView1.Rows(e.RowIndex).Cells(7).Value
 
-        If ddd.ToString() = "" Then
+        If ddd Is Nothing OrElse ddd.ToString() = "" Then
             Exit Sub
         End If
 
@@ -110,36 +110,34 @@ Partial Public Class listclie
         DESC_A_VER = DESC_A_VER.Trim
         Try
             ' ti_doc_data is a string compared with integer cases, so VB converts it to a number.
-            ' Non-numeric text throws and is swallowed below. Case Else leaves bucketName holding
+            ' Non-numeric text throws and is reported below. Case Else leaves bucketName holding
             ' whatever it already held.
             Select Case ti_doc_data
                 Case 1 'DNI
                     GetObject.bucketName = "mp-dni"
-                Case 2 'Pasaporte
-                    GetObject.bucketName = "mp-pasaporte"
-                Case 3 'CARNE CONDUCIR
-                    GetObject.bucketName = "mp-carnet-conducir"
-                Case 4 'DNI EXTRANJERO
-                    GetObject.bucketName = "mp-dni-ext"
-                Case 5 'PERMISO RESIDENCIA
-                    GetObject.bucketName = "mp-permiso-resi"
-                Case 6 'NIE
+                Case 2 'NIE
                     GetObject.bucketName = "mp-nie"
-                Case 7 '02
+                Case 3 '02
                     GetObject.bucketName = "mp-certificado-02"
-                Case 8 '03
+                Case 4 '03
                     GetObject.bucketName = "mp-certificado-03"
-                Case 9 '04
+                Case 5 'Pasaporte
+                    GetObject.bucketName = "mp-pasaporte"
+                Case 6 'CARNE CONDUCIR
+                    GetObject.bucketName = "mp-carnet-conducir"
+                Case 7 'PERMISO RESIDENCIA
+                    GetObject.bucketName = "mp-permiso-resi"
+                Case 8 '04
                     GetObject.bucketName = "mp-certificado-04"
-                Case 10 'Senador
+                Case 9 'Senador
                     GetObject.bucketName = "mp-senador"
-                Case 11 '06
+                Case 10 '06
                     GetObject.bucketName = "mp-certificado-06"
-                Case 12 '07
+                Case 11 '07
                     GetObject.bucketName = "mp-certificado-07"
-                Case 13 'CARNET FAMILIA NUMEROSA
+                Case 12 'CARNET FAMILIA NUMEROSA
                     GetObject.bucketName = "mp-carnet-fam-num"
-                Case 14 'CARNET FAMILIA NO BENEFICIARIA
+                Case 13 'CARNET FAMILIA NO BENEFICIARIA
                     GetObject.bucketName = "mp-no-ben-99"
                 Case Else
             End Select
@@ -162,7 +160,7 @@ Partial Public Class listclie
             interno = Len(A_VER)
             Dim ult_cuatro As String
             ' If the key is shorter than 4 characters, the start position drops below 1 and Mid
-            ' throws. The outer Try then swallows it and nothing is opened.
+            ' throws. The outer Try then reports it and nothing is opened.
             ult_cuatro = Mid(A_VER, interno - 3, 4)
 
             ' This comparison is case-sensitive. Only a lowercase ".pdf" key goes to the default
@@ -181,6 +179,7 @@ Partial Public Class listclie
             End If
 
         Catch ex As Exception
+            MsgBox("Error cargando el documento")
         End Try
 
     End Sub
@@ -193,8 +192,8 @@ Partial Public Class listclie
                 ' The stored object is only touched and the document list refreshed when setting
                 ' np is "1"; otherwise only the local deletion runs.
                 If My.Settings.np = "1" Then
-                    ' ti_doc_data and A_VER are only set by a double-click in DataGridView1, so
-                    ' they describe the last document opened there.
+                    ' ti_doc_data and A_VER are set with a_eli by a click on a row of
+                    ' DataGridView1, so they describe the document being deleted.
                     Select Case ti_doc_data
                         Case 1 'DNI
                             UploadObject.bucketName = "mp-dni"
