@@ -63,12 +63,15 @@ Partial Public Class listclie
     Private Sub Button19_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button19.Click
         If My.Settings.np <> "1" Then : Exit Sub : End If
         ' en_proceso blocks a second click while the document is loaded and the PDF is built. It
-        ' is cleared only after both calls return.
+        ' is cleared once both calls finish, even when one of them throws.
         If en_proceso = True Then : Exit Sub : End If
         en_proceso = True
-        Form1.cargar_doc_alta_clie(DNI.Text)
-        CREAR_PDF.CREAR_re()
-        en_proceso = False
+        Try
+            Form1.cargar_doc_alta_clie(DNI.Text)
+            CREAR_PDF.CREAR_re()
+        Finally
+            en_proceso = False
+        End Try
     End Sub
 
     Private Sub Label80_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label80.Click
@@ -140,7 +143,7 @@ Partial Public Class listclie
 
     Private Sub COD_PROV_NACIMIENTO_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles COD_PROV_NACIMIENTO.TextChanged
         If My.Settings.np <> "1" Then : Exit Sub : End If
-        If cod_prov.Text = "0000" Then : Exit Sub
+        If COD_PROV_NACIMIENTO.Text = "0000" Then : Exit Sub
         End If
         PROV_NACIMIENTO.Text = Form1.PROVINCIA_POR_CODE(COD_PROV_NACIMIENTO.Text)
     End Sub
@@ -576,7 +579,7 @@ Partial Public Class listclie
                     ' f_ex_doc is written first because the six-month expiry below is parsed back
                     ' from its text.
                     f_ex_doc.Text = e.Start.ToString("dd-MM-yyyy")
-                    If Me.tipo_doc.SelectedIndex = 7 Or Me.tipo_doc.SelectedIndex = 8 Then
+                    If Me.tipo_doc.SelectedIndex = 3 Or Me.tipo_doc.SelectedIndex = 4 Then
 
                         f_exp_date = CDate(f_ex_doc.Text)
                         f_date_caduc = f_exp_date.AddMonths(6)
