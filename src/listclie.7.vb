@@ -29,7 +29,7 @@ Partial Public Class listclie
         Else
             ' Cleared only when both dates still hold the placeholder, so dates the user typed
             ' after unchecking are kept.
-            If f_ex_doc.Text = "01/01/1970" And f_cad_doc.Text = "01/01/1970" Then
+            If f_ex_doc.Text = "01-01-1970" And f_cad_doc.Text = "01-01-1970" Then
                 f_ex_doc.Text = ""
                 f_cad_doc.Text = ""
             End If
