@@ -31,6 +31,7 @@ Public Class listsubfam
         Dim drFinal As IDataReader
         drFinal = comando.ExecuteReader
         Dim imgart() As Byte
+        Try
         While drFinal.Read
             Me.cod.Text = drFinal.Item(("id"))
             Me.desc.Text = drFinal.Item(("descripcion"))
@@ -41,6 +42,9 @@ Public Class listsubfam
             Me.pag.Text = drFinal.Item(("pagina"))
             ' A missing or unreadable filename or image is ignored, so the rest of the record
             ' still shows.
+            Me.Label8.Text = ""
+            Me.Label1.Text = "---"
+            Me.PictureBox1.Image = Nothing
             Try
                 Me.Label8.Text = drFinal.Item(("filename"))
                 imgart = drFinal.Item("imagen")
@@ -49,7 +53,10 @@ Public Class listsubfam
             End Try
 
         End While
-        Form1.dbCon.Close()
+        Finally
+            drFinal.Close()
+            Form1.dbCon.Close()
+        End Try
     End Sub
 
     Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
@@ -83,7 +90,7 @@ Public Class listsubfam
 
         OpenFileDialog1.Filter = "Archivos Jpg|*.jpg"
 
-        OpenFileDialog1.ShowDialog()
+        If OpenFileDialog1.ShowDialog() <> DialogResult.OK Then Exit Sub
 
         Try
             Me.PictureBox1.Load(OpenFileDialog1.FileName)
@@ -111,7 +118,7 @@ Public Class listsubfam
                     MsgBox("No se cargo la imagen")
             End Select
         End Try
-        ' This runs even if the user cancelled or the load failed.
+        ' This runs even if the load failed.
         Me.Label1.Text = OpenFileDialog1.FileName
     End Sub
    
