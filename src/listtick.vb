@@ -1002,8 +1002,16 @@ Public Class listtick
         Dim n_ventas_contado, Total_tarjeta, Total_huella, total_num_recargas, total_num_invitaciones, total_cantidad As Double
         Dim n_filas_bd, indice_f_pago As Integer
         Numfilaszzz = DataGrid4.RowCount
-        ' With an empty grid the status-bar labels keep the totals of the previous search.
+        ' With an empty grid the status-bar labels are set to zero before leaving.
         If Numfilaszzz = 0 Then
+            totti.Text = "0"
+            totvc.Text = "0"
+            totvt.Text = "0"
+            totvh.Text = "0"
+            totr.Text = "0"
+            toti.Text = "0"
+            totvtc.Text = "0"
+            totv.Text = "0"
             Exit Sub
         End If
         ' These lists are refilled so the detail dialog's combos hold the entries whose indexes
@@ -1084,6 +1092,8 @@ Public Class listtick
 
     End Sub
     Private Sub DataGrid4_CellContentClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DataGrid4.CellContentClick
+        ' CellClick also runs for this click and already opens the ticket dialog.
+        Exit Sub
 
 
         If Not e.RowIndex >= 0 Then  '''pulsar en cabecera columna'''
@@ -1426,6 +1436,7 @@ Public Class listtick
         punto_logo.X = 15
         punto_logo.Y = 15
         If img IsNot Nothing Then e.Graphics.DrawImage(img, punto_logo)
+        If img IsNot Nothing Then img.Dispose()
         e.Graphics.DrawString("D-TPV - Listado de TICKETS y Ventas", fonttot, Brushes.Black, 130, 120)
 
 
@@ -1521,6 +1532,8 @@ Public Class listtick
             For c = 0 To Columnas - 1
                 Try
                     e.Graphics.DrawString(datgr.Item(c, f).Value, faux, Brushes.Black, xPos, yPos)
+                Catch
+                End Try
 
                     Select Case c
 
@@ -1556,8 +1569,6 @@ Public Class listtick
                         Case Else
                             xPos += 60
                     End Select
-                Catch
-                End Try
             Next
             yPos += faux.GetHeight(e.Graphics)
             iFila1 = iFila1 + 1
@@ -1581,7 +1592,7 @@ Public Class listtick
                 yPos += LineHeight
                 yPos += LineHeight
 
-                e.Graphics.DrawString("Rapport généré 'D-TPV de la journée: " & Now.ToString & " - Filtrer la recherche de la " & Filtro_Busqueda_ARQUEOS.fechalistados1.Text & " jusqu'à ce que" & Filtro_Busqueda_ARQUEOS.fechalistados2.Text & " - Page " & pagina, faux, Brushes.Black, 10, 775)
+                e.Graphics.DrawString("Rapport généré 'D-TPV de la journée: " & Now.ToString & " - Filtrer la recherche de la " & Me.fechalistados1.Text & " jusqu'à ce que" & Me.fechalistados2.Text & " - Page " & pagina, faux, Brushes.Black, 10, 775)
             Case "3"
                 e.Graphics.DrawString("Total Number TICKETS:" & totti.Text & "Total Sales Counted:" & Form1.poner_ceros_importes(totvc.Text) & "Credit Card Sales Total:" & Form1.poner_ceros_importes(totvtc.Text) & "Total Sales:" & Form1.poner_ceros_importes(totv.Text), faux, Brushes.Black, 10, 760)
 
@@ -1601,7 +1612,7 @@ Public Class listtick
         yPos += LineHeight
         ' A further page is requested only when the row loop stopped at the 730 limit. pagina
         ' numbers the footer of that next page.
-        If yPos >= 730 Then
+        If f < Filas Then
             e.HasMorePages = True
             pagina = pagina + 1
         Else
