@@ -47,8 +47,7 @@ Public Class listtickapar
         ' The delete button is disabled only when both conditions hold: the role label is not the
         ' manager text and solo_encargado_eliminar is "1". In every other case it is enabled, so
         ' both inner branches for the manager give True. The manager text depends on the language:
-        ' "2" compares against "Manager", and the other values compare against "Encargado". This
-        ' handler has no case for "3", so language "3" is checked against "Encargado".
+        ' "2" and "3" compare against "Manager", and the other values compare against "Encargado".
         Select Case My.Settings.idioma
             Case "1"
                 If TPV.cama_encar.Text = "Encargado" Then
@@ -64,7 +63,7 @@ Public Class listtickapar
                         Button3.Enabled = True
                     End If
                 End If
-            Case "2"
+            Case "2", "3"
                 If TPV.cama_encar.Text = "Manager" Then
                     If My.Settings.solo_encargado_eliminar = "1" Then
                         Button3.Enabled = True
@@ -378,13 +377,13 @@ Public Class listtickapar
         ' Closing first keeps Open from throwing on a connection that was left open by an earlier
         ' call.
         If Not (Form1.dbCon4 Is Nothing) Then Form1.dbCon4.Close()
-        Form1.dbCon4.Open()
         Try
-
+            Form1.dbCon4.Open()
         Catch myerror As MySqlException
             MsgBox(myerror.Message.ToString)
             salir = False
         End Try
+        If Not salir Then Exit Sub
         Dim cmd As New MySqlCommand
         Dim reader As IDataReader
         cmd.Connection = Form1.dbCon4
@@ -436,13 +435,13 @@ Public Class listtickapar
 
 
         If Not (Form1.dbCon4 Is Nothing) Then Form1.dbCon4.Close()
-        Form1.dbCon4.Open()
         Try
-
+            Form1.dbCon4.Open()
         Catch myerror As MySqlException
             MsgBox(myerror.Message.ToString)
             salir = False
         End Try
+        If Not salir Then Exit Sub
         Dim cmd As New MySqlCommand
         Dim reader As IDataReader
         cmd.Connection = Form1.dbCon4
@@ -502,13 +501,13 @@ Public Class listtickapar
         Dim PDA As String
         Dim c_ticket As String
         If Not (Form1.dbCon4 Is Nothing) Then Form1.dbCon4.Close()
-        Form1.dbCon4.Open()
         Try
-
+            Form1.dbCon4.Open()
         Catch myerror As MySqlException
             MsgBox(myerror.Message.ToString)
             salir = False
         End Try
+        If Not salir Then Exit Sub
         Dim cmd As New MySqlCommand
         Dim reader As IDataReader
         cmd.Connection = Form1.dbCon4
