@@ -42,6 +42,7 @@ Public Class listvend
         ntarjeta.Text = ""
         pw2.Text = ""
         usuario.Text = ""
+        OpenFileDialog1.FileName = ""
         CheckBox_dtpva_m_mesas.Checked = False
         CheckBox_dtpva_m_varios.Checked = False
         CheckBox_dtpva_m_recargar.Checked = False
@@ -152,11 +153,11 @@ Public Class listvend
             Case "2"
                 OpenFileDialog1.Filter = "fichiers JPG | JPG | * | *. Bmp Bmp. | Fichiers GIF | * | Gif. Icône des fichiers | *. Ico"
             Case "3"
-                OpenFileDialog1.Filter = "Jpg Files | *. Jpg | bmp | *. Bmp | gif files | *. Gif | icon files | *. Ico"
+                OpenFileDialog1.Filter = "Jpg Files|*.jpg|Bmp Files|*.bmp|Gif Files|*.gif|Icon Files|*.ico"
             Case Else
                 OpenFileDialog1.Filter = "Archivos Jpg|*.jpg|Archivos Bmp|*.bmp|Archivos Gif|*.gif|Archivos de íconos|*.ico"
         End Select
-        OpenFileDialog1.ShowDialog()
+        If OpenFileDialog1.ShowDialog() <> DialogResult.OK Then Exit Sub
         Try
             PictureBox1.Load(OpenFileDialog1.FileName)
             PictureBox1.Width = 45
