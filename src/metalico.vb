@@ -230,8 +230,8 @@ Public Class metalico
                 impfp1.Text = impt.Text
                 TPV.Cantidad.Text = impfp1.Text
             ElseIf fp1.Text = "Contado" And fp2.Text = "TC" Then
-                impfp1.Text = CDbl(impt.Text) - CDbl(impfp2.Text)
-                TPV.Cantidad.Text = impe.Text
+                impfp1.Text = Math.Round(CDbl(impt.Text) - CDbl(impfp2.Text), 2)
+                TPV.Cantidad.Text = impfp1.Text
             End If
 
 
