@@ -58,17 +58,24 @@ Public Class MODIFICAR_DIVISA
             If Form1.dbCon IsNot Nothing Then
                 Form1.dbCon.Close()
             End If
-            Form1.dbCon.Open()
-            Dim com3 As New MySqlCommand
-            ' The typed values go in as parameters, so they are not spliced into the SQL text.
-            com3.CommandText = "uPDAte DIVISAS set descripcion= @descripcion, simbolo = @simbolo Where ID = @id"
-            com3.Parameters.AddWithValue("@descripcion", Me.div.Text)
-            com3.Parameters.AddWithValue("@simbolo", simbolo_divisa.Text)
-            com3.Parameters.AddWithValue("@id", codn)
-            com3.CommandType = CommandType.Text
-            com3.Connection = Form1.dbCon
-            com3.ExecuteNonQuery()
-            Form1.dbCon.Close()
+            Try
+                Form1.dbCon.Open()
+                Using com3 As New MySqlCommand
+                    ' The typed values go in as parameters, so they are not spliced into the SQL text.
+                    com3.CommandText = "uPDAte DIVISAS set descripcion= @descripcion, simbolo = @simbolo Where ID = @id"
+                    com3.Parameters.AddWithValue("@descripcion", Me.div.Text)
+                    com3.Parameters.AddWithValue("@simbolo", simbolo_divisa.Text)
+                    com3.Parameters.AddWithValue("@id", codn)
+                    com3.CommandType = CommandType.Text
+                    com3.Connection = Form1.dbCon
+                    com3.ExecuteNonQuery()
+                End Using
+            Catch ex As Exception
+                MsgBox(ex.Message)
+                Exit Sub
+            Finally
+                Form1.dbCon.Close()
+            End Try
             Select Case My.Settings.idioma
                 Case "1"
                     MsgBox("Cambios Guardados")
