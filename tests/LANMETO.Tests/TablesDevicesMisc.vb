@@ -328,6 +328,37 @@ Public Class TablesDevicesMisc
         Ui(Sub() F.listclie.Hide())
     End Sub
 
+    ''' <summary>The serial card reader (lee_t_c_com) sends the track in pieces: a first piece with only
+    ''' "%" and a carriage return after the track. The card still reaches its fields.</summary>
+    <Fact>
+    Sub La_tarjeta_leida_a_trozos_por_el_puerto_se_lee_en_sus_campos()
+        Dim pista = "%B1234567890123456^GARCIA/ANA^2712101000000?"
+        Dim tam = Ui(Function() LANMETO.My.Settings.tam_tarj_bm)
+        Try
+            Ui(Sub()
+                   LANMETO.My.Settings.tam_tarj_bm = pista.Length.ToString()
+                   For Each campo In {F.listclie.N_TARJ, F.listclie.CAD_TARJ_A, F.listclie.CAD_TARJ_M, F.listclie.TIT_TARJ}
+                       campo.Text = ""
+                   Next
+                   F.lee_t_c_com.iniciar_todo(F.listclie.nt_cd_l, F.listclie)
+               End Sub)
+            Avisos()
+            Ui(Sub()
+                   F.lee_t_c_com.DATA_RECI_4("%")
+                   F.lee_t_c_com.DATA_RECI_4(pista.Substring(1))
+                   F.lee_t_c_com.DATA_RECI_4(vbCr)
+               End Sub)
+            Esperar(1000)
+            Assert.DoesNotContain("vuelva a pasar", Avisos())
+            Assert.Equal("1234567890123456|27|12|GARCIA/ANA", Ui(Function() String.Join("|", F.listclie.N_TARJ.Text, F.listclie.CAD_TARJ_A.Text, F.listclie.CAD_TARJ_M.Text, F.listclie.TIT_TARJ.Text.Trim)))
+        Finally
+            Ui(Sub()
+                   LANMETO.My.Settings.tam_tarj_bm = tam
+                   F.listclie.Hide()
+               End Sub)
+        End Try
+    End Sub
+
     <Fact>
     Sub Una_huella_se_registra_en_el_alta_y_reconoce_al_cliente_en_el_TPV()
         Avisos()
