@@ -166,4 +166,33 @@ Public Class VentaTarjeta
         Venta.EsperarA(fin, "el canjeo no se cerró")
         Assert.Equal("70", Valor("SELECT puntos FROM CLIENTES WHERE id = 9712").ToString)
     End Sub
+
+    ''' <summary>An article picked with no customer and the window closed: the remainder goes back to
+    ''' zero, so the exchange button is on when the window opens again. Pressing it with no customer
+    ''' writes nothing and leaves the window open.</summary>
+    <Fact>
+    Sub Canjeo_sin_cliente_no_se_anota()
+        Clientes()
+        Ejecutar("DELETE FROM ARTICULOS_PUNTOS WHERE ID = 9702")
+        Ejecutar("INSERT INTO ARTICULOS_PUNTOS (ID, REFERENCIA, DESCRIPCION, COSTE_PUNTOS) VALUES (9702, 'RVT2', 'RegaloVT Dos', '40')")
+        Venta.AbrirTPV()
+        Dim fin = Empezar(Sub() Venta.Clic(F.TPV.Button61))
+        Venta.EsperarA(Function() F.canjeO_puntos.Visible)
+        Ui(Sub()
+               Dim g = F.canjeO_puntos.DataGrid3
+               Dim fila = g.Rows.Cast(Of DataGridViewRow).First(Function(r) r.Cells(0).Value.ToString = "9702").Index
+               GetType(DataGridView).GetMethod("OnCellClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(g, {New DataGridViewCellEventArgs(0, fila)})
+               Assert.Equal("-40", F.canjeO_puntos.pr.Text)
+               Venta.Clic(F.canjeO_puntos.Button1)
+           End Sub)
+        Venta.EsperarA(fin, "el canjeo no se cerró")
+        fin = Empezar(Sub() Venta.Clic(F.TPV.Button61))
+        Venta.EsperarA(Function() F.canjeO_puntos.Visible)
+        Assert.Equal("|True", Ui(Function() F.canjeO_puntos.ids.Text & "|" & F.canjeO_puntos.Button16.Enabled))
+        Ui(Sub() Venta.Clic(F.canjeO_puntos.Button16))
+        Assert.True(Ui(Function() F.canjeO_puntos.Visible))
+        Ui(Sub() Venta.Clic(F.canjeO_puntos.Button1))
+        Venta.EsperarA(fin, "el canjeo no se cerró")
+        Assert.Equal("0|100", Valor("SELECT puntos FROM CLIENTES WHERE id = 9711").ToString & "|" & Valor("SELECT puntos FROM CLIENTES WHERE id = 9712").ToString)
+    End Sub
 End Class
