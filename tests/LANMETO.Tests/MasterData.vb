@@ -403,6 +403,24 @@ Public Class MasterData
         Assert.Equal(0L, Cuenta("SELECT COUNT(*) FROM COLORES WHERE descripcion='MD Azul'"))
     End Sub
 
+    ''' <summary>A colour just deleted is no longer the one picked: Delete again asks for a colour.</summary>
+    <Fact>
+    Sub Color_borrado_deja_de_estar_elegido()
+        Ejecutar("DELETE FROM COLORES WHERE descripcion LIKE 'MD %'")
+        Ejecutar("INSERT INTO COLORES (id, descripcion) SELECT COALESCE(MAX(id), 0) + 1, 'MD Verde' FROM COLORES")
+        Menu("Colores")
+        Ui(Sub() Pulsar(F.colores.DataGrid4, "MD Verde"))
+        ConfirmandoSi(Sub() Clic(F.colores.Button3))
+        Assert.Equal(0L, Cuenta("SELECT COUNT(*) FROM COLORES WHERE descripcion='MD Verde'"))
+        SyncLock Mensajes
+            Mensajes.Clear()
+        End SyncLock
+        ConfirmandoSi(Sub() Clic(F.colores.Button3))
+        SyncLock Mensajes
+            Assert.Contains(Mensajes, Function(m) m.Contains("Seleccione color a Eliminar"))
+        End SyncLock
+    End Sub
+
     <Fact>
     Sub Grupos_se_dan_de_alta_y_cambian()
         Ejecutar("DELETE FROM GRUPO WHERE descripcion LIKE 'MD %'")
