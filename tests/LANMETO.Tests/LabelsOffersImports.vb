@@ -226,6 +226,39 @@ Public Class LabelsOffersImports
         Assert.NotNull(Nuevo_pdf(antes))
     End Sub
 
+    ''' <summary>
+    ''' The designer opened again as Opciones opens it (positions, then fonts): each field's menu item
+    ''' is ticked as the field is shown, and each font list holds each family once.
+    ''' </summary>
+    <Fact>
+    Sub Diseno_de_tarjeta_abierto_otra_vez_marca_sus_campos()
+        Menu("Diseño de tarjetas")
+        Dim antes = Ui(Function() {LANMETO.My.Settings.visi_nom_cli, LANMETO.My.Settings.visi_cif_clie, LANMETO.My.Settings.visi_fecha_hora, LANMETO.My.Settings.visi_n_fact})
+        Try
+            For Each vez In {1, 2}
+                Ui(Sub()
+                       LANMETO.My.Settings.visi_nom_cli = True
+                       LANMETO.My.Settings.visi_cif_clie = False
+                       LANMETO.My.Settings.visi_fecha_hora = True
+                       LANMETO.My.Settings.visi_n_fact = False
+                       F.dise_tarj.cargar_posiciones()
+                       F.dise_tarj.cargar_fuentes()
+                   End Sub)
+            Next
+            ' Name and date are shown, tax id and invoice number hidden.
+            Assert.Equal("True|False|True|False", Ui(Function() String.Join("|", F.dise_tarj.ToolStripMenuItem2c.Checked, F.dise_tarj.ToolStripMenuItem1c.Checked, F.dise_tarj.ToolStripMenuItem2f.Checked, F.dise_tarj.ToolStripMenuItem1f.Checked)))
+            Dim familias = New Drawing.Text.InstalledFontCollection().Families.Length
+            Assert.Equal(familias, Ui(Function() F.dise_tarj.ToolStripComboBox3c.Items.Count))
+        Finally
+            Ui(Sub()
+                   LANMETO.My.Settings.visi_nom_cli = antes(0)
+                   LANMETO.My.Settings.visi_cif_clie = antes(1)
+                   LANMETO.My.Settings.visi_fecha_hora = antes(2)
+                   LANMETO.My.Settings.visi_n_fact = antes(3)
+               End Sub)
+        End Try
+    End Sub
+
     '--------------------------------------------------------------- imports from Excel
 
 
