@@ -514,6 +514,9 @@ Partial Public Class TPV
         ' The slip always fits on one page.
         e.HasMorePages = False
 
+        font.Dispose()
+        negritas.Dispose()
+        Fuente_pie.Dispose()
 
     End Sub
 
