@@ -428,7 +428,11 @@ Partial Public Class TPV
                 ' The file name joins a fixed folder to MainWindow.nombre_img. A missing file or a
                 ' bad image lands in the Catch, which shows the path and lets the receipt go on
                 ' printing.
-                PictureBox4.Image = Image.FromFile("c:\infodTPV2\firmas\" + MainWindow.nombre_img)
+                Dim img_ant As Image = PictureBox4.Image
+                Using img_fir As Image = Image.FromFile("c:\infodTPV2\firmas\" + MainWindow.nombre_img)
+                    PictureBox4.Image = New Bitmap(img_fir)
+                End Using
+                If img_ant IsNot Nothing Then img_ant.Dispose()
                 x_size_fir_ant = PictureBox4.Image.Width
                 y_size_fir_ant = PictureBox4.Image.Height
 
@@ -466,6 +470,9 @@ Partial Public Class TPV
         ' Every receipt is exactly one page; nothing here checks whether the content fits.
         e.HasMorePages = False
 
+        yy.Dispose()
+        y_small.Dispose()
+        f_base.Dispose()
 
     End Sub
 
@@ -689,7 +696,7 @@ Partial Public Class TPV
         entrdat.modo_numeros = True
         entrdat.entdatos(d_t, Me, 0)
         entrdat.modo_numeros = False
-        Replace(d_t.Text, ".", ",")
+        d_t.Text = Replace(d_t.Text, ".", ",")
     End Sub
 
     Private Sub d_t_TextChanged(sender As Object, e As EventArgs) Handles d_t.TextChanged
@@ -707,7 +714,7 @@ Partial Public Class TPV
         ' This entry fills d_temp, not d_t.
         entrdat.entdatos(d_temp, Me, 0)
         entrdat.modo_numeros = False
-        Replace(d_t.Text, ".", ",")
+        d_temp.Text = Replace(d_temp.Text, ".", ",")
     End Sub
 
     Private Sub Button30_Click(sender As Object, e As EventArgs) Handles Button30.Click
