@@ -365,4 +365,16 @@ Public Class Venta
             Ui(Sub() LANMETO.My.Settings.usar_promo3x2 = antes)
         End Try
     End Sub
+
+    <Fact>
+    Sub Signo_pulsado_dos_veces_con_la_cantidad_vacia()
+        AbrirTPV()
+        ' The first press leaves a lone minus for the digits to follow; the second takes it away.
+        Ui(Sub()
+               F.TPV.Cantidad.Text = ""
+               Clic(F.TPV.Button50)
+               Clic(F.TPV.Button50)
+           End Sub)
+        Assert.Equal("", Ui(Function() F.TPV.Cantidad.Text))
+    End Sub
 End Class
