@@ -377,4 +377,28 @@ Public Class Venta
            End Sub)
         Assert.Equal("", Ui(Function() F.TPV.Cantidad.Text))
     End Sub
+
+    <Fact>
+    Sub Descuentos_tecleados_con_punto_quedan_con_coma()
+        AbrirTPV()
+        Dim antes = Ui(Function() {F.TPV.d_t.Text, F.TPV.ndto.Text, F.TPV.d_temp.Text})
+        Try
+            ' The ticket's discount (Button31) and the next line's (Button12), typed with a point on the number keys.
+            Caja(Function() F.TPV.Button31, Function() F.entrdat, Sub()
+                                                                      F.entrdat.TextBox1.Text = "5.5"
+                                                                      F.entrdat.Button1.PerformClick()
+                                                                  End Sub)
+            Caja(Function() F.TPV.Button12, Function() F.entrdat, Sub()
+                                                                      F.entrdat.TextBox1.Text = "2.5"
+                                                                      F.entrdat.Button1.PerformClick()
+                                                                  End Sub)
+            Assert.Equal("5,5|5,5|2,5", Ui(Function() F.TPV.d_t.Text & "|" & F.TPV.ndto.Text & "|" & F.TPV.d_temp.Text))
+        Finally
+            Ui(Sub()
+                   F.TPV.d_t.Text = antes(0)
+                   F.TPV.ndto.Text = antes(1)
+                   F.TPV.d_temp.Text = antes(2)
+               End Sub)
+        End Try
+    End Sub
 End Class
