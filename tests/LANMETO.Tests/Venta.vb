@@ -401,4 +401,22 @@ Public Class Venta
                End Sub)
         End Try
     End Sub
+
+    <Fact>
+    Sub Saldos_de_los_socios_en_frances_con_quien_los_imprime()
+        AbrirTPV()
+        Dim antes = Directory.GetFiles(PDFS)
+        Dim idioma = Ui(Function() LANMETO.My.Settings.idioma)
+        ContestarSi = True
+        Try
+            Ui(Sub()
+                   LANMETO.My.Settings.idioma = "2"
+                   Clic(F.TPV.Button32)
+               End Sub)
+        Finally
+            ContestarSi = False
+            Ui(Sub() LANMETO.My.Settings.idioma = idioma)
+        End Try
+        Assert.Contains("Réalisé par: VendedorVT", PdfNuevo(antes, "Liste des membres et des soldes"))
+    End Sub
 End Class
