@@ -84,18 +84,22 @@ Public Class linea_de_Albaran_a_PROVEEDORES
             End If
 
 
-        Catch
+        Catch ex As Exception
+            referencia_articulo.Text = ""
+            precio_unidad.Text = "0,00"
+            id.Text = "-"
+            MsgBox(ex.Message)
         End Try
     End Sub
     ''' <summary>
-    ''' Recomputes the line total and rewrites all four fields through poner_ceros_importes. CDbl
-    ''' throws on non-numeric text, and the Validated handlers do not catch it.
+    ''' Recomputes the line total and rewrites all four fields through poner_ceros_importes. Empty or
+    ''' non-numeric text is read as 0.
     ''' </summary>
     Private Sub calculo_precio()
         Dim precio_unid As String
-        If cantidad.Text = "" Then cantidad.Text = "0"
-        If precio_unidad.Text = "" Then precio_unidad.Text = "0"
-        If descuento_linea.Text = "" Then descuento_linea.Text = "0"
+        If Not IsNumeric(cantidad.Text) Then cantidad.Text = "0"
+        If Not IsNumeric(precio_unidad.Text) Then precio_unidad.Text = "0"
+        If Not IsNumeric(descuento_linea.Text) Then descuento_linea.Text = "0"
         ' The discount is a percentage of the unit price, rounded to cents before multiplying:
         ' price 10,00 with 15 gives 8,50, and quantity 3 gives 25,50. CDbl follows the current
         ' culture, and these texts use a comma decimal separator.
