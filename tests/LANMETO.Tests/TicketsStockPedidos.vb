@@ -105,6 +105,33 @@ Public Class TicketsStockPedidos
     End Sub
 
     <Fact>
+    Sub Stock_por_referencia_con_el_proveedor_vacio()
+        Dim ing = ArticuloConIngrediente("TSPTEST Pimienta", "TSP-RV", "8400000097004")
+        Try
+            Ui(Sub()
+                   Menu("Artículos", "Añadir stock").PerformClick()
+                   With F.añadir_estock_ref_desc
+                       .TextBox2.Text = "TSPTEST Pimienta"
+                       Evento(.DataGrid1, "OnCellClick", 0)
+                       ' The supplier box emptied by hand before the insert.
+                       .id_proveedor.Text = ""
+                       .cantidad.Text = "2"
+                       .albaran.Text = "ALB-TSPV"
+                       .Button2.PerformClick()
+                   End With
+               End Sub)
+            Esperar(300)
+            Assert.Equal("6", Valor("SELECT STOCK FROM INGREDIENTES WHERE id = @p0", ing).ToString)
+            Assert.Equal("ALB-TSPV|2", Valor("SELECT CONCAT_WS('|', albaran, cantidad_incrementada_ingrediente) FROM INCREMENTOS_DE_STOCK WHERE id_ingrediente = @p0", ing))
+        Finally
+            Ui(Sub()
+                   F.añadir_estock_ref_desc.id_proveedor.Text = "000000"
+                   F.añadir_estock_ref_desc.Button1.PerformClick()
+               End Sub)
+        End Try
+    End Sub
+
+    <Fact>
     Sub Arqueo_a_mano_con_importes_vacios_y_busqueda()
         Ejecutar("INSERT INTO LOCALES (id, descripcion) VALUES (1, 'Local uno') ON DUPLICATE KEY UPDATE id = id")
         Ejecutar("INSERT INTO TPV (id, n_local, descripcion) VALUES (1, '1', 'Caja uno') ON DUPLICATE KEY UPDATE id = id")
