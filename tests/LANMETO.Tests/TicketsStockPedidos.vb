@@ -227,4 +227,49 @@ Public Class TicketsStockPedidos
                 End Sub)
         Assert.Equal("6,00", Valor("SELECT Importe FROM PEDIDOS_A_PROVEEDORES WHERE id = @p0", numero))
     End Sub
+
+    <Fact>
+    Sub Pedido_a_proveedor_nuevo_no_borra_una_linea_del_anterior()
+        Ejecutar("INSERT INTO PROVEEDORES (id, nombre) VALUES (9311, 'TspProve') ON DUPLICATE KEY UPDATE nombre = 'TspProve'")
+        Ejecutar("INSERT INTO FORMAS_DE_PAGO (id, descripcion) VALUES (9311, 'TspContado') ON DUPLICATE KEY UPDATE descripcion = 'TspContado'")
+        Ejecutar("INSERT INTO DIVISAS (id, descripcion, simbolo) VALUES (1, 'MD Dolar', 'US$') ON DUPLICATE KEY UPDATE id = id")
+        Ejecutar("DELETE FROM ARTICULOS WHERE codigo = 'TSP-PB'")
+        Ejecutar("INSERT INTO ARTICULOS (codigo, descripcion, ps1, ps_Compra, iva) VALUES ('TSP-PB', 'TspArt guardado', '2,00', '1,50', 1)")
+        Ejecutar("DELETE FROM LINEAS_PEDIDOS_A_PROVEEDORES WHERE descripcion_articulo = 'TspArt guardado'")
+        Ui(Sub() CType(F.Form1.MenuStrip1.Items("PedidosYAlbaranesToolStripMenuItem"), ToolStripMenuItem).DropDownItems.Cast(Of ToolStripItem).First(Function(i) i.Text = "Pedidos a proveedores").PerformClick())
+        ' An order saved with its line picked in the grid.
+        Dialogo(Sub() F.PEDIDOS_A_PROVEEDORES.Button1.PerformClick(), Function() F.alta_pedido_a_proveedores.Visible,
+                Sub()
+                    Ui(Sub()
+                           With F.alta_pedido_a_proveedores
+                               .cod_prove.Text = "009311" : .COD_F_PAGO.Text = "9311" : .COD_DIV.Text = "0001"
+                           End With
+                       End Sub)
+                    Dialogo(Sub() F.alta_pedido_a_proveedores.Button7.PerformClick(), Function() F.Linea_de_Pedido_a_PROVEEDORES.Visible,
+                            Sub() Ui(Sub()
+                                         With F.Linea_de_Pedido_a_PROVEEDORES
+                                             .referencia_articulo.Text = "TSP-PB"
+                                             .Button2.PerformClick()
+                                             .cantidad.Text = "1,00"
+                                             .Button9.PerformClick()
+                                         End With
+                                     End Sub))
+                    Ui(Sub() Evento(F.alta_pedido_a_proveedores.DataGrid4, "OnCellClick", 0))
+                    Ui(Sub() F.alta_pedido_a_proveedores.Button9.PerformClick())
+                End Sub)
+        Assert.Equal(1L, Convert.ToInt64(Valor("SELECT COUNT(*) FROM LINEAS_PEDIDOS_A_PROVEEDORES WHERE descripcion_articulo = 'TspArt guardado'")))
+        ' A new order: Eliminar with no line picked, confirmed, then leave without saving.
+        Dialogo(Sub() F.PEDIDOS_A_PROVEEDORES.Button1.PerformClick(), Function() F.alta_pedido_a_proveedores.Visible,
+                Sub()
+                    ContestarSi = True
+                    Try
+                        ' OnClick itself, as Mono leaves the window disabled after the previous dialog.
+                        Ui(Sub() GetType(Button).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(F.alta_pedido_a_proveedores.Button5, {EventArgs.Empty}))
+                        Ui(Sub() F.alta_pedido_a_proveedores.Button8.PerformClick())
+                    Finally
+                        ContestarSi = False
+                    End Try
+                End Sub)
+        Assert.Equal(1L, Convert.ToInt64(Valor("SELECT COUNT(*) FROM LINEAS_PEDIDOS_A_PROVEEDORES WHERE descripcion_articulo = 'TspArt guardado'")))
+    End Sub
 End Class
