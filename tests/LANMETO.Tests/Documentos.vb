@@ -192,6 +192,48 @@ Public Class Documentos
         Assert.True(Ui(Function() F.ALBARANES_DE_CLIENTES.DataGrid4.Rows.Cast(Of DataGridViewRow).Any(Function(x) Convert.ToString(x.Cells(2).Value) = numero AndAlso Convert.ToString(x.Cells(3).Value) = "DocCli Prueba")))
     End Sub
 
+    ''' <summary>A line picked and Modificar open the delivery note's line window with that line; Guardar with no currency chosen stores the note with currency 1.</summary>
+    <Fact>
+    Sub Albaran_de_cliente_modificar_linea_y_guardar_sin_divisa()
+        Datos()
+        Ejecutar("DELETE FROM LINEAS_ALBARANES_DE_CLIENTES WHERE descripcion_articulo LIKE 'DocArt%'")
+        Ejecutar("DELETE FROM ALBARANES_DE_CLIENTES WHERE codigo_cliente = '9301'")
+        Menu("Albaranes de clientes")
+        Dim numero = ""
+        Dim cargada = False
+        Dialogo(Sub() F.ALBARANES_DE_CLIENTES.Button1.PerformClick(), Function() F.alta_albaran_de_clientes.Visible,
+                Sub()
+                    numero = Ui(Function() F.alta_albaran_de_clientes.cod_pedido.Text)
+                    Ui(Sub()
+                           F.alta_albaran_de_clientes.cod_prove.Text = "9301"
+                           F.alta_albaran_de_clientes.COD_F_PAGO.Text = "9301"
+                           F.alta_albaran_de_clientes.COD_DIV.Text = "0000"
+                       End Sub)
+                    Dialogo(Sub() F.alta_albaran_de_clientes.Button7.PerformClick(), Function() F.linea_de_albaran_de_CLIENTES.Visible,
+                            Sub() Linea(Function() F.linea_de_albaran_de_CLIENTES, "DOC1", "3,00"))
+                    Ui(Sub()
+                           Dim g = F.alta_albaran_de_clientes.DataGrid4
+                           g.GetType().GetMethod("OnCellClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(g, {New DataGridViewCellEventArgs(0, 0)})
+                           F.Form1.BeginInvoke(Sub() F.alta_albaran_de_clientes.Button6.PerformClick())
+                       End Sub)
+                    For i = 1 To 30
+                        If Ui(Function() F.modificar_linea_de_albaran_de_Cliente.Visible OrElse F.modificar_linea_de_pedido_de_Cliente.Visible) Then Exit For
+                        Esperar(100)
+                    Next
+                    Esperar(500)
+                    cargada = Ui(Function() F.modificar_linea_de_albaran_de_Cliente.Visible AndAlso F.modificar_linea_de_albaran_de_Cliente.referencia_articulo.Text = "DOC1")
+                    Ui(Sub()
+                           If F.modificar_linea_de_albaran_de_Cliente.Visible Then F.modificar_linea_de_albaran_de_Cliente.Button8.PerformClick()
+                           If F.modificar_linea_de_pedido_de_Cliente.Visible Then F.modificar_linea_de_pedido_de_Cliente.Hide()
+                       End Sub)
+                    Esperar(300)
+                    Ui(Sub() F.alta_albaran_de_clientes.Button9.PerformClick())
+                    If Ui(Function() F.alta_albaran_de_clientes.Visible) Then Ui(Sub() F.alta_albaran_de_clientes.Hide())
+                End Sub)
+        Assert.True(cargada, "Modificar no abrió la línea del albarán")
+        Assert.Equal("1", Valor("SELECT codigo_divisa FROM ALBARANES_DE_CLIENTES WHERE numero_albaran = @p0", numero))
+    End Sub
+
     <Fact>
     Sub Pedido_a_proveedor_alta_y_lista()
         Datos()
