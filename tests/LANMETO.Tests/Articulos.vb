@@ -191,6 +191,29 @@ Public Class Articulos
         Assert.Contains("ARTTEST Harina integral", Ui(Function() Filas(F.INGREDIENTES.DataGrid4, 1)))
     End Sub
 
+    ''' <summary>A price with cents entered without VAT keeps its value when focus passes through the price with VAT.</summary>
+    <Fact>
+    Sub Ingrediente_precio_con_decimales_tras_el_precio_con_iva()
+        Dim validar = Sub(c As Control) GetType(Control).GetMethod("OnValidated", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, {EventArgs.Empty})
+        Dim precio = ""
+        Ui(Sub()
+               Menu("Ingredientes").PerformClick()
+               EnDialogo(Sub()
+                             With F.altaINGREDIENTES
+                                 .iva.SelectedIndex = 0
+                                 .ps1.Text = "10,50"
+                                 validar(.ps1)
+                                 validar(.pc1)
+                                 precio = .ps1.Text
+                             End With
+                             Clic(F.altaINGREDIENTES.Button4)
+                         End Sub)
+               Clic(F.INGREDIENTES.Button1)
+           End Sub)
+        Esperar(300)
+        Assert.Equal("10,5", precio)
+    End Sub
+
     <Fact>
     Sub Ingredientes_baja_lo_quita_de_la_lista()
         Ejecutar("DELETE FROM INGREDIENTES WHERE descripcion LIKE 'ARTTEST%'")
