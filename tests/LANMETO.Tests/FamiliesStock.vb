@@ -436,6 +436,26 @@ Public Class FamiliesStock
     End Sub
 
     <Fact>
+    Sub Catalogo_de_puntos_imagen_nueva_solo_para_el_articulo_guardado()
+        Ejecutar("DELETE FROM ARTICULOS_PUNTOS WHERE DESCRIPCION LIKE 'FSTEST Img%'")
+        Ejecutar("INSERT INTO ARTICULOS_PUNTOS (CATEGORIA, COSTE_PUNTOS, DESCRIPCION, REFERENCIA, filename) VALUES ('0', '100', 'FSTEST Img Gorra', 'R-G', 'gorra.jpg'), ('0', '200', 'FSTEST Img Bolsa', 'R-B', 'bolsa.jpg')")
+        Dim logo = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "logotipo2.jpg")
+        ' A new picture for the cap (the file its image button's dialog gives), saved; then the bag, saved as it is.
+        Ui(Sub()
+               Menu("Artículos").PerformClick()
+               F.art_catalogo.nempresa.SelectedIndex = 0
+               ClickFila(F.art_catalogo.DataGrid3, Filas(F.art_catalogo.DataGrid3, "DESCRIPCION").IndexOf("FSTEST Img Gorra"))
+               F.art_catalogo.OpenFileDialog1.FileName = logo
+               F.art_catalogo.guarsec.PerformClick()
+               ClickFila(F.art_catalogo.DataGrid3, Filas(F.art_catalogo.DataGrid3, "DESCRIPCION").IndexOf("FSTEST Img Bolsa"))
+               F.art_catalogo.guarsec.PerformClick()
+           End Sub)
+        Assert.Equal(logo, Valor("SELECT filename FROM ARTICULOS_PUNTOS WHERE DESCRIPCION='FSTEST Img Gorra'"))
+        Assert.Equal("bolsa.jpg", Valor("SELECT filename FROM ARTICULOS_PUNTOS WHERE DESCRIPCION='FSTEST Img Bolsa'"))
+        Ejecutar("DELETE FROM ARTICULOS_PUNTOS WHERE DESCRIPCION LIKE 'FSTEST Img%'")
+    End Sub
+
+    <Fact>
     Sub Tratamientos_alta_lista_y_eleccion()
         Ejecutar("DELETE FROM ARTICULOS WHERE descripcion = 'FSTEST antiparasitario'")
         Ejecutar("DELETE FROM FAMILIAS WHERE descripcion = 'FSTEST Veterinaria'")
