@@ -439,4 +439,38 @@ Public Class Articulos
         Assert.Equal(pieza & "|4", Valor("SELECT CONCAT_WS('|',id_articulo,cant_articulo_lote) FROM LOTES WHERE id_articulo_lote=@p0", lote))
         Assert.Equal("1", Valor("SELECT lote FROM ARTICULOS WHERE ID=@p0", lote))
     End Sub
+
+    ''' <summary>Raises a box's Validated event, as leaving it does.</summary>
+    Private Shared Sub Salir(caja As Control)
+        GetType(Control).GetMethod("OnValidated", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(caja, {EventArgs.Empty})
+    End Sub
+
+    <Fact>
+    Sub Alta_con_margen_vaciado_calcula_los_precios()
+        Dim fallo As Exception = Nothing
+        Dim precios As String = ""
+        Ui(Sub()
+               Menu("Artículos").PerformClick()
+               EnDialogo(Sub()
+                             With F.alta_articulo
+                                 Dim antes = { .ps1.Text, .pc1.Text, .psp.Text, .Beneficio.Text}
+                                 Try
+                                     .iva.SelectedIndex = 1
+                                     .psp.Text = "10,00"
+                                     .Beneficio.Text = ""
+                                     Salir(.Beneficio)
+                                     precios = String.Join("|", .Beneficio.Text, .ps1.Text, .pc1.Text)
+                                 Catch ex As Exception
+                                     fallo = ex
+                                 End Try
+                                 .ps1.Text = antes(0) : .pc1.Text = antes(1) : .psp.Text = antes(2) : .Beneficio.Text = antes(3)
+                                 Clic(.Button4)
+                             End With
+                         End Sub)
+               Clic(F.ARTICULOS.ToolStripMenuItem1)
+           End Sub)
+        Esperar(400)
+        Assert.Null(fallo)
+        Assert.Equal("0,00|10,00|12,10", precios)
+    End Sub
 End Class
