@@ -473,4 +473,32 @@ Public Class Articulos
         Assert.Null(fallo)
         Assert.Equal("0,00|10,00|12,10", precios)
     End Sub
+
+    <Fact>
+    Sub Variante_sin_talla_ni_color_no_se_crea()
+        Ejecutar("DELETE FROM INGREDIENTES WHERE descripcion LIKE 'ARTTEST Camiseta%'")
+        Dim fallo As Exception = Nothing
+        Ui(Sub()
+               Menu("Artículos").PerformClick()
+               EnDialogo(Sub()
+                             With F.alta_articulo
+                                 Try
+                                     .desc.Text = "ARTTEST Camiseta"
+                                     .CheckBox13.Checked = True
+                                     .ttalla.SelectedIndex = -1
+                                     .ccolor.SelectedIndex = -1
+                                     Clic(.Button30)
+                                 Catch ex As Exception
+                                     fallo = ex
+                                 End Try
+                                 .desc.Text = ""
+                                 Clic(.Button4)
+                             End With
+                         End Sub)
+               Clic(F.ARTICULOS.ToolStripMenuItem1)
+           End Sub)
+        Esperar(400)
+        Assert.Null(fallo)
+        Assert.Equal(0L, Convert.ToInt64(Valor("SELECT COUNT(*) FROM INGREDIENTES WHERE descripcion LIKE 'ARTTEST Camiseta%'")))
+    End Sub
 End Class
