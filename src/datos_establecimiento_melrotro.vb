@@ -2,7 +2,7 @@ Public Class datos_establecimiento_melrotro
 
 
     Private Sub Button1_Click(sender As System.Object, e As System.EventArgs) Handles Button1.Click
-        Dim arg_PostData As String = "<?xml version=""1.0"" encoding=""UTF-8""?> <ws-v1c> <login>" + identificador.Text + "</login> <pass><![CDATA[" + contrasena.Text + "]]></pass> <comando nombre=""LoginComercio"" /> </ws-v1c>"
+        Dim arg_PostData As String = "<?xml version=""1.0"" encoding=""UTF-8""?> <ws-v1c> <login>" + System.Security.SecurityElement.Escape(identificador.Text) + "</login> <pass><![CDATA[" + contrasena.Text.Replace("]]>", "]]]]><![CDATA[>") + "]]></pass> <comando nombre=""LoginComercio"" /> </ws-v1c>"
         ' Credentials are saved only when this returns True; otherwise the dialog stays open and
         ' shows the error.
         Dim resp_login As Boolean = Form1.PostData_login(arg_PostData, "https://melrotro.com/ws")
