@@ -368,6 +368,22 @@ Public Class TillsCash
     End Sub
 
     <Fact>
+    Sub Analisis_de_saldos_da_por_error_un_descuadre_grande_en_negativo()
+        ' A balance that no top-up covers: the shortfall is far below zero, not a rounding matter.
+        Ejecutar("REPLACE INTO CLIENTES (id, nombre, apellidos, saldo, saldo_regalo) VALUES (9902, 'Saldo', 'Sin recarga', '100000', '0')")
+        Ejecutar("INSERT INTO TICKETS (cliente, f_pago, fecha, tipo, importe_total, importe_entregado_fp1, saldo_regalo) VALUES ('9902','Contado','2024-07-03','Venta','1','1','0')")
+        Try
+            Menu("Análisis de saldos")
+            Ui(Sub() F.analisis_Saldos.Button1.PerformClick())
+            Assert.True(CDbl(Ui(Function() F.analisis_Saldos.descu.Text)) <= -1)
+            Assert.Equal("¡¡ Error en el redondeo de decimales !!", Ui(Function() F.analisis_Saldos.como.Text))
+        Finally
+            Ejecutar("DELETE FROM CLIENTES WHERE id = 9902")
+            Ejecutar("DELETE FROM TICKETS WHERE cliente = '9902'")
+        End Try
+    End Sub
+
+    <Fact>
     Sub Recargas_y_recargas_gratuitas()
         Dim hoy As Integer = If(Today.DayOfWeek = DayOfWeek.Sunday, 7, CInt(Today.DayOfWeek))
         Dim conf = Valor("SELECT CONCAT_WS('|', en_uso, h_desde, h_hasta, cada_x_euros, imp_rec_grat) FROM CONF_REC_GRAT WHERE ID=@p0", hoy).ToString.Split("|"c)
