@@ -191,4 +191,29 @@ Public Class OpcionesBolsaHostal
            End Sub)
     End Sub
 
+    <Fact>
+    Sub Hostal_la_precuenta_no_toma_la_cuenta_de_la_habitacion_101()
+        ' Room 101 has a parked bill of its own.
+        Ejecutar("DELETE FROM TICKETS_APAR WHERE ticket = '981599'")
+        Ejecutar("INSERT INTO TICKETS_APAR (cliente, n_cliente, comedor, mesa, ticket, importe) VALUES ('0', 'OBH Otro', '1', '1', '981599', '30,00')")
+        Try
+            Ui(Sub() Menu("Hostal").PerformClick())
+            ' A pre-charge: a bill of its own, for the room number typed in its box, not room 101's.
+            Ui(Sub() F.hostal_inicio.Button9.PerformClick())
+            Assert.True(Ui(Function() F.hostal_inicio.Panel2.Visible))
+            Assert.NotEqual("981599", Ui(Function() F.hostal_inicio.n_t.Text))
+            Assert.NotEqual("101", Ui(Function() F.hostal_inicio.h_sel.Text))
+        Finally
+            ' Cancelled, so the room buttons are free again for the next bill.
+            ContestarSi = True
+            Try
+                Ui(Sub() F.hostal_inicio.Button16.PerformClick())
+            Finally
+                ContestarSi = False
+            End Try
+            Ui(Sub() F.hostal_inicio.Hide())
+            Ejecutar("DELETE FROM TICKETS_APAR WHERE ticket = '981599'")
+        End Try
+    End Sub
+
 End Class
