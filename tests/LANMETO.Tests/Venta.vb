@@ -320,6 +320,23 @@ Public Class Venta
     End Sub
 
     <Fact>
+    Sub Pago_fraccionado_imprime_entregado_en_efectivo_lo_que_no_paga_la_tarjeta()
+        AbrirTPV()
+        Ejecutar("UPDATE ARTICULOS SET descripcion = 'ArtVT Cafe fraccionado' WHERE codigo = 'VT1'")
+        VenderArticulo()
+        VenderArticulo()
+        Dim antes = Directory.GetFiles(PDFS)
+        Ui(Sub() LANMETO.My.MySettings.Default.impr_ticket_auto = "1")
+        Posponer(Sub() Clic(F.TPV.Button18))
+        EsperarA(Function() F.pago_fraccionado.Visible)
+        Ui(Sub() F.pago_fraccionado.TextBox1.Text = "3")
+        Posponer(Sub() F.pago_fraccionado.Button1.PerformClick())
+        CobrarEnMetalico("1,84")
+        ' 4,84 paid with 3,00 by card: the ticket shows 1,84 handed over in cash, not the whole 4,84.
+        Assert.Matches(":\s+4,84 €\s+:\s+1,84 €\s+Forma de Pago: Contado", PdfNuevo(antes, "ArtVT Cafe fraccionado"))
+    End Sub
+
+    <Fact>
     Sub Familia_de_precio_unico_vende_con_su_grupo()
         AbrirTPV()
         Ejecutar("UPDATE FAMILIAS SET cobro_unico = '1', precio_c_iva = '1,50', GRUPO = '3' WHERE id = 9701")
