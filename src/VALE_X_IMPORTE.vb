@@ -14,7 +14,7 @@ Public Class Vale_x_importe
         entrdat.entdatos(importe_vale, Me, 0)
 
         entrdat.modo_numeros = False
-        Replace(Me.importe_vale.Text, ".", ",")
+        Me.importe_vale.Text = Replace(Me.importe_vale.Text, ".", ",")
     End Sub
 
     Private Sub TextBox1_TextChanged(sender As Object, e As EventArgs) Handles importe_vale.TextChanged
@@ -567,6 +567,8 @@ Public Class Vale_x_importe
                         xini = xini + incer
                     Next
                 Next
+                color_blanco.Dispose()
+                colo_negro.Dispose()
                 ' The human-readable code goes 40 units down, below the 25-unit bars drawn from
                 ' num_impre + 5.
                 num_impre = num_impre + 40
@@ -576,6 +578,9 @@ Public Class Vale_x_importe
         'fin pie_ticket
         num_impre = num_impre + 10
 
+        font_.Dispose()
+        ticket_font.Dispose()
+        ticket_font_peque.Dispose()
         ' The receipt always fits in one page, so printing stops after it.
         e.HasMorePages = False
     End Sub
