@@ -436,4 +436,31 @@ Public Class Venta
         End Try
         Assert.Contains("Réalisé par: VendedorVT", PdfNuevo(antes, "Liste des membres et des soldes"))
     End Sub
+
+    <Fact>
+    Sub Linea_por_minutos_pausada_cobra_su_precio_por_minuto()
+        AbrirTPV()
+        Ejecutar("INSERT INTO ARTICULOS (codigo, descripcion, iva, tarificacion_minutos, minutos_gratis, minutos_minimos) VALUES ('VT2', 'ArtVT Billar', '1', '1', '0', '0')")
+        Dim art = Valor("SELECT ID FROM ARTICULOS WHERE codigo = 'VT2'").ToString
+        Dim tabla = Ui(Function() "temp_linea_" & F.TPV.Ntpv.Text & "_" & F.TPV.Nsesion.Text & "_" & F.TPV.Nticket.Text)
+        ' A line timed since an hour ago at 2,00 an hour (60 minutes for 2,00).
+        Ejecutar("INSERT INTO `" & tabla & "` (Cod_Articulo, Articulo, Cant, Importe, TP) VALUES (@p0, @p1, '60', '2,00', '0')", art, "[" & Now.AddMinutes(-60).ToString("HH:mm") & "] ArtVT Billar")
+        Ui(Sub()
+               F.TPV.actualizar_ticket()
+               GetType(DataGridView).GetMethod("OnCellDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).
+                   Invoke(F.TPV.DataGridView1, {New DataGridViewCellEventArgs(1, 0)})
+           End Sub)
+        ' Paused with "Pausar - Continuar", answered Yes.
+        ContestarSi = True
+        Try
+            Ui(Sub() Clic(F.TPV.Button69))
+        Finally
+            ContestarSi = False
+        End Try
+        Dim fila = Valor("SELECT CONCAT_WS('|', TP, Cant, Importe) FROM `" & tabla & "`").ToString.Split("|"c)
+        Assert.Equal("1", fila(0))
+        ' Its minutes at 2,00 / 60 a minute: 60 (or 61 by the clock) give 2,00 (or 2,03).
+        Assert.Equal(CDbl(fila(1)) * 2 / 60, CDbl(fila(2)), 2)
+    End Sub
+
 End Class
