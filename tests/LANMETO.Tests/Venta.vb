@@ -463,4 +463,32 @@ Public Class Venta
         Assert.Equal(CDbl(fila(1)) * 2 / 60, CDbl(fila(2)), 2)
     End Sub
 
+    <Fact>
+    Sub Ticket_con_dos_ingredientes_anota_lo_vendido_de_cada_uno()
+        AbrirTPV()
+        Dim nlocal = Ui(Function() F.TPV.Nlocal.Text)
+        Dim stock = If(nlocal = "1", "STOCK", "STOCK" & nlocal)
+        Ejecutar("DELETE FROM INCREMENTOS_DE_STOCK WHERE nombre_ingrediente LIKE 'IngVT%'")
+        Ejecutar("DELETE FROM INGREDIENTES WHERE descripcion LIKE 'IngVT%'")
+        ' Two ingredients with 10 in stock, each with an increment of lot VT-L not yet sold out.
+        Dim ings As New List(Of String)
+        For Each nombre In {"IngVT Harina", "IngVT Sal"}
+            Ejecutar("INSERT INTO INGREDIENTES (descripcion, " & stock & ") VALUES (@p0, '10')", nombre)
+            ings.Add(Valor("SELECT id FROM INGREDIENTES WHERE descripcion = @p0", nombre).ToString)
+            Ejecutar("INSERT INTO INCREMENTOS_DE_STOCK (lote, id_ingrediente, nombre_ingrediente, cantidad_incrementada_ingrediente, local, cantidad_vendida) VALUES ('VT-L', @p0, @p1, '10', @p2, '0')", ings.Last(), nombre, nlocal)
+        Next
+        ' The ticket's scanned lines: 2 of the first, 3 of the second.
+        Dim scan = Ui(Function() "temp_scan_" & F.TPV.Ntpv.Text & "_" & F.TPV.Nsesion.Text & "_" & F.TPV.Nticket.Text)
+        Ejecutar("DROP TABLE IF EXISTS `" & scan & "`")
+        Ejecutar("CREATE TABLE `" & scan & "` (id INT NOT NULL AUTO_INCREMENT PRIMARY KEY, Cod VARCHAR(10) NULL DEFAULT 0, cant VARCHAR(30) NULL DEFAULT 0)")
+        Ejecutar("INSERT INTO `" & scan & "` (Cod, cant) VALUES (@p0, '2'), (@p1, '3')", ings(0), ings(1))
+        Ui(Sub()
+               F.select_lote.n_lote.Text = "VT-L"
+               F.TPV.pasar_scan_temporales_Afinales()
+           End Sub)
+        Assert.Equal("8|2", Valor("SELECT CONCAT_WS('|', i." & stock & ", s.cantidad_vendida) FROM INGREDIENTES i JOIN INCREMENTOS_DE_STOCK s ON s.id_ingrediente = i.id WHERE i.id = @p0", ings(0)).ToString)
+        Assert.Equal("7|3", Valor("SELECT CONCAT_WS('|', i." & stock & ", s.cantidad_vendida) FROM INGREDIENTES i JOIN INCREMENTOS_DE_STOCK s ON s.id_ingrediente = i.id WHERE i.id = @p0", ings(1)).ToString)
+        ' Posted, the scanned lines' table is gone.
+        Assert.Equal(0L, Valor("SELECT COUNT(*) FROM information_schema.tables WHERE table_schema = DATABASE() AND table_name = @p0", scan))
+    End Sub
 End Class
