@@ -338,6 +338,33 @@ Public Class TicketsArqueos
     End Sub
 
     <Fact>
+    Sub Vale_por_importe_tecleado_con_punto()
+        AbrirTPV()
+        Dim n = CStr(Valor("SELECT IFNULL(MAX(CAST(n_vale AS UNSIGNED)), 0) + 1 FROM VALES"))
+        AbrirModal(Sub() F.TPV.Button30.PerformClick(), Function() F.VALES)
+        Ui(Sub() F.VALES.Button1.PerformClick())
+        ' The amount typed in its entry window with a dot, which the number keys let through.
+        AbrirModal(Sub() GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(F.Vale_x_importe.importe_vale, {EventArgs.Empty}),
+                   Function() F.entrdat)
+        Ui(Sub()
+               F.entrdat.TextBox1.Text = "12.5"
+               F.entrdat.Button1.PerformClick()
+           End Sub)
+        EsperarA(Function() Not F.entrdat.Visible, "la ventana de entrada no se cerró")
+        Esperar(300)
+        Dim texto = ImprimirPdf(Sub()
+                                    With F.Vale_x_importe
+                                        .fechalistados2.Text = "2031-05-01"
+                                        Venta.Clic(.Button3)
+                                    End With
+                                End Sub, "12,50")
+        ' Under Mono a hidden window is left disabled by the next modal one: the next voucher gets a new window.
+        Ui(Sub() F.Vale_x_importe.Close())
+        Assert.Contains("12,50", texto)
+        Assert.Equal("12,5|2031-05-01|0", Valor("SELECT CONCAT_WS('|', importe_total, fecha, usado) FROM VALES WHERE n_vale = @p0", n))
+    End Sub
+
+    <Fact>
     Sub Vale_por_ticket_con_las_lineas_elegidas()
         Tickets()
         AbrirTPV()
