@@ -186,9 +186,16 @@ Public Class listARQUEOS
         ' converting it back to a number.
         Dim registros As String = DataGrid4.RowCount
 
-        ' With an empty grid the status labels are not reset and keep the totals of the previous
-        ' search.
+        ' With an empty grid the status labels are set to zero before leaving.
         If registros = 0 Then
+            totti.Text = "0"
+            totvc.Text = "0"
+            totvt.Text = "0"
+            totvh.Text = "0"
+            totr.Text = "0"
+            toti.Text = "0"
+            totvtc.Text = "0"
+            totv.Text = "0"
             Exit Sub
         End If
 
@@ -337,6 +344,8 @@ Public Class listARQUEOS
     End Sub
 
     Private Sub DataGrid4_CellContentClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DataGrid4.CellContentClick
+        ' CellClick is raised for the same click and already loads the record.
+        Exit Sub
         If e.RowIndex < 0 Then
             Exit Sub
         End If
