@@ -502,4 +502,20 @@ Public Class Clientes
                         Assert.Equal(clave, Valor("SELECT LINK FROM DOCUMENTOS_ESCANEADOS WHERE ID_CLIENTE=@p0", dni))
                     End Sub)
     End Sub
+
+    <Fact>
+    Sub Ficha_lectura_de_pasaporte_de_un_solo_apellido()
+        Preparar(New Object() {7601, "PruebaCli Pasaporte", "", ""})
+        Ejecutar("UPDATE CLIENTES SET TIPO_DOC='2' WHERE id=7601")
+        AbrirFicha("PruebaCli Pasaporte", 7601)
+        ' The two lines the document reader sends for a passport issued by GBR to a GBD national.
+        Ui(Sub()
+               F.listclie.DATA_RECI("P<GBRSMITH<<JOHN<<<<<<<<<<<<<<<<<<<<<<<<<<<<" & vbCr & "1234567897GBD8001014M3001015<<<<<<<<<<<<<<02")
+               GetType(LANMETO.listclie).GetMethod("Timer1_Tick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(F.listclie, {Nothing, EventArgs.Empty})
+               GetType(LANMETO.listclie).GetField("importado_dni", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).SetValue(F.listclie, False)
+           End Sub)
+        Assert.Equal("JOHN|SMITH||123456789", Ui(Function() String.Join("|", F.listclie.nombre.Text, F.listclie.apellidos.Text, F.listclie.apellidos2.Text, F.listclie.DNI.Text)))
+        Assert.Equal("GBR", Ui(Function() F.listclie.paisexpedicion.Text))
+        Assert.Equal("GBD", Ui(Function() F.listclie.iso_nacionalidad.Text))
+    End Sub
 End Class
