@@ -518,4 +518,14 @@ Public Class Clientes
         Assert.Equal("GBR", Ui(Function() F.listclie.paisexpedicion.Text))
         Assert.Equal("GBD", Ui(Function() F.listclie.iso_nacionalidad.Text))
     End Sub
+
+    <Fact>
+    Sub Ficha_quitar_pendiente_de_escaneo_vacia_las_fechas()
+        Preparar(New Object() {7602, "PruebaCli Pendiente", "", ""})
+        AbrirFicha("PruebaCli Pendiente", 7602)
+        Ui(Sub() F.listclie.check_pendiente_escaneo.Checked = True)
+        Assert.Equal("01-01-1970|01-01-1970", Ui(Function() F.listclie.f_ex_doc.Text & "|" & F.listclie.f_cad_doc.Text))
+        Ui(Sub() F.listclie.check_pendiente_escaneo.Checked = False)
+        Assert.Equal("|", Ui(Function() F.listclie.f_ex_doc.Text & "|" & F.listclie.f_cad_doc.Text))
+    End Sub
 End Class
