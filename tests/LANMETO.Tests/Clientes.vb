@@ -528,4 +528,18 @@ Public Class Clientes
         Ui(Sub() F.listclie.check_pendiente_escaneo.Checked = False)
         Assert.Equal("|", Ui(Function() F.listclie.f_ex_doc.Text & "|" & F.listclie.f_cad_doc.Text))
     End Sub
+
+    <Fact>
+    Sub Ficha_certificado_caduca_seis_meses_despues_de_la_fecha_del_calendario()
+        Preparar(New Object() {7603, "PruebaCli Certificado", "", ""})
+        AbrirFicha("PruebaCli Certificado", 7603)
+        Ui(Sub()
+               F.listclie.tipo_doc.SelectedIndex = 3
+               Clic(F.listclie.f_ex_doc)
+               Assert.True(F.listclie.MC3.Visible)
+               F.listclie.MC3.SetDate(New Date(2023, 5, 10))
+           End Sub)
+        Assert.Equal("10-05-2023", Ui(Function() F.listclie.f_ex_doc.Text))
+        Assert.Equal("10-11-2023", Ui(Function() F.listclie.f_cad_doc.Text))
+    End Sub
 End Class
