@@ -504,6 +504,71 @@ Public Class TablesDevicesMisc
             Ui(Sub() LANMETO.My.Settings.np = np)
         End Try
     End Sub
+
+    <Fact>
+    Sub Un_NIE_del_cliente_se_ve_y_se_borra_en_su_cubo()
+        Avisos()
+        Dim carpeta = IO.Path.Combine(IO.Path.GetTempPath(), "s3-" & Guid.NewGuid().ToString("N"))
+        Dim np = Ui(Function() LANMETO.My.Settings.np)
+        Ui(Sub() LANMETO.My.Settings.url_s3 = "http://127.0.0.1:9200/")
+        Amazon.AWSConfigs.AWSProfilesLocation = IO.Path.Combine(carpeta, "credenciales")
+        Environment.SetEnvironmentVariable("AWS_ACCESS_KEY_ID", "local")
+        Environment.SetEnvironmentVariable("AWS_SECRET_ACCESS_KEY", "local")
+        Environment.SetEnvironmentVariable("AWS_EC2_METADATA_DISABLED", "true")
+        Try
+            Dim dni = "NE" & Now.Ticks.ToString.Substring(10)
+            Ejecutar("DELETE FROM CLIENTES WHERE apellidos='PruebaNie'")
+            Ejecutar("INSERT INTO CLIENTES (id, nombre, apellidos, dni) VALUES (@p0, 'Ana', 'PruebaNie', @p1)", Ui(Function() F.Form1.ultcli()), dni)
+            Dim id = Valor("SELECT id FROM CLIENTES WHERE apellidos='PruebaNie'").ToString
+            Ui(Sub() MenuDe("Clientes", "Clientes"))
+            AbrirCliente("PruebaNie", id)
+            Dim archivo = IO.Path.Combine(IO.Path.GetTempPath(), "nie-" & dni & ".jpg")
+            IO.File.WriteAllText(archivo, "imagen del NIE " & dni)
+            Dim clave = dni & "000.jpg"
+            ' The scanned NIE (document type 2): the picture chosen (as Button12 leaves it), then "add".
+            Ui(Sub()
+                   LANMETO.My.Settings.np = "1"
+                   F.listclie.tipo_doc.SelectedIndex = 2
+                   F.listclie.check_pendiente_escaneo.Checked = False
+                   F.listclie.f_ex_doc.Text = "01-01-2021"
+                   F.listclie.f_cad_doc.Text = "01-01-2031"
+                   F.listclie.RUT_DO_AD.Text = archivo
+                   F.listclie.Label51.Text = clave
+                   F.listclie.Button14.Enabled = True
+                   F.listclie.Button14.PerformClick()
+               End Sub)
+            Assert.Equal("imagen del NIE " & dni, ObjetoS3("mp-nie", clave))
+            ' Opened by a double click on its row: fetched from the bucket it was stored in.
+            Dim fila = Ui(Function() F.listclie.DataGridView1.Rows.Cast(Of DataGridViewRow).First(Function(r) Convert.ToString(r.Cells(7).Value) = clave).Index)
+            Dim temporal = "c:\infoLANMETO\img_temp\"
+            If IO.Directory.Exists(temporal) Then
+                For Each viejo In IO.Directory.GetFiles(temporal, "*" & clave)
+                    IO.File.Delete(viejo)
+                Next
+            End If
+            Ui(Sub()
+                   Dim grid = F.listclie.DataGridView1
+                   For Each evento In {"OnCellClick", "OnCellDoubleClick"}
+                       GetType(DataGridView).GetMethod(evento, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(grid, {New DataGridViewCellEventArgs(1, fila)})
+                   Next
+               End Sub)
+            Dim bajado = If(IO.Directory.Exists(temporal), IO.Directory.GetFiles(temporal, "*" & clave), {})
+            Assert.Single(bajado)
+            Assert.Equal("imagen del NIE " & dni, IO.File.ReadAllText(bajado(0)))
+            ' Deleted: from the list and from that bucket.
+            ContestarSi = True
+            Try
+                Ui(Sub() F.listclie.bt_eli_doc.PerformClick())
+                Esperar(500)
+            Finally
+                ContestarSi = False
+            End Try
+            Assert.Equal(0L, Valor("SELECT COUNT(*) FROM DOCUMENTOS_ESCANEADOS WHERE ID_CLIENTE=@p0", dni))
+            Assert.Null(ObjetoS3("mp-nie", clave))
+        Finally
+            Ui(Sub() LANMETO.My.Settings.np = np)
+        End Try
+    End Sub
     <Fact>
     Sub Los_datos_del_huesped_se_envian_firmados_al_registro()
         Avisos()
