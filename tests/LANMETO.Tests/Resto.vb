@@ -59,6 +59,27 @@ Public Class Resto
         Ui(Sub() F.listARQUEOS.Hide())
     End Sub
 
+    <Fact>
+    Sub Listado_de_arqueos_vacio_pone_los_totales_a_cero()
+        Ejecutar("DELETE FROM ARQUEOS WHERE id_arq_manual = 'RestoArq0'")
+        Ejecutar("INSERT INTO ARQUEOS (empleado, fecha_arqueo, id_arq_manual, local, Numero_de_TICKETS, sesion, total_Ventas, total_ventas_contado, TPV) VALUES ('0', '2026-01-17', 'RestoArq0', '1', '3', '9302', '30,00', '30,00', '1')")
+        Menu("Listado de arqueos")
+        Dim listar = Sub(dia As String)
+                         Ui(Sub()
+                                F.listARQUEOS.fechalistados1.Text = dia
+                                F.listARQUEOS.fechalistados2.Text = dia
+                                F.listARQUEOS.Button1.PerformClick()
+                            End Sub)
+                     End Sub
+        listar("2026-01-17")
+        Assert.Equal("1|30", Ui(Function() F.listARQUEOS.totti.Text & "|" & F.listARQUEOS.totv.Text))
+        ' A day without cash counts: no rows, and the totals say so.
+        listar("1990-01-01")
+        Assert.Empty(Ui(Function() Filas(F.listARQUEOS.DataGrid4)))
+        Assert.Equal("0|0", Ui(Function() F.listARQUEOS.totti.Text & "|" & F.listARQUEOS.totv.Text))
+        Ui(Sub() F.listARQUEOS.Hide())
+    End Sub
+
     Private Sub EsperarA(condicion As Func(Of Boolean))
         For i = 1 To 100
             If Ui(condicion) Then Exit Sub
