@@ -254,6 +254,39 @@ Public Class FamiliesStock
         Ui(Sub() F.SUBFAMILIAS.Button4.PerformClick())
     End Sub
 
+    <Fact>
+    Sub Subfamilia_guardada_despues_de_otra_con_imagen_no_toma_su_imagen()
+        Ejecutar("DELETE FROM SUBFAMILIAS WHERE descripcion LIKE 'FSIMG%'")
+        Ejecutar("DELETE FROM FAMILIAS WHERE descripcion = 'FSIMG FAM'")
+        Dim idfam = Valor("SELECT IFNULL(MAX(id),0)+1 FROM FAMILIAS").ToString
+        Ejecutar("INSERT INTO FAMILIAS (id, descripcion) VALUES (@p0, 'FSIMG FAM')", idfam)
+        Ejecutar("INSERT INTO SUBFAMILIAS (descripcion, id_familia, pagina, posicion) VALUES ('FSIMG Con imagen', @p0, '1', '1'), ('FSIMG Sin imagen', @p0, '1', '2')", idfam)
+        Dim foto = Path.Combine(Path.GetTempPath(), "fsimg-subfamilia.jpg")
+        File.WriteAllBytes(foto, {1, 2, 3, 4})
+        Ui(Sub()
+               Menu("Subfamilias").PerformClick()
+               F.SUBFAMILIAS.fam1.SelectedItem = idfam & " FSIMG FAM"
+           End Sub)
+        ' Each subfamily in turn: listsubfam loads it and saves it; the first with a picture chosen
+        ' (the path Button1 leaves in Label1), the second as it is.
+        For fila = 0 To 1
+            Dim n = fila
+            Ui(Sub() ClickFila(F.SUBFAMILIAS.DataGrid4, n))
+            AbrirModal(Sub() Clic(F.SUBFAMILIAS.Button2), Function() F.listsubfam)
+            Esperar(500)
+            Ui(Sub()
+                   If n = 0 Then F.listsubfam.Label1.Text = foto
+                   Clic(F.listsubfam.Button2)
+               End Sub)
+            Esperar(300)
+        Next
+        Assert.Equal({1L, 0L}, {CLng(Valor("SELECT COUNT(*) FROM SUBFAMILIAS WHERE descripcion='FSIMG Con imagen' AND imagen IS NOT NULL")),
+                                CLng(Valor("SELECT COUNT(*) FROM SUBFAMILIAS WHERE descripcion='FSIMG Sin imagen' AND imagen IS NOT NULL"))})
+        Ejecutar("DELETE FROM SUBFAMILIAS WHERE descripcion LIKE 'FSIMG%'")
+        Ejecutar("DELETE FROM FAMILIAS WHERE descripcion = 'FSIMG FAM'")
+        Ui(Sub() F.SUBFAMILIAS.Button4.PerformClick())
+    End Sub
+
     ''' <summary>
     ''' Venta → TPV as the user opens it: the seller identification prompt (entrdat) comes first and
     ''' takes the card number of a seller of CAMAREROS. A sales screen left from a test is closed first.
