@@ -458,6 +458,35 @@ Public Class TillsCash
     End Sub
 
     <Fact>
+    Sub Listvend_no_pone_a_un_vendedor_la_foto_del_anterior()
+        For Each id In {9302, 9303}
+            Ejecutar("REPLACE INTO CAMAREROS (id, nombre, fechaalta, activo) VALUES (@p0, @p1, '2024-01-01', '1')", id, "Foto" & id)
+        Next
+        Dim foto = IO.Path.Combine(IO.Path.GetTempPath(), "listvend-foto.jpg")
+        IO.File.WriteAllBytes(foto, {1, 2, 3, 4})
+        MenuDe("menu_after_rest", "Vendedores")
+        ' Two sellers saved in turn: the first with a picture chosen (the file window leaves its
+        ' name), the second as it is.
+        For Each id In {9302, 9303}
+            Ui(Sub()
+                   Dim fila = F.vendedores.DataGrid4.Rows.Cast(Of DataGridViewRow).First(Function(r) r.Cells(0).Value.ToString = id.ToString).Index
+                   GetType(DataGridView).GetMethod("OnCellClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(F.vendedores.DataGrid4, {New DataGridViewCellEventArgs(1, fila)})
+               End Sub)
+            Dialogo(Sub() F.vendedores.Modificar.PerformClick(), Function() F.listvend.Visible AndAlso F.listvend.nombre.Text = "Foto" & id,
+                    Sub()
+                        Ui(Sub()
+                               If id = 9302 Then F.listvend.OpenFileDialog1.FileName = foto
+                               F.listvend.guar.PerformClick()
+                           End Sub)
+                    End Sub)
+        Next
+        Assert.Equal(1L, CLng(Valor("SELECT COUNT(*) FROM CAMAREROS WHERE id=9302 AND imagen IS NOT NULL")))
+        Assert.Equal(0L, CLng(Valor("SELECT COUNT(*) FROM CAMAREROS WHERE id=9303 AND imagen IS NOT NULL")))
+        Ejecutar("DELETE FROM CAMAREROS WHERE id IN (9302, 9303)")
+        Ui(Sub() F.vendedores.Hide())
+    End Sub
+
+    <Fact>
     Sub Ventanas_sin_codigo_abren_y_cierran()
         Menu("Facturas recibidas")
         Menu("Factura de cliente (gestión)")
