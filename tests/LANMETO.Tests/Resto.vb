@@ -45,6 +45,52 @@ Public Class Resto
     End Sub
 
     <Fact>
+    Sub Listado_de_tickets_un_clic_en_el_texto_abre_el_ticket_una_vez()
+        Ejecutar("DELETE FROM TICKETS WHERE nombre_cliente = 'RestoClic'")
+        Ejecutar("INSERT INTO TICKETS (n_ticket, local, TPV, sesion, vendedor, cliente, nombre_cliente, f_pago, fecha, hora, importe_total, tipo, anulado) VALUES ('93012', '0', '0', '1', '0', '0', 'RestoClic', 'CONTADO', '2026-01-18', '10:00:00', '8,00', 'T', '0')")
+        Menu("Listado de tickets")
+        Ui(Sub()
+               F.listtick.fechalistados1.Text = "2026-01-18"
+               F.listtick.fechalistados2.Text = "2026-01-18"
+               F.listtick.Button1.PerformClick()
+           End Sub)
+        ' One click on the text of a cell raises CellClick and then CellContentClick; each ticket
+        ' window that opens is counted and closed.
+        Dim veces = 0
+        Dim hecho = False
+        Dim fallo As Exception = Nothing
+        Dim cierre As New Windows.Forms.Timer With {.Interval = 100}
+        AddHandler cierre.Tick, Sub()
+                                    If F.Modtick.Visible Then
+                                        veces += 1
+                                        F.Modtick.Hide()
+                                    End If
+                                End Sub
+        Ui(Sub()
+               cierre.Start()
+               F.Form1.BeginInvoke(New Action(Sub()
+                                                  Try
+                                                      For Each evento In {"OnCellClick", "OnCellContentClick"}
+                                                          GetType(DataGridView).GetMethod(evento, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(F.listtick.DataGrid4, {New DataGridViewCellEventArgs(0, 0)})
+                                                      Next
+                                                  Catch ex As Exception
+                                                      fallo = ex
+                                                  Finally
+                                                      hecho = True
+                                                  End Try
+                                              End Sub))
+           End Sub)
+        Try
+            EsperarA(Function() hecho)
+        Finally
+            Ui(Sub() cierre.Stop())
+        End Try
+        Assert.Null(fallo)
+        Assert.Equal(1, veces)
+        Ui(Sub() F.listtick.Hide())
+    End Sub
+
+    <Fact>
     Sub Listado_de_arqueos()
         Ejecutar("DELETE FROM ARQUEOS WHERE id_arq_manual = 'RestoArq'")
         Ejecutar("INSERT INTO ARQUEOS (empleado, fecha_arqueo, id_arq_manual, local, Numero_de_TICKETS, sesion, total_Ventas, TPV) VALUES ('0', '2026-01-16', 'RestoArq', '1', '3', '9301', '30,00', '1')")
