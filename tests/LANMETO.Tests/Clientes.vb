@@ -542,4 +542,21 @@ Public Class Clientes
         Assert.Equal("10-05-2023", Ui(Function() F.listclie.f_ex_doc.Text))
         Assert.Equal("10-11-2023", Ui(Function() F.listclie.f_cad_doc.Text))
     End Sub
+
+    <Fact>
+    Sub Ficha_clic_y_doble_clic_en_la_linea_vacia_de_documentos()
+        Preparar(New Object() {7604, "PruebaCli Linea", "X7604000", ""})
+        AbrirFicha("PruebaCli Linea", 7604)
+        ' The customer's documents listed (as the record opens with the guest register's marks
+        ' on): the list ends in its blank line for a new row.
+        Ui(Sub()
+               F.Form1.showgrid_doc_list_clie(F.listclie.DNI.Text)
+               Dim grid = F.listclie.DataGridView1
+               Assert.True(grid.NewRowIndex >= 0)
+               For Each evento In {"OnCellClick", "OnCellDoubleClick"}
+                   GetType(DataGridView).GetMethod(evento, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(grid, {New DataGridViewCellEventArgs(1, grid.NewRowIndex)})
+               Next
+           End Sub)
+        Assert.True(Ui(Function() F.listclie.Visible))
+    End Sub
 End Class
