@@ -23,7 +23,7 @@ Public Class modificar_albaran_de_clientes
         CLIENTES.reclamado_por = Me
         Form1.llenarCLIENTES_nuevo()
         ' Preset before the dialog so the code box receives a known value if nothing is chosen.
-        CLIENTES.respuesta = "000000"
+        CLIENTES.respuesta = "0"
         CLIENTES.ShowDialog()
         cod_prove.Text = CLIENTES.respuesta
 
@@ -66,6 +66,10 @@ Public Class modificar_albaran_de_clientes
         ' Leading zeros are stripped before the lookup, so "0012" becomes "12" and "0105" becomes
         ' "105".
         If Len(COD_DIV.Text) = 4 And Not COD_DIV.Text = "0000" Then
+            If Not (COD_DIV.Text Like "####") Then
+                MsgBox("Introduzca un codigo de divisa valido")
+                Exit Sub
+            End If
             Dim cod As String = COD_DIV.Text
             If Mid(cod, 1, 1) = 0 Then
                 cod = Mid(cod, 2, 3)
@@ -102,6 +106,10 @@ Public Class modificar_albaran_de_clientes
     Private Sub COD_F_PAGO_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles COD_F_PAGO.TextChanged
         ' Same four-character rule as the currency code; "0000" means no payment method.
         If Len(COD_F_PAGO.Text) = 4 And Not COD_F_PAGO.Text = "0000" Then
+            If Not (COD_F_PAGO.Text Like "####") Then
+                MsgBox("Introduzca un codigo de Forma de Pago Valido.")
+                Exit Sub
+            End If
             Dim cod As String = COD_F_PAGO.Text
             If Mid(cod, 1, 1) = 0 Then
                 cod = Mid(cod, 2, 3)
@@ -136,7 +144,7 @@ Public Class modificar_albaran_de_clientes
             If Not Me.loc.Text = "Seleccione Local" Then
                 Form1.busqu_loc_pedido_cliente_nombre(loc.Text)
             Else
-                COD_DIV.Text = "0000"
+                cod_loc.Text = "0000"
             End If
 
         Catch
@@ -342,6 +350,7 @@ Public Class modificar_albaran_de_clientes
             q.ExecuteNonQuery()
             MsgBox("Datos Borrados.")
             Form1.dbCon.Close()
+            a_modificar = ""
             ' The lines grid is reloaded so the deleted line disappears.
             Form1.llenar_lineas_mod_pedido_de_CLIENTES(cod_pedido.Text, serie.SelectedIndex)
         Else
@@ -369,6 +378,7 @@ Public Class modificar_albaran_de_clientes
 
         ' Fields are reset before the query, so if no row matches, the defaults stay and "0"
         ' leaves the client unset.
+        a_modificar = ""
         cod_prove.Text = "0"
         COD_DIV.Text = "0000"
         COD_F_PAGO.Text = "0000"
@@ -391,6 +401,8 @@ Public Class modificar_albaran_de_clientes
         ' If more than one row matches, the last row read wins.
         While dr.Read()
             cod_prove.Text = dr("codigo_cliente")
+
+            COD_DIV.Text = dr("codigo_divisa")
 
             COD_F_PAGO.Text = dr("codigo_forma_de_pago")
 
@@ -477,13 +489,13 @@ Public Class modificar_albaran_de_clientes
 
         ' Codes are stored without leading zeros: "0012" is saved as "12", and an all-zero code is
         ' saved as "0".
-        If Mid(cod_div2, 1, 1) = 0 Then
+        If Mid(cod_div2, 1, 1) = "0" Then
             cod_div2 = Mid(cod_div2, 2, 3)
-            If Mid(cod_div2, 1, 1) = 0 Then
+            If Mid(cod_div2, 1, 1) = "0" Then
                 cod_div2 = Mid(cod_div2, 2, 2)
-                If Mid(cod_div2, 1, 1) = 0 Then
+                If Mid(cod_div2, 1, 1) = "0" Then
                     cod_div2 = Mid(cod_div2, 2, 1)
-                    If Mid(cod_div2, 1, 1) = 0 Then
+                    If Mid(cod_div2, 1, 1) = "0" Then
                         cod_div2 = "0"
                     End If
                 End If
@@ -494,13 +506,13 @@ Public Class modificar_albaran_de_clientes
 
         Dim cod_f_p As String
         cod_f_p = COD_F_PAGO.Text
-        If Mid(cod_f_p, 1, 1) = 0 Then
+        If Mid(cod_f_p, 1, 1) = "0" Then
             cod_f_p = Mid(cod_f_p, 2, 3)
-            If Mid(cod_f_p, 1, 1) = 0 Then
+            If Mid(cod_f_p, 1, 1) = "0" Then
                 cod_f_p = Mid(cod_f_p, 2, 2)
-                If Mid(cod_f_p, 1, 1) = 0 Then
+                If Mid(cod_f_p, 1, 1) = "0" Then
                     cod_f_p = Mid(cod_f_p, 2, 1)
-                    If Mid(cod_f_p, 1, 1) = 0 Then
+                    If Mid(cod_f_p, 1, 1) = "0" Then
                         cod_f_p = "0"
                     End If
                 End If
@@ -511,13 +523,13 @@ Public Class modificar_albaran_de_clientes
 
         Dim cod_loc2 As String
         cod_loc2 = cod_loc.Text
-        If Mid(cod_loc2, 1, 1) = 0 Then
+        If Mid(cod_loc2, 1, 1) = "0" Then
             cod_loc2 = Mid(cod_loc2, 2, 3)
-            If Mid(cod_loc2, 1, 1) = 0 Then
+            If Mid(cod_loc2, 1, 1) = "0" Then
                 cod_loc2 = Mid(cod_loc2, 2, 2)
-                If Mid(cod_loc2, 1, 1) = 0 Then
+                If Mid(cod_loc2, 1, 1) = "0" Then
                     cod_loc2 = Mid(cod_loc2, 2, 1)
-                    If Mid(cod_loc2, 1, 1) = 0 Then
+                    If Mid(cod_loc2, 1, 1) = "0" Then
                         cod_loc2 = "0"
                     End If
                 End If
