@@ -150,6 +150,7 @@ Public Class modificar_formas_De_pago
             End If
             Form1.dbCon.Open()
             Dim Comando As New MySqlCommand
+            Try
             Comando.CommandText = "uPDAte FORMAS_DE_PAGO set descripcion= @descripcion, tipo_de_aplazamiento =@tipo_de_aplazamiento, recibos_por_defecto =@recibos_por_defecto, dias_aplazados =@dias_aplazados,  plazos =@plazos, importe_Aplazado =@importe_Aplazado, pagado_al_vencimiento =@pagado_al_vencimiento, pago_metalico =@pago_metalico Where ID = @id"
             Comando.Parameters.AddWithValue("@descripcion", fp.Text)
             Comando.Parameters.AddWithValue("@tipo_de_aplazamiento", tipo_de_aplazamiento)
@@ -164,7 +165,10 @@ Public Class modificar_formas_De_pago
             Comando.CommandType = CommandType.Text
             Comando.Connection = Form1.dbCon
             Comando.ExecuteNonQuery()
-            Form1.dbCon.Close()
+            Finally
+                Form1.dbCon.Close()
+                Comando.Dispose()
+            End Try
 
             Select Case My.Settings.idioma
                 Case "1"
