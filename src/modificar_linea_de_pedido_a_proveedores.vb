@@ -90,8 +90,8 @@ Public Class modificar_linea_de_pedido_a_proveedores
                 iva.SelectedIndex = 1
             End If
 
-        Catch
-
+        Catch ex As Exception
+            MsgBox(ex.Message)
         End Try
     End Sub
 
@@ -116,7 +116,11 @@ Public Class modificar_linea_de_pedido_a_proveedores
     End Sub
 
     Private Sub cantidad_Validated(sender As Object, e As EventArgs) Handles cantidad.Validated
-        calculo_precio()
+        Try
+            calculo_precio()
+        Catch ex As Exception
+            MsgBox("Por favor introduzca un número válido.")
+        End Try
     End Sub
 
     Private Sub cantidad_Validating(sender As Object, e As System.ComponentModel.CancelEventArgs) Handles cantidad.Validating
@@ -128,7 +132,11 @@ Public Class modificar_linea_de_pedido_a_proveedores
     End Sub
 
     Private Sub precio_unidad_Validated(sender As Object, e As EventArgs) Handles precio_unidad.Validated
-        calculo_precio()
+        Try
+            calculo_precio()
+        Catch ex As Exception
+            MsgBox("Por favor introduzca un número válido.")
+        End Try
     End Sub
 
     Private Sub descuento_linea_TextChanged(sender As Object, e As EventArgs) Handles descuento_linea.TextChanged
@@ -136,7 +144,11 @@ Public Class modificar_linea_de_pedido_a_proveedores
     End Sub
 
     Private Sub descuento_linea_Validated(sender As Object, e As EventArgs) Handles descuento_linea.Validated
-        calculo_precio()
+        Try
+            calculo_precio()
+        Catch ex As Exception
+            MsgBox("Por favor introduzca un número válido.")
+        End Try
     End Sub
 
     ''' <summary>
@@ -166,7 +178,12 @@ Public Class modificar_linea_de_pedido_a_proveedores
         Else
             ' Recalculating first keeps the saved total consistent with the saved quantity, price
             ' and discount.
-            calculo_precio()
+            Try
+                calculo_precio()
+            Catch ex As Exception
+                MsgBox("Por favor introduzca un número válido.")
+                Exit Sub
+            End Try
 
             ' The connection is closed first so Open does not throw on a connection left open.
             If Form1.dbCon IsNot Nothing Then
@@ -278,6 +295,8 @@ Public Class modificar_linea_de_pedido_a_proveedores
             ' picked.
             iva.SelectedIndex = Int(rdr2("tipo_iva"))
         End While
+        rdr2.Close()
+        Form1.dbCon.Close()
     End Sub
 
     Private Sub articulo_pers_TextChanged(sender As Object, e As EventArgs) Handles articulo_pers.TextChanged
