@@ -60,6 +60,8 @@ Public Class modificar_linea_de_pedido_de_Cliente
             iva.SelectedIndex = Int(reader("tipo_iva"))
 
         End While
+        reader.Close()
+        Form1.dbCon.Close()
 
     End Sub
 
@@ -151,11 +153,19 @@ Public Class modificar_linea_de_pedido_de_Cliente
         Catch
         End Try
     End Sub
+    Private Function importes_validos() As Boolean
+        Return IsNumeric(precio_unidad.Text) And IsNumeric(descuento_linea.Text) And IsNumeric(cantidad.Text)
+    End Function
+
     Private Sub calculo_precio()
         Dim tot1, tot2 As String
         If cantidad.Text = "" Then cantidad.Text = "0"
         If precio_unidad.Text = "" Then precio_unidad.Text = "0"
         If descuento_linea.Text = "" Then descuento_linea.Text = "0"
+        If Not importes_validos() Then
+            MsgBox("Por favor introduzca un numero valido.")
+            Exit Sub
+        End If
 
 
         ' Strings are converted to numbers using the current culture, so "10,00" means ten.
@@ -233,6 +243,9 @@ Public Class modificar_linea_de_pedido_de_Cliente
         ' Recalculated here so the saved total matches the fields even if the last edit never
         ' fired Validated.
         calculo_precio()
+        If Not importes_validos() Then
+            Exit Sub
+        End If
         If Form1.dbCon IsNot Nothing Then
             Form1.dbCon.Close()
         End If
