@@ -44,7 +44,8 @@ Public Class modificar_pais
 
             Form1.dbCon.Open()
 
-            Dim dbCmd As MySqlCommand = New MySqlCommand()
+            Try
+            Using dbCmd As MySqlCommand = New MySqlCommand()
             ' Parameters keep the typed name out of the SQL text.
             dbCmd.CommandText = "uPDAte PAISES set descripcion= @descripcion Where ID = @id"
             dbCmd.Parameters.AddWithValue("@descripcion", pais.Text)
@@ -53,7 +54,10 @@ Public Class modificar_pais
             dbCmd.CommandType = CommandType.Text
             dbCmd.Connection = Form1.dbCon
             dbCmd.ExecuteNonQuery()
+            End Using
+            Finally
             Form1.dbCon.Close()
+            End Try
 
             Select Case My.Settings.idioma
                 Case "1" : MsgBox("Cambios Guardados")
