@@ -23,7 +23,7 @@ Public Class modificar_pedido_De_clientes
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         CLIENTES.reclamado_por = Me
         Form1.llenarCLIENTES_nuevo()
-        CLIENTES.respuesta = "000000"
+        CLIENTES.respuesta = "0"
         CLIENTES.ShowDialog()
 
         cod_prove.Text = CLIENTES.respuesta
@@ -74,6 +74,10 @@ Public Class modificar_pedido_De_clientes
         ' The lookup runs only for a full four-character code other than the "0000" placeholder.
         ' Leading zeros are stripped before the search, e.g. "0012" becomes "12".
         If Len(COD_DIV.Text) = 4 And COD_DIV.Text <> "0000" Then
+            If Not (COD_DIV.Text Like "####") Then
+                MsgBox("Introduzca un codigo de divisa valido")
+                Exit Sub
+            End If
             Dim c_postal As String = COD_DIV.Text
             If (Mid(c_postal, 1, 1)) = 0 Then
                 c_postal = Mid(c_postal, 2, 3)
@@ -117,6 +121,10 @@ Public Class modificar_pedido_De_clientes
         ' Same rule as COD_DIV: exactly four characters, not "0000", and leading zeros are
         ' stripped before the lookup.
         If Len(COD_F_PAGO.Text) = 4 And COD_F_PAGO.Text <> "0000" Then
+            If Not (COD_F_PAGO.Text Like "####") Then
+                MsgBox("Introduzca un codigo de Forma de Pago Valido.")
+                Exit Sub
+            End If
             Dim c_postal As String = COD_F_PAGO.Text
             If (Mid(c_postal, 1, 1)) = 0 Then
                 c_postal = Mid(c_postal, 2, 3)
@@ -154,7 +162,7 @@ Public Class modificar_pedido_De_clientes
                 Form1.busqu_loc_pedido_cliente_nombre(loc.Text)
 
             Else
-                COD_DIV.Text = "0000"
+                cod_loc.Text = "0000"
             End If
         Catch
         End Try
@@ -371,6 +379,7 @@ Public Class modificar_pedido_De_clientes
                 dbCmd1.ExecuteNonQuery()
                 MsgBox("Datos Borrados.")
                 Form1.dbCon.Close()
+                a_modificar = ""
                 ' Reloads the lines grid for this order and series so the deleted row disappears.
                 Form1.llenar_lineas_mod_pedido_de_CLIENTES(cod_pedido.Text, serie.SelectedIndex)
 
@@ -396,6 +405,7 @@ Public Class modificar_pedido_De_clientes
         Form1.dbCon2.Open()
         ' Resetting first means a missing order leaves the placeholder codes. Setting cod_prove to
         ' "0" also disables Panel1.
+        a_modificar = ""
         cod_prove.Text = "0"
         COD_DIV.Text = "0000"
         COD_F_PAGO.Text = "0000"
@@ -516,13 +526,13 @@ Public Class modificar_pedido_De_clientes
                 ' becomes "7". An all-zero code ends up as "0".
                 Dim c_pedido As String = cod_prove.Text
                 Dim cod_div As String = Me.COD_DIV.Text
-                If (Mid(cod_div, 1, 1)) = 0 Then
+                If (Mid(cod_div, 1, 1)) = "0" Then
                     cod_div = Mid(cod_div, 2, 3)
-                    If (Mid(cod_div, 1, 1)) = 0 Then
+                    If (Mid(cod_div, 1, 1)) = "0" Then
                         cod_div = Mid(cod_div, 2, 2)
-                        If (Mid(cod_div, 1, 1)) = 0 Then
+                        If (Mid(cod_div, 1, 1)) = "0" Then
                             cod_div = Mid(cod_div, 2, 1)
-                            If (Mid(cod_div, 1, 1)) = 0 Then
+                            If (Mid(cod_div, 1, 1)) = "0" Then
                                 cod_div = "0"
                             End If
                         End If
@@ -531,13 +541,13 @@ Public Class modificar_pedido_De_clientes
                 End If
 
                 Dim cod_f_pago As String = Me.COD_F_PAGO.Text
-                If (Mid(cod_f_pago, 1, 1)) = 0 Then
+                If (Mid(cod_f_pago, 1, 1)) = "0" Then
                     cod_f_pago = Mid(cod_f_pago, 2, 3)
-                    If (Mid(cod_f_pago, 1, 1)) = 0 Then
+                    If (Mid(cod_f_pago, 1, 1)) = "0" Then
                         cod_f_pago = Mid(cod_f_pago, 2, 2)
-                        If (Mid(cod_f_pago, 1, 1)) = 0 Then
+                        If (Mid(cod_f_pago, 1, 1)) = "0" Then
                             cod_f_pago = Mid(cod_f_pago, 2, 1)
-                            If (Mid(cod_f_pago, 1, 1)) = 0 Then
+                            If (Mid(cod_f_pago, 1, 1)) = "0" Then
 
                                 cod_f_pago = "0"
                             End If
@@ -547,13 +557,13 @@ Public Class modificar_pedido_De_clientes
                 End If
 
                 Dim c_postal As String = cod_loc.Text
-                If (Mid(c_postal, 1, 1)) = 0 Then
+                If (Mid(c_postal, 1, 1)) = "0" Then
                     c_postal = Mid(c_postal, 2, 3)
-                    If (Mid(c_postal, 1, 1)) = 0 Then
+                    If (Mid(c_postal, 1, 1)) = "0" Then
                         c_postal = Mid(c_postal, 2, 2)
-                        If (Mid(c_postal, 1, 1)) = 0 Then
+                        If (Mid(c_postal, 1, 1)) = "0" Then
                             c_postal = Mid(c_postal, 2, 1)
-                            If (Mid(c_postal, 1, 1)) = 0 Then
+                            If (Mid(c_postal, 1, 1)) = "0" Then
                                 c_postal = "0"
                             End If
                         End If
