@@ -142,11 +142,14 @@ Partial Public Class opciones
         ' becomes "C:\Mis_copias".
         rut = Replace(rut, " ", "_")
         Try
-            ' MkDir raises an error when the folder already exists. Every error here is ignored,
-            ' so the path is saved whether or not the folder was created.
+            ' MkDir raises an error when the folder already exists. That error is ignored, but if
+            ' the folder still does not exist afterwards the path is not saved.
             MkDir(rut)
         Catch ex As Exception
-
+            If Not IO.Directory.Exists(rut) Then
+                MsgBox(ex.Message, MsgBoxStyle.Critical)
+                Exit Sub
+            End If
         End Try
         rut_cop_Seg.Text = rut
         My.Settings.rut_cop_seg = rut_cop_Seg.Text
