@@ -147,6 +147,7 @@ Partial Public Class opciones
                 End If
             End With
 
+            RemoveHandler sppuerto2.DataReceived, AddressOf DataReceviedHandler
             AddHandler sppuerto2.DataReceived, New IO.Ports.SerialDataReceivedEventHandler(AddressOf DataReceviedHandler)
 
         Catch ex As Exception
@@ -202,10 +203,10 @@ Partial Public Class opciones
         End Try
 
         ' CR becomes a space, the last character (the trailing LF in a CR LF frame) is cut, then
-        ' all spaces are removed. Example: "+0001.250g" CR LF becomes "+0001.250g". At least one
-        ' character is required, because Mid rejects the negative length an empty read would give.
+        ' all spaces are removed. Example: "+0001.250g" CR LF becomes "+0001.250g". An empty read
+        ' skips the cut, because Mid rejects the negative length it would give.
         recibe = Replace(recibe, vbCr, " ")
-        recibe = Mid(recibe, 1, Len(recibe) - 1)
+        If Len(recibe) > 0 Then recibe = Mid(recibe, 1, Len(recibe) - 1)
         recibe = Replace(recibe, " ", "")
 
         Try
@@ -370,8 +371,13 @@ Partial Public Class opciones
                             apellidosalta = Mid(shombre, paso4, pos)
                             paso3 = 2
                             ' paso4 + pos is the position of the closing "<", so adding 2 skips
-                            ' the "<<" that follows the second token.
-                            paso4 = paso4 + pos + 2
+                            ' the "<<" that follows the second token. When the second token is
+                            ' empty, paso4 already points at the second "<", so adding 1 skips it.
+                            If pos = 0 Then
+                                paso4 = paso4 + 1
+                            Else
+                                paso4 = paso4 + pos + 2
+                            End If
 
                         End If
 
