@@ -15,6 +15,9 @@ Imports System.Windows.Forms
 Partial Public Class opciones
     Inherits Form
 
+    Private ReadOnly lock_pcr As New Object
+    Private ReadOnly lock_bm As New Object
+
     Private Sub CheckBox81_CheckedChanged(sender As Object, e As EventArgs) Handles CheckBox81.CheckedChanged
         Dim tx As String
         ' This setting is stored as the strings "True"/"False", while most flags on this form use
@@ -74,7 +77,7 @@ Partial Public Class opciones
     End Sub
 
     Private Sub Button41_Click(sender As Object, e As EventArgs) Handles Button41.Click
-        OpenFileDialog1.ShowDialog()
+        If OpenFileDialog1.ShowDialog() <> System.Windows.Forms.DialogResult.OK Then Exit Sub
         ruta_anexo.Text = OpenFileDialog1.FileName
 
         My.Settings.ruta_anexo = ruta_anexo.Text
@@ -212,11 +215,13 @@ Partial Public Class opciones
     ''' discarded.
     ''' </summary>
     Private Sub Timer2_Tick(sender As Object, e As EventArgs) Handles Timer2.Tick
-        If ddd_recib_1 <> "" Then
-            Ult_lectura3.Text = ddd_recib_1
-            ddd_recib_1 = ""
-            temp_ddd_rec_1 = ""
-        End If
+        SyncLock lock_pcr
+            If ddd_recib_1 <> "" Then
+                Ult_lectura3.Text = ddd_recib_1
+                ddd_recib_1 = ""
+                temp_ddd_rec_1 = ""
+            End If
+        End SyncLock
     End Sub
 
     Private Sub Button49_Click(sender As Object, e As EventArgs) Handles Button49.Click
@@ -259,6 +264,7 @@ Partial Public Class opciones
             End With
             ' The handler is attached after the With block, so it is only reached when Open did
             ' not throw.
+            RemoveHandler sppuerto3.DataReceived, AddressOf DataReceviedHandler_3
             AddHandler sppuerto3.DataReceived, AddressOf DataReceviedHandler_3
 
         Catch ex As Exception
@@ -285,6 +291,7 @@ Partial Public Class opciones
                     MsgBox("CONEXION FALLIDA!", vbCritical)
                 End If
             End With
+            RemoveHandler sppuerto4.DataReceived, AddressOf DataReceviedHandler_4
             AddHandler sppuerto4.DataReceived, AddressOf DataReceviedHandler_4
 
         Catch ex As Exception
@@ -321,6 +328,7 @@ Partial Public Class opciones
     ''' temp_ddd_rec_1 until the buffer is long enough to count as one complete card read.
     ''' </summary>
     Sub DATA_RECI_3(ByVal DATA As String)
+        SyncLock lock_pcr
 
         temp_ddd_rec_1 = temp_ddd_rec_1 + DATA
         Dim ua As Integer
@@ -348,10 +356,10 @@ Partial Public Class opciones
 
         ' Example: tam_tarj = "10". A first chunk of Chr(2) & "ABC 12" leaves "ABC12" (5
         ' characters) and the code waits. A next chunk of "34567" makes "ABC1234567" (10
-        ' characters), which is published. If the setting is empty or not numeric, this conversion
-        ' throws on the serial-port thread. A value of 0 makes every chunk count as a complete
+        ' characters), which is published. If the setting is empty or not numeric, the chunks are
+        ' kept and nothing is published. A value of 0 makes every chunk count as a complete
         ' read.
-        If Len(temp_ddd_rec_1) >= Int(My.Settings.tam_tarj) Then
+        If IsNumeric(My.Settings.tam_tarj) AndAlso Len(temp_ddd_rec_1) >= Int(My.Settings.tam_tarj) Then
 
             ddd_recib_1 = temp_ddd_rec_1
 
@@ -362,11 +370,13 @@ Partial Public Class opciones
             temp_ddd_rec_1 = ""
 
         End If
+        End SyncLock
     End Sub
     ''' <summary>
     ''' Same assembly rules as DATA_RECI_3, applied to sppuerto4 with the tam_tarj_bm length.
     ''' </summary>
     Sub DATA_RECI_4(ByVal DATA As String)
+        SyncLock lock_bm
 
         temp_ddd_rec_4 = temp_ddd_rec_4 + DATA
         Dim ua As Integer
@@ -388,7 +398,7 @@ Partial Public Class opciones
 
         temp_ddd_rec_4 = Replace(temp_ddd_rec_4, " ", "")
 
-        If Len(temp_ddd_rec_4) >= Int(My.Settings.tam_tarj_bm) Then
+        If IsNumeric(My.Settings.tam_tarj_bm) AndAlso Len(temp_ddd_rec_4) >= Int(My.Settings.tam_tarj_bm) Then
 
             ddd_recib_4 = temp_ddd_rec_4
 
@@ -397,6 +407,7 @@ Partial Public Class opciones
 
             temp_ddd_rec_4 = ""
         End If
+        End SyncLock
     End Sub
 
     Private Sub Button51_Click(sender As Object, e As EventArgs) Handles Button51.Click
@@ -479,11 +490,13 @@ Partial Public Class opciones
     ''' received data once a read has been shown.
     ''' </summary>
     Private Sub Timer3_Tick(sender As Object, e As EventArgs) Handles Timer3.Tick
-        If ddd_recib_4 <> "" Then
-            Ult_lectura4.Text = ddd_recib_4
-            ddd_recib_4 = ""
-            temp_ddd_rec_4 = ""
-        End If
+        SyncLock lock_bm
+            If ddd_recib_4 <> "" Then
+                Ult_lectura4.Text = ddd_recib_4
+                ddd_recib_4 = ""
+                temp_ddd_rec_4 = ""
+            End If
+        End SyncLock
     End Sub
 
     Private Sub Button60_Click(sender As Object, e As EventArgs) Handles Button60.Click
@@ -802,7 +815,7 @@ Partial Public Class opciones
     End Sub
 
     Private Sub r_i_v_Click(sender As Object, e As EventArgs) Handles r_i_v.Click
-        OpenFileDialog1.ShowDialog()
+        If OpenFileDialog1.ShowDialog() <> System.Windows.Forms.DialogResult.OK Then Exit Sub
         r_i_v.Text = OpenFileDialog1.FileName
         ' Red marks a path that has been picked but not yet saved. Button71 turns it black again
         ' after saving.
