@@ -235,10 +235,11 @@ Partial Public Class pantalla_bolsa
             If revisando = False And My.Settings.en_Crack <> "1" Then
                 revisar_cambios_bolsa()
             End If
-        Catch
+        Catch ex As Exception
             ' Clearing the flag after a failure lets a later tick call revisar_cambios_bolsa
             ' again.
             revisando = False
+            Form1.insertar_notificacion("Fallo revisando cambios bolsa " + ex.ToString)
         End Try
 
 
