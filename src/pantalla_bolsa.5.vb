@@ -12,11 +12,10 @@ Partial Public Class pantalla_bolsa
         ' Reading the mark decides the direction, so setting Visible anywhere else changes what
         ' the next click does.
         If c_g_5.Visible = True Then
-            ' The mark flips before any article is updated. If a call throws, the rest of the
-            ' group is skipped but the mark still shows the new state.
-            c_g_5.Visible = False
-            ' The empty Catch drops any exception from the updates without a message, so a click
-            ' can update only some of the eight articles.
+            ' The mark flips only after all eight articles are updated. If a call throws, the
+            ' rest of the group is skipped and the mark keeps its old state.
+            ' The Catch shows the exception message, so a click that updates only some of the
+            ' eight articles is reported, and the next click repeats the same direction.
             Try
                 ' "0" unmarks an article and "1" marks it. The label Text goes through unchanged,
                 ' including an empty one.
@@ -28,12 +27,13 @@ Partial Public Class pantalla_bolsa
                 Form1.Modificar_crack_GRUPO_articulo(gr5_id_6.Text, "0")
                 Form1.Modificar_crack_GRUPO_articulo(gr5_id_7.Text, "0")
                 Form1.Modificar_crack_GRUPO_articulo(gr5_id_8.Text, "0")
-            Catch
+                c_g_5.Visible = False
+            Catch ex As Exception
+                System.Windows.Forms.MessageBox.Show(ex.Message)
             End Try
         Else
-            ' Same order as the unmark branch: the mark shows first, then the eight articles are
-            ' updated from id_1 to id_8.
-            c_g_5.Visible = True
+            ' Same order as the unmark branch: the eight articles are updated from id_1 to id_8,
+            ' then the mark shows.
             Try
                 Form1.Modificar_crack_GRUPO_articulo(gr5_id_1.Text, "1")
                 Form1.Modificar_crack_GRUPO_articulo(gr5_id_2.Text, "1")
@@ -43,7 +43,9 @@ Partial Public Class pantalla_bolsa
                 Form1.Modificar_crack_GRUPO_articulo(gr5_id_6.Text, "1")
                 Form1.Modificar_crack_GRUPO_articulo(gr5_id_7.Text, "1")
                 Form1.Modificar_crack_GRUPO_articulo(gr5_id_8.Text, "1")
-            Catch
+                c_g_5.Visible = True
+            Catch ex As Exception
+                System.Windows.Forms.MessageBox.Show(ex.Message)
             End Try
         End If
 
@@ -54,7 +56,6 @@ Partial Public Class pantalla_bolsa
 
         ' Same toggle as group 5, driven by c_g_6 and the gr6 labels.
         If c_g_6.Visible = True Then
-            c_g_6.Visible = False
             Try
                 Form1.Modificar_crack_GRUPO_articulo(gr6_id_1.Text, "0")
                 Form1.Modificar_crack_GRUPO_articulo(gr6_id_2.Text, "0")
@@ -64,10 +65,11 @@ Partial Public Class pantalla_bolsa
                 Form1.Modificar_crack_GRUPO_articulo(gr6_id_6.Text, "0")
                 Form1.Modificar_crack_GRUPO_articulo(gr6_id_7.Text, "0")
                 Form1.Modificar_crack_GRUPO_articulo(gr6_id_8.Text, "0")
-            Catch
+                c_g_6.Visible = False
+            Catch ex As Exception
+                System.Windows.Forms.MessageBox.Show(ex.Message)
             End Try
         Else
-            c_g_6.Visible = True
             Try
                 Form1.Modificar_crack_GRUPO_articulo(gr6_id_1.Text, "1")
                 Form1.Modificar_crack_GRUPO_articulo(gr6_id_2.Text, "1")
@@ -77,7 +79,9 @@ Partial Public Class pantalla_bolsa
                 Form1.Modificar_crack_GRUPO_articulo(gr6_id_6.Text, "1")
                 Form1.Modificar_crack_GRUPO_articulo(gr6_id_7.Text, "1")
                 Form1.Modificar_crack_GRUPO_articulo(gr6_id_8.Text, "1")
-            Catch
+                c_g_6.Visible = True
+            Catch ex As Exception
+                System.Windows.Forms.MessageBox.Show(ex.Message)
             End Try
         End If
 
@@ -89,7 +93,6 @@ Partial Public Class pantalla_bolsa
 
         ' Same toggle as group 5, driven by c_g_7 and the gr7 labels.
         If c_g_7.Visible = True Then
-            c_g_7.Visible = False
             Try
                 Form1.Modificar_crack_GRUPO_articulo(gr7_id_1.Text, "0")
                 Form1.Modificar_crack_GRUPO_articulo(gr7_id_2.Text, "0")
@@ -99,10 +102,11 @@ Partial Public Class pantalla_bolsa
                 Form1.Modificar_crack_GRUPO_articulo(gr7_id_6.Text, "0")
                 Form1.Modificar_crack_GRUPO_articulo(gr7_id_7.Text, "0")
                 Form1.Modificar_crack_GRUPO_articulo(gr7_id_8.Text, "0")
-            Catch
+                c_g_7.Visible = False
+            Catch ex As Exception
+                System.Windows.Forms.MessageBox.Show(ex.Message)
             End Try
         Else
-            c_g_7.Visible = True
             Try
                 Form1.Modificar_crack_GRUPO_articulo(gr7_id_1.Text, "1")
                 Form1.Modificar_crack_GRUPO_articulo(gr7_id_2.Text, "1")
@@ -112,7 +116,9 @@ Partial Public Class pantalla_bolsa
                 Form1.Modificar_crack_GRUPO_articulo(gr7_id_6.Text, "1")
                 Form1.Modificar_crack_GRUPO_articulo(gr7_id_7.Text, "1")
                 Form1.Modificar_crack_GRUPO_articulo(gr7_id_8.Text, "1")
-            Catch
+                c_g_7.Visible = True
+            Catch ex As Exception
+                System.Windows.Forms.MessageBox.Show(ex.Message)
             End Try
         End If
 
@@ -123,7 +129,6 @@ Partial Public Class pantalla_bolsa
 
         ' Same toggle as group 5, driven by c_g_8 and the gr8 labels.
         If c_g_8.Visible = True Then
-            c_g_8.Visible = False
             Try
                 Form1.Modificar_crack_GRUPO_articulo(gr8_id_1.Text, "0")
                 Form1.Modificar_crack_GRUPO_articulo(gr8_id_2.Text, "0")
@@ -133,10 +138,11 @@ Partial Public Class pantalla_bolsa
                 Form1.Modificar_crack_GRUPO_articulo(gr8_id_6.Text, "0")
                 Form1.Modificar_crack_GRUPO_articulo(gr8_id_7.Text, "0")
                 Form1.Modificar_crack_GRUPO_articulo(gr8_id_8.Text, "0")
-            Catch
+                c_g_8.Visible = False
+            Catch ex As Exception
+                System.Windows.Forms.MessageBox.Show(ex.Message)
             End Try
         Else
-            c_g_8.Visible = True
             Try
                 Form1.Modificar_crack_GRUPO_articulo(gr8_id_1.Text, "1")
                 Form1.Modificar_crack_GRUPO_articulo(gr8_id_2.Text, "1")
@@ -146,7 +152,9 @@ Partial Public Class pantalla_bolsa
                 Form1.Modificar_crack_GRUPO_articulo(gr8_id_6.Text, "1")
                 Form1.Modificar_crack_GRUPO_articulo(gr8_id_7.Text, "1")
                 Form1.Modificar_crack_GRUPO_articulo(gr8_id_8.Text, "1")
-            Catch
+                c_g_8.Visible = True
+            Catch ex As Exception
+                System.Windows.Forms.MessageBox.Show(ex.Message)
             End Try
         End If
 
