@@ -77,7 +77,8 @@ Partial Public Class pantalla_bolsa_2
 
 
             End If
-        Catch
+        Catch ex As Exception
+            Form1.insertar_notificacion("Error en atajo de teclado pantalla bolsa " + ex.ToString)
         End Try
 
     End Sub
@@ -198,6 +199,7 @@ Partial Public Class pantalla_bolsa_2
         Catch ex As Exception
             ' Resets revisando so one failed check does not block all later checks.
             revisando = False
+            Form1.insertar_notificacion("Fallo revisando cambios bolsa " + ex.ToString)
         End Try
 
 
