@@ -94,7 +94,8 @@ Partial Public Class pantalla_bolsa_2
 
             Form1.dbCon2.Close()
 
-        Catch
+        Catch ex As Exception
+            Form1.insertar_notificacion("ERROR EN CALCULO VENTAS " & id & " " & ex.ToString)
         End Try
 
     End Sub
