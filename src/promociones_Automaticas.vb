@@ -32,14 +32,15 @@ Public Class promociones_Automaticas
             form1.dbCon.Close()
         End If
 
-        form1.dbCon.Open()
-
         Try
-
+            form1.dbCon.Open()
         Catch myerror As MySql.Data.MySqlClient.MySqlException
             MsgBox(myerror.Message.ToString)
             cando = False
         End Try
+        If Not cando Then
+            Return
+        End If
 
         Dim SQLcomando As New MySqlCommand
         SQLcomando.Connection = form1.dbCon
@@ -84,14 +85,15 @@ Public Class promociones_Automaticas
             form1.dbCon.Close()
         End If
 
-        form1.dbCon.Open()
-
         Try
-
+            form1.dbCon.Open()
         Catch myerror As MySql.Data.MySqlClient.MySqlException
             MsgBox(myerror.Message.ToString)
             cando = False
         End Try
+        If Not cando Then
+            Return
+        End If
 
         Dim SQLcomando As New MySqlCommand
         SQLcomando.Connection = form1.dbCon
@@ -137,14 +139,15 @@ Public Class promociones_Automaticas
             form1.dbCon.Close()
         End If
 
-        form1.dbCon.Open()
-
         Try
-
+            form1.dbCon.Open()
         Catch myerror As MySql.Data.MySqlClient.MySqlException
             MsgBox(myerror.Message.ToString)
             cando = False
         End Try
+        If Not cando Then
+            Return
+        End If
 
         Dim SQLcomando As New MySqlCommand
         SQLcomando.Connection = form1.dbCon
@@ -184,14 +187,15 @@ Public Class promociones_Automaticas
             form1.dbCon.Close()
         End If
 
-        form1.dbCon.Open()
-
         Try
-
+            form1.dbCon.Open()
         Catch myerror As MySql.Data.MySqlClient.MySqlException
             MsgBox(myerror.Message.ToString)
             cando = False
         End Try
+        If Not cando Then
+            Return
+        End If
 
         Dim SQLcomando As New MySqlCommand
         SQLcomando.Connection = form1.dbCon
