@@ -69,6 +69,7 @@ Public Class recargar
     End Sub
 
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
+        TextBox1.Text = ""
         RadioButton1.Checked = True
         Me.Hide()
     End Sub

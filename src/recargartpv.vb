@@ -73,8 +73,8 @@ Public Class recargarTPV
     End Sub
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
-        ' Resets payment to cash. TextBox1 is not cleared, so the typed amount is still there when
-        ' the form is shown again.
+        ' Resets payment to cash and empties the typed amount.
+        TextBox1.Text = ""
         RadioButton1.Checked = True
         Me.Hide()
     End Sub
