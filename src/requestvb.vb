@@ -7,10 +7,10 @@ Module requestvb
         Dim wrq As Net.HttpWebRequest = Net.HttpWebRequest.Create(url)
 
         ' Realizamos conexion.
-        Dim wrs As Net.HttpWebResponse = wrq.GetResponse
+        Using wrs As Net.HttpWebResponse = wrq.GetResponse
 
         ' Stream de recepcion de la informacion.
-        Dim sr As New System.IO.StreamReader(wrs.GetResponseStream)
+        Using sr As New System.IO.StreamReader(wrs.GetResponseStream)
 
         ' String de lectura de Datos.
         Dim linea As String
@@ -27,6 +27,8 @@ Module requestvb
 
             linea = sr.ReadLine
         Loop
+        End Using
+        End Using
 
     End Sub
 End Module
