@@ -46,14 +46,14 @@ Public Class tipcli
         If Not Form1.dbCon Is Nothing Then
             Form1.dbCon.Close()
         End If
-        Form1.dbCon.Open()
         Try
+            Form1.dbCon.Open()
 
-
-        Catch myerror As MySql.Data.MySqlClient.MySqlException
+        Catch myerror As Exception
             MsgBox(myerror.Message.ToString)
             yaexiste = False
         End Try
+        If Not yaexiste Then Exit Sub
 
         Dim sqlComm As New MySql.Data.MySqlClient.MySqlCommand
         Dim sqlReader As IDataReader
@@ -95,14 +95,14 @@ Public Class tipcli
         If Not Form1.dbCon Is Nothing Then
             Form1.dbCon.Close()
         End If
-        Form1.dbCon.Open()
         Try
+            Form1.dbCon.Open()
 
-
-        Catch myerror As MySql.Data.MySqlClient.MySqlException
+        Catch myerror As Exception
             MsgBox(myerror.Message.ToString)
             yaexiste = False
         End Try
+        If Not yaexiste Then Exit Sub
 
         Dim sqlComm As New MySql.Data.MySqlClient.MySqlCommand
         Dim sqlReader As IDataReader
@@ -141,14 +141,14 @@ Public Class tipcli
         If Not Form1.dbCon Is Nothing Then
             Form1.dbCon.Close()
         End If
-        Form1.dbCon.Open()
         Try
+            Form1.dbCon.Open()
 
-
-        Catch myerror As MySql.Data.MySqlClient.MySqlException
+        Catch myerror As Exception
             MsgBox(myerror.Message.ToString)
             yaexiste = False
         End Try
+        If Not yaexiste Then Exit Sub
 
         Dim sqlComm As New MySql.Data.MySqlClient.MySqlCommand
         Dim sqlReader As IDataReader
@@ -186,14 +186,14 @@ Public Class tipcli
         If Not Form1.dbCon Is Nothing Then
             Form1.dbCon.Close()
         End If
-        Form1.dbCon.Open()
         Try
+            Form1.dbCon.Open()
 
-
-        Catch myerror As MySql.Data.MySqlClient.MySqlException
+        Catch myerror As Exception
             MsgBox(myerror.Message.ToString)
             yaexiste = False
         End Try
+        If Not yaexiste Then Exit Sub
 
         Dim sqlComm As New MySql.Data.MySqlClient.MySqlCommand
         Dim sqlReader As IDataReader
