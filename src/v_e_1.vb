@@ -103,16 +103,20 @@ Public Class v_e_1
         End If
     End Sub
     Dim ddd_recib_2, temp_ddd_rec_2 As String
+    Private ReadOnly bloqueo_tarj As New Object
     Private Sub Timer2_Tick(sender As System.Object, e As System.EventArgs) Handles Timer2.Tick
         Try
-            ' An empty string means no complete card is waiting. Both buffers are cleared after
-            ' handing the card over, so the same card is not identified twice.
-            If ddd_recib_2 <> "" Then
+            ' An empty string means no complete card is waiting. The card is taken and cleared
+            ' under the lock before handing it over, so the same card is not identified twice.
+            Dim tarjeta As String = ""
+            SyncLock bloqueo_tarj
+                tarjeta = ddd_recib_2
+                ddd_recib_2 = ""
+            End SyncLock
+            If tarjeta <> "" Then
                 TPV.formapago.Text = "Tarjeta"
                 TPV.tipooperacion.Text = "ident_piti"
-                Form1.identificacion_cliente_TARJETA(ddd_recib_2)
-                ddd_recib_2 = ""
-                temp_ddd_rec_2 = ""
+                Form1.identificacion_cliente_TARJETA(tarjeta)
             End If
         Catch ex As Exception
             MsgBox("Error timer 2: " & ex.ToString)
@@ -122,6 +126,7 @@ Public Class v_e_1
         Try
             ' The whole buffer is stripped again on every chunk, so control characters and spaces
             ' never count toward the length.
+            SyncLock bloqueo_tarj
             temp_ddd_rec_2 = temp_ddd_rec_2 & DATA
             Dim sTX As String = Chr(&H2)
             Dim LF As String = Chr(&HA)
@@ -147,6 +152,7 @@ Public Class v_e_1
             Else
                 Exit Sub
             End If
+            End SyncLock
 
         Catch ex As Exception
 
@@ -200,6 +206,7 @@ Public Class v_e_1
                 End If
             End With
 
+            RemoveHandler sppuerto2.DataReceived, AddressOf DataReceviedHandler
             AddHandler sppuerto2.DataReceived, AddressOf DataReceviedHandler
 
         Catch ex As Exception
@@ -351,7 +358,7 @@ Public Class v_e_1
 
                 Case "P"
                     TIPO_DOC_L = "2"
-                    pais_exp = Mid(ddd_recib_1, 55, 3)
+                    pais_exp = Mid(ddd_recib_1, 3, 3)
                     pais_exp = Replace(pais_exp, "<", "")
                     ELdni = Mid(ddd_recib_1, 45, 9)
                     ELdni = Replace(ELdni, "<", "")
@@ -369,7 +376,7 @@ Public Class v_e_1
                     a_ca = 2000 + a_ca
                     m_ca = Mid(ddd_recib_1, 68, 2)
                     d_ca = Mid(ddd_recib_1, 70, 2)
-                    nacionalidad = Mid(ddd_recib_1, 3, 3)
+                    nacionalidad = Mid(ddd_recib_1, 55, 3)
                     nacionalidad = Replace(nacionalidad, "<", "")
                     todo_nom_app = Mid(ddd_recib_1, 6, 39)
                     Dim A_leer As String
