@@ -46,7 +46,8 @@ Public Class vale_X_ticket
             n_ticket.Text = Mid(n_cb_ticket.Text, 9, 7)
             ' ntpv must be filled before this call, because the header query filters on ntpv.Text.
             ' Int drops leading zeros, so "0001234" is looked up as 1234. A code shorter than 9
-            ' characters leaves n_ticket empty, and Int then throws.
+            ' characters leaves n_ticket empty, and nothing is loaded.
+            If n_ticket.Text = "" Then Exit Sub
             cargar_dat_ticket(Int(n_ticket.Text))
             llenar_ltickect()
         End If
@@ -234,7 +235,7 @@ Public Class vale_X_ticket
         dbCmd4.ExecuteNonQuery()
 
 
-        Form1.dbCon.Close()
+        Form1.dbCon3.Close()
         Form1.dbCon2.Close()
 
 
@@ -372,8 +373,8 @@ Public Class vale_X_ticket
     End Sub
 
     ''' <summary>
-    ''' Each ticked row is restocked inside the loop, before printing and saving. If either later
-    ''' step fails, the stock has already been raised. Clicking again restocks the same rows again.
+    ''' Each ticked row is restocked after printing and saving, and the grid is then cleared. If
+    ''' either step fails, no stock is raised.
     ''' </summary>
     Private Sub Button3_Click(sender As System.Object, e As System.EventArgs) Handles Button3.Click
 
@@ -427,7 +428,6 @@ Public Class vale_X_ticket
                         ' valor_f_d holds text; adding it to a Double converts it back and adds
                         ' numerically.
                         importetot = importetot + valor_f_d(i)
-                        reponer_scan(valor(i), valor_P_o(i))
 
                         i = i + 1
 
@@ -440,7 +440,6 @@ Public Class vale_X_ticket
                         valor_P_o(i) = DataGrid4.Rows(x).Cells("num_art").Value
                         valor_f_d(i) = DataGrid4.Rows(x).Cells("total_importe").Value
                         importetot = importetot + valor_f_d(i)
-                        reponer_scan(valor(i), valor_P_o(i))
                         i = i + 1
                     Else
                     End If
@@ -451,7 +450,6 @@ Public Class vale_X_ticket
                         valor_P_o(i) = DataGrid4.Rows(x).Cells("num_art").Value
                         valor_f_d(i) = DataGrid4.Rows(x).Cells("total_importe").Value
                         importetot = importetot + valor_f_d(i)
-                        reponer_scan(valor(i), valor_P_o(i))
                         i = i + 1
                     Else
                     End If
@@ -462,7 +460,6 @@ Public Class vale_X_ticket
                         valor_P_o(i) = DataGrid4.Rows(x).Cells("num_art").Value
                         valor_f_d(i) = DataGrid4.Rows(x).Cells("total_importe").Value
                         importetot = importetot + valor_f_d(i)
-                        reponer_scan(valor(i), valor_P_o(i))
 
 
                         i = i + 1
@@ -478,7 +475,7 @@ Public Class vale_X_ticket
         Dim final As String
 
 
-        l2 = Len(Int(importetot))
+        l2 = Len(CStr(importetot))
         For l = 1 To l2
             digito = (Mid(importetot, l, 1))
 
@@ -518,6 +515,10 @@ Public Class vale_X_ticket
         enviar_impi()
 
         guardar_vale()
+        For x = 0 To i - 1
+            reponer_scan(valor(x), valor_P_o(x))
+        Next x
+        DataGrid4.DataSource = Nothing
 
     End Sub
 
