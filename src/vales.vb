@@ -40,16 +40,20 @@ Public Class VALES
             Try
                 ' Characters 9 to 12 of the scanned code are the voucher number, and Int drops
                 ' leading zeros, so "0042" is looked up as 42. A non-numeric slice makes Int
-                ' throw, and the empty Catch then ignores the scan.
+                ' throw, and the Catch then ignores the scan.
                 n_vale = Mid(utilizar_vale_n.Text, 9, 4)
                 cargar_datos_vale(Int(n_vale))
-            Catch
+            Catch ex As Exception
+                If IsNumeric(n_vale) Then MsgBox(ex.Message)
             End Try
 
         End If
     End Sub
     Sub cargar_datos_vale(id As String)
         If id = "" Then Exit Sub
+        Label1.Visible = False
+        Label2.Visible = False
+        Label3.Visible = False
         ' These defaults make a lookup with no matching row fail the checks. fecha_hasta is not
         ' reset, so it keeps the previous voucher's date, or Date's minimum on the first lookup.
         anulado = "1"
@@ -62,14 +66,8 @@ Public Class VALES
         If (Not Form1.dbCon Is Nothing) Then
             Form1.dbCon.Close()
         End If
-        Form1.dbCon.Open()
-
         Try
-
-        Catch err As MySql.Data.MySqlClient.MySqlException
-            MsgBox(err.Message.ToString)
-            error_mysql = False
-        End Try
+            Form1.dbCon.Open()
 
         Dim cmd As MySql.Data.MySqlClient.MySqlCommand = New MySql.Data.MySqlClient.MySqlCommand
         cmd.Connection = Form1.dbCon
@@ -90,6 +88,11 @@ Public Class VALES
         myReader = Nothing
 
         Form1.dbCon.Close()
+        Catch err As MySql.Data.MySqlClient.MySqlException
+            MsgBox(err.Message.ToString)
+            error_mysql = False
+        End Try
+        If Not error_mysql Then Exit Sub
 
         ' Only a date before today counts as expired, so a voucher expiring today is still
         ' accepted.
@@ -119,7 +122,7 @@ Public Class VALES
         End If
 
         ' Checks run in this order: expiry, then cancelled, then used. Only the first failing
-        ' label is shown, and it stays visible until Button4 hides it.
+        ' label is shown, and it stays visible until Button4 hides it or the next lookup starts.
         If anulado = "0" Then
         Else
             Label2.Visible = True
@@ -166,13 +169,13 @@ Public Class VALES
             importe_txt = importe_txt & ",00"
         End If
         Me.Hide()
-        ' The voucher is added to the sale as one unit at the negative amount.
-        TPV.añadir_linea("Vale", "Vale_" & id, "1", "-" & importe_txt, "0", My.Settings.iva_defecto, "0", "0", importe_txt, "0", "0", "0", "0", "0")
         ' Vouchers whose ilimitado is "1" are never marked used, so they can be redeemed again.
-        ' Others are marked only after the line has been added.
+        ' Others are marked before the line is added.
         If es_necarga <> "1" Then
             vale_usado(id)
         End If
+        ' The voucher is added to the sale as one unit at the negative amount.
+        TPV.añadir_linea("Vale", "Vale_" & id, "1", "-" & importe_txt, "0", My.Settings.iva_defecto, "0", "0", importe_txt, "0", "0", "0", "0", "0")
 
     End Sub
 
@@ -264,7 +267,7 @@ Public Class VALES
     Private Sub anula_vale_n_TextChanged(sender As System.Object, e As System.EventArgs) Handles anula_vale_n.TextChanged
         If anula_vale_n.Text <> "" Then
             n_vale = Mid(anula_vale_n.Text, 9, 4)
-            vale_anulado(Int(n_vale))
+            If IsNumeric(n_vale) Then vale_anulado(Int(n_vale))
         End If
 
     End Sub
