@@ -541,7 +541,8 @@ Partial Public Class ventcomb
 
         ' Connector/NET allows one open reader per connection. Each slot therefore closes its
         ' reader before the next slot calls ExecuteReader on the same command and connection.
-        Dim MyDataReader As IDataReader
+        Dim MyDataReader As IDataReader = Nothing
+        Try
 
         ' An empty id skips the lookup, so the button for this slot is neither filled nor made
         ' visible here. This covers a selection with no space, a leading space, or an empty text.
@@ -1415,6 +1416,10 @@ Partial Public Class ventcomb
 
         End If
 
+        Finally
+            If MyDataReader IsNot Nothing Then
+                MyDataReader.Close()
+            End If
         ' This must stay the same test as the one used to open the connection above. If the two
         ' differ, the method closes a connection it did not open and leaves the one it used open.
         If Not Form1.server.Text = "Localhost" And Not Form1.server.Text = "localhost" And Not Form1.server.Text = "LOCALHOST" And My.Settings.op_vent = "1" And Not Form1.server2.Text = "" Then
@@ -1422,6 +1427,7 @@ Partial Public Class ventcomb
         Else
             Form1.dbCon.Close()
         End If
+        End Try
 
     End Sub
 
