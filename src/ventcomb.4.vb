@@ -97,14 +97,14 @@ Partial Public Class ventcomb
         If My.Settings.controlar_stock = "1" Then TPV.añadir_scan(dat_Art_temp.ingre_1.SelectedIndex, cantidad)
 
         If My.Settings.multi_combi <> "1" Then
-            PRECIO = TPV.Cantidad.Text * (TPV.pc.Text + TPV.pic.Text)
+            PRECIO = TPV.Cantidad.Text * (CDbl(TPV.pc.Text) + CDbl(TPV.pic.Text))
         Else
 
             ' In multi_combi mode Pr holds the running combo price, and "0" means nothing has been
             ' picked yet. The first pick seeds it and each later pick adds Cantidad * pic, e.g. Pr
             ' 10, Cantidad 2 and pic 1,5 give 13.
             If Pr.Text = "0" Then
-                PRECIO = TPV.Cantidad.Text * (TPV.pc.Text + TPV.pic.Text)
+                PRECIO = TPV.Cantidad.Text * (CDbl(TPV.pc.Text) + CDbl(TPV.pic.Text))
                 Pr.Text = PRECIO
             Else
                 PRECIO = Pr.Text + TPV.Cantidad.Text * TPV.pic.Text
@@ -286,11 +286,11 @@ Partial Public Class ventcomb
         If My.Settings.controlar_stock = "1" Then TPV.añadir_scan(dat_Art_temp.ingre_1.SelectedIndex, cantidad)
 
         If My.Settings.multi_combi <> "1" Then
-            PRECIO = TPV.Cantidad.Text * (TPV.pc.Text + TPV.pic.Text)
+            PRECIO = TPV.Cantidad.Text * (CDbl(TPV.pc.Text) + CDbl(TPV.pic.Text))
         Else
 
             If Pr.Text = "0" Then
-                PRECIO = TPV.Cantidad.Text * (TPV.pc.Text + TPV.pic.Text)
+                PRECIO = TPV.Cantidad.Text * (CDbl(TPV.pc.Text) + CDbl(TPV.pic.Text))
                 Pr.Text = PRECIO
             Else
                 PRECIO = Pr.Text + TPV.Cantidad.Text * TPV.pic.Text
