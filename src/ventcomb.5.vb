@@ -20,14 +20,14 @@ Partial Public Class ventcomb
                 Form1.dbCon.Close()
             End If
 
-            Form1.dbCon.Open()
-
             Try
-
+                Form1.dbCon.Open()
             Catch myerror As MySqlException
                 MsgBox(myerror.Message.ToString)
                 st = False
             End Try
+
+            If Not st Then Exit Sub
 
             Dim cmd As New MySqlCommand
             Dim reader As IDataReader
