@@ -357,6 +357,9 @@ Partial Public Class ventcomb
     ''' running total. The code is prefixed "Ch-" and the description "Chupito ".
     ''' </summary>
     Private Sub art30_Click_1(sender As Object, e As EventArgs) Handles art30.Click
+        If TPV.Cantidad.Text = "" Then
+            TPV.Cantidad.Text = "1"
+        End If
         cantidad = CDbl(TPV.Cantidad.Text)
         Dim Importe As String = TPV.Cantidad.Text * TPV.tpc.Text
         Importe = Math.Round(CDbl(Importe), 2)
