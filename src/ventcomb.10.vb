@@ -26,7 +26,7 @@ Partial Public Class ventcomb
 
         ' cantidad is reused for a second stock entry, this time scaled by cantpri.
         cantidad = TPV.cantpri.Text * TPV.Cantidad.Text
-        If My.Settings.controlar_stock = "1" Then
+        If My.Settings.controlar_stock = "1" AndAlso (My.Settings.multi_combi <> "1" OrElse Pr.Text = "0") Then
             TPV.añadir_scan(dat_Art_temp.ingre_1.SelectedIndex, cantidad)
         End If
 
@@ -126,7 +126,7 @@ Partial Public Class ventcomb
             TPV.añadir_scan(Me.idart22.Text, cantidad)
         End If
         cantidad = TPV.cantpri.Text * TPV.Cantidad.Text
-        If My.Settings.controlar_stock = "1" Then
+        If My.Settings.controlar_stock = "1" AndAlso (My.Settings.multi_combi <> "1" OrElse Pr.Text = "0") Then
             TPV.añadir_scan(dat_Art_temp.ingre_1.SelectedIndex, cantidad)
         End If
         Dim prec As String
@@ -204,7 +204,7 @@ Partial Public Class ventcomb
             TPV.añadir_scan(Me.idart23.Text, cantidad)
         End If
         cantidad = TPV.cantpri.Text * TPV.Cantidad.Text
-        If My.Settings.controlar_stock = "1" Then
+        If My.Settings.controlar_stock = "1" AndAlso (My.Settings.multi_combi <> "1" OrElse Pr.Text = "0") Then
             TPV.añadir_scan(dat_Art_temp.ingre_1.SelectedIndex, cantidad)
         End If
         Dim prec As String
@@ -284,7 +284,7 @@ Partial Public Class ventcomb
             TPV.añadir_scan(Me.idart24.Text, cantidad)
         End If
         cantidad = TPV.cantpri.Text * TPV.Cantidad.Text
-        If My.Settings.controlar_stock = "1" Then
+        If My.Settings.controlar_stock = "1" AndAlso (My.Settings.multi_combi <> "1" OrElse Pr.Text = "0") Then
             TPV.añadir_scan(dat_Art_temp.ingre_1.SelectedIndex, cantidad)
         End If
         Dim prec As String

@@ -21,7 +21,7 @@ Partial Public Class ventcomb
         ' This movement is keyed by the position selected in ingre_1, not by an article id.
         ' SelectedIndex is -1 when nothing is selected, which gives the key "-1".
         cantidad = CDbl(TPV.cantpri.Text) * CDbl(TPV.Cantidad.Text)
-        If My.Settings.controlar_stock = "1" Then TPV.añadir_scan(CStr(dat_Art_temp.ingre_1.SelectedIndex), cantidad)
+        If My.Settings.controlar_stock = "1" AndAlso (My.Settings.multi_combi <> "1" OrElse Pr.Text = "0") Then TPV.añadir_scan(CStr(dat_Art_temp.ingre_1.SelectedIndex), cantidad)
 
         Dim tot As String
 
@@ -113,7 +113,7 @@ Partial Public Class ventcomb
         If My.Settings.controlar_stock = "1" Then TPV.añadir_scan(idart26.Text, cantidad)
 
         cantidad = CDbl(TPV.cantpri.Text) * CDbl(TPV.Cantidad.Text)
-        If My.Settings.controlar_stock = "1" Then TPV.añadir_scan(CStr(dat_Art_temp.ingre_1.SelectedIndex), cantidad)
+        If My.Settings.controlar_stock = "1" AndAlso (My.Settings.multi_combi <> "1" OrElse Pr.Text = "0") Then TPV.añadir_scan(CStr(dat_Art_temp.ingre_1.SelectedIndex), cantidad)
 
         Dim tot As String
 
@@ -187,7 +187,7 @@ Partial Public Class ventcomb
         If My.Settings.controlar_stock = "1" Then TPV.añadir_scan(idart27.Text, cantidad)
 
         cantidad = CDbl(TPV.cantpri.Text) * CDbl(TPV.Cantidad.Text)
-        If My.Settings.controlar_stock = "1" Then TPV.añadir_scan(CStr(dat_Art_temp.ingre_1.SelectedIndex), cantidad)
+        If My.Settings.controlar_stock = "1" AndAlso (My.Settings.multi_combi <> "1" OrElse Pr.Text = "0") Then TPV.añadir_scan(CStr(dat_Art_temp.ingre_1.SelectedIndex), cantidad)
 
         Dim tot As String
 
@@ -262,7 +262,7 @@ Partial Public Class ventcomb
         If My.Settings.controlar_stock = "1" Then TPV.añadir_scan(idart28.Text, cantidad)
 
         cantidad = CDbl(TPV.cantpri.Text) * CDbl(TPV.Cantidad.Text)
-        If My.Settings.controlar_stock = "1" Then TPV.añadir_scan(CStr(dat_Art_temp.ingre_1.SelectedIndex), cantidad)
+        If My.Settings.controlar_stock = "1" AndAlso (My.Settings.multi_combi <> "1" OrElse Pr.Text = "0") Then TPV.añadir_scan(CStr(dat_Art_temp.ingre_1.SelectedIndex), cantidad)
 
         Dim tot As String
 

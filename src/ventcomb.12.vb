@@ -21,7 +21,7 @@ Partial Public Class ventcomb
 
         ' Second stock entry for the base ingredient chosen in ingre_1, keyed by its list index.
         cantidad = TPV.cantpri.Text * TPV.Cantidad.Text
-        If My.Settings.controlar_stock = "1" Then
+        If My.Settings.controlar_stock = "1" AndAlso (My.Settings.multi_combi <> "1" OrElse Pr.Text = "0") Then
             TPV.añadir_scan(dat_Art_temp.ingre_1.SelectedIndex, cantidad)
         End If
         'ACTUALIZAR STOCK
@@ -114,7 +114,7 @@ Partial Public Class ventcomb
         End If
 
         cantidad = TPV.cantpri.Text * TPV.Cantidad.Text
-        If My.Settings.controlar_stock = "1" Then
+        If My.Settings.controlar_stock = "1" AndAlso (My.Settings.multi_combi <> "1" OrElse Pr.Text = "0") Then
             TPV.añadir_scan(dat_Art_temp.ingre_1.SelectedIndex, cantidad)
         End If
         'ACTUALIZAR STOCK

@@ -94,7 +94,7 @@ Partial Public Class ventcomb
         cantidad = TPV.cantpri.Text * TPV.Cantidad.Text
         ' The main ingredient is passed by its list index, scaled by cantpri times the ticket
         ' quantity.
-        If My.Settings.controlar_stock = "1" Then TPV.añadir_scan(dat_Art_temp.ingre_1.SelectedIndex, cantidad)
+        If My.Settings.controlar_stock = "1" AndAlso (My.Settings.multi_combi <> "1" OrElse Pr.Text = "0") Then TPV.añadir_scan(dat_Art_temp.ingre_1.SelectedIndex, cantidad)
 
         If My.Settings.multi_combi <> "1" Then
             PRECIO = TPV.Cantidad.Text * (CDbl(TPV.pc.Text) + CDbl(TPV.pic.Text))
@@ -283,7 +283,7 @@ Partial Public Class ventcomb
         If My.Settings.controlar_stock = "1" Then TPV.añadir_scan(Me.idart1.Text, cantidad)
 
         cantidad = TPV.cantpri.Text * TPV.Cantidad.Text
-        If My.Settings.controlar_stock = "1" Then TPV.añadir_scan(dat_Art_temp.ingre_1.SelectedIndex, cantidad)
+        If My.Settings.controlar_stock = "1" AndAlso (My.Settings.multi_combi <> "1" OrElse Pr.Text = "0") Then TPV.añadir_scan(dat_Art_temp.ingre_1.SelectedIndex, cantidad)
 
         If My.Settings.multi_combi <> "1" Then
             PRECIO = TPV.Cantidad.Text * (CDbl(TPV.pc.Text) + CDbl(TPV.pic.Text))

@@ -148,7 +148,7 @@ Partial Public Class ventcomb
         ' ingre_1.
         cantidad = LANMETO.TPV.cantpri.Text * LANMETO.TPV.Cantidad.Text
 
-        If My.Settings.controlar_stock = "1" Then
+        If My.Settings.controlar_stock = "1" AndAlso (My.Settings.multi_combi <> "1" OrElse Pr.Text = "0") Then
             LANMETO.TPV.añadir_scan(dat_Art_temp.ingre_1.SelectedIndex, cantidad)
         End If
 
@@ -237,7 +237,7 @@ Partial Public Class ventcomb
 
         cantidad = LANMETO.TPV.cantpri.Text * LANMETO.TPV.Cantidad.Text
 
-        If My.Settings.controlar_stock = "1" Then
+        If My.Settings.controlar_stock = "1" AndAlso (My.Settings.multi_combi <> "1" OrElse Pr.Text = "0") Then
             LANMETO.TPV.añadir_scan(dat_Art_temp.ingre_1.SelectedIndex, cantidad)
         End If
 

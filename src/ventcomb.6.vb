@@ -24,7 +24,7 @@ Partial Public Class ventcomb
         ' The main product's stock use is cantpri times Cantidad, recorded under the selected
         ' index of ingre_1.
         cantidad = TPV.cantpri.Text * TPV.Cantidad.Text
-        If My.Settings.controlar_stock = "1" Then
+        If My.Settings.controlar_stock = "1" AndAlso (My.Settings.multi_combi <> "1" OrElse Pr.Text = "0") Then
             TPV.añadir_scan(dat_Art_temp.ingre_1.SelectedIndex, cantidad)
 
         End If
@@ -119,7 +119,7 @@ Partial Public Class ventcomb
             TPV.añadir_scan(idart5.Text, cantidad)
         End If
         cantidad = TPV.cantpri.Text * TPV.Cantidad.Text
-        If My.Settings.controlar_stock = "1" Then
+        If My.Settings.controlar_stock = "1" AndAlso (My.Settings.multi_combi <> "1" OrElse Pr.Text = "0") Then
             TPV.añadir_scan(dat_Art_temp.ingre_1.SelectedIndex, cantidad)
 
         End If
@@ -200,7 +200,7 @@ Partial Public Class ventcomb
             TPV.añadir_scan(idart6.Text, cantidad)
         End If
         cantidad = TPV.cantpri.Text * TPV.Cantidad.Text
-        If My.Settings.controlar_stock = "1" Then
+        If My.Settings.controlar_stock = "1" AndAlso (My.Settings.multi_combi <> "1" OrElse Pr.Text = "0") Then
             TPV.añadir_scan(dat_Art_temp.ingre_1.SelectedIndex, cantidad)
 
         End If
@@ -276,7 +276,7 @@ Partial Public Class ventcomb
             TPV.añadir_scan(idart7.Text, cantidad)
         End If
         cantidad = TPV.cantpri.Text * TPV.Cantidad.Text
-        If My.Settings.controlar_stock = "1" Then
+        If My.Settings.controlar_stock = "1" AndAlso (My.Settings.multi_combi <> "1" OrElse Pr.Text = "0") Then
             TPV.añadir_scan(dat_Art_temp.ingre_1.SelectedIndex, cantidad)
 
         End If

@@ -19,7 +19,7 @@ Partial Public Class ventcomb
         ' A second stock entry is recorded under ingre_1's selected index, sized by cantpri times
         ' the ticket quantity.
         cantidad = CDbl(TPV.cantpri.Text) * CDbl(TPV.Cantidad.Text)
-        If My.Settings.controlar_stock = "1" Then TPV.añadir_scan(dat_Art_temp.ingre_1.SelectedIndex, cantidad)
+        If My.Settings.controlar_stock = "1" AndAlso (My.Settings.multi_combi <> "1" OrElse Pr.Text = "0") Then TPV.añadir_scan(dat_Art_temp.ingre_1.SelectedIndex, cantidad)
         Dim totlin As String
         ' Single-combo pricing: Cantidad × (pc + pic). With 2 × (5 + 1,5), totlin is 13.
         If My.Settings.multi_combi <> "1" Then
@@ -99,7 +99,7 @@ Partial Public Class ventcomb
         cantidad = CDbl(TPV.cant.Text) * CDbl(TPV.Cantidad.Text)
         If My.Settings.controlar_stock = "1" Then TPV.añadir_scan(idart9.Text, cantidad)
         cantidad = CDbl(TPV.cantpri.Text) * CDbl(TPV.Cantidad.Text)
-        If My.Settings.controlar_stock = "1" Then TPV.añadir_scan(dat_Art_temp.ingre_1.SelectedIndex, cantidad)
+        If My.Settings.controlar_stock = "1" AndAlso (My.Settings.multi_combi <> "1" OrElse Pr.Text = "0") Then TPV.añadir_scan(dat_Art_temp.ingre_1.SelectedIndex, cantidad)
         Dim totlin As String
         If My.Settings.multi_combi <> "1" Then
             totlin = CDbl(TPV.Cantidad.Text) * (CDbl(TPV.pc.Text) + CDbl(TPV.pic.Text))
@@ -162,7 +162,7 @@ Partial Public Class ventcomb
         cantidad = CDbl(TPV.cant.Text) * CDbl(TPV.Cantidad.Text)
         If My.Settings.controlar_stock = "1" Then TPV.añadir_scan(idart10.Text, cantidad)
         cantidad = CDbl(TPV.cantpri.Text) * CDbl(TPV.Cantidad.Text)
-        If My.Settings.controlar_stock = "1" Then TPV.añadir_scan(dat_Art_temp.ingre_1.SelectedIndex, cantidad)
+        If My.Settings.controlar_stock = "1" AndAlso (My.Settings.multi_combi <> "1" OrElse Pr.Text = "0") Then TPV.añadir_scan(dat_Art_temp.ingre_1.SelectedIndex, cantidad)
         Dim totlin As String
         If My.Settings.multi_combi <> "1" Then
             totlin = CDbl(TPV.Cantidad.Text) * (CDbl(TPV.pc.Text) + CDbl(TPV.pic.Text))
@@ -225,7 +225,7 @@ Partial Public Class ventcomb
         cantidad = CDbl(TPV.cant.Text) * CDbl(TPV.Cantidad.Text)
         If My.Settings.controlar_stock = "1" Then TPV.añadir_scan(idart11.Text, cantidad)
         cantidad = CDbl(TPV.cantpri.Text) * CDbl(TPV.Cantidad.Text)
-        If My.Settings.controlar_stock = "1" Then TPV.añadir_scan(dat_Art_temp.ingre_1.SelectedIndex, cantidad)
+        If My.Settings.controlar_stock = "1" AndAlso (My.Settings.multi_combi <> "1" OrElse Pr.Text = "0") Then TPV.añadir_scan(dat_Art_temp.ingre_1.SelectedIndex, cantidad)
         Dim totlin As String
         If My.Settings.multi_combi <> "1" Then
             totlin = CDbl(TPV.Cantidad.Text) * (CDbl(TPV.pc.Text) + CDbl(TPV.pic.Text))

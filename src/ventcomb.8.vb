@@ -25,7 +25,7 @@ Partial Public Class ventcomb
         ' The main article is booked separately, as cantpri units per combo times the ticket
         ' quantity.
         cantidad = TPV.cantpri.Text * TPV.Cantidad.Text
-        If My.Settings.controlar_stock = "1" Then
+        If My.Settings.controlar_stock = "1" AndAlso (My.Settings.multi_combi <> "1" OrElse Pr.Text = "0") Then
             TPV.añadir_scan(dat_Art_temp.ingre_1.SelectedIndex, cantidad)
         End If
         Dim Importe As String
@@ -206,7 +206,7 @@ Partial Public Class ventcomb
             TPV.añadir_scan(idart14.Text, cantidad)
         End If
         cantidad = TPV.cantpri.Text * TPV.Cantidad.Text
-        If My.Settings.controlar_stock = "1" Then
+        If My.Settings.controlar_stock = "1" AndAlso (My.Settings.multi_combi <> "1" OrElse Pr.Text = "0") Then
             TPV.añadir_scan(dat_Art_temp.ingre_1.SelectedIndex, cantidad)
         End If
         Dim Importe As String
@@ -288,7 +288,7 @@ Partial Public Class ventcomb
             TPV.añadir_scan(idart15.Text, cantidad)
         End If
         cantidad = TPV.cantpri.Text * TPV.Cantidad.Text
-        If My.Settings.controlar_stock = "1" Then
+        If My.Settings.controlar_stock = "1" AndAlso (My.Settings.multi_combi <> "1" OrElse Pr.Text = "0") Then
             TPV.añadir_scan(dat_Art_temp.ingre_1.SelectedIndex, cantidad)
         End If
         Dim Importe As String

@@ -22,7 +22,7 @@ Partial Public Class ventcomb
         ' This is the base drink's stock quantity, cantpri times Cantidad. It is booked under the
         ' selected index of ingre_1 turned into text, not under an article code.
         cantidad = CDbl(TPV.cantpri.Text) * CDbl(TPV.Cantidad.Text)
-        If My.Settings.controlar_stock = "1" Then
+        If My.Settings.controlar_stock = "1" AndAlso (My.Settings.multi_combi <> "1" OrElse Pr.Text = "0") Then
             TPV.añadir_scan(CStr(dat_Art_temp.ingre_1.SelectedIndex), cantidad)
         End If
         Dim precio As String
@@ -109,7 +109,10 @@ Partial Public Class ventcomb
     ''' </summary>
     Private Sub art31_Click_1(sender As Object, e As EventArgs) Handles art31.Click
 
-        ' Cantidad is not defaulted to "1" here, so it must already hold a number or CDbl throws.
+        ' An empty Cantidad is defaulted to "1"; a non-numeric value still makes CDbl throw.
+        If TPV.Cantidad.Text = "" Then
+            TPV.Cantidad.Text = "1"
+        End If
         cantidad = CDbl(TPV.Cantidad.Text)
 
 
@@ -186,7 +189,7 @@ Partial Public Class ventcomb
             TPV.añadir_scan(idart18.Text, cantidad)
         End If
         cantidad = CDbl(TPV.cantpri.Text) * CDbl(TPV.Cantidad.Text)
-        If My.Settings.controlar_stock = "1" Then
+        If My.Settings.controlar_stock = "1" AndAlso (My.Settings.multi_combi <> "1" OrElse Pr.Text = "0") Then
             TPV.añadir_scan(CStr(dat_Art_temp.ingre_1.SelectedIndex), cantidad)
         End If
         Dim precio As String
@@ -265,7 +268,7 @@ Partial Public Class ventcomb
             TPV.añadir_scan(idart19.Text, cantidad)
         End If
         cantidad = CDbl(TPV.cantpri.Text) * CDbl(TPV.Cantidad.Text)
-        If My.Settings.controlar_stock = "1" Then
+        If My.Settings.controlar_stock = "1" AndAlso (My.Settings.multi_combi <> "1" OrElse Pr.Text = "0") Then
             TPV.añadir_scan(CStr(dat_Art_temp.ingre_1.SelectedIndex), cantidad)
         End If
         Dim precio As String
@@ -345,7 +348,7 @@ Partial Public Class ventcomb
             TPV.añadir_scan(idart20.Text, cantidad)
         End If
         cantidad = CDbl(TPV.cantpri.Text) * CDbl(TPV.Cantidad.Text)
-        If My.Settings.controlar_stock = "1" Then
+        If My.Settings.controlar_stock = "1" AndAlso (My.Settings.multi_combi <> "1" OrElse Pr.Text = "0") Then
             TPV.añadir_scan(CStr(dat_Art_temp.ingre_1.SelectedIndex), cantidad)
         End If
         Dim precio As String
