@@ -520,6 +520,24 @@ Public Class Clientes
     End Sub
 
     <Fact>
+    Sub Alta_con_el_DNI_leido_de_un_titular_de_un_solo_apellido()
+        Preparar()
+        Menu("Clientes")
+        Dialogo(Sub() F.CLIENTES.Añadir.PerformClick(), Function() F.altacliente.Visible,
+                Sub()
+                    Ui(Sub()
+                           ' The document reader of Opciones, tried with its sample card, then the card of a
+                           ' holder with one surname: "GARCIA<<" and the given name.
+                           Clic(F.opciones.Button48)
+                           F.opciones.DATA_RECI("IDESPAAA000000188000001T<<<<<<8001014M3001015ESP<<<<<<<<<<<4GARCIA<<PRUEBACLI<<<<<<<<<<<<<")
+                           F.altacliente.impr_hoja.Checked = False
+                           F.altacliente.guar.PerformClick()
+                       End Sub)
+                End Sub)
+        Assert.Equal("PRUEBACLI|GARCIA", Valor("SELECT CONCAT(nombre, '|', apellidos) FROM CLIENTES WHERE dni='88000001T'"))
+    End Sub
+
+    <Fact>
     Sub Ficha_quitar_pendiente_de_escaneo_vacia_las_fechas()
         Preparar(New Object() {7602, "PruebaCli Pendiente", "", ""})
         AbrirFicha("PruebaCli Pendiente", 7602)
