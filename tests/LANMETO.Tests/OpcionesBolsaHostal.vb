@@ -118,6 +118,21 @@ Public Class OpcionesBolsaHostal
     End Sub
 
     <Fact>
+    Sub Copia_de_seguridad_en_una_carpeta_que_no_se_puede_crear_no_se_guarda()
+        Ui(Sub() CType(F.Form1.MenuStrip1.Items("OpcionesToolStripMenuItem"), ToolStripMenuItem).PerformClick())
+        Dim antes = Convert.ToString(Valor("SELECT VALOR FROM CONFIGURACION WHERE id = 'rut_c_seg.dp'"))
+        Dim carpeta = Ui(Function() LANMETO.My.Settings.rut_cop_seg)
+        ' The backup folder chosen inside a file, where no folder can be made, then saved.
+        Ui(Sub()
+               F.opciones.rut_cop_Seg.Text = "/dev/null/copias"
+               Clic(F.opciones.Button22)
+               F.opciones.Hide()
+           End Sub)
+        Assert.Equal(antes, Convert.ToString(Valor("SELECT VALOR FROM CONFIGURACION WHERE id = 'rut_c_seg.dp'")))
+        Assert.Equal(carpeta, Ui(Function() LANMETO.My.Settings.rut_cop_seg))
+    End Sub
+
+    <Fact>
     Sub Hostal_antes_del_TPV_registra_la_entrada_en_una_habitacion()
         Ejecutar("DELETE FROM CLIENTES WHERE dni = '99887766H'")
         Ejecutar("REPLACE INTO CAMAREROS (id, nombre, n_tarjeta, activo) VALUES (9815, 'OBH Recepcion', '981555', '1')")
