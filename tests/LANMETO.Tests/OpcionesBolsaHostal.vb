@@ -133,6 +133,27 @@ Public Class OpcionesBolsaHostal
     End Sub
 
     <Fact>
+    Sub Lector_de_tarjetas_sin_longitud_de_tarjeta_no_cierra_el_programa()
+        Ui(Sub() CType(F.Form1.MenuStrip1.Items("OpcionesToolStripMenuItem"), ToolStripMenuItem).PerformClick())
+        Dim fallo As Exception = Nothing
+        ' The card length left empty and saved, then a card from the proximity reader's port.
+        Ui(Sub()
+               Dim antes = F.opciones.tam_tarj.Text
+               F.opciones.tam_tarj.Text = ""
+               Clic(F.opciones.Button53)
+               Try
+                   F.opciones.DATA_RECI_3("12345678")
+               Catch ex As Exception
+                   fallo = ex
+               End Try
+               F.opciones.tam_tarj.Text = antes
+               Clic(F.opciones.Button53)
+               F.opciones.Hide()
+           End Sub)
+        Assert.Null(fallo)
+    End Sub
+
+    <Fact>
     Sub Hostal_antes_del_TPV_registra_la_entrada_en_una_habitacion()
         Ejecutar("DELETE FROM CLIENTES WHERE dni = '99887766H'")
         Ejecutar("REPLACE INTO CAMAREROS (id, nombre, n_tarjeta, activo) VALUES (9815, 'OBH Recepcion', '981555', '1')")
