@@ -491,4 +491,33 @@ Public Class Venta
         ' Posted, the scanned lines' table is gone.
         Assert.Equal(0L, Valor("SELECT COUNT(*) FROM information_schema.tables WHERE table_schema = DATABASE() AND table_name = @p0", scan))
     End Sub
+    ''' <summary>The ingredients ("name=price") and the sales screen opened, which fills the article's ingredient lists; their places in those lists.</summary>
+    Private Shared Function AbrirTPVConIngredientes(ParamArray ingredientes As String()) As List(Of String)
+        Ejecutar("DELETE FROM INGREDIENTES WHERE descripcion LIKE 'IngVC%'")
+        For Each ing In ingredientes
+            Ejecutar("INSERT INTO INGREDIENTES (descripcion, pc1, pc2, pc3) VALUES (@p0, @p1, @p1, @p1)", ing.Split("="c)(0), ing.Split("="c)(1))
+        Next
+        AbrirTPV()
+        ' The lists hold "0 - Ninguno", then the ingredients by id.
+        Return ingredientes.Select(Function(ing) Valor("SELECT COUNT(*) FROM INGREDIENTES WHERE id <= (SELECT id FROM INGREDIENTES WHERE descripcion = @p0)", ing.Split("="c)(0)).ToString).ToList()
+    End Function
+
+    <Fact>
+    Sub Combinado_suma_el_suplemento_de_su_ingrediente()
+        Dim pos = AbrirTPVConIngredientes("IngVC Cola=1,50")
+        ' A combinable drink at 5,00 with the cola in its first slot.
+        Ejecutar("INSERT INTO ARTICULOS (codigo, descripcion, iva, familia, pagina, posicion, pc1, pc2, pc3, activo, combinable, ingpos1, ingcant1) VALUES ('VT2', 'ArtVT Cubata', '1', '9701', '1', '3', '5,00', '5,00', '5,00', '1', '1', @p0, '1')", pos(0))
+        Dim multi = Ui(Function() LANMETO.My.Settings.multi_combi)
+        Try
+            Ui(Sub()
+                   LANMETO.My.Settings.multi_combi = "0"
+                   Clic(F.TPV.fam7)
+               End Sub)
+            Modal(Sub() Clic(F.TPV.art3), Function() F.ventcomb, Sub() Clic(F.ventcomb.art1))
+        Finally
+            Ui(Sub() LANMETO.My.Settings.multi_combi = multi)
+        End Try
+        ' 5,00 and the cola's 1,50.
+        Assert.Equal("6,50", Ui(Function() F.TPV.total.Text))
+    End Sub
 End Class
