@@ -520,4 +520,38 @@ Public Class Venta
         ' 5,00 and the cola's 1,50.
         Assert.Equal("6,50", Ui(Function() F.TPV.total.Text))
     End Sub
+
+    <Fact>
+    Sub Combinado_de_dos_ingredientes_descuenta_su_bebida_una_vez()
+        Dim pos = AbrirTPVConIngredientes("IngVC Ron=0", "IngVC Cola=1,50", "IngVC Limon=1,00")
+        ' Rum and coke with lemon: the rum is the drink's own ingredient, the two others fill slots 16 and 18.
+        Ejecutar("INSERT INTO ARTICULOS (codigo, descripcion, iva, familia, pagina, posicion, pc1, pc2, pc3, activo, combinable, ingrediente, cant_ingrediente, ingpos16, ingcant16, ingpos18, ingcant18) VALUES ('VT2', 'ArtVT Cubata', '1', '9701', '1', '3', '5,00', '5,00', '5,00', '1', '1', @p0, '1', @p1, '1', @p2, '1')", pos(0), pos(1), pos(2))
+        Dim scan = Ui(Function() "temp_scan_" & F.TPV.Ntpv.Text & "_" & F.TPV.Nsesion.Text & "_" & F.TPV.Nticket.Text)
+        Ejecutar("DROP TABLE IF EXISTS `" & scan & "`")
+        Ejecutar("CREATE TABLE `" & scan & "` (id INT NOT NULL AUTO_INCREMENT PRIMARY KEY, Cod VARCHAR(10) NULL DEFAULT 0, cant VARCHAR(30) NULL DEFAULT 0)")
+        Dim antes = Ui(Function() {LANMETO.My.Settings.multi_combi, LANMETO.My.Settings.controlar_stock})
+        Try
+            Ui(Sub()
+                   LANMETO.My.Settings.multi_combi = "1"
+                   LANMETO.My.Settings.controlar_stock = "1"
+                   Clic(F.TPV.fam7)
+               End Sub)
+            ' Both ingredients picked for one drink, then Cerrar.
+            Modal(Sub() Clic(F.TPV.art3), Function() F.ventcomb,
+                  Sub()
+                      Clic(F.ventcomb.art16)
+                      Clic(F.ventcomb.art18)
+                      Clic(F.ventcomb.art34)
+                  End Sub)
+        Finally
+            Ui(Sub()
+                   LANMETO.My.Settings.multi_combi = antes(0)
+                   LANMETO.My.Settings.controlar_stock = antes(1)
+                   F.ventcomb.Pr.Text = "0"
+               End Sub)
+        End Try
+        ' One drink, one rum taken from stock (booked under its place in the list).
+        Assert.Equal(1L, Valor("SELECT COUNT(*) FROM `" & scan & "` WHERE Cod = @p0", pos(0)))
+        Assert.Contains("ArtVT Cubata|1|7,50", Lineas())
+    End Sub
 End Class
