@@ -554,4 +554,30 @@ Public Class Venta
         Assert.Equal(1L, Valor("SELECT COUNT(*) FROM `" & scan & "` WHERE Cod = @p0", pos(0)))
         Assert.Contains("ArtVT Cubata|1|7,50", Lineas())
     End Sub
+
+    <Fact>
+    Sub Chupito_tras_un_ingrediente_con_varios_por_combinado()
+        Dim pos = AbrirTPVConIngredientes("IngVC Cola=1,50")
+        ' A combinable drink also sold as a shot at 2,00, with the cola in slot 16.
+        Ejecutar("INSERT INTO ARTICULOS (codigo, descripcion, iva, familia, pagina, posicion, pc1, pc2, pc3, tpc1, tpc2, tpc3, activo, combinable, chupito, ingpos16, ingcant16) VALUES ('VT2', 'ArtVT Cubata', '1', '9701', '1', '3', '5,00', '5,00', '5,00', '2,00', '2,00', '2,00', '1', '1', '1', @p0, '1')", pos(0))
+        Dim multi = Ui(Function() LANMETO.My.Settings.multi_combi)
+        Try
+            Ui(Sub()
+                   LANMETO.My.Settings.multi_combi = "1"
+                   Clic(F.TPV.fam7)
+               End Sub)
+            ' The ingredient's line empties the ticket quantity; the shot is chosen next.
+            Modal(Sub() Clic(F.TPV.art3), Function() F.ventcomb,
+                  Sub()
+                      Clic(F.ventcomb.art16)
+                      Clic(F.ventcomb.art30)
+                  End Sub)
+        Finally
+            Ui(Sub()
+                   LANMETO.My.Settings.multi_combi = multi
+                   F.ventcomb.Pr.Text = "0"
+               End Sub)
+        End Try
+        Assert.Contains("Chupito ArtVT Cubata|1|2,00", Lineas())
+    End Sub
 End Class
