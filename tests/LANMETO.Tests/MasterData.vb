@@ -500,4 +500,23 @@ Public Class MasterData
            End Sub)
         Assert.Equal("12,5", Valor("SELECT descuento FROM TIPO_CLIENTE WHERE codigo='MDM'"))
     End Sub
+
+    ''' <summary>Issue 38: a customer type clicked while the server does not answer is told in a message; the window goes on.</summary>
+    <Fact>
+    Sub Tipo_de_cliente_pulsado_sin_servidor_avisa()
+        Ejecutar("DELETE FROM TIPO_CLIENTE WHERE descripcion LIKE 'MD %'")
+        Ejecutar("INSERT INTO TIPO_CLIENTE (codigo, descripcion, descuento) VALUES ('MDS', 'MD Sin servidor', '3')")
+        Menu("Tipos de cliente")
+        ' The shared connection points at a port where no server listens.
+        Dim conexion = Ui(Function() F.Form1.dbCon)
+        Try
+            Ui(Sub()
+                   F.Form1.dbCon = New MySqlConnection(New MySqlConnectionStringBuilder(F.Form1.constr) With {.Port = 1}.ConnectionString)
+                   Pulsar(F.tipcli.DataGrid3, "MDS")
+               End Sub)
+        Finally
+            Ui(Sub() F.Form1.dbCon = conexion)
+        End Try
+        Assert.True(HuboMensaje())
+    End Sub
 End Class
