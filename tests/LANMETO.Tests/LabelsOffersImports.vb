@@ -187,6 +187,28 @@ Public Class LabelsOffersImports
         Assert.Equal("5", Valor("SELECT IMPORTE_VALE FROM PROMO_IMPORTE WHERE DESCRIPCION=@p0", nombre & " a"))
     End Sub
 
+    ''' <summary>Issue 38: a promotion clicked while the server does not answer is told in a message; the window goes on.</summary>
+    <Fact>
+    Sub Promocion_pulsada_sin_servidor_avisa()
+        Dim nombre = "PROMO " & Guid.NewGuid().ToString().Substring(0, 8)
+        Ejecutar("INSERT INTO PROMO_IMPORTE (DESCRIPCION, IMPORTE_VALE) VALUES (@p0, '5')", nombre)
+        Dim id = CLng(Valor("SELECT ID FROM PROMO_IMPORTE WHERE DESCRIPCION=@p0", nombre))
+        Menu("Promociones automaticas")
+        Dim mensajes_antes = Mensajes.Count
+        ' The shared connection points at a port where no server listens.
+        Dim conexion = Ui(Function() F.Form1.dbCon)
+        Try
+            Ui(Sub()
+                   F.Form1.dbCon = New MySqlConnection(New MySqlConnectionStringBuilder(F.Form1.constr) With {.Port = 1}.ConnectionString)
+                   Dim g = F.promociones_Automaticas.DataGrid1
+                   Clic(g, g.Rows.Cast(Of DataGridViewRow).First(Function(r) CLng(r.Cells(0).Value) = id).Index)
+               End Sub)
+        Finally
+            Ui(Sub() F.Form1.dbCon = conexion)
+        End Try
+        Assert.True(Mensajes.Count > mensajes_antes)
+    End Sub
+
     <Fact>
     Sub Diseno_de_tarjeta_se_guarda_se_carga_y_se_imprime()
         Dim nombre = "TARJ " & Guid.NewGuid().ToString().Substring(0, 8)
