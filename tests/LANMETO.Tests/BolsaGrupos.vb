@@ -132,4 +132,29 @@ Public Class BolsaGrupos
         End Try
     End Sub
 
+    ''' <summary>Issue 38: group 5 clicked while the server does not answer keeps its crash mark as the data is.</summary>
+    <Fact>
+    Sub Grupo_5_pulsado_sin_servidor_no_cambia_su_marca()
+        Ui(Sub()
+               F.pantalla_bolsa.Dispose()
+               OpcionesBolsaHostal.Menu("Pantalla bolsa").PerformClick()
+           End Sub)
+        Dim constr = Ui(Function() F.Form1.constr)
+        Try
+            Dim marca = Ui(Function() F.pantalla_bolsa.c_g_5.Visible)
+            ' For the click, the program's connections point at a port where no server listens.
+            Ui(Sub()
+                   F.Form1.constr = New MySqlConnectionStringBuilder(constr) With {.Port = 1}.ConnectionString
+                   Try
+                       Pulsar(F.pantalla_bolsa.gr5_imagen)
+                   Finally
+                       F.Form1.constr = constr
+                   End Try
+               End Sub)
+            Assert.Equal(marca, Ui(Function() F.pantalla_bolsa.c_g_5.Visible))
+        Finally
+            Cerrar(Function() F.pantalla_bolsa)
+        End Try
+    End Sub
+
 End Class
