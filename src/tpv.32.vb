@@ -366,8 +366,7 @@ Partial Public Class TPV
 
                             ' Right-aligns the unit price by character count, about 6 units
                             ' further left for each extra character: "5,00" (4) goes at 393 and
-                            ' "12,50" (5) at 387. A length outside 4 to 8 keeps the x of the
-                            ' previous line, or 0 on the first line.
+                            ' "12,50" (5) at 387. A length outside 4 to 8 goes at 370.
                             Select Case Len(imp)
                                 Case 4
                                     long_cantidad = 393
@@ -378,6 +377,8 @@ Partial Public Class TPV
                                 Case 7
                                     long_cantidad = 375
                                 Case 8
+                                    long_cantidad = 370
+                                Case Else
                                     long_cantidad = 370
                             End Select
                             e.Graphics.DrawString(imp, fuente_descri, Brushes.Black, long_cantidad, posy_importe)
@@ -486,6 +487,8 @@ Partial Public Class TPV
                                         long_cantidad = 375
                                     Case 8
                                         long_cantidad = 370
+                                    Case Else
+                                        long_cantidad = 370
                                 End Select
                                 e.Graphics.DrawString(imp, fuente_descri, Brushes.Black, long_cantidad, posy_importe)
 
@@ -592,8 +595,8 @@ Partial Public Class TPV
 
         reader.Close()
 
-        ' The totals start at a fixed y of 635, not below the last item line.
-        posicion_y = 620
+        ' The totals start at y 635 at the earliest, and below the last item line otherwise.
+        posicion_y = Math.Max(620, posicion_y)
         posicion_y = posicion_y + 15
         If dto.Text = "--" Then
             dto.Text = "0"
@@ -640,6 +643,8 @@ Partial Public Class TPV
                     e.Graphics.DrawString("Iva (" & factura.iva.Text & " %): " & factura.imp_iva.Text & " " & Form1.simbolo_moneda.Text, fuente_descri, Brushes.Black, 10, posicion_y)
                 Case "2"
                     e.Graphics.DrawString("Impôt (" & factura.iva.Text & " %): " & factura.imp_iva.Text & " " & Form1.simbolo_moneda.Text, fuente_descri, Brushes.Black, 10, posicion_y)
+                Case "3"
+                    e.Graphics.DrawString("VAT (" & factura.iva.Text & " %): " & factura.imp_iva.Text & " " & Form1.simbolo_moneda.Text, fuente_descri, Brushes.Black, 10, posicion_y)
                 Case Else
                     e.Graphics.DrawString("Iva (" & factura.iva.Text & " %): " & factura.imp_iva.Text & " " & Form1.simbolo_moneda.Text, fuente_descri, Brushes.Black, 10, posicion_y)
             End Select
@@ -664,6 +669,8 @@ Partial Public Class TPV
                     e.Graphics.DrawString("Iva (" & factura.iva2.Text & " %): " & factura.imp_iva2.Text & " " & Form1.simbolo_moneda.Text, fuente_descri, Brushes.Black, 10, posicion_y)
                 Case "2"
                     e.Graphics.DrawString("Impôt (" & factura.iva2.Text & " %): " & factura.imp_iva2.Text & " " & Form1.simbolo_moneda.Text, fuente_descri, Brushes.Black, 10, posicion_y)
+                Case "3"
+                    e.Graphics.DrawString("VAT (" & factura.iva2.Text & " %): " & factura.imp_iva2.Text & " " & Form1.simbolo_moneda.Text, fuente_descri, Brushes.Black, 10, posicion_y)
                 Case Else
                     e.Graphics.DrawString("Iva (" & factura.iva2.Text & " %): " & factura.imp_iva2.Text & " " & Form1.simbolo_moneda.Text, fuente_descri, Brushes.Black, 10, posicion_y)
             End Select
@@ -689,6 +696,8 @@ Partial Public Class TPV
                     e.Graphics.DrawString("Iva (" & factura.iva3.Text & " %): " & factura.imp_iva3.Text & " " & Form1.simbolo_moneda.Text, fuente_descri, Brushes.Black, 10, posicion_y)
                 Case "2"
                     e.Graphics.DrawString("Impôt (" & factura.iva3.Text & " %): " & factura.imp_iva3.Text & " " & Form1.simbolo_moneda.Text, fuente_descri, Brushes.Black, 10, posicion_y)
+                Case "3"
+                    e.Graphics.DrawString("VAT (" & factura.iva3.Text & " %): " & factura.imp_iva3.Text & " " & Form1.simbolo_moneda.Text, fuente_descri, Brushes.Black, 10, posicion_y)
                 Case Else
                     e.Graphics.DrawString("Iva (" & factura.iva3.Text & " %): " & factura.imp_iva3.Text & " " & Form1.simbolo_moneda.Text, fuente_descri, Brushes.Black, 10, posicion_y)
             End Select
@@ -714,6 +723,8 @@ Partial Public Class TPV
                     e.Graphics.DrawString("Iva (" & factura.iva4.Text & " %): " & factura.imp_iva4.Text & " " & Form1.simbolo_moneda.Text, fuente_descri, Brushes.Black, 10, posicion_y)
                 Case "2"
                     e.Graphics.DrawString("Impôt (" & factura.iva4.Text & " %): " & factura.imp_iva4.Text & " " & Form1.simbolo_moneda.Text, fuente_descri, Brushes.Black, 10, posicion_y)
+                Case "3"
+                    e.Graphics.DrawString("VAT (" & factura.iva4.Text & " %): " & factura.imp_iva4.Text & " " & Form1.simbolo_moneda.Text, fuente_descri, Brushes.Black, 10, posicion_y)
                 Case Else
                     e.Graphics.DrawString("Iva (" & factura.iva4.Text & " %): " & factura.imp_iva4.Text & " " & Form1.simbolo_moneda.Text, fuente_descri, Brushes.Black, 10, posicion_y)
             End Select
@@ -796,6 +807,10 @@ Partial Public Class TPV
         Form1.dbCon2.Close()
         ' This only drops the local reference; the invoice form itself is left as it is.
         factura = Nothing
+        fuente_descri.Dispose()
+        fuente_letrapeque.Dispose()
+        fuente_agrande.Dispose()
+        fuente_ticket.Dispose()
 
     End Sub
 
