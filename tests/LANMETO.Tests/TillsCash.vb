@@ -433,6 +433,29 @@ Public Class TillsCash
     End Sub
 
     <Fact>
+    Sub Recarga_cancelada_no_pasa_a_la_siguiente()
+        Ejecutar("REPLACE INTO CLIENTES (id, nombre, apellidos, saldo, saldo_regalo) VALUES (9903, 'Rec', 'Cancelada', '5', '0')")
+        Ejecutar("DELETE FROM TICKETS WHERE cliente='9903'")
+        Ui(Sub()
+               ' 5 typed on the keypad, then Cancelar.
+               F.recargar.Show()
+               F.recargar.codigo.Text = "9903"
+               F.recargar.TextBox1.Text = ""
+               F.recargar.Button39.PerformClick()
+               F.recargar.Button1.PerformClick()
+               ' The next top-up: 13.
+               F.recargar.Show()
+               F.recargar.codigo.Text = "9903"
+               F.recargar.Button37.PerformClick()
+               F.recargar.Button33.PerformClick()
+               F.recargar.Button31.PerformClick()
+           End Sub)
+        Assert.Equal("Recarga|13", Valor("SELECT CONCAT_WS('|', tipo, importe_total) FROM TICKETS WHERE cliente='9903'"))
+        Ejecutar("DELETE FROM TICKETS WHERE cliente='9903'")
+        Ejecutar("DELETE FROM CLIENTES WHERE id = 9903")
+    End Sub
+
+    <Fact>
     Sub Listvend_guarda_el_vendedor()
         Ejecutar("REPLACE INTO CAMAREROS (id,nombre,apellidos,telefono,email,fechaalta,usuario,password,n_tarjeta,filename,activo,encargado,gestion,codigo,direccion,dtpva_m_mesas,dtpva_m_mod_lin,dtpva_m_recargar,dtpva_m_varios,poblacion) " &
                  "VALUES (9301,'Ana','Gil','600','a@b.c','2024-01-01','ana','1','','','1','0','0','','','0','0','0','0','')")
