@@ -389,6 +389,21 @@ Public Class TicketsArqueos
     End Sub
 
     <Fact>
+    Sub Vale_por_ticket_con_un_codigo_corto()
+        AbrirTPV()
+        AbrirModal(Sub() F.TPV.Button30.PerformClick(), Function() F.VALES)
+        Ui(Sub() F.VALES.Button5.PerformClick())
+        ' A code typed without its ticket part loads nothing, and the window stays.
+        Ui(Sub() F.vale_X_ticket.n_cb_ticket.Text = "1019701")
+        Assert.True(Ui(Function() F.vale_X_ticket.Visible))
+        ' Under Mono a hidden window is left disabled by the next modal one: the next voucher gets a new window.
+        Ui(Sub()
+               F.vale_X_ticket.Close()
+               F.VALES.Button4.PerformClick()
+           End Sub)
+    End Sub
+
+    <Fact>
     Sub Ultimos_tickets_del_TPV_y_borrado_de_uno()
         AbrirTPV()
         Dim puesto = Ui(Function() {F.TPV.Nlocal.Text, F.TPV.Ntpv.Text, F.TPV.Nsesion.Text})
