@@ -404,6 +404,16 @@ Public Class TicketsArqueos
     End Sub
 
     <Fact>
+    Sub Anular_vale_con_un_codigo_corto()
+        AbrirTPV()
+        AbrirModal(Sub() F.TPV.Button30.PerformClick(), Function() F.VALES)
+        ' A code typed without its voucher number cancels nothing, and the window stays.
+        Ui(Sub() F.VALES.anula_vale_n.Text = "0101")
+        Assert.True(Ui(Function() F.VALES.Visible))
+        Ui(Sub() F.VALES.Button4.PerformClick())
+    End Sub
+
+    <Fact>
     Sub Ultimos_tickets_del_TPV_y_borrado_de_uno()
         AbrirTPV()
         Dim puesto = Ui(Function() {F.TPV.Nlocal.Text, F.TPV.Ntpv.Text, F.TPV.Nsesion.Text})
