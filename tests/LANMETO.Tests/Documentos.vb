@@ -163,6 +163,78 @@ Public Class Documentos
         Assert.False(abierto)
     End Sub
 
+    ''' <summary>
+    ''' A stored order of DocCli (number 99303, series 1, currency 9303, one line) opened from the list
+    ''' with Modificar; manejar drives the window. Gives the stored "client|currency|shop" afterwards,
+    ''' then removes the order.
+    ''' </summary>
+    Private Function ModificarPedido(manejar As Action) As Object
+        Datos()
+        Ejecutar("INSERT INTO DIVISAS (id, descripcion, simbolo) VALUES (9303, 'DocDivisa', 'D$') ON DUPLICATE KEY UPDATE descripcion = 'DocDivisa'")
+        Ejecutar("INSERT INTO LOCALES (id, descripcion) VALUES (9303, 'DocLocal') ON DUPLICATE KEY UPDATE descripcion = 'DocLocal'")
+        Ejecutar("DELETE FROM PEDIDOS_DE_CLIENTES WHERE numero_pedido = '99303'")
+        Ejecutar("DELETE FROM LINEAS_PEDIDOS_DE_CLIENTES WHERE codigo_pedido = '99303'")
+        Ejecutar("INSERT INTO PEDIDOS_DE_CLIENTES (serie_pedido, numero_pedido, codigo_cliente, cliente, codigo_divisa, codigo_forma_de_pago, codigo_local, fecha, fecha_Envio, enviado, Albaran, Factura, importe) VALUES ('1', '99303', '9301', 'DocCli Prueba', '9303', '9301', '0', '2030-01-01', '2030-01-02', 'No', 'No', 'No', '2,00')")
+        Ejecutar("INSERT INTO LINEAS_PEDIDOS_DE_CLIENTES (codigo_pedido, serie_pedido, referencia, descripcion_articulo, tipo_iva, cantidad, precio_compra_unidad, descuento_linea, total_linea) VALUES ('99303', '1', 'DOC1', 'DocArt uno', '1', '1,00', '2,00', '0,00', '2,00')")
+        Try
+            Menu("Pedidos de clientes")
+            Ui(Sub() F.Form1.llenar_PEDIDOS_DE_CLIENTES())
+            Dim fila = Ui(Function() F.PEDIDOS_DE_CLIENTES.DataGrid4.Rows.Cast(Of DataGridViewRow).First(Function(x) Convert.ToString(x.Cells(1).Value) = "99303").Index)
+            Dialogo(Sub()
+                        Dim g = F.PEDIDOS_DE_CLIENTES.DataGrid4
+                        g.CurrentCell = g.Rows(fila).Cells(1)
+                        g.GetType().GetMethod("OnCellClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(g, {New DataGridViewCellEventArgs(1, fila)})
+                        F.PEDIDOS_DE_CLIENTES.Button2.PerformClick()
+                    End Sub, Function() F.modificar_pedido_De_clientes.Visible,
+                    Sub()
+                        EsperarA(Function() F.modificar_pedido_De_clientes.COD_DIV.Text = "9303", "el pedido no se cargó")
+                        manejar()
+                        If Ui(Function() F.modificar_pedido_De_clientes.Visible) Then Ui(Sub() F.modificar_pedido_De_clientes.Hide())
+                    End Sub)
+            ' Left with no client, so the next order's load is waited for.
+            Ui(Sub() F.modificar_pedido_De_clientes.cod_prove.Text = "0")
+            Return Valor("SELECT CONCAT_WS('|', codigo_cliente, codigo_divisa, codigo_local) FROM PEDIDOS_DE_CLIENTES WHERE numero_pedido = '99303'")
+        Finally
+            Ejecutar("DELETE FROM PEDIDOS_DE_CLIENTES WHERE numero_pedido = '99303'")
+            Ejecutar("DELETE FROM LINEAS_PEDIDOS_DE_CLIENTES WHERE codigo_pedido = '99303'")
+            Ejecutar("DELETE FROM DIVISAS WHERE id = 9303")
+            Ejecutar("DELETE FROM LOCALES WHERE id = 9303")
+        End Try
+    End Function
+
+    ''' <summary>In a customer order being changed, a shop chosen and then "Seleccione Local" again: Guardar keeps the order's currency and stores no shop.</summary>
+    <Fact>
+    Sub Pedido_de_cliente_modificado_sin_local_conserva_su_divisa()
+        Dim guardado = ModificarPedido(Sub() Ui(Sub()
+                                                    With F.modificar_pedido_De_clientes
+                                                        .loc.SelectedIndex = .loc.FindStringExact("DocLocal")
+                                                        .loc.SelectedIndex = 0
+                                                        .Button9.PerformClick()
+                                                    End With
+                                                End Sub))
+        Assert.Equal("9301|9303|0", guardado)
+    End Sub
+
+    ''' <summary>A currency or payment code typed with a letter in the order being changed gets a message; the window goes on.</summary>
+    <Fact>
+    Sub Pedido_de_cliente_modificado_con_codigo_que_empieza_por_letra()
+        SyncLock Mensajes
+            Mensajes.Clear()
+        End SyncLock
+        Ui(Sub()
+               With F.modificar_pedido_De_clientes
+                   .COD_DIV.Text = "E001"
+                   .COD_F_PAGO.Text = "E001"
+                   .COD_DIV.Text = "0000"
+                   .COD_F_PAGO.Text = "0000"
+               End With
+           End Sub)
+        SyncLock Mensajes
+            Assert.Contains(Mensajes, Function(m) m.Contains("codigo de divisa valido"))
+            Assert.Contains(Mensajes, Function(m) m.Contains("codigo de Forma de Pago Valido"))
+        End SyncLock
+    End Sub
+
     <Fact>
     Sub Albaran_de_cliente_alta_y_lista()
         Datos()
