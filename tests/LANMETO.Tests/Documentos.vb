@@ -235,6 +235,37 @@ Public Class Documentos
         End SyncLock
     End Sub
 
+    ''' <summary>In a customer order line being changed, an emptied quantity is read as 0 and one with letters gets a message.</summary>
+    <Fact>
+    Sub Modificar_linea_de_pedido_de_cliente_con_letras_en_la_cantidad()
+        Dim vacia = ""
+        Dim fallo As Exception = Nothing
+        SyncLock Mensajes
+            Mensajes.Clear()
+        End SyncLock
+        Dialogo(Sub() F.modificar_linea_de_pedido_de_Cliente.ShowDialog(), Function() F.modificar_linea_de_pedido_de_Cliente.Visible,
+                Sub() Ui(Sub()
+                             With F.modificar_linea_de_pedido_de_Cliente
+                                 Dim validar = GetType(Control).GetMethod("OnValidated", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+                                 Try
+                                     .cantidad.Text = ""
+                                     validar.Invoke(.cantidad, {EventArgs.Empty})
+                                     vacia = .cantidad.Text
+                                     .cantidad.Text = "dos"
+                                     validar.Invoke(.cantidad, {EventArgs.Empty})
+                                 Catch ex As Reflection.TargetInvocationException
+                                     fallo = ex.InnerException
+                                 End Try
+                                 .Button8.PerformClick()
+                             End With
+                         End Sub))
+        Assert.Null(fallo)
+        Assert.Equal("0,00", vacia)
+        SyncLock Mensajes
+            Assert.Single(Mensajes)
+        End SyncLock
+    End Sub
+
     <Fact>
     Sub Albaran_de_cliente_alta_y_lista()
         Datos()
