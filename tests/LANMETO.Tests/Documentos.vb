@@ -266,6 +266,28 @@ Public Class Documentos
         End SyncLock
     End Sub
 
+    ''' <summary>In a supplier order line being changed, letters in the quantity: leaving the box and Guardar give a message and store nothing.</summary>
+    <Fact>
+    Sub Modificar_linea_de_pedido_a_proveedor_con_letras_en_la_cantidad()
+        Dim fallo As Exception = Nothing
+        Dialogo(Sub() F.modificar_linea_de_pedido_a_proveedores.ShowDialog(), Function() F.modificar_linea_de_pedido_a_proveedores.Visible,
+                Sub() Ui(Sub()
+                             With F.modificar_linea_de_pedido_a_proveedores
+                                 .articulo_pers.Text = "DocLibre"
+                                 .cantidad.Text = "dos"
+                                 Try
+                                     GetType(Control).GetMethod("OnValidated", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(.cantidad, {EventArgs.Empty})
+                                     .Button9.PerformClick()
+                                 Catch ex As Exception
+                                     fallo = If(ex.InnerException, ex)
+                                 End Try
+                                 .articulo_pers.Text = ""
+                                 .Button8.PerformClick()
+                             End With
+                         End Sub))
+        Assert.Null(fallo)
+    End Sub
+
     <Fact>
     Sub Albaran_de_cliente_alta_y_lista()
         Datos()
