@@ -1273,7 +1273,7 @@ CREATE TABLE IF NOT EXISTS COLA_IMPRESION (
   id_articulo VARCHAR(25) DEFAULT '0'
 );
 
--- Part tables-devices-misc: customers' visits, listed by Listado_asistencia (Form1.showgridass).
+-- Customers' visits, listed by Listado_asistencia (Form1.showgridass).
 CREATE TABLE IF NOT EXISTS `asistencias` (
   `id` int(11) NOT NULL AUTO_INCREMENT,
   `id_cliente` varchar(25) DEFAULT '0',
@@ -1282,7 +1282,7 @@ CREATE TABLE IF NOT EXISTS `asistencias` (
   PRIMARY KEY (`id`)
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4 COLLATE=utf8mb4_general_ci;
 
--- Tables and columns the article windows need beyond schema.sql (part cycle-articles).
+-- Tables and columns of the article windows.
 -- Suppliers (PROVEEDORES, alta_PROVEEDORES; the code is the id shown with six digits).
 CREATE TABLE IF NOT EXISTS PROVEEDORES (
   id INT NOT NULL AUTO_INCREMENT PRIMARY KEY,
@@ -1310,10 +1310,10 @@ ALTER TABLE INGREDIENTES ADD COLUMN IF NOT EXISTS talla VARCHAR(150) DEFAULT '';
 ALTER TABLE INGREDIENTES ADD COLUMN IF NOT EXISTS color VARCHAR(150) DEFAULT '';
 ALTER TABLE INGREDIENTES ADD COLUMN IF NOT EXISTS codigo_de_barras VARCHAR(50) DEFAULT '';
 
--- Sales screen (TPV) Form1 members: sessions of the tills, the TicketBAI record of each ticket,
+-- Sales screen (TPV): sessions of the tills, the TicketBAI record of each ticket,
 -- the way of payment of an invoice made from a ticket. (The article of a serial tag,
 -- TAGS_NUMEROS.id_articulo, and the sizes/colours of an article, INGREDIENTES.id_articulo/talla/
--- color, come with schema-articles.sql.)
+-- color, are with the article windows' tables above.)
 CREATE TABLE IF NOT EXISTS SESIONES (
   id INT NOT NULL AUTO_INCREMENT PRIMARY KEY,
   TPV VARCHAR(25) DEFAULT '0',
@@ -1343,7 +1343,7 @@ ALTER TABLE ARTICULOS
   ADD COLUMN IF NOT EXISTS pbt1T VARCHAR(25) DEFAULT '0',
   ADD COLUMN IF NOT EXISTS pbt1imp_vari VARCHAR(25) DEFAULT '0';
 
--- Part cycle-customers: what the customer windows' new SQL needs beyond schema.sql.
+-- Columns of the customer windows.
 -- Authorised persons keep their relation to the holder (listclie: INSERTAR_/UPDATE_dEPENDIENTE).
 ALTER TABLE DEPENDIENTES ADD COLUMN RELACION VARCHAR(25) DEFAULT '0';
 -- Scanned documents are listed with a key, description and dates (listclie's document grid).

@@ -1,7 +1,7 @@
 Imports MySql.Data.MySqlClient
 
 ''' <summary>
-''' Customers (part cycle-customers): the lists and look-ups of the customer windows (CLIENTES,
+''' Customers: the lists and look-ups of the customer windows (CLIENTES,
 ''' listclie, altacliente), their documents and authorised persons, attendance, points redemption,
 ''' the sales-by-article listing and the offers of the loyalty service.
 ''' </summary>

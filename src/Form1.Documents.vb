@@ -1,5 +1,5 @@
 ''' <summary>
-''' Order and delivery-note lists, and the supplier documents (part after-documents): the lists of
+''' Order and delivery-note lists, and the supplier documents: the lists of
 ''' PEDIDOS_A_PROVEEDORES and ALBARANES_A_PROVEEDORES, the pick lists of the document windows, the
 ''' line grids of the supplier documents and the next free numbers. The helpers (doc_…) are in
 ''' Form1.OrdersOptions.vb.

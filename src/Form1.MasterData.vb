@@ -1,7 +1,7 @@
 Imports MySql.Data.MySqlClient
 
 ''' <summary>
-''' Master data (part master-data): the lists that the other windows pick from. These members fill
+''' Master data: the lists that the other windows pick from. These members fill
 ''' the grids and country lists of PROVINCIAS, PAISES, LOCALES, DIVISAS, FORMAS_DE_PAGO, IVAs,
 ''' TALLAS, colores, GRUPOs, Tipos_relaciones and tipcli, store what their dialogs enter, and give
 ''' the next free code of each table (ult…, without leading zeros; the windows pad it).

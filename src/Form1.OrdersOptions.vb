@@ -1,7 +1,7 @@
 Imports Microsoft.Win32
 
 ''' <summary>
-''' Customer orders and delivery notes, and the options window (part cycle-orders-options).
+''' Customer orders and delivery notes, and the options window.
 ''' These members fill the lists (customers, currencies, payment methods, shops) of the order and
 ''' delivery-note windows, show the name of a typed code and the code of a chosen name, fill their
 ''' line grids with the totals, and hold the Form1 items that opciones shows or hides.

@@ -1,4 +1,4 @@
-''' <summary>Issue 22: the price boards show the articles the article window puts in their group.</summary>
+''' <summary>The price boards show the articles the article window puts in their group.</summary>
 <Collection("programa")>
 Public Class BolsaGrupos
 
@@ -106,7 +106,7 @@ Public Class BolsaGrupos
         End Try
     End Sub
 
-    ''' <summary>Issue 25: the boards' labels (font "Arcade", a stand-in here) draw the names they hold.</summary>
+    ''' <summary>The boards' labels (font "Arcade", a stand-in here) draw the names they hold.</summary>
     <Fact>
     Sub Las_pantallas_bolsa_dibujan_los_nombres_del_grupo_1()
         Ejecutar("DELETE FROM ARTICULOS WHERE descripcion LIKE 'BGR %'")
@@ -132,7 +132,7 @@ Public Class BolsaGrupos
         End Try
     End Sub
 
-    ''' <summary>Issue 38: group 5 clicked while the server does not answer keeps its crash mark as the data is.</summary>
+    ''' <summary>Group 5 clicked while the server does not answer keeps its crash mark as the data is.</summary>
     <Fact>
     Sub Grupo_5_pulsado_sin_servidor_no_cambia_su_marca()
         Ui(Sub()

@@ -1,6 +1,6 @@
 Imports LANMETO.Tests.Venta
 
-''' <summary>Issues 25 and 29: the price board's review keeps a bolsa article's price within tarifa 1's limits.</summary>
+''' <summary>The price board's review keeps a bolsa article's price within tarifa 1's limits.</summary>
 <Collection("programa")>
 Public Class BolsaRevision
 

@@ -1,7 +1,7 @@
 Imports System.IO
 Imports LANMETO.Tests.Venta
 
-''' <summary>Part cycle-TPV: the invoice printer type chosen in Opciones, and the invoice printed with it.</summary>
+''' <summary>The invoice printer type chosen in Opciones, and the invoice printed with it.</summary>
 <Collection("programa")>
 Public Class FacturaImpresora
     Const PDFS As String = "/var/spool/cups-pdf/out"

@@ -187,7 +187,7 @@ Public Class LabelsOffersImports
         Assert.Equal("5", Valor("SELECT IMPORTE_VALE FROM PROMO_IMPORTE WHERE DESCRIPCION=@p0", nombre & " a"))
     End Sub
 
-    ''' <summary>Issue 38: a promotion clicked while the server does not answer is told in a message; the window goes on.</summary>
+    ''' <summary>A promotion clicked while the server does not answer is told in a message; the window goes on.</summary>
     <Fact>
     Sub Promocion_pulsada_sin_servidor_avisa()
         Dim nombre = "PROMO " & Guid.NewGuid().ToString().Substring(0, 8)

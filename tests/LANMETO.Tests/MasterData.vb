@@ -501,7 +501,7 @@ Public Class MasterData
         Assert.Equal("12,5", Valor("SELECT descuento FROM TIPO_CLIENTE WHERE codigo='MDM'"))
     End Sub
 
-    ''' <summary>Issue 38: a customer type clicked while the server does not answer is told in a message; the window goes on.</summary>
+    ''' <summary>A customer type clicked while the server does not answer is told in a message; the window goes on.</summary>
     <Fact>
     Sub Tipo_de_cliente_pulsado_sin_servidor_avisa()
         Ejecutar("DELETE FROM TIPO_CLIENTE WHERE descripcion LIKE 'MD %'")

@@ -1,5 +1,5 @@
 ''' <summary>
-''' Part after-rest: the windows of menu "Más" (ticket and cash-count lists, coin count, backup,
+''' The windows of menu "Más" (ticket and cash-count lists, coin count, backup,
 ''' licence registration).
 ''' </summary>
 <Collection("programa")>

@@ -1,5 +1,5 @@
 ''' <summary>
-''' Part tills-cash: tills, secondary display, drawer openings, coin count, voucher and invoice
+''' Tills, secondary display, drawer openings, coin count, voucher and invoice
 ''' filters, balance analysis, top-ups, sellers, the ferry-ticket window and the TicketBAI register.
 ''' </summary>
 <Collection("programa")>

@@ -1,6 +1,6 @@
 Imports System.IO
 
-''' <summary>Part cycle-TPV: the sales screen opened from Venta → TPV and the windows it opens.</summary>
+''' <summary>The sales screen opened from Venta → TPV and the windows it opens.</summary>
 <Collection("programa")>
 Public Class Venta
     Const PDFS As String = "/var/spool/cups-pdf/out"

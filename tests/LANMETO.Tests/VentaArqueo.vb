@@ -3,7 +3,7 @@ Imports NBioBSPCOMLib
 Imports LANMETO.Tests.Venta
 
 ''' <summary>
-''' Part cycle-TPV: the sales screen's cash count and session close, the session's sales, top-ups,
+''' The sales screen's cash count and session close, the session's sales, top-ups,
 ''' the printers it takes from Opciones, split payment, gift ticket, invoice and seller change.
 ''' </summary>
 <Collection("programa")>
