@@ -1,4 +1,0 @@
-Partial Class alta_articulo
-    Inherits System.Windows.Forms.Form
-
-End Class
