@@ -218,7 +218,7 @@ Partial Public Class Form1
 
     '--------------------------------------------------------------- imports from Excel
 
-    ''' <summary>The open window of that name (windows of other parts are reached by name), or Nothing.</summary>
+    ''' <summary>The open window of that name, or Nothing.</summary>
     Private Function Ventana_abierta(nombre As String) As Object
         Return Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) f.Name = nombre)
     End Function
@@ -275,7 +275,6 @@ Partial Public Class Form1
                                                                   llenardiseños()
                                                                   dise_tarj.Show()
                                                               End Sub)
-        ' The article, customer and family windows that open the imports are not in the build.
         menu.DropDownItems.Add("Importar articulos desde Excel", Nothing, Sub() importar_art_desde_excel.Show())
         menu.DropDownItems.Add("Importar clientes desde Excel", Nothing, Sub()
                                                                               llenarTIPO_CLIENTE_importacion()

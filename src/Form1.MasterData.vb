@@ -139,8 +139,8 @@ Partial Public Class Form1
     ' ---- Currencies ----
 
     ''' <summary>
-    ''' Fills the DIVISAS list. The document windows (not in the build yet) call it too before they
-    ''' show DIVISAS as a picker; this fills only the DIVISAS window.
+    ''' Fills the DIVISAS list. The document windows call it too before they show DIVISAS as a
+    ''' picker; this fills only the DIVISAS window.
     ''' </summary>
     Public Sub llenar_DIVISAS_divisa_Cuadro()
         DIVISAS.DataGrid4.DataSource = tabla_sql("SELECT id, descripcion, simbolo FROM DIVISAS ORDER BY id")
@@ -260,9 +260,9 @@ Partial Public Class Form1
     End Sub
 
     ''' <summary>
-    ''' Reloads the customer-type lists of the customer and article windows (altacliente …). Those
-    ''' windows are not in the build yet; they fill their lists when they join. tipcli calls this
-    ''' after a new type so that they stay current; tipcli's own list is llenartipocli.
+    ''' Called after the customer types change (tipcli, CLIENTES). It reloads nothing: the customer
+    ''' windows fill their type lists when they are made (listclie.llenar_tipos_cliente); tipcli's
+    ''' own list is llenartipocli.
     ''' </summary>
     Public Sub llenarTIPO_CLIENTE()
     End Sub

@@ -47,7 +47,7 @@ Partial Public Class Form1
 
     ' ---- Shared helpers of the document windows ----
 
-    ''' <summary>The default instance of a window by its class name (the document lists join the build later).</summary>
+    ''' <summary>The default instance of a window by its class name.</summary>
     Private Function doc_form(ByVal nombre As String) As Object
         Return CallByName(My.Forms, nombre, CallType.Get)
     End Function

@@ -1,7 +1,7 @@
 Imports MySql.Data.MySqlClient
 
 ''' <summary>
-''' Members of Form1 that only the windows of the last part call: the price board (bolsa), the
+''' Members of Form1 that only these windows call: the price board (bolsa), the
 ''' licence and purchase windows, sellers, the second card design and the ferry booking window.
 ''' </summary>
 Partial Public Class Form1

@@ -18,8 +18,8 @@ Partial Public Class Form1
     End Function
 
     ''' <summary>
-    ''' The grid DataGrid4 of the open window with that name (the list windows that open the filters
-    ''' join the build in later parts); Nothing when that window is not open.
+    ''' The grid DataGrid4 of the open window with that name (the list window that opened the
+    ''' filter); Nothing when that window is not open.
     ''' </summary>
     Private Function rejilla_abierta(ByVal ventana As String) As DataGridView
         Dim f As Form = Application.OpenForms(ventana)

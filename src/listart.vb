@@ -412,8 +412,9 @@ Public Class listart
         Return CType(GetType(listart).GetProperty(nombre, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(Me), Control)
     End Function
 
-    ''' <summary>Loads the article's fields (listart.Articles.vb, built with the article windows).</summary>
-    Partial Private Sub cargar_articulo()
+    ''' <summary>Loads the article's fields in the article list window ARTICULOS.</summary>
+    Private Sub cargar_articulo()
+        ARTICULOS.cargar_datos(cod.Text)
     End Sub
 
     Private Sub Timer1_Tick(sender As Object, e As EventArgs) Handles Timer1.Tick
