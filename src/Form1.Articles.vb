@@ -265,9 +265,9 @@ Partial Public Class Form1
             v("DR") = CStr(Math.Max(0, .DR.SelectedIndex))
             v("mr") = .MR.Text
             v("filename") = fichero
-            v("imagen") = bytes_fichero_fs(fichero)
+            v("imagen") = bytes_fichero(fichero)
             v("filename_alta") = .rut_img_calidad.Text
-            v("imagen_alta") = bytes_fichero_fs(.rut_img_calidad.Text)
+            v("imagen_alta") = bytes_fichero(.rut_img_calidad.Text)
         End With
         Dim columnas = v.Keys.ToList()
         ejecutar_sql("INSERT INTO ARTICULOS (`" & String.Join("`,`", columnas) & "`) VALUES (" &
@@ -317,7 +317,7 @@ Partial Public Class Form1
                          cod, .Ncod.Text, .desc.Text, .ps1.Text, .ps2.Text, .ps3.Text, .ps4.Text, .ps5.Text, .ps6.Text, .ps7.Text, .ps8.Text, .ps9.Text,
                          .pc1.Text, .pc2.Text, .pc3.Text, .pc4.Text, .pc5.Text, .pc6.Text, .pc7.Text, .pc8.Text, .pc9.Text,
                          .stock.Text, .stock2.Text, .stock3.Text, .stock4.Text, .stock5.Text, .stock6.Text, .stock7.Text, .stock8.Text, .stock9.Text,
-                         .stockm.Text, valor_check(.avisar), CStr(Math.Max(0, .iva.SelectedIndex)), fichero, bytes_fichero_fs(fichero), id_articulo,
+                         .stockm.Text, valor_check(.avisar), CStr(Math.Max(0, .iva.SelectedIndex)), fichero, bytes_fichero(fichero), id_articulo,
                          Convert.ToString(.ttalla.SelectedItem), Convert.ToString(.ccolor.SelectedItem), .cbp.Text)
         End With
     End Sub

@@ -76,7 +76,7 @@ Partial Public Class Form1
     End Sub
 
     ''' <summary>The product groups as "id description": the windows keep the text before the space.</summary>
-    Private Sub llenar_grupos_fs(ByVal combo As ComboBox)
+    Private Sub llenar_grupos(ByVal combo As ComboBox)
         combo.Items.Clear()
         For Each fila As DataRow In tabla_sql("SELECT id, descripcion FROM GRUPO ORDER BY id").Rows
             combo.Items.Add(fila("id").ToString & " " & fila("descripcion").ToString)
@@ -84,10 +84,10 @@ Partial Public Class Form1
     End Sub
 
     Public Sub llenarGRUPOs()
-        llenar_grupos_fs(altafamilia.grupo)
+        llenar_grupos(altafamilia.grupo)
     End Sub
 
     Public Sub llenarGRUPOs_list_fam()
-        llenar_grupos_fs(listfam.grupo)
+        llenar_grupos(listfam.grupo)
     End Sub
 End Class

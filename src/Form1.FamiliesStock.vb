@@ -7,7 +7,7 @@ Imports MySql.Data.MySqlClient
 Partial Public Class Form1
 
     ''' <summary>The bytes of a picture file, or Nothing when there is no such file.</summary>
-    Private Function bytes_fichero_fs(ByVal ruta As String) As Byte()
+    Private Function bytes_fichero(ByVal ruta As String) As Byte()
         If ruta Is Nothing OrElse ruta = "" OrElse Not IO.File.Exists(ruta) Then Return Nothing
         Return IO.File.ReadAllBytes(ruta)
     End Function
@@ -28,14 +28,14 @@ Partial Public Class Form1
 
     Public Sub Guardar_sub_familia(ByVal id As Integer, ByVal idfam As String, ByVal fichero As String)
         ejecutar_sql("INSERT INTO SUBFAMILIAS (id, descripcion, id_familia, pagina, posicion, filename, imagen) VALUES (@p0,@p1,@p2,@p3,@p4,@p5,@p6)",
-                    id, altasubfamilia.desc.Text, idfam, altasubfamilia.pag.Text, altasubfamilia.pos.Text, fichero, bytes_fichero_fs(fichero))
+                    id, altasubfamilia.desc.Text, idfam, altasubfamilia.pag.Text, altasubfamilia.pos.Text, fichero, bytes_fichero(fichero))
     End Sub
 
     ''' <summary>Saves listsubfam's fields; the picture only changes when a new file was chosen (Label1).</summary>
     Public Sub Modificar_sub_familia(ByVal id As Integer, ByVal idfam As String, ByVal fichero As String)
         ejecutar_sql("UPDATE SUBFAMILIAS SET descripcion=@p1, id_familia=@p2, pagina=@p3, posicion=@p4 WHERE id=@p0",
                     id, listsubfam.desc.Text, idfam, listsubfam.pag.Text, listsubfam.pos.Text)
-        Dim nueva = bytes_fichero_fs(listsubfam.Label1.Text)
+        Dim nueva = bytes_fichero(listsubfam.Label1.Text)
         If nueva IsNot Nothing Then
             ejecutar_sql("UPDATE SUBFAMILIAS SET filename=@p1, imagen=@p2 WHERE id=@p0", id, listsubfam.Label1.Text, nueva)
         End If
@@ -49,7 +49,7 @@ Partial Public Class Form1
     ''' The families as "id description" after a first entry that stands for none chosen: the
     ''' subfamily windows treat position 0 as no family and keep the text before the space.
     ''' </summary>
-    Private Sub llenar_familias_sub_fs(ByVal combo As ComboBox)
+    Private Sub llenar_familias_subfam(ByVal combo As ComboBox)
         combo.Items.Clear()
         combo.Items.Add("Seleccione familia")
         For Each fila As DataRow In tabla_sql("SELECT id, descripcion FROM FAMILIAS ORDER BY id").Rows
@@ -59,13 +59,13 @@ Partial Public Class Form1
 
     ''' <summary>The add window starts on "none chosen", which its save refuses.</summary>
     Public Sub llenarfamalt_sub_nuev()
-        llenar_familias_sub_fs(altasubfamilia.fam1)
+        llenar_familias_subfam(altasubfamilia.fam1)
         altasubfamilia.fam1.SelectedIndex = 0
     End Sub
 
     ''' <summary>The change window shows the stored family as its text (listsubfam loads it).</summary>
     Public Sub llenarfamlist_sub_nuev()
-        llenar_familias_sub_fs(listsubfam.fam1)
+        llenar_familias_subfam(listsubfam.fam1)
     End Sub
 
     ''' <summary>Refills the subfamily list of a family in the SUBFAMILIAS window (0 id, 1 description).</summary>
@@ -76,60 +76,60 @@ Partial Public Class Form1
     ' ---- Stock ----
 
     ''' <summary>The INGREDIENTES stock column of this station's store: STOCK for 1, STOCK2…STOCK9.</summary>
-    Private Function columna_stock_fs() As String
+    Private Function columna_stock() As String
         Dim n As Integer = CInt(Val(Nlocal.Text))
         If n < 2 Or n > 9 Then Return "STOCK"
         Return "STOCK" & n
     End Function
 
-    Private Sub mostrar_stock_fs(ByVal condicion As String, ByVal valor As String)
-        cons_stock.DataGrid5.DataSource = tabla_sql("SELECT id AS ID, descripcion AS Descripcion, " & columna_stock_fs() & " AS Stock, STOCK_minimo AS Minimo FROM INGREDIENTES WHERE " & condicion & " ORDER BY descripcion", valor)
+    Private Sub mostrar_stock(ByVal condicion As String, ByVal valor As String)
+        cons_stock.DataGrid5.DataSource = tabla_sql("SELECT id AS ID, descripcion AS Descripcion, " & columna_stock() & " AS Stock, STOCK_minimo AS Minimo FROM INGREDIENTES WHERE " & condicion & " ORDER BY descripcion", valor)
     End Sub
 
     Public Sub showgridbus_compro_STOCK(ByVal que As String)
-        mostrar_stock_fs("descripcion LIKE CONCAT('%',@p0,'%')", que)
+        mostrar_stock("descripcion LIKE CONCAT('%',@p0,'%')", que)
     End Sub
 
     Public Sub showgridbus_compro_STOCK_cb(ByVal que As String)
-        mostrar_stock_fs("(codigo=@p0 OR id IN (SELECT ID FROM ARTICULOS WHERE codigo_de_barras=@p0))", que)
+        mostrar_stock("(codigo=@p0 OR id IN (SELECT ID FROM ARTICULOS WHERE codigo_de_barras=@p0))", que)
     End Sub
 
     ''' <summary>Fills Con_STOCK_MR with the stock of the articles marked M.R.</summary>
     Public Sub showgrid_STOCK_MR()
-        Con_STOCK_MR.DataGrid5.DataSource = tabla_sql("SELECT a.ID, a.codigo AS Codigo, a.descripcion AS Descripcion, a.mr AS MR, i." & columna_stock_fs() & " AS Stock FROM ARTICULOS a LEFT JOIN INGREDIENTES i ON i.id=a.ID WHERE a.mr='1' ORDER BY a.descripcion")
+        Con_STOCK_MR.DataGrid5.DataSource = tabla_sql("SELECT a.ID, a.codigo AS Codigo, a.descripcion AS Descripcion, a.mr AS MR, i." & columna_stock() & " AS Stock FROM ARTICULOS a LEFT JOIN INGREDIENTES i ON i.id=a.ID WHERE a.mr='1' ORDER BY a.descripcion")
     End Sub
 
-    Private Function desde_fs(ByVal fecha As String) As String
+    Private Function fecha_desde(ByVal fecha As String) As String
         Return If(fecha = "", "1900-01-01", fecha)
     End Function
 
-    Private Function hasta_fs(ByVal fecha As String) As String
+    Private Function fecha_hasta(ByVal fecha As String) As String
         Return If(fecha = "", "9999-12-31", fecha)
     End Function
 
-    Private Const incrementos_fs As String = "SELECT id_proveedor AS Proveedor, nombre_ingrediente AS Articulo, cantidad_incrementada_ingrediente AS Unidades, lote AS Lote, DATE_FORMAT(fecha,'%Y-%m-%d') AS Fecha, fecha_caducidad AS Caducidad, albaran AS Albaran FROM INCREMENTOS_DE_STOCK WHERE fecha BETWEEN @p0 AND @p1"
+    Private Const sql_incrementos As String = "SELECT id_proveedor AS Proveedor, nombre_ingrediente AS Articulo, cantidad_incrementada_ingrediente AS Unidades, lote AS Lote, DATE_FORMAT(fecha,'%Y-%m-%d') AS Fecha, fecha_caducidad AS Caducidad, albaran AS Albaran FROM INCREMENTOS_DE_STOCK WHERE fecha BETWEEN @p0 AND @p1"
 
     Public Sub show_incrementos()
-        Incrementos_de_stock.DataGrid4.DataSource = tabla_sql(incrementos_fs & " ORDER BY fecha, ID",
-            desde_fs(Incrementos_de_stock.fechalistados1.Text), hasta_fs(Incrementos_de_stock.fechalistados2.Text))
+        Incrementos_de_stock.DataGrid4.DataSource = tabla_sql(sql_incrementos & " ORDER BY fecha, ID",
+            fecha_desde(Incrementos_de_stock.fechalistados1.Text), fecha_hasta(Incrementos_de_stock.fechalistados2.Text))
     End Sub
 
     ''' <summary>The same list ordered by supplier; with "1" only veterinary articles.</summary>
     Public Sub show_incrementos_proveedor(ByVal solo_veterinaria As String)
-        Incrementos_de_stock.DataGrid4.DataSource = tabla_sql(incrementos_fs & If(solo_veterinaria = "1", " AND veterinaria='1'", "") & " ORDER BY id_proveedor, fecha, ID",
-            desde_fs(Incrementos_de_stock.fechalistados1.Text), hasta_fs(Incrementos_de_stock.fechalistados2.Text))
+        Incrementos_de_stock.DataGrid4.DataSource = tabla_sql(sql_incrementos & If(solo_veterinaria = "1", " AND veterinaria='1'", "") & " ORDER BY id_proveedor, fecha, ID",
+            fecha_desde(Incrementos_de_stock.fechalistados1.Text), fecha_hasta(Incrementos_de_stock.fechalistados2.Text))
     End Sub
 
     ''' <summary>Cash movements between the two dates; a blank filter stands for all.</summary>
     Public Sub showgrid_MOVIMIENTOS(ByVal texto As String, ByVal id_local As String, ByVal id_tpv As String)
         MOVIMIENTOS.DataGrid4.DataSource = tabla_sql("SELECT DATE_FORMAT(fecha,'%Y-%m-%d') AS Fecha, hora AS Hora, tipo_movimiento AS Tipo, descripcion AS Descripcion, importe AS Importe, local AS Local, TPV, sesion AS Sesion, saldo_caja AS Saldo FROM ANOTACIONES_DE_CAJA " &
             "WHERE fecha BETWEEN @p0 AND @p1 AND (@p2='' OR descripcion LIKE CONCAT('%',@p2,'%')) AND (@p3='' OR local=@p3) AND (@p4='' OR TPV=@p4) AND (@p5='' OR tipo_movimiento=@p5) ORDER BY fecha, hora",
-            desde_fs(MOVIMIENTOS.fechalistados1.Text), hasta_fs(MOVIMIENTOS.fechalistados2.Text), texto.Trim, id_local.Trim, id_tpv.Trim, MOVIMIENTOS.USUARIOSlistados.Text)
+            fecha_desde(MOVIMIENTOS.fechalistados1.Text), fecha_hasta(MOVIMIENTOS.fechalistados2.Text), texto.Trim, id_local.Trim, id_tpv.Trim, MOVIMIENTOS.USUARIOSlistados.Text)
     End Sub
 
     ' ---- Points catalogue ----
 
-    Private Sub llenar_categorias_catalogo_fs()
+    Private Sub llenar_categorias_catalogo()
         Dim categorias = tabla_sql("SELECT ID, DESCRIPCION FROM CATEGORIAS_PUNTOS ORDER BY ID")
         cat_catalogo.DataGrid2.DataSource = categorias
         cat_catalogo.coddepartamento.Text = siguiente_codigo("CATEGORIAS_PUNTOS")
@@ -145,12 +145,12 @@ Partial Public Class Form1
 
     Public Sub nuevACATEGORIA()
         ejecutar_sql("INSERT INTO CATEGORIAS_PUNTOS (DESCRIPCION) VALUES (@p0)", cat_catalogo.nempresa.Text)
-        llenar_categorias_catalogo_fs()
+        llenar_categorias_catalogo()
     End Sub
 
     Public Sub guardarCATEGORIA()
         ejecutar_sql("UPDATE CATEGORIAS_PUNTOS SET DESCRIPCION=@p1 WHERE ID=@p0", cat_catalogo.coddepartamenton.Text, cat_catalogo.nempresan.Text)
-        llenar_categorias_catalogo_fs()
+        llenar_categorias_catalogo()
     End Sub
 
     Public Sub ultidART_CATALOGO()
@@ -166,7 +166,7 @@ Partial Public Class Form1
     Public Sub nuevoART(ByVal id As String, ByVal fichero As String)
         With art_catalogo
             ejecutar_sql("INSERT INTO ARTICULOS_PUNTOS (ID, CATEGORIA, COSTE_PUNTOS, DESCRIPCION, DESCRIPCION_EXTENDIDA, REFERENCIA, filename, imagen) VALUES (@p0,@p1,@p2,@p3,@p4,@p5,@p6,@p7)",
-                        id, .nempresa.SelectedIndex.ToString, .eur_punt.Text, .nestablecimiento.Text, .desc_Ext.Text, .REF_aRT.Text, fichero, bytes_fichero_fs(fichero))
+                        id, .nempresa.SelectedIndex.ToString, .eur_punt.Text, .nestablecimiento.Text, .desc_Ext.Text, .REF_aRT.Text, fichero, bytes_fichero(fichero))
         End With
     End Sub
 
@@ -177,7 +177,7 @@ Partial Public Class Form1
                         id, .nempresan.SelectedIndex.ToString, .euro_punton.Text, .nestablecimienton.Text, .desc_Extn.Text, .REF_aRTN.Text)
         End With
         If imagen_nueva = "Si" Then
-            ejecutar_sql("UPDATE ARTICULOS_PUNTOS SET filename=@p1, imagen=@p2 WHERE ID=@p0", id, fichero, bytes_fichero_fs(fichero))
+            ejecutar_sql("UPDATE ARTICULOS_PUNTOS SET filename=@p1, imagen=@p2 WHERE ID=@p0", id, fichero, bytes_fichero(fichero))
         End If
     End Sub
 
@@ -210,17 +210,17 @@ Partial Public Class Form1
                                                                         FAMILIAS.Show()
                                                                     End Sub))
         stock.DropDownItems.Insert(1, New ToolStripMenuItem("Subfamilias", Nothing, Sub()
-                                                                           llenar_familias_sub_fs(SUBFAMILIAS.fam1)
+                                                                           llenar_familias_subfam(SUBFAMILIAS.fam1)
                                                                            SUBFAMILIAS.fam1.SelectedIndex = 0
                                                                            SUBFAMILIAS.Show()
                                                                        End Sub))
         Dim catalogo As New ToolStripMenuItem("Catálogo de puntos")
         catalogo.DropDownItems.Add("Categorías", Nothing, Sub()
-                                                              llenar_categorias_catalogo_fs()
+                                                              llenar_categorias_catalogo()
                                                               cat_catalogo.Show()
                                                           End Sub)
         catalogo.DropDownItems.Add("Artículos", Nothing, Sub()
-                                                             llenar_categorias_catalogo_fs()
+                                                             llenar_categorias_catalogo()
                                                              art_catalogo.nempresa.SelectedIndex = 0
                                                              showgridART_PUNTOS()
                                                              ultidART_CATALOGO()
