@@ -159,8 +159,7 @@ Partial Public Class Form1
 
     ''' <summary>The catalogue articles of the chosen category (all while none is chosen).</summary>
     Public Sub showgridART_PUNTOS()
-        Dim categoria As Integer = art_catalogo.nempresa.SelectedIndex
-        art_catalogo.DataGrid3.DataSource = tabla_sql("SELECT ID, REFERENCIA, DESCRIPCION, COSTE_PUNTOS, CATEGORIA FROM ARTICULOS_PUNTOS WHERE (@p0<=0 OR CATEGORIA=@p0) ORDER BY ID", categoria)
+        art_catalogo.DataGrid3.DataSource = tabla_sql("SELECT ID, REFERENCIA, DESCRIPCION, COSTE_PUNTOS, CATEGORIA FROM ARTICULOS_PUNTOS WHERE (@p0<=0 OR CATEGORIA=@p0) ORDER BY ID", art_catalogo.nempresa.SelectedIndex)
     End Sub
 
     Public Sub nuevoART(ByVal id As String, ByVal fichero As String)
