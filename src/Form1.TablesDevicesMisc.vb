@@ -92,9 +92,8 @@ Partial Public Class Form1
             RESERVAS.occ = True
             Exit Sub
         End If
-        Dim n = CLng(tabla_sql("SELECT COUNT(*) FROM RESERVAS WHERE comedor = @p0 AND mesa = @p1 AND fecha = @p2 AND id <> @p3",
-                                 comedor.SelectedIndex.ToString, mesa.Text, fecha, Val(excepto)).Rows(0)(0))
-        RESERVAS.occ = n > 0
+        RESERVAS.occ = CLng(tabla_sql("SELECT COUNT(*) FROM RESERVAS WHERE comedor = @p0 AND mesa = @p1 AND fecha = @p2 AND id <> @p3",
+                                 comedor.SelectedIndex.ToString, mesa.Text, fecha, Val(excepto)).Rows(0)(0)) > 0
         RESERVAS.Label14.Text = If(RESERVAS.occ, "Mesa ocupada", "Disponible")
     End Sub
 
@@ -164,8 +163,7 @@ Partial Public Class Form1
             Using cliente As New Net.WebClient()
                 cliente.Headers(Net.HttpRequestHeader.ContentType) = "text/xml; charset=utf-8"
                 cliente.Encoding = System.Text.Encoding.UTF8
-                Dim respuesta = XDocument.Parse(cliente.UploadString(destino, datos))
-                Return CStr(respuesta.Root.Element("respuesta")?.Attribute("estado")) = "OK"
+                Return CStr(XDocument.Parse(cliente.UploadString(destino, datos)).Root.Element("respuesta")?.Attribute("estado")) = "OK"
             End Using
         Catch ex As Exception
             insertar_notificacion(" Error " & ex.Message)
