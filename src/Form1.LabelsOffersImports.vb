@@ -239,9 +239,9 @@ Partial Public Class Form1
     ''' and surnames, 11 DNI, as that window reads its cells.
     ''' </summary>
     Public Sub llenarCLIENTES_nuevo()
-        Dim ventana As Object = Ventana_abierta("CLIENTES")
+        Dim ventana As CLIENTES = Ventana_abierta("CLIENTES")
         If ventana Is Nothing Then Exit Sub
-        CType(ventana, CLIENTES).DataGrid4.DataSource = tabla_sql("SELECT id, n_tarjeta, nombre, apellidos, APELLIDOS_2, telefono, EMAIL, direccion, fechaalta, saldo, puntos, dni, activo FROM CLIENTES ORDER BY id")
+        ventana.DataGrid4.DataSource = tabla_sql("SELECT id, n_tarjeta, nombre, apellidos, APELLIDOS_2, telefono, EMAIL, direccion, fechaalta, saldo, puntos, dni, activo FROM CLIENTES ORDER BY id")
     End Sub
 
     ''' <summary>Customer types into the customer import's Tcli: a type's place in the list is what the import stores.</summary>
