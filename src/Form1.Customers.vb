@@ -494,7 +494,7 @@ Partial Public Class Form1
 
     ' ---- Menu ----
 
-    ''' <summary>Adds "Clientes" to the main menu: the windows of this part that no other window opens.</summary>
+    ''' <summary>Adds "Clientes" to the main menu: the customer windows that no other window opens.</summary>
     Public Sub menu_customers()
         Dim menu As New ToolStripMenuItem("Clientes") With {.Name = "ClientesToolStripMenuItem"}
         menu.DropDownItems.Add("Clientes", Nothing, Sub()
