@@ -1,6 +1,6 @@
 Namespace My
     ''' <summary>
-    ''' Where the program reaches the outside services of the tables/devices part: the S3 storage
+    ''' Where the program reaches the S3 storage
     ''' (url_s3) and the establishment web service (url_melrotro). Empty means the address written
     ''' in the code; here they point at the stand-ins on this machine.
     ''' </summary>
