@@ -59,7 +59,7 @@ Public Class ServicioMelrotro
 
     ''' <summary>What follows the answer's estado="OK" for an accepted account's command; Nothing for estado="ERROR".</summary>
     Private Function Responder(login As String, comando As XElement) As XElement()
-        Select Case CStr(comando.@nombre)
+        Select Case comando.@nombre
             Case "LoginComercio"
                 Return {}
             Case "OFERTASListado"
