@@ -28,15 +28,15 @@ Public Class OleDbDataAdapter
 
     ''' <summary>Adds the sheet's rows to dataSet as the table "Table"; returns how many.</summary>
     Public Function Fill(dataSet As DataSet) As Integer
-        Dim datos As New DbConnectionStringBuilder With {.ConnectionString = cadena}
-        Dim extendidas = If(datos.ContainsKey("Extended Properties"), CStr(datos("Extended Properties")), "")
+        Dim conexion As New DbConnectionStringBuilder With {.ConnectionString = cadena}
+        Dim extendidas = If(conexion.ContainsKey("Extended Properties"), CStr(conexion("Extended Properties")), "")
         Dim cabecera = Not extendidas.Replace(" ", "").ToUpperInvariant().Contains("HDR=NO")
         Dim inicio = consulta.IndexOf("["c), fin = consulta.LastIndexOf("$]")
         If inicio < 0 OrElse fin <= inicio Then Throw New InvalidOperationException("Consulta no reconocida: " & consulta)
         Dim hoja = consulta.Substring(inicio + 1, fin - inicio - 1)
 
         Dim filas As New List(Of Object())
-        Using archivo = IO.File.Open(CStr(datos("Data Source")), IO.FileMode.Open, IO.FileAccess.Read, IO.FileShare.ReadWrite),
+        Using archivo = IO.File.Open(CStr(conexion("Data Source")), IO.FileMode.Open, IO.FileAccess.Read, IO.FileShare.ReadWrite),
               lector = ExcelReaderFactory.CreateReader(archivo)
             Do Until String.Equals(lector.Name, hoja, StringComparison.OrdinalIgnoreCase)
                 If Not lector.NextResult() Then Throw New InvalidOperationException("'" & hoja & "$' no es un nombre válido: no hay hoja de ese nombre en el libro.")
