@@ -155,7 +155,7 @@ Partial Public Class Form1
 
     Private Function doc_tasa(ByVal posicion As Object) As Double
         If doc_tasas Is Nothing Then
-            doc_tasas = CType(doc_c(doc_form("linea_de_pedido_de_CLIENTES"), "iva"), ComboBox).Items.Cast(Of Object)().Select(Function(o) Convert.ToString(o)).ToArray()
+            doc_tasas = linea_de_pedido_de_CLIENTES.iva.Items.Cast(Of Object)().Select(Function(o) Convert.ToString(o)).ToArray()
         End If
         Dim i = CInt(Val(Convert.ToString(posicion)))
         If i < 0 OrElse i >= doc_tasas.Length Then Return 0
@@ -205,7 +205,7 @@ Partial Public Class Form1
 
     ''' <summary>Lists the customer orders: 0 series (a number: the window reads it with Str), 1 number, 5 sent, 6 delivery note, 7 invoice, as PEDIDOS_DE_CLIENTES reads them.</summary>
     Public Sub llenar_PEDIDOS_DE_CLIENTES()
-        doc_c(doc_form("PEDIDOS_DE_CLIENTES"), "DataGrid4").DataSource = tabla_sql("SELECT CAST(serie_pedido AS UNSIGNED) AS serie_pedido, numero_pedido, cliente, fecha, importe, enviado, Albaran, Factura, codigo_cliente FROM PEDIDOS_DE_CLIENTES ORDER BY CAST(serie_pedido AS UNSIGNED), CAST(numero_pedido AS UNSIGNED)")
+        PEDIDOS_DE_CLIENTES.DataGrid4.DataSource = tabla_sql("SELECT CAST(serie_pedido AS UNSIGNED) AS serie_pedido, numero_pedido, cliente, fecha, importe, enviado, Albaran, Factura, codigo_cliente FROM PEDIDOS_DE_CLIENTES ORDER BY CAST(serie_pedido AS UNSIGNED), CAST(numero_pedido AS UNSIGNED)")
     End Sub
 
     ''' <summary>Lines of a new customer order (its number and series).</summary>
@@ -266,7 +266,7 @@ Partial Public Class Form1
 
     ''' <summary>Lists the customer delivery notes: 1 series, 2 number, 6 sent, 7 invoice, as ALBARANES_DE_CLIENTES reads them.</summary>
     Public Sub llenar_ALBARANES_DE_CLIENTES()
-        doc_c(doc_form("ALBARANES_DE_CLIENTES"), "DataGrid4").DataSource = tabla_sql("SELECT pedido, CAST(serie_albaran AS UNSIGNED) AS serie_albaran, numero_albaran, cliente, Fecha, Importe, Enviado, Factura, codigo_cliente FROM ALBARANES_DE_CLIENTES ORDER BY CAST(serie_albaran AS UNSIGNED), CAST(numero_albaran AS UNSIGNED)")
+        ALBARANES_DE_CLIENTES.DataGrid4.DataSource = tabla_sql("SELECT pedido, CAST(serie_albaran AS UNSIGNED) AS serie_albaran, numero_albaran, cliente, Fecha, Importe, Enviado, Factura, codigo_cliente FROM ALBARANES_DE_CLIENTES ORDER BY CAST(serie_albaran AS UNSIGNED), CAST(numero_albaran AS UNSIGNED)")
     End Sub
 
     Public Sub llenar_lineas_albaran_de_CLIENTES(ByVal albaran As String, ByVal serie As Object)
@@ -331,12 +331,12 @@ Partial Public Class Form1
 
     ''' <summary>Fills the supplier list (0 code, 1 name) of the PROVEEDORES window.</summary>
     Public Sub llenar_Proveedores()
-        doc_c(doc_form("PROVEEDORES"), "DataGrid4").DataSource = tabla_sql("SELECT id, nombre FROM PROVEEDORES ORDER BY id")
+        PROVEEDORES.DataGrid4.DataSource = tabla_sql("SELECT id, nombre FROM PROVEEDORES ORDER BY id")
     End Sub
 
     ''' <summary>The article list of the supplier order line window.</summary>
     Public Sub llenar_ARTICULOS_alta_linea_pedido_prove()
-        doc_llenar_lista(doc_c(doc_form("Linea_de_Pedido_a_PROVEEDORES"), "articulo"), "Seleccione Articulo", "SELECT descripcion FROM ARTICULOS ORDER BY ID")
+        doc_llenar_lista(Linea_de_Pedido_a_PROVEEDORES.articulo, "Seleccione Articulo", "SELECT descripcion FROM ARTICULOS ORDER BY ID")
     End Sub
 
 End Class
