@@ -11,20 +11,20 @@ Partial Public Class Form1
     Private Const doc_sql_lineas_albaran_prove As String = "SELECT ID, descripcion_articulo, referencia, referencia_proveedor, cantidad, precio_compra_unidad, descuento_linea, total_linea, tipo_iva, Articulo_recibido, comentarios_Articulo FROM LINEAS_ALBARANES_A_PROVEEDORES WHERE codigo_albaran=@p0 ORDER BY ID"
 
     Private Sub doc_busqu_proveedor(ByVal ventana As Object, ByVal codigo As String)
-        doc_mostrar(doc_c(ventana, "prove"), If(doc_valor("SELECT nombre FROM PROVEEDORES WHERE id=@p0", Val(codigo)), "Seleccione Proveedor"))
+        doc_mostrar(doc_control(ventana, "prove"), If(doc_valor("SELECT nombre FROM PROVEEDORES WHERE id=@p0", Val(codigo)), "Seleccione Proveedor"))
     End Sub
 
     Private Sub doc_busqu_proveedor_nombre(ByVal ventana As Object, ByVal nombre As String)
         Dim codigo = doc_valor("SELECT id FROM PROVEEDORES WHERE nombre=@p0 ORDER BY id", nombre)
-        If codigo IsNot Nothing Then doc_c(ventana, "cod_prove").Text = doc_ceros(codigo, 6)
+        If codigo IsNot Nothing Then doc_control(ventana, "cod_prove").Text = doc_ceros(codigo, 6)
     End Sub
 
     ''' <summary>Fills the four pick lists of a document window.</summary>
     Private Sub doc_listas(ByVal ventana As Object, ByVal clientes As Boolean)
         If clientes Then
-            doc_llenar_lista(doc_c(ventana, "prove"), "Seleccione Cliente", doc_sql_clientes)
+            doc_llenar_lista(doc_control(ventana, "prove"), "Seleccione Cliente", doc_sql_clientes)
         Else
-            doc_llenar_lista(doc_c(ventana, "prove"), "Seleccione Proveedor", doc_sql_proveedores)
+            doc_llenar_lista(doc_control(ventana, "prove"), "Seleccione Proveedor", doc_sql_proveedores)
         End If
     End Sub
 

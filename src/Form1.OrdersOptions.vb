@@ -53,7 +53,7 @@ Partial Public Class Form1
     End Function
 
     ''' <summary>A control of a window by its name (the windows' controls are Friend: late binding can't reach them).</summary>
-    Private Function doc_c(ByVal ventana As Object, ByVal nombre As String) As Object
+    Private Function doc_control(ByVal ventana As Object, ByVal nombre As String) As Object
         Return CType(ventana, Form).Controls.Find(nombre, True)(0)
     End Function
 
@@ -106,40 +106,40 @@ Partial Public Class Form1
     Private Sub doc_busqu_div(ByVal ventana As Object, ByVal codigo As String)
         Dim t = tabla_sql("SELECT descripcion, simbolo FROM DIVISAS WHERE id=@p0", codigo)
         If t.Rows.Count = 0 Then
-            doc_mostrar(doc_c(ventana, "div"), "Seleccione Divisa")
+            doc_mostrar(doc_control(ventana, "div"), "Seleccione Divisa")
             Exit Sub
         End If
-        doc_mostrar(doc_c(ventana, "div"), Convert.ToString(t.Rows(0)(0)))
+        doc_mostrar(doc_control(ventana, "div"), Convert.ToString(t.Rows(0)(0)))
         Dim simbolo = CType(ventana, Form).Controls.Find("simbolo_divisa", True)
         If simbolo.Length > 0 Then simbolo(0).Text = Convert.ToString(t.Rows(0)(1))
     End Sub
 
     Private Sub doc_busqu_div_nombre(ByVal ventana As Object, ByVal nombre As String)
         Dim codigo = doc_valor("SELECT id FROM DIVISAS WHERE descripcion=@p0 ORDER BY id", nombre)
-        If codigo IsNot Nothing Then doc_c(ventana, "COD_DIV").Text = doc_ceros(codigo, 4)
+        If codigo IsNot Nothing Then doc_control(ventana, "COD_DIV").Text = doc_ceros(codigo, 4)
     End Sub
 
     Private Sub doc_busqu_f_p(ByVal ventana As Object, ByVal codigo As String)
-        doc_mostrar(doc_c(ventana, "F_PAGO"), If(doc_valor("SELECT descripcion FROM FORMAS_DE_PAGO WHERE id=@p0", codigo), "Seleccione Forma de Pago"))
+        doc_mostrar(doc_control(ventana, "F_PAGO"), If(doc_valor("SELECT descripcion FROM FORMAS_DE_PAGO WHERE id=@p0", codigo), "Seleccione Forma de Pago"))
     End Sub
 
     Private Sub doc_busqu_f_p_nombre(ByVal ventana As Object, ByVal nombre As String)
         Dim codigo = doc_valor("SELECT id FROM FORMAS_DE_PAGO WHERE descripcion=@p0 ORDER BY id", nombre)
-        If codigo IsNot Nothing Then doc_c(ventana, "COD_F_PAGO").Text = doc_ceros(codigo, 4)
+        If codigo IsNot Nothing Then doc_control(ventana, "COD_F_PAGO").Text = doc_ceros(codigo, 4)
     End Sub
 
     Private Sub doc_busqu_local(ByVal ventana As Object, ByVal codigo As String)
-        doc_mostrar(doc_c(ventana, "loc"), If(doc_valor("SELECT descripcion FROM LOCALES WHERE id=@p0", codigo), "Seleccione Local"))
+        doc_mostrar(doc_control(ventana, "loc"), If(doc_valor("SELECT descripcion FROM LOCALES WHERE id=@p0", codigo), "Seleccione Local"))
     End Sub
 
     Private Sub doc_busqu_local_nombre(ByVal ventana As Object, ByVal nombre As String)
         Dim codigo = doc_valor("SELECT id FROM LOCALES WHERE descripcion=@p0 ORDER BY id", nombre)
-        If codigo IsNot Nothing Then doc_c(ventana, "cod_loc").Text = doc_ceros(codigo, 4)
+        If codigo IsNot Nothing Then doc_control(ventana, "cod_loc").Text = doc_ceros(codigo, 4)
     End Sub
 
     ''' <summary>Shows the name of the customer of that code in the window's customer list.</summary>
     Private Sub doc_busqu_cliente(ByVal ventana As Object, ByVal codigo As String)
-        doc_mostrar(doc_c(ventana, "prove"), If(doc_valor("SELECT TRIM(CONCAT(IFNULL(nombre,''), ' ', IFNULL(apellidos,''))) FROM CLIENTES WHERE id=@p0", Val(codigo)), "Seleccione Cliente"))
+        doc_mostrar(doc_control(ventana, "prove"), If(doc_valor("SELECT TRIM(CONCAT(IFNULL(nombre,''), ' ', IFNULL(apellidos,''))) FROM CLIENTES WHERE id=@p0", Val(codigo)), "Seleccione Cliente"))
     End Sub
 
     ''' <summary>An amount as the windows write it (comma or point as decimal mark).</summary>
@@ -168,15 +168,15 @@ Partial Public Class Form1
     ''' </summary>
     Private Sub doc_lineas(ByVal ventana As Object, ByVal sql As String, ByVal ParamArray valores() As Object)
         Dim t = tabla_sql(sql, valores)
-        doc_c(ventana, "DataGrid4").DataSource = t
+        doc_control(ventana, "DataGrid4").DataSource = t
         Dim sin_iva, con_iva As Double
         For Each fila As DataRow In t.Rows
             Dim importe = doc_importe(fila("total_linea"))
             sin_iva += importe
             con_iva += importe * (1 + doc_tasa(fila("tipo_iva")) / 100)
         Next
-        doc_c(ventana, "total_sin").Text = poner_ceros_importes(Math.Round(sin_iva, 2))
-        doc_c(ventana, "total_con").Text = poner_ceros_importes(Math.Round(con_iva, 2))
+        doc_control(ventana, "total_sin").Text = poner_ceros_importes(Math.Round(sin_iva, 2))
+        doc_control(ventana, "total_con").Text = poner_ceros_importes(Math.Round(con_iva, 2))
     End Sub
 
     Private Const doc_sql_lineas_pedido_cli As String = "SELECT id, descripcion_articulo, referencia, cantidad, precio_compra_unidad, descuento_linea, total_linea, tipo_iva, articulo_enviado, comentarios_articulo FROM LINEAS_PEDIDOS_DE_CLIENTES WHERE codigo_pedido=@p0 AND serie_pedido=@p1 ORDER BY id"
@@ -190,11 +190,11 @@ Partial Public Class Form1
             Exit Sub
         End If
         Dim fila = t.Rows(0)
-        If columna = "codigo" Then doc_c(ventana, "articulo").Text = Convert.ToString(fila("descripcion")) Else doc_c(ventana, "referencia_articulo").Text = Convert.ToString(fila("codigo"))
-        doc_c(ventana, "precio_unidad").Text = poner_ceros_importes(doc_importe(fila(3)))
+        If columna = "codigo" Then doc_control(ventana, "articulo").Text = Convert.ToString(fila("descripcion")) Else doc_control(ventana, "referencia_articulo").Text = Convert.ToString(fila("codigo"))
+        doc_control(ventana, "precio_unidad").Text = poner_ceros_importes(doc_importe(fila(3)))
         Dim iva = CInt(Val(Convert.ToString(fila("iva"))))
-        If iva >= 0 AndAlso iva < doc_c(ventana, "iva").Items.Count Then doc_c(ventana, "iva").SelectedIndex = iva
-        doc_c(ventana, "id").Text = Convert.ToString(fila("ID"))
+        If iva >= 0 AndAlso iva < doc_control(ventana, "iva").Items.Count Then doc_control(ventana, "iva").SelectedIndex = iva
+        doc_control(ventana, "id").Text = Convert.ToString(fila("ID"))
     End Sub
 
     ' ---- Customer orders ----
