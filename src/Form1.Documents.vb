@@ -28,7 +28,7 @@ Partial Public Class Form1
         End If
     End Sub
 
-    ''' <summary>Menu of the order and delivery-note lists (iniciar_todo adds it with the other parts' menus).</summary>
+    ''' <summary>Menu of the order and delivery-note lists (iniciar_todo adds it with the other menus).</summary>
     Public Sub menu_documents()
         Dim menu As New ToolStripMenuItem("Pedidos y albaranes") With {.Name = "PedidosYAlbaranesToolStripMenuItem"}
         menu.DropDownItems.Add("Pedidos de clientes", Nothing, Sub()

@@ -40,7 +40,7 @@ Partial Public Class Form1
         End Try
     End Sub
 
-    ''' <summary>Menu item of the options window (iniciar_todo adds it with the other parts' menus).</summary>
+    ''' <summary>Menu item of the options window (iniciar_todo adds it with the other menus).</summary>
     Public Sub menu_orders_options()
         MenuStrip1.Items.Add(New ToolStripMenuItem("Opciones", Nothing, Sub() opciones.Show()) With {.Name = "OpcionesToolStripMenuItem"})
     End Sub

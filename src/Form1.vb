@@ -3,7 +3,7 @@ Imports MySql.Data.MySqlClient
 ''' <summary>
 ''' Main window. It keeps the connection settings (in the hidden panel "datos", read by the other
 ''' windows), the shared MySQL connections dbCon…dbCon6 and the helpers that many windows call.
-''' Its menu opens the windows that no other window opens; each part adds its items.
+''' Its menu opens the windows that no other window opens; its menu_… members add the items.
 ''' </summary>
 Public Class Form1
 
