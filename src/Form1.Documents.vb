@@ -19,8 +19,8 @@ Partial Public Class Form1
         If codigo IsNot Nothing Then doc_control(ventana, "cod_prove").Text = doc_ceros(codigo, 6)
     End Sub
 
-    ''' <summary>Fills the four pick lists of a document window.</summary>
-    Private Sub doc_listas(ByVal ventana As Object, ByVal clientes As Boolean)
+    ''' <summary>Fills the customer or supplier pick list (prove) of a document window.</summary>
+    Private Sub doc_llenar_prove(ByVal ventana As Object, ByVal clientes As Boolean)
         If clientes Then
             doc_llenar_lista(doc_control(ventana, "prove"), "Seleccione Cliente", doc_sql_clientes)
         Else
@@ -71,11 +71,11 @@ Partial Public Class Form1
     ' ---- Pick lists of the customer order windows ----
 
     Public Sub llenar_CLIENTES_alta_pedido_de_cliente()
-        doc_listas(alta_pedido_De_clientes, True)
+        doc_llenar_prove(alta_pedido_De_clientes, True)
     End Sub
 
     Public Sub llenar_CLIENTES_mod_pedido_de_CLIENTES()
-        doc_listas(modificar_pedido_De_clientes, True)
+        doc_llenar_prove(modificar_pedido_De_clientes, True)
     End Sub
 
     Public Sub llenar_DIVISAS_alta_pedido_cliente()
@@ -141,11 +141,11 @@ Partial Public Class Form1
     End Sub
 
     Public Sub llenar_Proveedores_alta_pedido_a_prove()
-        doc_listas(alta_pedido_a_proveedores, False)
+        doc_llenar_prove(alta_pedido_a_proveedores, False)
     End Sub
 
     Public Sub llenar_Proveedores_mod_pedido_a_prove()
-        doc_listas(modificar_pedido_a_proveedores, False)
+        doc_llenar_prove(modificar_pedido_a_proveedores, False)
     End Sub
 
     Public Sub llenar_DIVISAS_alta_pedido_prove()
@@ -224,11 +224,11 @@ Partial Public Class Form1
     End Sub
 
     Public Sub llenar_Proveedores_alta_albaran_a_prove()
-        doc_listas(alta_albaran_a_PROVEEDORES, False)
+        doc_llenar_prove(alta_albaran_a_PROVEEDORES, False)
     End Sub
 
     Public Sub llenar_Proveedores_mod_albaran_a_prove()
-        doc_listas(Modificar_Albaran_a_Proveedores, False)
+        doc_llenar_prove(Modificar_Albaran_a_Proveedores, False)
     End Sub
 
     Public Sub llenar_DIVISAS_alta_albaran_prove()
