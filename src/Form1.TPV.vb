@@ -85,8 +85,7 @@ Partial Public Class Form1
 
     ''' <summary>The number of the next ticket: one more than the highest closed or parked ticket.</summary>
     Public Function ultticket() As String
-        Dim t = tabla_sql("SELECT GREATEST(IFNULL((SELECT MAX(CAST(n_ticket AS UNSIGNED)) FROM " & tabla_tickets_tpv() & "), 0), IFNULL((SELECT MAX(CAST(ticket AS UNSIGNED)) FROM TICKETS_APAR), 0)) + 1")
-        Return t.Rows(0)(0).ToString
+        Return tabla_sql("SELECT GREATEST(IFNULL((SELECT MAX(CAST(n_ticket AS UNSIGNED)) FROM " & tabla_tickets_tpv() & "), 0), IFNULL((SELECT MAX(CAST(ticket AS UNSIGNED)) FROM TICKETS_APAR), 0)) + 1").Rows(0)(0).ToString
     End Function
 
     ''' <summary>Leaves the value of a CONFIGURACION entry in tvalor ("0" for a new entry, which is stored).</summary>
