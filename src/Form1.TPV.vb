@@ -137,7 +137,7 @@ Partial Public Class Form1
         Dim contado, tarjeta, huella, credito, recargas, recargas_tc, regalo_recargas, regalo_ventas, invitaciones As Double
         Dim n As Integer
         For Each r As DataRow In tabla_sql("SELECT * FROM TICKETS WHERE sesion = @p0 AND anulado <> '1'", sesion).Rows
-            Dim fp1 = num_tc(r("importe_entregado_fp1").ToString), fp2 = num_tc(r("importe_entregado_fp2").ToString), total = num_tc(r("importe_total").ToString)
+            Dim fp1 = importe_de(r("importe_entregado_fp1").ToString), fp2 = importe_de(r("importe_entregado_fp2").ToString), total = importe_de(r("importe_total").ToString)
             Dim recarga As Boolean = r("tipo").ToString = "Recarga"
             Select Case r("f_pago").ToString
                 Case "Contado"
@@ -150,7 +150,7 @@ Partial Public Class Form1
                     If recarga Then recargas_tc += total Else credito += fp1
             End Select
             If r("f_pago_2").ToString = "TC" Then credito += fp2
-            If recarga Then regalo_recargas += num_tc(r("saldo_regalo").ToString) Else regalo_ventas += num_tc(r("saldo_regalo").ToString)
+            If recarga Then regalo_recargas += importe_de(r("saldo_regalo").ToString) Else regalo_ventas += importe_de(r("saldo_regalo").ToString)
             If r("tipo").ToString = "Invitacion" Or r("f_pago").ToString = "Invitacion" Then invitaciones += total
             n += 1
         Next
@@ -172,7 +172,7 @@ Partial Public Class Form1
         Dim n_fact(2) As Integer, imp_fact(2) As Double
         For Each r As DataRow In facturas.Rows
             Dim k As Integer = If(r("f_pago").ToString = "TC", 1, If(r("f_pago").ToString = "Tarjeta" Or r("f_pago").ToString = "Huella", 2, 0))
-            n_fact(k) += 1 : imp_fact(k) += num_tc(r("importe").ToString)
+            n_fact(k) += 1 : imp_fact(k) += importe_de(r("importe").ToString)
         Next
         TPV.totfact.Text = CStr(facturas.Rows.Count)
         TPV.n_fact_c.Text = CStr(n_fact(0)) : TPV.imp_fact_cont.Text = poner_ceros_importes(imp_fact(0))
@@ -182,7 +182,7 @@ Partial Public Class Form1
         ' Regulated matter sold (article M.R. times units), in all and by division 1.1 to 1.6.
         Dim mr(6) As Double
         For Each r As DataRow In tabla_sql("SELECT l.mr, l.dr, l.num_art FROM L_TICKETS l JOIN TICKETS t ON t.n_ticket = l.n_ticket AND t.TPV = l.TPV WHERE t.sesion = @p0 AND t.anulado <> '1'", sesion).Rows
-            Dim m = num_tc(r("mr").ToString) * num_tc(r("num_art").ToString)
+            Dim m = importe_de(r("mr").ToString) * importe_de(r("num_art").ToString)
             mr(0) += m
             Dim division = Array.IndexOf({"1.1", "1.2", "1.3", "1.4", "1.5", "1.6"}, r("dr").ToString)
             If division >= 0 Then mr(division + 1) += m
@@ -206,8 +206,8 @@ Partial Public Class Form1
     ''' </summary>
     Public Sub guardar_arqueo(ByVal sesion As String)
         With TPV
-            Dim recargas = num_tc(.totr.Text) + num_tc(.totrtc.Text)
-            Dim total = num_tc(.totvc.Text) + num_tc(.totvt.Text) + num_tc(.totvh.Text) + num_tc(.totc.Text) + recargas
+            Dim recargas = importe_de(.totr.Text) + importe_de(.totrtc.Text)
+            Dim total = importe_de(.totvc.Text) + importe_de(.totvt.Text) + importe_de(.totvh.Text) + importe_de(.totc.Text) + recargas
             ejecutar_sql("INSERT INTO ARQUEOS (local, TPV, sesion, empleado, fecha_arqueo, Numero_de_TICKETS, total_ventas_contado, Total_Ventas_Tarjeta_Credito, total_ventas_tarjeta, " &
                          "total_ventas_huella, total_ventas_recargas, total_invitaciones, total_Ventas) VALUES (@p0, @p1, @p2, @p3, @p4, @p5, @p6, @p7, @p8, @p9, @p10, @p11, @p12)",
                          .Nlocal.Text, .Ntpv.Text, sesion, .codcam.Text & " - " & .Nvend.Text, Now.Date, .totti.Text, .totvc.Text, .totc.Text, .totvt.Text,

@@ -33,7 +33,7 @@ Partial Public Class Form1
 
 
     ''' <summary>An amount as the program writes it ("12,50"), 0 when empty.</summary>
-    Private Function num_tc(ByVal texto As String) As Double
+    Private Function importe_de(ByVal texto As String) As Double
         Return If(IsNumeric(texto), CDbl(texto), 0)
     End Function
 
@@ -478,7 +478,7 @@ Partial Public Class Form1
         Dim contado, tarjeta, huella, credito, recargas, invitaciones As Double
         Dim n As Integer
         For Each r As DataRow In tabla_sql("SELECT * FROM TICKETS WHERE sesion = @p0 AND local = @p1 AND TPV = @p2", sesion, local_arq, tpv_arq).Rows
-            Dim fp1 = num_tc(r("importe_entregado_fp1").ToString), fp2 = num_tc(r("importe_entregado_fp2").ToString)
+            Dim fp1 = importe_de(r("importe_entregado_fp1").ToString), fp2 = importe_de(r("importe_entregado_fp2").ToString)
             Select Case r("f_pago").ToString
                 Case "Contado"
                     If r("tipo").ToString <> "Recarga" Then contado += fp1
@@ -491,8 +491,8 @@ Partial Public Class Form1
             End Select
             If r("f_pago_2").ToString = "TC" Then credito += fp2
             Select Case r("tipo").ToString
-                Case "Recarga" : recargas += num_tc(r("importe_total").ToString)
-                Case "Invitacion" : invitaciones += num_tc(r("importe_total").ToString)
+                Case "Recarga" : recargas += importe_de(r("importe_total").ToString)
+                Case "Invitacion" : invitaciones += importe_de(r("importe_total").ToString)
             End Select
             n += 1
         Next
