@@ -37,7 +37,7 @@ Partial Public Class Form1
         Return If(IsNumeric(texto), CDbl(texto), 0)
     End Function
 
-    Private Sub llenar_combo_tc(ByVal combo As ComboBox, ByVal primera As String, ByVal sql As String)
+    Private Sub llenar_lista_y_elegir_primera(ByVal combo As ComboBox, ByVal primera As String, ByVal sql As String)
         llenar_lista(combo, primera, sql)
         combo.SelectedIndex = 0
     End Sub
@@ -46,13 +46,13 @@ Partial Public Class Form1
 
     ''' <summary>The stores of this part's filters ("id - descripcion", entry 0 = all). Called with llenarLOCALES.</summary>
     Public Sub llenarLOCALES_tickets_cash()
-        llenar_combo_tc(Filtro_busqueda_ALBARANES_TICKETS_de_CLIENTES.ComboBox1, "0 - Todos los Locales", "SELECT CONCAT(id, ' - ', descripcion) FROM LOCALES ORDER BY id")
-        llenar_combo_tc(Filtro_Busqueda_ARQUEOS.ComboBox1, "0 - Todos los Locales", "SELECT CONCAT(id, ' - ', descripcion) FROM LOCALES ORDER BY id")
+        llenar_lista_y_elegir_primera(Filtro_busqueda_ALBARANES_TICKETS_de_CLIENTES.ComboBox1, "0 - Todos los Locales", "SELECT CONCAT(id, ' - ', descripcion) FROM LOCALES ORDER BY id")
+        llenar_lista_y_elegir_primera(Filtro_Busqueda_ARQUEOS.ComboBox1, "0 - Todos los Locales", "SELECT CONCAT(id, ' - ', descripcion) FROM LOCALES ORDER BY id")
     End Sub
 
     ''' <summary>Modtick's till list: entry n is till n, as the ticket rows give it.</summary>
     Public Sub llenarTPV_mod()
-        llenar_combo_tc(Modtick.tpv, "Escoja TPV", "SELECT CONCAT(id, ' - ', descripcion) FROM TPV ORDER BY id")
+        llenar_lista_y_elegir_primera(Modtick.tpv, "Escoja TPV", "SELECT CONCAT(id, ' - ', descripcion) FROM TPV ORDER BY id")
     End Sub
 
     ''' <summary>The tills of a store in the ticket filter (and in listtick when open).</summary>
@@ -64,7 +64,7 @@ Partial Public Class Form1
 
     ''' <summary>The customers of the ticket filter: "id - nombre apellidos", entry 0 = all.</summary>
     Public Sub llenartodos_CLIENTES()
-        llenar_combo_tc(Filtro_busqueda_ALBARANES_TICKETS_de_CLIENTES.cliente, "Todos los Clientes", "SELECT CONCAT(id, ' - ', nombre, ' ', apellidos) FROM CLIENTES ORDER BY id")
+        llenar_lista_y_elegir_primera(Filtro_busqueda_ALBARANES_TICKETS_de_CLIENTES.cliente, "Todos los Clientes", "SELECT CONCAT(id, ' - ', nombre, ' ', apellidos) FROM CLIENTES ORDER BY id")
         Filtro_busqueda_ALBARANES_TICKETS_de_CLIENTES.llenar_vendedores()
     End Sub
 
@@ -129,25 +129,25 @@ Partial Public Class Form1
     Private Const clientes_combo As String = "SELECT TRIM(CONCAT(nombre, ' ', apellidos)) FROM CLIENTES ORDER BY id"
 
     Public Sub llenar_CLIENTES_alta_albaran_de_cliente()
-        llenar_combo_tc(alta_albaran_de_clientes.prove, "Seleccione Cliente", clientes_combo)
+        llenar_lista_y_elegir_primera(alta_albaran_de_clientes.prove, "Seleccione Cliente", clientes_combo)
     End Sub
 
     Public Sub llenar_FORMAS_DE_PAGO_Alta_albaran_cliente()
-        llenar_combo_tc(alta_albaran_de_clientes.F_PAGO, "Seleccione Forma de Pago", "SELECT descripcion FROM FORMAS_DE_PAGO ORDER BY id")
+        llenar_lista_y_elegir_primera(alta_albaran_de_clientes.F_PAGO, "Seleccione Forma de Pago", "SELECT descripcion FROM FORMAS_DE_PAGO ORDER BY id")
     End Sub
 
     Public Sub llenar_LOCALES_Alta_albaran_cliente()
-        llenar_combo_tc(alta_albaran_de_clientes.loc, "Seleccione Local", "SELECT descripcion FROM LOCALES ORDER BY id")
+        llenar_lista_y_elegir_primera(alta_albaran_de_clientes.loc, "Seleccione Local", "SELECT descripcion FROM LOCALES ORDER BY id")
     End Sub
 
     Public Sub llenar_DIVISAS_alta_albaran_cliente()
-        llenar_combo_tc(alta_albaran_de_clientes.div, "Seleccione Divisa", "SELECT descripcion FROM DIVISAS ORDER BY id")
+        llenar_lista_y_elegir_primera(alta_albaran_de_clientes.div, "Seleccione Divisa", "SELECT descripcion FROM DIVISAS ORDER BY id")
     End Sub
 
     '--------------------------------------------------------------- customer invoices
 
     Public Sub llenar_CLIENTES_alta_factura_de_cliente()
-        llenar_combo_tc(alta_FACTURAS_A_CLIENTES_TPV.prove, "Seleccione Cliente", clientes_combo)
+        llenar_lista_y_elegir_primera(alta_FACTURAS_A_CLIENTES_TPV.prove, "Seleccione Cliente", clientes_combo)
     End Sub
 
     ''' <summary>The next invoice number of a series.</summary>
@@ -388,7 +388,7 @@ Partial Public Class Form1
 
     ''' <summary>modarq's till list: entry n is till n, as the cash count rows give it.</summary>
     Public Sub llenarTPV_modarq()
-        llenar_combo_tc(modarq.n_tpv, "Escoja TPV", "SELECT CONCAT(id, ' - ', descripcion) FROM TPV ORDER BY id")
+        llenar_lista_y_elegir_primera(modarq.n_tpv, "Escoja TPV", "SELECT CONCAT(id, ' - ', descripcion) FROM TPV ORDER BY id")
     End Sub
 
     Public Sub llenarTPVs_ARQUEOS_todas()
