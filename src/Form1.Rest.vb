@@ -324,8 +324,8 @@ Partial Public Class Form1
     '--------------------------------------------------------------- menu
 
     ''' <summary>Menu "Más": the windows of this part that no other window opens.</summary>
-    Public Sub menu_after_rest()
-        Dim menu As New ToolStripMenuItem("Más") With {.Name = "menu_after_rest"}
+    Public Sub menu_mas()
+        Dim menu As New ToolStripMenuItem("Más") With {.Name = "menu_mas"}
         Dim item = Sub(texto As String, accion As Action)
                        Dim m As New ToolStripMenuItem(texto)
                        AddHandler m.Click, Sub() accion()

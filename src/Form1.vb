@@ -75,7 +75,7 @@ Public Class Form1
         menu_tickets_cash()
         menu_orders_options()
         menu_documents()
-        menu_after_rest()
+        menu_mas()
         Show()
     End Sub
 

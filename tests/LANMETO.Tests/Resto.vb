@@ -7,7 +7,7 @@ Public Class Resto
 
     Private Sub Menu(texto As String)
         Ui(Sub()
-               Dim m = CType(F.Form1.MenuStrip1.Items("menu_after_rest"), ToolStripMenuItem)
+               Dim m = CType(F.Form1.MenuStrip1.Items("menu_mas"), ToolStripMenuItem)
                m.DropDownItems.Cast(Of ToolStripItem).First(Function(i) i.Text = texto).PerformClick()
            End Sub)
     End Sub

@@ -313,7 +313,7 @@ Public Class TillsCash
         Ejecutar("INSERT INTO VALES (n_vale,local,TPV,sesion,vendedor,cliente,fecha,importe_total,usado,anulado,ilimitado) VALUES " &
                  "('TC1','1','9803','1','7','0','2024-05-02','10','0','0','0'), ('TC2','1','9803','1','7','0','2024-05-03','20','0','0','0'), ('TC3','1','9803','1','7','0','2024-05-03','30','1','0','0')")
         ' Más → Listado de vales; its menu "Filtro de Busqueda" opens the filter as a dialog.
-        MenuDe("menu_after_rest", "Listado de vales")
+        MenuDe("menu_mas", "Listado de vales")
         Dialogo(Sub() F.Listado_VALES.FiltroToolStripMenuItem.PerformClick(), Function() F.Filtro_busqueda_VALES.Visible,
                 Sub()
                     Ui(Sub() F.Filtro_busqueda_VALES.ComboBox1.SelectedIndex = Indice(Function() F.Filtro_busqueda_VALES.ComboBox1, "1"))
@@ -460,7 +460,7 @@ Public Class TillsCash
         Ejecutar("REPLACE INTO CAMAREROS (id,nombre,apellidos,telefono,email,fechaalta,usuario,password,n_tarjeta,filename,activo,encargado,gestion,codigo,direccion,dtpva_m_mesas,dtpva_m_mod_lin,dtpva_m_recargar,dtpva_m_varios,poblacion) " &
                  "VALUES (9301,'Ana','Gil','600','a@b.c','2024-01-01','ana','1','','','1','0','0','','','0','0','0','0','')")
         ' Más → Vendedores: a click on the seller's row, then its menu "Modificar" opens listvend as a dialog.
-        MenuDe("menu_after_rest", "Vendedores")
+        MenuDe("menu_mas", "Vendedores")
         Ui(Sub()
                Dim fila = F.vendedores.DataGrid4.Rows.Cast(Of DataGridViewRow).First(Function(r) r.Cells(0).Value.ToString = "9301").Index
                GetType(DataGridView).GetMethod("OnCellClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(F.vendedores.DataGrid4, {New DataGridViewCellEventArgs(1, fila)})
@@ -487,7 +487,7 @@ Public Class TillsCash
         Next
         Dim foto = IO.Path.Combine(IO.Path.GetTempPath(), "listvend-foto.jpg")
         IO.File.WriteAllBytes(foto, {1, 2, 3, 4})
-        MenuDe("menu_after_rest", "Vendedores")
+        MenuDe("menu_mas", "Vendedores")
         ' Two sellers saved in turn: the first with a picture chosen (the file window leaves its
         ' name), the second as it is.
         For Each id In {9302, 9303}
