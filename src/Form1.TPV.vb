@@ -316,13 +316,13 @@ Partial Public Class Form1
     ' ---- Sellers and customers ----
 
     ''' <summary>Number of sellers with that card number or code.</summary>
-    Public Function ex_TAR(ByVal nt As String) As Integer
-        Return CInt(tabla_sql("SELECT COUNT(*) FROM CAMAREROS WHERE n_tarjeta = @p0 OR id = @p0", nt).Rows(0)(0))
+    Public Function ex_TAR(ByVal tarjeta As String) As Integer
+        Return CInt(tabla_sql("SELECT COUNT(*) FROM CAMAREROS WHERE n_tarjeta = @p0 OR id = @p0", tarjeta).Rows(0)(0))
     End Function
 
     ''' <summary>The seller with that card number or code becomes the seller of the sales screen.</summary>
-    Public Sub identificacion_usuario_TARJETA(ByVal nt As String)
-        Dim t = tabla_sql("SELECT id, nombre FROM CAMAREROS WHERE n_tarjeta = @p0 OR id = @p0 ORDER BY (n_tarjeta = @p0) DESC LIMIT 1", nt)
+    Public Sub identificacion_usuario_TARJETA(ByVal tarjeta As String)
+        Dim t = tabla_sql("SELECT id, nombre FROM CAMAREROS WHERE n_tarjeta = @p0 OR id = @p0 ORDER BY (n_tarjeta = @p0) DESC LIMIT 1", tarjeta)
         If t.Rows.Count = 0 Then Exit Sub
         TPV.codcam.Text = t.Rows(0)("id").ToString
         TPV.Nvend.Text = t.Rows(0)("nombre").ToString
