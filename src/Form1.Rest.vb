@@ -323,7 +323,7 @@ Partial Public Class Form1
 
     '--------------------------------------------------------------- menu
 
-    ''' <summary>Menu "Más": the windows of this part that no other window opens.</summary>
+    ''' <summary>Menu "Más": the windows that no other window or menu opens.</summary>
     Public Sub menu_mas()
         Dim menu As New ToolStripMenuItem("Más") With {.Name = "menu_mas"}
         Dim item = Sub(texto As String, accion As Action)

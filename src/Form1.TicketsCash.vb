@@ -4,7 +4,7 @@ Imports System.Security.Cryptography.X509Certificates
 Imports System.Security.Cryptography.Xml
 
 ''' <summary>
-''' Form1 members of the tickets-cash part: ticket lists and their filters, ticket details, cash
+''' Form1 members for tickets and cash counts: ticket lists and their filters, ticket details, cash
 ''' counts (ARQUEOS) and their reprint, customer invoices made from tickets, vouchers and the
 ''' identification of a customer in the sales screen.
 ''' </summary>
@@ -44,7 +44,7 @@ Partial Public Class Form1
 
     '--------------------------------------------------------------- ticket lists
 
-    ''' <summary>The stores of this part's filters ("id - descripcion", entry 0 = all). Called with llenarLOCALES.</summary>
+    ''' <summary>The stores of the ticket and cash count filters ("id - descripcion", entry 0 = all). Called with llenarLOCALES.</summary>
     Public Sub llenarLOCALES_tickets_cash()
         llenar_lista_y_elegir_primera(Filtro_busqueda_ALBARANES_TICKETS_de_CLIENTES.ComboBox1, "0 - Todos los Locales", "SELECT CONCAT(id, ' - ', descripcion) FROM LOCALES ORDER BY id")
         llenar_lista_y_elegir_primera(Filtro_Busqueda_ARQUEOS.ComboBox1, "0 - Todos los Locales", "SELECT CONCAT(id, ' - ', descripcion) FROM LOCALES ORDER BY id")
@@ -507,7 +507,7 @@ Partial Public Class Form1
     End Sub
 
 
-    ''' <summary>Menu "Tickets y arqueos": the windows of this part that no other window opens.</summary>
+    ''' <summary>Menu "Tickets y arqueos": the ticket, cash count and invoice windows that no other window opens.</summary>
     Public Sub menu_tickets_cash()
         Dim menu As New ToolStripMenuItem("Tickets y arqueos") With {.Name = "menu_tickets_cash"}
         menu.DropDownItems.Add("Tickets de venta", Nothing, Sub() TICKETS_ventas_de_CLIENTES.Show())

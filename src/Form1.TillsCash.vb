@@ -1,7 +1,7 @@
 Imports MySql.Data.MySqlClient
 
 ''' <summary>
-''' Form1 members of the tills-cash part: tills (TPV), drawer openings, voucher and invoice filters,
+''' Form1 members for tills and cash: tills (TPV), drawer openings, voucher and invoice filters,
 ''' balance analysis, top-ups, sellers; and the menu that opens these windows.
 ''' </summary>
 Partial Public Class Form1
@@ -28,7 +28,8 @@ Partial Public Class Form1
     End Function
 
     ''' <summary>
-    ''' Fills the store lists of the windows of this part. The position of a store in a list is its
+    ''' Fills the store lists of the till, drawer opening, voucher and invoice windows, and those of the
+    ''' ticket and cash count filters (llenarLOCALES_tickets_cash). The position of a store in a list is its
     ''' number (the windows pass SelectedIndex on as the store), entry 0 is "all" or "choose".
     ''' </summary>
     Public Sub llenarLOCALES()
@@ -268,7 +269,7 @@ Partial Public Class Form1
         If rejilla IsNot Nothing Then rejilla.DataSource = tabla_sql("SELECT id, nombre, apellidos, telefono, email, activo, encargado FROM CAMAREROS ORDER BY id")
     End Sub
 
-    ''' <summary>Menu "TPV y caja": the windows of this part that no other window opens.</summary>
+    ''' <summary>Menu "TPV y caja": the till and cash windows that no other window opens.</summary>
     Public Sub menu_tills_cash()
         Dim menu As New ToolStripMenuItem("TPV y caja") With {.Name = "menu_tills_cash"}
         Dim item = Sub(texto As String, accion As Action)
