@@ -412,14 +412,9 @@ Public Class listart
         Return CType(GetType(listart).GetProperty(nombre, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(Me), Control)
     End Function
 
-    ''' <summary>Loads the article's fields in the article list window ARTICULOS.</summary>
-    Private Sub cargar_articulo()
-        ARTICULOS.cargar_datos(cod.Text)
-    End Sub
-
     Private Sub Timer1_Tick(sender As Object, e As EventArgs) Handles Timer1.Tick
         Timer1.Enabled = False
-        cargar_articulo()
+        ARTICULOS.cargar_datos(cod.Text)
         Using con As New MySqlConnection(Form1.constr), cmd As New MySqlCommand("SELECT descripcion, iva, pb_grupo FROM ARTICULOS WHERE ID=@id", con)
             cmd.Parameters.AddWithValue("@id", cod.Text)
             con.Open()
