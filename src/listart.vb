@@ -438,7 +438,7 @@ Public Class listart
     ''' first space of their text), then refreshes the article list and closes.
     ''' </summary>
     Private Sub Button2_Click(sender As Object, e As EventArgs) Handles Button2.Click
-        Dim v As New Dictionary(Of String, Object) From {
+        Dim valores As New Dictionary(Of String, Object) From {
             {"codigo", referencia.Text}, {"descripcion", desc.Text}, {"descripcion_alta", descripcion_alta.Text},
             {"codigo_de_barras", codigo_de_barras.Text}, {"fabricante", Fabricante.Text}, {"unidades_o_medida", medida.Text},
             {"unidad_medida", If(Kg.Checked, "Kg/s", If(ltr.Checked, "Ltr/s", "Unidad/es"))},
@@ -448,25 +448,25 @@ Public Class listart
             {"copa", If(CheckBox4.Checked, "1", "0")}, {"mostrar_en_carta_virtual", If(mostrar_en_carta.Checked, "1", "0")},
             {"pb_grupo", CStr(Math.Max(0, pb_grupo.SelectedIndex))}}
         For i = 1 To 10
-            Dim s = If(i = 1, "", CStr(i))
+            Dim sufijo = If(i = 1, "", CStr(i))
             Dim familia = campo("fam" & i).Text.Trim
-            v("familia" & s) = If(familia.Contains(" "), familia.Substring(0, familia.IndexOf(" ")), familia)
-            v("pagina" & s) = campo(If(i = 1, "PAG", "pag" & i)).Text
-            v("posicion" & s) = campo(If(i = 1, "POS", "pos" & i)).Text
+            valores("familia" & sufijo) = If(familia.Contains(" "), familia.Substring(0, familia.IndexOf(" ")), familia)
+            valores("pagina" & sufijo) = campo(If(i = 1, "PAG", "pag" & i)).Text
+            valores("posicion" & sufijo) = campo(If(i = 1, "POS", "pos" & i)).Text
         Next
         For Each prefijo In {"ps", "pc", "tps", "tpc", "cps", "cpc"}
             For i = 1 To 9
-                v(prefijo & i) = campo(prefijo & i).Text
+                valores(prefijo & i) = campo(prefijo & i).Text
             Next
         Next
         For i = 1 To 17
-            v("ingpos" & i) = CStr(Math.Max(0, CType(campo("ci" & i), ComboBox).SelectedIndex))
-            v("ingcant" & i) = campo("c" & i).Text
+            valores("ingpos" & i) = CStr(Math.Max(0, CType(campo("ci" & i), ComboBox).SelectedIndex))
+            valores("ingcant" & i) = campo("c" & i).Text
         Next
-        Dim columnas = v.Keys.ToList()
+        Dim columnas = valores.Keys.ToList()
         Using con As New MySqlConnection(Form1.constr), cmd As New MySqlCommand("UPDATE ARTICULOS SET " & String.Join(", ", columnas.Select(Function(c, i) "`" & c & "`=@p" & i)) & " WHERE ID=@id", con)
             For i = 0 To columnas.Count - 1
-                cmd.Parameters.AddWithValue("@p" & i, v(columnas(i)))
+                cmd.Parameters.AddWithValue("@p" & i, valores(columnas(i)))
             Next
             cmd.Parameters.AddWithValue("@id", cod.Text)
             con.Open()

@@ -37,9 +37,9 @@ Partial Public Class listclie
     Private Sub crear_controles()
         Text = "Ficha de cliente"
         Size = New Size(1000, 720)
-        Dim tipos = GetType(listclie).GetProperties(BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic Or BindingFlags.DeclaredOnly)
+        Dim propiedades = GetType(listclie).GetProperties(BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic Or BindingFlags.DeclaredOnly)
         Dim hechos As New List(Of Object)
-        For Each p In tipos
+        For Each p In propiedades
             If p.GetSetMethod(True) Is Nothing OrElse p.GetIndexParameters().Length > 0 Then Continue For
             If Not GetType(System.ComponentModel.Component).IsAssignableFrom(p.PropertyType) Then Continue For
             If p.PropertyType.GetConstructor(Type.EmptyTypes) Is Nothing Then Continue For

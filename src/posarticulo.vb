@@ -57,8 +57,8 @@ Public Class posarticulo
         Next
         Dim partes As New List(Of String)
         For k = 1 To 10
-            Dim s = If(k = 1, "", CStr(k))
-            partes.Add("SELECT descripcion, posicion" & s & " AS hueco FROM ARTICULOS WHERE familia" & s & "=@f AND pagina" & s & "=@p")
+            Dim sufijo = If(k = 1, "", CStr(k))
+            partes.Add("SELECT descripcion, posicion" & sufijo & " AS hueco FROM ARTICULOS WHERE familia" & sufijo & "=@f AND pagina" & sufijo & "=@p")
         Next
         Using con As New MySqlConnection(Form1.constr), cmd As New MySqlCommand(String.Join(" UNION ALL ", partes), con)
             cmd.Parameters.AddWithValue("@f", alta_articulo.nfam.Text)
