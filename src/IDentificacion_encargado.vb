@@ -25,8 +25,7 @@ Public Class IDentificacion_encargado
         TextBox1.Text = ""
         Dim respuesta As String = "N"
         If ShowDialog(formulario) = DialogResult.OK AndAlso TextBox1.Text <> "" Then
-            Dim t As DataTable = Form1.tabla_sql("SELECT encargado FROM CAMAREROS WHERE activo = '1' AND (n_tarjeta = @p0 OR password = @p0)", TextBox1.Text)
-            For Each fila As DataRow In t.Rows
+            For Each fila As DataRow In Form1.tabla_sql("SELECT encargado FROM CAMAREROS WHERE activo = '1' AND (n_tarjeta = @p0 OR password = @p0)", TextBox1.Text).Rows
                 If fila("encargado").ToString = "1" Then respuesta = "E"
             Next
         End If

@@ -149,9 +149,8 @@ Public Class altacliente
         Button4 = New Button With {.Text = "Tomar huella"}
         Button4b = New Button With {.Text = "Capturar documento"}
         Button_sig1 = New Button With {.Text = "Siguiente"} : Button_sig_2 = New Button With {.Text = "Siguiente", .Visible = False}
-        Dim x = 460
         For Each b In {guar, Button5, Button4, Button4b}
-            b.SetBounds(x, 320 + (Array.IndexOf({guar, Button5, Button4, Button4b}, b)) * 36, 160, 30)
+            b.SetBounds(460, 320 + (Array.IndexOf({guar, Button5, Button4, Button4b}, b)) * 36, 160, 30)
             Panel_generales.Controls.Add(b)
         Next
         p_n_n_1.Controls.Add(Button_sig1)

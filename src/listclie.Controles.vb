@@ -344,8 +344,7 @@ Partial Public Class listclie
     End Sub
 
     Private Sub sppuerto2_DataReceived(sender As Object, e As IO.Ports.SerialDataReceivedEventArgs) Handles sppuerto2.DataReceived
-        Dim datos = sppuerto2.ReadExisting()
-        DATA_RECI(datos)
+        DATA_RECI(sppuerto2.ReadExisting())
     End Sub
 
     ''' <summary>Chooses the payment form in FORMAS_DE_PAGO, as Button2 the country; cod_fp_TextChanged shows its name.</summary>
