@@ -1,7 +1,8 @@
 Imports MySql.Data.MySqlClient
 
 Module Module1
-    Dim ConStr As String = "server=localhost;uid=User;password=Mipass;database=MiDb"
+    ' The program's own connection, which Form1.Conexion builds from the connection settings.
+    Dim ConStr As String = Form1.constr
     Dim Con As New MySqlConnection(ConStr)
 
     Public Function MiFuncion(ByVal Sql As String) As String ' Devuelve un numero de fila o un texto

@@ -9,6 +9,11 @@ Public Class Inicio
     End Sub
 
     <Fact>
+    Sub MiFuncion_ejecuta_en_la_base_del_programa()
+        Assert.Equal("0", Ui(Function() LANMETO.Module1.MiFuncion("UPDATE CONFIGURACION SET VALOR=VALOR WHERE 1=0")))
+    End Sub
+
+    <Fact>
     Sub Datcon_guarda_los_datos_de_conexion()
         Ui(Sub()
                F.Form1.DatosConexionToolStripMenuItem.PerformClick()
