@@ -121,9 +121,9 @@ Partial Public Class opciones
     End Sub
 
     Private Sub Button46_Click(sender As Object, e As EventArgs) Handles Button46.Click
-        ' np becomes "1" only when the typed text matches the literal exactly, including case. np
-        ' also decides whether Ventana_emergente shows Button4 and Button5.
-        If navi_pass.Text = "Zenbera" Then
+        ' np becomes "1" only when the typed text matches the setting clave_np exactly, including
+        ' case. np also decides whether Ventana_emergente shows Button4 and Button5.
+        If navi_pass.Text = My.Settings.clave_np Then
             My.Settings.np = "1"
         Else
             My.Settings.np = "0"
