@@ -281,11 +281,20 @@ Partial Public Class opciones
         End Try
 
     End Sub
+    Dim temp_ddd_dni As String
     Sub DATA_RECI(DATA As String)
-        ' Reads of 5 characters or fewer are not logged, but they are still parsed.
+        ' Reads of 5 characters or fewer are not logged, but they still count toward the document.
         If Len(DATA) > 5 Then
             txtrecibe2.Text = Now.Date & " ->" & DATA
         End If
+
+        ' The reader sends a document in several pieces: they are joined, without their carriage
+        ' returns, until the whole document has arrived (88 characters for a passport, 90 for an
+        ' ID card), and parsed together; the next piece starts a new document.
+        temp_ddd_dni = temp_ddd_dni & Replace(DATA, vbCr, "")
+        If Len(temp_ddd_dni) < If(Mid(temp_ddd_dni, 1, 1) = "P", 88, 90) Then Exit Sub
+        DATA = temp_ddd_dni
+        temp_ddd_dni = ""
 
         Dim solicitado As String
         solicitado = Me.solicitado
@@ -426,8 +435,7 @@ Partial Public Class opciones
                                e As System.IO.Ports.SerialDataReceivedEventArgs)
 
         ' Casting sender lets this handler serve whichever port it is attached to. Each event does
-        ' a single ReadExisting and parses the result as one card, so the whole card must already
-        ' be in the buffer when the event fires.
+        ' a single ReadExisting and hands it to DATA_RECI, which joins the pieces of a card.
         Dim sp As System.IO.Ports.SerialPort = DirectCast(sender, System.IO.Ports.SerialPort)
         Dim datain As String = sp.ReadExisting()
 

@@ -538,6 +538,25 @@ Public Class Clientes
     End Sub
 
     <Fact>
+    Sub Alta_con_el_DNI_leido_a_trozos_por_el_puerto()
+        Preparar()
+        Menu("Clientes")
+        Dialogo(Sub() F.CLIENTES.Añadir.PerformClick(), Function() F.altacliente.Visible,
+                Sub()
+                    Ui(Sub()
+                           ' The card as the reader's port hands it over: in several pieces.
+                           F.opciones.solicitado = "altacliente"
+                           For Each trozo In {"IDESPAAA0000001", "88000024T<<<<<<8001014M300", "1015ESP<<<<<<<<<<<4GARCIA<<PRUEBA", "CLITROZOS<<<<<<<"}
+                               F.opciones.DATA_RECI(trozo)
+                           Next
+                           F.altacliente.impr_hoja.Checked = False
+                           F.altacliente.guar.PerformClick()
+                       End Sub)
+                End Sub)
+        Assert.Equal("PRUEBACLITROZOS|GARCIA", Valor("SELECT CONCAT(nombre, '|', apellidos) FROM CLIENTES WHERE dni='88000024T'"))
+    End Sub
+
+    <Fact>
     Sub Ficha_quitar_pendiente_de_escaneo_vacia_las_fechas()
         Preparar(New Object() {7602, "PruebaCli Pendiente", "", ""})
         AbrirFicha("PruebaCli Pendiente", 7602)
