@@ -435,11 +435,13 @@ Partial Public Class opciones
                                e As System.IO.Ports.SerialDataReceivedEventArgs)
 
         ' Casting sender lets this handler serve whichever port it is attached to. Each event does
-        ' a single ReadExisting and hands it to DATA_RECI, which joins the pieces of a card.
+        ' a single ReadExisting and hands it to DATA_RECI, which joins the pieces of a card. This
+        ' runs on the port's thread: DATA_RECI runs on the window's thread, whose altacliente is
+        ' the one the user has open (each thread has its own default instances).
         Dim sp As System.IO.Ports.SerialPort = DirectCast(sender, System.IO.Ports.SerialPort)
         Dim datain As String = sp.ReadExisting()
 
-        DATA_RECI(datain)
+        BeginInvoke(Sub() DATA_RECI(datain))
 
     End Sub
 
