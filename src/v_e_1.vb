@@ -240,10 +240,12 @@ Public Class v_e_1
     End Sub
     Public Sub DATA_RECI(ByVal DATA As String)
 
-        temp_ddd_rec_1 = temp_ddd_rec_1 & DATA
-        ' Chunks are joined until there are at least 10 characters, and then the whole buffer is
-        ' parsed as one document. Anything that arrives after that starts a new buffer.
-        If Len(temp_ddd_rec_1) >= 10 Then
+        temp_ddd_rec_1 = temp_ddd_rec_1 & Replace(DATA, Chr(13), "")
+        ' Chunks are joined, without their carriage returns, until the whole document has arrived
+        ' (after the reader's prefix, if any: 88 characters for a passport, 90 for an ID card), and
+        ' then the whole buffer is parsed as one document. Anything after that starts a new buffer.
+        Dim inicio As Integer = If(Mid(temp_ddd_rec_1, 3, 1) = "]" Or Mid(temp_ddd_rec_1, 3, 1) = "[", 4, 1)
+        If Len(temp_ddd_rec_1) >= inicio - 1 + If(Mid(temp_ddd_rec_1, inicio, 1) = "P", 88, 90) Then
             ddd_recib_1 = temp_ddd_rec_1
             temp_ddd_rec_1 = ""
             LEN_DATA = Len(ddd_recib_1)

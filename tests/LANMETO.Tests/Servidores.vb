@@ -59,6 +59,23 @@ Public Class Servidores
     End Sub
 
     <Fact>
+    Sub Venta_de_billetes_lee_el_DNI_que_llega_a_trozos()
+        Menu("Venta de billetes")
+        ' The reader's three lines, as its port hands them over: in several pieces.
+        Dim leido = Ui(Function()
+                           For Each trozo In {"IDESPAAA0000001", "88000024T<<<<<<" & vbCr & "8001014M3", "001015ESP<<<<<<<<<<<4" & vbCr & "GARCIA<L", "OPEZ<<JUAN<CARLOS<<<<<"}
+                               F.v_e_1.DATA_RECI(trozo)
+                           Next
+                           Dim campo = Function(n As String) CStr(GetType(LANMETO.v_e_1).GetField(n, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(F.v_e_1))
+                           Dim r = String.Join("|", campo("ELdni"), campo("apell_1"), campo("apell_2"), campo("nombre"))
+                           GetType(LANMETO.v_e_1).GetField("LISTO", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).SetValue(F.v_e_1, "0")
+                           F.v_e_1.Button14.PerformClick()
+                           Return r
+                       End Function)
+        Assert.Equal("88000024T|GARCIA|LOPEZ|JUAN CARLOS", leido)
+    End Sub
+
+    <Fact>
     Sub La_copia_de_seguridad_lleva_las_filas_al_segundo_servidor()
         Dim nombre = "Copia" & Now.Ticks.ToString.Substring(10)
         Ejecutar("INSERT INTO FAMILIAS (DESCRIPCION) VALUES (@p0)", nombre)
