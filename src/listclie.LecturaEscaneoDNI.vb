@@ -14,10 +14,12 @@ Partial Public Class listclie
     Sub DATA_RECI(ByVal DATA As String)
         Dim num, p1, p2 As Integer
         Dim letra, letra2 As String
-        temp_ddd_rec_1 = temp_ddd_rec_1 + DATA
-        ' Once the buffer holds 10 characters, whatever has arrived is parsed as one document and
-        ' the buffer is cleared. Later characters start a new buffer.
-        If Len(temp_ddd_rec_1) >= 10 Then
+        temp_ddd_rec_1 = temp_ddd_rec_1 + Replace(DATA, Chr(13), "")
+        ' Once the buffer holds the whole document (after the reader's prefix, if any: 88
+        ' characters for a passport, 90 for an ID card; carriage returns not kept), it is parsed as
+        ' one document and the buffer is cleared. Later characters start a new buffer.
+        Dim inicio As Integer = If(Mid(temp_ddd_rec_1, 3, 1) = "]" Or Mid(temp_ddd_rec_1, 3, 1) = "[", 4, 1)
+        If Len(temp_ddd_rec_1) >= inicio - 1 + If(Mid(temp_ddd_rec_1, inicio, 1) = "P", 88, 90) Then
             ddd_recib_1 = temp_ddd_rec_1
 
             temp_ddd_rec_1 = ""

@@ -520,6 +520,22 @@ Public Class Clientes
     End Sub
 
     <Fact>
+    Sub Ficha_lectura_de_pasaporte_que_llega_a_trozos()
+        Preparar(New Object() {7604, "PruebaCli Trozos", "", ""})
+        Ejecutar("UPDATE CLIENTES SET TIPO_DOC='2' WHERE id=7604")
+        AbrirFicha("PruebaCli Trozos", 7604)
+        ' The passport's two lines as the reader's port hands them over: in several pieces.
+        Ui(Sub()
+               For Each trozo In {"P<GBRSMITH<<JOHN", "<<<<<<<<<<<<<<<<<<<<<<<<<<<<" & vbCr & "1234567897GBD80", "01014M3001015<<<<<<<<<<<<<<02"}
+                   F.listclie.DATA_RECI(trozo)
+               Next
+               GetType(LANMETO.listclie).GetMethod("Timer1_Tick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(F.listclie, {Nothing, EventArgs.Empty})
+               GetType(LANMETO.listclie).GetField("importado_dni", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).SetValue(F.listclie, False)
+           End Sub)
+        Assert.Equal("JOHN|SMITH||123456789", Ui(Function() String.Join("|", F.listclie.nombre.Text, F.listclie.apellidos.Text, F.listclie.apellidos2.Text, F.listclie.DNI.Text)))
+    End Sub
+
+    <Fact>
     Sub Alta_con_el_DNI_leido_de_un_titular_de_un_solo_apellido()
         Preparar()
         Menu("Clientes")
