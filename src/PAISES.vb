@@ -230,7 +230,7 @@ Public Class PAISES
         End While
 
         ' Each language branch repeats the confirmation, the connection handling and the DELETE.
-        ' Only the texts and the table name differ between them.
+        ' Only the texts differ between them.
         Select Case My.Settings.idioma
             Case "1"
                 ' Nothing is deleted unless the user answers Yes.

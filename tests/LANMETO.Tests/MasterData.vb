@@ -200,6 +200,23 @@ Public Class MasterData
     End Sub
 
     <Fact>
+    Sub Pais_se_borra_con_el_idioma_ingles()
+        Ejecutar("INSERT INTO PAISES (descripcion) VALUES ('MD Pais en')")
+        Menu("Paises")
+        Dim idioma = Ui(Function() LANMETO.My.Settings.idioma)
+        Try
+            Ui(Sub()
+                   LANMETO.My.Settings.idioma = "3"
+                   Pulsar(F.PAISES.DataGrid4, "MD Pais en")
+               End Sub)
+            ConfirmandoSi(Sub() Clic(F.PAISES.Button3))
+        Finally
+            Ui(Sub() LANMETO.My.Settings.idioma = idioma)
+        End Try
+        Assert.Equal(0L, Cuenta("SELECT COUNT(*) FROM PAISES WHERE descripcion='MD Pais en'"))
+    End Sub
+
+    <Fact>
     Sub Locales_se_dan_de_alta_cambian_y_borran()
         Ejecutar("DELETE FROM LOCALES WHERE descripcion LIKE 'MD %'")
         Menu("Locales")
