@@ -92,7 +92,7 @@ Public Class mod_oferta
 
     Private Sub Button2_Click(sender As Object, e As EventArgs) Handles Button2.Click
         ' Setting "1" is Spanish, "2" French and "3" English; any other value falls back to the
-        ' Spanish text and table.
+        ' Spanish text.
         Select Case My.Settings.idioma
             Case "1"
                 If MessageBox.Show("¿Desea eliminar la Oferta del Articulo " & nom_art.Text & "?", "D-TPV - Eliminacion de Oferta", MessageBoxButtons.YesNo, MessageBoxIcon.Exclamation) = Windows.Forms.DialogResult.Yes Then

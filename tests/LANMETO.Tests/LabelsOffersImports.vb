@@ -158,6 +158,31 @@ Public Class LabelsOffersImports
         Assert.Equal("1,99", Valor("SELECT precio_oferta_c FROM OFERTAS WHERE id=@p0", id))
     End Sub
 
+    <Fact>
+    Sub Oferta_se_borra_con_el_idioma_ingles()
+        Ejecutar("INSERT INTO OFERTAS (id_Art, art, fecha_desde, fecha_hasta, precio_oferta, precio_oferta_c) VALUES ('0', 'OFER en', '2031-01-01', '2031-01-31', '1', '1')")
+        Dim id = CLng(Valor("SELECT MAX(id) FROM OFERTAS WHERE art='OFER en'"))
+        Menu("Articulos en oferta")
+        Ui(Sub()
+               Dim g = F.alta_Oferta.DataGrid4
+               Dim fila = g.Rows.Cast(Of DataGridViewRow).First(Function(r) CLng(r.Cells(0).Value) = id).Index
+               F.alta_Oferta.BeginInvoke(New Action(Sub() Clic(g, fila)))
+           End Sub)
+        Threading.Thread.Sleep(500)
+        Dim idioma = Ui(Function() LANMETO.My.Settings.idioma)
+        ContestarSi = True
+        Try
+            Ui(Sub()
+                   LANMETO.My.Settings.idioma = "3"
+                   F.mod_oferta.Button2.PerformClick()
+               End Sub)
+        Finally
+            ContestarSi = False
+            Ui(Sub() LANMETO.My.Settings.idioma = idioma)
+        End Try
+        Assert.Equal(0L, CLng(Valor("SELECT COUNT(*) FROM OFERTAS WHERE id=@p0", id)))
+    End Sub
+
     Private Shared Sub Clic(g As DataGridView, fila As Integer)
         Dim m = GetType(DataGridView).GetMethod("OnCellClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
         m.Invoke(g, {New DataGridViewCellEventArgs(0, fila)})
