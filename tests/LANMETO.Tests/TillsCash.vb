@@ -510,6 +510,27 @@ Public Class TillsCash
     End Sub
 
     <Fact>
+    Sub Vendedor_se_borra_con_el_idioma_ingles()
+        Ejecutar("REPLACE INTO CAMAREROS (id, nombre, fechaalta, activo) VALUES (9304, 'Borrar', '2024-01-01', '1')")
+        MenuDe("menu_mas", "Vendedores")
+        Dim idioma = Ui(Function() LANMETO.My.Settings.idioma)
+        ContestarSi = True
+        Try
+            Ui(Sub()
+                   LANMETO.My.Settings.idioma = "3"
+                   Dim fila = F.vendedores.DataGrid4.Rows.Cast(Of DataGridViewRow).First(Function(r) r.Cells(0).Value.ToString = "9304").Index
+                   GetType(DataGridView).GetMethod("OnCellClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(F.vendedores.DataGrid4, {New DataGridViewCellEventArgs(1, fila)})
+                   F.vendedores.EliminarToolStripMenuItem.PerformClick()
+               End Sub)
+        Finally
+            ContestarSi = False
+            Ui(Sub() LANMETO.My.Settings.idioma = idioma)
+        End Try
+        Ui(Sub() F.vendedores.Hide())
+        Assert.Equal(0L, CLng(Valor("SELECT COUNT(*) FROM CAMAREROS WHERE id=9304")))
+    End Sub
+
+    <Fact>
     Sub Ventanas_sin_codigo_abren_y_cierran()
         Menu("Facturas recibidas")
         Menu("Factura de cliente (gestión)")
