@@ -145,6 +145,29 @@ Public Class FacturaImpresora
     End Sub
 
     <Fact>
+    Sub Factura_A4_de_diseno_propio_en_ingles_lista_el_grupo()
+        FacturaAbierta("Factura A4")
+        Dim antes = Directory.GetFiles(PDFS)
+        Dim idioma = Ui(Function() LANMETO.My.Settings.idioma)
+        Dim diseno = Ui(Function() F.Form1.dise_per.Text)
+        Try
+            Ui(Sub()
+                   LANMETO.My.Settings.idioma = "3"
+                   F.Form1.dise_per.Text = "1"
+                   Clic(F.alta_FACTURAS_A_CLIENTES_TPV.Button10)
+               End Sub)
+        Finally
+            Ui(Sub()
+                   LANMETO.My.Settings.idioma = idioma
+                   F.Form1.dise_per.Text = diseno
+               End Sub)
+        End Try
+        Dim texto = PdfNuevo(antes, "ArtFI Zumo")
+        Ui(Sub() Clic(F.alta_FACTURAS_A_CLIENTES_TPV.Button8))
+        Assert.Contains("GrupoFI", texto)
+    End Sub
+
+    <Fact>
     Sub Cliente_nuevo_desde_la_factura_pasa_a_la_factura()
         FacturaAbierta("Factura A4")
         Posponer(Sub() Clic(F.alta_FACTURAS_A_CLIENTES_TPV.Button3))
