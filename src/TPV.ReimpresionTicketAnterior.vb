@@ -333,8 +333,9 @@ Partial Public Class TPV
 
 
         ' Rows are ordered by id descending, so the most recently added line prints first.
-        Cmd1.CommandText = "SELECT * FROM L_TICKETS where n_ticket = @n_ticket ORDER BY id DESC" ' Obtengo todos los articulos minimos.
+        Cmd1.CommandText = "SELECT * FROM L_TICKETS where n_ticket = @n_ticket and TPV = @tpv ORDER BY id DESC" ' Obtengo todos los articulos minimos.
         Cmd1.Parameters.AddWithValue("@n_ticket", el_ant_ticket)
+        Cmd1.Parameters.AddWithValue("@tpv", id_TPV_ant)
         Cmd1.CommandType = CommandType.Text
         Dim Reader1 As IDataReader
 

@@ -37,9 +37,10 @@ Public Class TicketsArqueos
         GetType(DataGridView).GetMethod(metodo, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(grid, {New DataGridViewCellEventArgs(columna, fila)})
     End Sub
 
-    ''' <summary>Store 1 and three tickets (one cancelled, one of a customer on till 2) with a line each, on days nobody else uses.</summary>
+    ''' <summary>Store 1, its till 1 and three tickets (one cancelled, one of a customer on till 2) with a line each, on days nobody else uses.</summary>
     Private Shared Sub Tickets()
         Ejecutar("INSERT INTO LOCALES (id, descripcion) VALUES (1, 'Local uno') ON DUPLICATE KEY UPDATE id = id")
+        Ejecutar("INSERT INTO TPV (id, n_local, descripcion) VALUES (1, '1', 'Caja uno') ON DUPLICATE KEY UPDATE n_local = '1'")
         Ejecutar("DELETE FROM L_TICKETS WHERE n_ticket IN ('97001', '97002', '97003')")
         Ejecutar("DELETE FROM TICKETS WHERE n_ticket IN ('97001', '97002', '97003')")
         Ejecutar("INSERT INTO TICKETS (n_ticket, local, TPV, sesion, vendedor, cliente, nombre_cliente, f_pago, fecha, hora, importe_entregado_fp1, importe_total, Importe_base_Total, tipo, anulado) VALUES " &
@@ -189,6 +190,35 @@ Public Class TicketsArqueos
            End Sub)
         Esperar(300)
         Assert.Equal("18,15|Tarjeta Fidelizacion", Valor("SELECT CONCAT(importe_total, '|', f_pago) FROM TICKETS WHERE n_ticket = '97001'"))
+    End Sub
+
+    ''' <summary>Ticket 97041 of till 1 and ticket 97041 of till 2, a line each, listed; the row of till 1 chosen.</summary>
+    Private Shared Sub MismoNumeroEnDosTPV()
+        Ejecutar("DELETE FROM L_TICKETS WHERE n_ticket = '97041'")
+        Ejecutar("DELETE FROM TICKETS WHERE n_ticket = '97041'")
+        Ejecutar("INSERT INTO TICKETS (n_ticket, local, TPV, sesion, f_pago, fecha, hora, importe_entregado_fp1, importe_total, tipo, anulado) VALUES " &
+                 "('97041', '1', '1', '9741', 'Contado', '2031-07-02', '10:00:00', '6,05', '6,05', 'Venta', '0'), ('97041', '1', '2', '9742', 'Contado', '2031-07-02', '11:00:00', '9,68', '9,68', 'Venta', '0')")
+        Ejecutar("INSERT INTO L_TICKETS (n_ticket, local, TPV, cod_art, Desc_art, num_art, fecha, precio_SIVA, Precio_CIVA, total_importe, tipo_iva) VALUES " &
+                 "('97041', '1', '1', 'TC1', 'Cafe de uno', '1', '2031-07-02', '5,00', '6,05', '6,05', '1'), ('97041', '1', '2', 'TC2', 'Te de dos', '1', '2031-07-02', '8,00', '9,68', '9,68', '1')")
+        Ui(Sub() Menu("Tickets de venta").PerformClick())
+        AbrirModal(Sub() F.TICKETS_ventas_de_CLIENTES.Button5.PerformClick(), Function() F.Filtro_busqueda_ALBARANES_TICKETS_de_CLIENTES)
+        Ui(Sub()
+               With F.Filtro_busqueda_ALBARANES_TICKETS_de_CLIENTES
+                   .fechalistados1.Text = "2031-07-01" : .fechalistados2.Text = "2031-07-09" : .CheckBox1.Checked = True
+                   .Button1.PerformClick()
+               End With
+           End Sub)
+        Esperar(300)
+        Ui(Sub() Evento(F.TICKETS_ventas_de_CLIENTES.DataGrid4, "OnCellClick", 1, Filas(F.TICKETS_ventas_de_CLIENTES.DataGrid4, "TPV").IndexOf("1")))
+    End Sub
+
+    <Fact>
+    Sub Duplicado_de_un_ticket_cuyo_numero_tiene_otro_TPV()
+        MismoNumeroEnDosTPV()
+        ' The duplicate holds the lines of till 1's ticket only.
+        Dim texto = ImprimirPdf(Sub() F.TICKETS_ventas_de_CLIENTES.Button11.PerformClick(), "Cafe de uno")
+        Assert.Contains("Cafe de uno", texto)
+        Assert.DoesNotContain("Te de dos", texto)
     End Sub
 
     ''' <summary>Runs a print step and returns the text of a new PDF holding that text (other runs print too), or "".</summary>
