@@ -356,10 +356,11 @@ Partial Public Class TPV
         Dim sSQL_ant As New MySqlCommand
         Dim sSQL_lants As New MySqlCommand
         sSQL_ant.Connection = Form1.dbCon
-        ' Lines are matched by ticket number only and come newest id first, so items print in
-        ' reverse insertion order.
-        sSQL_ant.CommandText = "SELECT * FROM L_TICKETS where n_ticket = @n_ticket ORDER BY id DESC"
+        ' Lines are matched by ticket number and terminal, as the header is, and come newest id
+        ' first, so items print in reverse insertion order.
+        sSQL_ant.CommandText = "SELECT * FROM L_TICKETS where n_ticket = @n_ticket and TPV = @tpv ORDER BY id DESC"
         sSQL_ant.Parameters.AddWithValue("@n_ticket", el_ant_ticket)
+        sSQL_ant.Parameters.AddWithValue("@tpv", id_TPV_ant)
         sSQL_ant.CommandType = CommandType.Text
 
         ' From here the body uses intY_env in fixed 15 px steps instead of the font height,

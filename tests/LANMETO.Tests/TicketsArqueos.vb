@@ -221,6 +221,20 @@ Public Class TicketsArqueos
         Assert.DoesNotContain("Te de dos", texto)
     End Sub
 
+    <Fact>
+    Sub Duplicado_TicketBAI_de_un_ticket_cuyo_numero_tiene_otro_TPV()
+        MismoNumeroEnDosTPV()
+        Try
+            Ui(Sub() LANMETO.My.Settings.usa_Ticketbai = "1")
+            ' The duplicate holds the lines of till 1's ticket only, and its tax base is theirs.
+            Dim texto = ImprimirPdf(Sub() F.TICKETS_ventas_de_CLIENTES.Button11.PerformClick(), "Cafe de uno")
+            Assert.DoesNotContain("Te de dos", texto)
+            Assert.Contains("Base Imponible: 5 ", texto)
+        Finally
+            Ui(Sub() LANMETO.My.Settings.usa_Ticketbai = "")
+        End Try
+    End Sub
+
     ''' <summary>Runs a print step and returns the text of a new PDF holding that text (other runs print too), or "".</summary>
     Private Shared Function ImprimirPdf(paso As Action, esperado As String) As String
         Directory.CreateDirectory(PDFS)
