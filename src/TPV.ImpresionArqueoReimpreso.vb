@@ -212,7 +212,6 @@ Partial Public Class TPV
                 Else
                     ' Example: totvt 80, totvh 20, desv 10 gives 100 − 10 = 90.00.
                     e.Graphics.DrawString("Total Ventas Fidelizacion: " & Form1.poner_ceros_importes(Math.Round((CDbl(totvt.Text) + CDbl(totvh.Text)) - (((CDbl(totvt.Text) + CDbl(totvh.Text)) * CDbl(seleccion_impresion_arqueos.desv.Text)) / 100), 2)), size, Brushes.Black, 10, 200)
-                    totvc.Text = Form1.poner_ceros_importes(Math.Round((CDbl(totvt.Text) + CDbl(totvh.Text)) - (((CDbl(totvt.Text) + CDbl(totvh.Text)) * CDbl(seleccion_impresion_arqueos.desv.Text)) / 100), 2))
                 End If
 
             Case Is = "2" 'francés
@@ -222,7 +221,6 @@ Partial Public Class TPV
                     e.Graphics.DrawString("Total des ventes de fidélisation: " & Form1.poner_ceros_importes(CDbl(totvt.Text) + CDbl(totvh.Text)), size, Brushes.Black, 10, 200)
                 Else
                     e.Graphics.DrawString("Total des ventes de fidélisation: " & Form1.poner_ceros_importes(Math.Round((CDbl(totvt.Text) + CDbl(totvh.Text)) - (((CDbl(totvt.Text) + CDbl(totvh.Text)) * CDbl(seleccion_impresion_arqueos.desv.Text)) / 100), 2)), size, Brushes.Black, 10, 200)
-                    totvc.Text = Form1.poner_ceros_importes(Math.Round((CDbl(totvt.Text) + CDbl(totvh.Text)) - (((CDbl(totvt.Text) + CDbl(totvh.Text)) * CDbl(seleccion_impresion_arqueos.desv.Text)) / 100), 2))
                 End If
 
             Case Is = "3" 'ingles
@@ -232,7 +230,6 @@ Partial Public Class TPV
                     e.Graphics.DrawString("Total Sales Loyalty:" & Form1.poner_ceros_importes(CDbl(totvt.Text) + CDbl(totvh.Text)), size, Brushes.Black, 10, 200)
                 Else
                     e.Graphics.DrawString("Total Sales Loyalty:" & Form1.poner_ceros_importes(Math.Round((CDbl(totvt.Text) + CDbl(totvh.Text)) - (((CDbl(totvt.Text) + CDbl(totvh.Text)) * CDbl(seleccion_impresion_arqueos.desv.Text)) / 100), 2)), size, Brushes.Black, 10, 200)
-                    totvc.Text = Form1.poner_ceros_importes(Math.Round((CDbl(totvt.Text) + CDbl(totvh.Text)) - (((CDbl(totvt.Text) + CDbl(totvh.Text)) * CDbl(seleccion_impresion_arqueos.desv.Text)) / 100), 2))
                 End If
 
             Case Else
@@ -243,7 +240,6 @@ Partial Public Class TPV
                     e.Graphics.DrawString("Total Ventas Fidelizacion: " & Form1.poner_ceros_importes(CDbl(totvt.Text) + CDbl(totvh.Text)), size, Brushes.Black, 10, 200)
                 Else
                     e.Graphics.DrawString("Total Ventas Fidelizacion: " & Form1.poner_ceros_importes(Math.Round((CDbl(totvt.Text) + CDbl(totvh.Text)) - (((CDbl(totvt.Text) + CDbl(totvh.Text)) * CDbl(seleccion_impresion_arqueos.desv.Text)) / 100), 2)), size, Brushes.Black, 10, 200)
-                    totvc.Text = Form1.poner_ceros_importes(Math.Round((CDbl(totvt.Text) + CDbl(totvh.Text)) - (((CDbl(totvt.Text) + CDbl(totvh.Text)) * CDbl(seleccion_impresion_arqueos.desv.Text)) / 100), 2))
                 End If
 
         End Select

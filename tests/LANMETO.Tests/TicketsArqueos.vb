@@ -290,6 +290,29 @@ Public Class TicketsArqueos
         Assert.Contains("27,20", texto)
     End Sub
 
+    <Fact>
+    Sub Reimpresion_de_arqueo_con_desviacion_conserva_el_contado()
+        Dim ids = Arqueos()
+        Ui(Sub() Menu("Arqueos").PerformClick())
+        AbrirModal(Sub() F.ARQUEOS.Button8.PerformClick(), Function() F.seleccion_impresion_ARQUEOS)
+        Try
+            ImprimirPdf(Sub()
+                            F.seleccion_impresion_ARQUEOS.desv.Text = "10"
+                            F.seleccion_impresion_ARQUEOS.checkbox2.Checked = True
+                            F.seleccion_impresion_ARQUEOS.id_Arq.Text = ids(0)
+                            F.seleccion_impresion_ARQUEOS.Button4.PerformClick()
+                        End Sub, "45,45")
+            ' The cash sales kept on the sales screen are the count's 50,50 less 10 %.
+            Assert.Equal("45,45", Ui(Function() F.TPV.totvc.Text))
+        Finally
+            Ui(Sub()
+                   F.seleccion_impresion_ARQUEOS.desv.Text = "0"
+                   F.seleccion_impresion_ARQUEOS.checkbox1.Checked = True
+                   F.seleccion_impresion_ARQUEOS.Close()
+               End Sub)
+        End Try
+    End Sub
+
     Private Shared Sub Cliente()
         Ejecutar("DELETE FROM CLIENTES WHERE id = 970011")
         Ejecutar("INSERT INTO CLIENTES (id, nombre, apellidos, dni, direccion, telefono, saldo, saldo_regalo) VALUES (970011, 'Rosa', 'Prueba', '12345678Z', 'Calle Uno 1', '600000001', '0', '0')")
