@@ -145,6 +145,10 @@ Partial Public Class TPV
             Form1.gestion_de_error(error_handler.Message.ToString)
         End Try
 
+        ' The temporary table is read before the parked lines are deleted, so a read that fails
+        ' leaves the ticket parked as it was.
+        articulo_seleccionado2 = actualizar.ExecuteReader
+
         'BORRAMOS EL TICKET DE LA TABLA APARCADA GLOBAL
         Try
             Dim consulta_borrar As String
@@ -166,7 +170,6 @@ Partial Public Class TPV
             Form1.gestion_de_error(ex1.ToString)
         End Try
 
-        articulo_seleccionado2 = actualizar.ExecuteReader
         While articulo_seleccionado2.Read
             consulta = "INSERT INTO " & tabla_temporal & "(comedor,mesa,N_ticket,cod_art,desc_Art,num_Art,Cod_cliente,Nombre_cliente,fecha,hora,Cod_Camarero,Nombre_camarero,tarifa,precio_SIVA,precio_CIVA,dto,TOTAL_IMPORTE_SDTO,TOTAL_IMPORTE,GRUPO,iva_art,id_tag_serie,tag_serie,local,mr,dr,tp,lote,tipo_iva) values( @comedor,@mesa,@n_ticket,@cod_art,@desc_art,@num_art,@cod_cliente,@nombre_cliente,@fecha,@hora,@cod_camarero,@nombre_camarero,@tarifa,@precio_siva,@precio_civa,@dto,@total_sdto,@total,@grupo,@iva_art,@id_tag_serie,@tag_serie,@local,@mr,@dr,@tp,@lote,@tipo_iva)"
             Try

@@ -165,6 +165,22 @@ Public Class Venta
     End Sub
 
     <Fact>
+    Sub Aparcar_sin_lineas_temporales_conserva_las_aparcadas()
+        AbrirTPV()
+        Dim nticket = Ui(Function() F.TPV.Nticket.Text)
+        Ejecutar("DROP TABLE IF EXISTS `" & Ui(Function() "temp_linea_" & F.TPV.Ntpv.Text & "_" & F.TPV.Nsesion.Text & "_" & nticket) & "`")
+        Ejecutar("DELETE FROM L_TICKETS_APAR WHERE N_ticket = @p0", nticket)
+        Ejecutar("INSERT INTO L_TICKETS_APAR (N_ticket, cod_art, desc_Art, num_Art, TOTAL_IMPORTE) VALUES (@p0, 'VT1', 'ArtVT Cafe', '1', '2,42')", nticket)
+        Try
+            ' Parked again with its line table gone: the park fails, and the lines parked before stay.
+            Assert.ThrowsAny(Of Exception)(Sub() Ui(Sub() F.TPV.pasar_lineas_temporales_A_aparcado()))
+            Assert.Equal(1L, Valor("SELECT COUNT(*) FROM L_TICKETS_APAR WHERE N_ticket = @p0", nticket))
+        Finally
+            Ejecutar("DELETE FROM L_TICKETS_APAR WHERE N_ticket = @p0", nticket)
+        End Try
+    End Sub
+
+    <Fact>
     Sub Saldo_anadido_y_retirado_de_caja()
         AbrirTPV()
         Ejecutar("DELETE FROM ANOTACIONES_DE_CAJA WHERE descripcion LIKE 'CajaVT%'")
