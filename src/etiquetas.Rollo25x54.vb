@@ -36,8 +36,9 @@ Partial Public Class etiquetas
         End Try
 
         ' Closes an open connection before reopening it, since Open fails on a connection that is
-        ' already open.
+        ' already open. A connection not made yet is made first.
         If Form1.dbCon Is Nothing Then
+            Form1.Conexion()
         Else
             Form1.dbCon.Close()
         End If

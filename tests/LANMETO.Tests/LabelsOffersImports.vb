@@ -104,6 +104,33 @@ Public Class LabelsOffersImports
         Assert.True(Ui(Function() CInt(F.etiquetas.n_Eti.Text) >= 2))
     End Sub
 
+    ''' <summary>The 25x54 roll printed while the shared connection is not made yet: the page makes it and prints.</summary>
+    <Fact>
+    Sub Etiquetas_en_rollo_25x54_sin_conexion_hecha_se_imprimen()
+        ' A family with one article whose barcode is its own, so the shared codes other tests look up stay unique.
+        Dim nombre = "ET25 " & Guid.NewGuid().ToString().Substring(0, 8)
+        Ejecutar("INSERT INTO FAMILIAS (descripcion) VALUES (@p0)", nombre)
+        Dim fam = CInt(Valor("SELECT MAX(id) FROM FAMILIAS WHERE descripcion=@p0", nombre))
+        Ejecutar("INSERT INTO ARTICULOS (codigo, descripcion, codigo_de_barras, pc1, ps1, iva, familia) VALUES ('E3', @p0, @p1, '1,21', '1,00', '0', @p2)", nombre, "L25-" & nombre.Substring(5), fam.ToString())
+        Menu("Impresion de etiquetas")
+        Dim antes = Pdfs()
+        Try
+            Ui(Sub()
+                   LANMETO.My.Settings.impresora_etiquetas = "PDF"
+                   F.etiquetas.ComboBox2.SelectedValue = fam
+                   For Each r As DataGridViewRow In F.etiquetas.DataGrid5.Rows
+                       r.Cells("seleccion").Value = True
+                   Next
+                   F.etiquetas.RadioButton7.Checked = True
+                   F.Form1.dbCon = Nothing
+                   F.etiquetas.Button2.PerformClick()
+               End Sub)
+        Finally
+            Ui(Sub() If F.Form1.dbCon Is Nothing Then F.Form1.Conexion())
+        End Try
+        Assert.NotNull(Nuevo_pdf(antes))
+    End Sub
+
     <Fact>
     Sub Ofertas_se_dan_de_alta_por_lista_y_por_codigo_de_barras_y_se_modifican()
         Dim d = Familia_con_dos_articulos("OFER " & Guid.NewGuid().ToString().Substring(0, 8))
