@@ -125,8 +125,10 @@ Public Class posventcomb
 
         ingpos1.Text = ss
 
-        ' Each block below repeats the parse for the next combo box. It reuses k, f, h and ss from
-        ' the block before.
+        ' Each block below repeats the parse for the next combo box. It reuses k, f and h from the
+        ' block before; ss is cleared first, so a text with no space leaves the slot empty instead
+        ' of giving it the previous slot's id.
+        ss = ""
         k = Len(CType(alta_articulo.ci2.SelectedItem.ToString, String))
 
         For i As Integer = 1 To k
@@ -141,6 +143,7 @@ Public Class posventcomb
 
         ingpos2.Text = ss
 
+        ss = ""
         k = Len(CType(alta_articulo.ci3.SelectedItem.ToString, String))
 
         For i As Integer = 1 To k
@@ -155,6 +158,7 @@ Public Class posventcomb
 
         ingpos3.Text = ss
 
+        ss = ""
         k = Len(CType(alta_articulo.ci4.SelectedItem.ToString, String))
 
         For i As Integer = 1 To k
@@ -169,6 +173,7 @@ Public Class posventcomb
 
         ingpos4.Text = ss
 
+        ss = ""
         k = Len(CType(alta_articulo.ci5.SelectedItem.ToString, String))
 
         For i As Integer = 1 To k
@@ -183,6 +188,7 @@ Public Class posventcomb
 
         ingpos5.Text = ss
 
+        ss = ""
         k = Len(CType(alta_articulo.ci6.SelectedItem.ToString, String))
 
         For i As Integer = 1 To k
@@ -197,6 +203,7 @@ Public Class posventcomb
 
         ingpos6.Text = ss
 
+        ss = ""
         k = Len(CType(alta_articulo.ci7.SelectedItem.ToString, String))
 
         For i As Integer = 1 To k
@@ -211,6 +218,7 @@ Public Class posventcomb
 
         ingpos7.Text = ss
 
+        ss = ""
         k = Len(CType(alta_articulo.ci8.SelectedItem.ToString, String))
 
         For i As Integer = 1 To k
@@ -225,6 +233,7 @@ Public Class posventcomb
 
         ingpos8.Text = ss
 
+        ss = ""
         k = Len(CType(alta_articulo.ci9.SelectedItem.ToString, String))
 
         For i As Integer = 1 To k
@@ -239,6 +248,7 @@ Public Class posventcomb
 
         ingpos9.Text = ss
 
+        ss = ""
         k = Len(CType(alta_articulo.ci10.SelectedItem.ToString, String))
 
         For i As Integer = 1 To k
@@ -253,6 +263,7 @@ Public Class posventcomb
 
         ingpos10.Text = ss
 
+        ss = ""
         k = Len(CType(alta_articulo.ci11.SelectedItem.ToString, String))
 
         For i As Integer = 1 To k
@@ -267,6 +278,7 @@ Public Class posventcomb
 
         ingpos11.Text = ss
 
+        ss = ""
         k = Len(CType(alta_articulo.ci12.SelectedItem.ToString, String))
 
         For i As Integer = 1 To k
@@ -281,6 +293,7 @@ Public Class posventcomb
 
         ingpos12.Text = ss
 
+        ss = ""
         k = Len(CType(alta_articulo.ci13.SelectedItem.ToString, String))
 
         For i As Integer = 1 To k
@@ -295,6 +308,7 @@ Public Class posventcomb
 
         ingpos13.Text = ss
 
+        ss = ""
         k = Len(CType(alta_articulo.ci14.SelectedItem.ToString, String))
 
         For i As Integer = 1 To k
@@ -309,6 +323,7 @@ Public Class posventcomb
 
         ingpos14.Text = ss
 
+        ss = ""
         k = Len(CType(alta_articulo.ci15.SelectedItem.ToString, String))
 
         For i As Integer = 1 To k
@@ -323,6 +338,7 @@ Public Class posventcomb
 
         ingpos15.Text = ss
 
+        ss = ""
         k = Len(CType(alta_articulo.ci16.SelectedItem.ToString, String))
 
         For i As Integer = 1 To k
@@ -337,6 +353,7 @@ Public Class posventcomb
 
         ingpos16.Text = ss
 
+        ss = ""
         k = Len(CType(alta_articulo.ci17.SelectedItem.ToString, String))
 
         For i As Integer = 1 To k
@@ -351,6 +368,7 @@ Public Class posventcomb
 
         ingpos17.Text = ss
 
+        ss = ""
         k = Len(CType(alta_articulo.ci18.SelectedItem.ToString, String))
 
         For i As Integer = 1 To k
@@ -365,6 +383,7 @@ Public Class posventcomb
 
         ingpos18.Text = ss
 
+        ss = ""
         k = Len(CType(alta_articulo.ci19.SelectedItem.ToString, String))
 
         For i As Integer = 1 To k
@@ -379,6 +398,7 @@ Public Class posventcomb
 
         ingpos19.Text = ss
 
+        ss = ""
         k = Len(CType(alta_articulo.ci20.SelectedItem.ToString, String))
 
         For i As Integer = 1 To k
@@ -393,6 +413,7 @@ Public Class posventcomb
 
         ingpos20.Text = ss
 
+        ss = ""
         k = Len(CType(alta_articulo.ci21.SelectedItem.ToString, String))
 
         For i As Integer = 1 To k
@@ -407,6 +428,7 @@ Public Class posventcomb
 
         ingpos21.Text = ss
 
+        ss = ""
         k = Len(CType(alta_articulo.ci22.SelectedItem.ToString, String))
 
         For i As Integer = 1 To k
@@ -421,6 +443,7 @@ Public Class posventcomb
 
         ingpos22.Text = ss
 
+        ss = ""
         k = Len(CType(alta_articulo.ci23.SelectedItem.ToString, String))
 
         For i As Integer = 1 To k
@@ -435,6 +458,7 @@ Public Class posventcomb
 
         ingpos23.Text = ss
 
+        ss = ""
         k = Len(CType(alta_articulo.ci24.SelectedItem.ToString, String))
 
         For i As Integer = 1 To k
@@ -449,6 +473,7 @@ Public Class posventcomb
 
         ingpos24.Text = ss
 
+        ss = ""
         k = Len(CType(alta_articulo.ci25.SelectedItem.ToString, String))
 
         For i As Integer = 1 To k
@@ -463,6 +488,7 @@ Public Class posventcomb
 
         ingpos25.Text = ss
 
+        ss = ""
         k = Len(CType(alta_articulo.ci26.SelectedItem.ToString, String))
 
         For i As Integer = 1 To k
@@ -477,6 +503,7 @@ Public Class posventcomb
 
         ingpos26.Text = ss
 
+        ss = ""
         k = Len(CType(alta_articulo.ci27.SelectedItem.ToString, String))
 
         For i As Integer = 1 To k
@@ -491,6 +518,7 @@ Public Class posventcomb
 
         ingpos27.Text = ss
 
+        ss = ""
         k = Len(CType(alta_articulo.ci28.SelectedItem.ToString, String))
 
         For i As Integer = 1 To k
@@ -505,6 +533,7 @@ Public Class posventcomb
 
         ingpos28.Text = ss
 
+        ss = ""
         k = Len(CType(alta_articulo.ci29.SelectedItem.ToString, String))
 
         For i As Integer = 1 To k
@@ -519,6 +548,7 @@ Public Class posventcomb
 
         ingpos29.Text = ss
 
+        ss = ""
         k = Len(CType(alta_articulo.ci30.SelectedItem.ToString, String))
 
         For i As Integer = 1 To k
