@@ -93,8 +93,8 @@ Public Class posventcomb
     ''' <summary>
     ''' Fills the thirty hidden ingposN boxes from the combo boxes ci1 to ci30 on alta_articulo. It
     ''' then looks each non-empty id up in INGREDIENTES and shows the matching artN button with the
-    ''' row's description and picture. Every one of the thirty combo boxes must have a selected
-    ''' item. Otherwise SelectedItem is Nothing and the ToString call throws before any lookup runs.
+    ''' row's description and picture. A combo box with no selected item has length 0, so its slot
+    ''' is left empty.
     ''' </summary>
     Public Sub actualizar_ventcomb()
         ingpos1.Text = alta_articulo.ci1.SelectedIndex
@@ -106,7 +106,7 @@ Public Class posventcomb
         Dim k As Integer
         ' Each item's text is expected to begin with the id, followed by a space and then the rest
         ' of the item. Only the part before the first space is kept.
-        k = Len(CType(alta_articulo.ci1.SelectedItem.ToString, String))
+        k = Len(CType(alta_articulo.ci1.SelectedItem, String))
 
         ' Mid counts from 1, so the loop runs from 1 to the full length to test every character.
         For i As Integer = 1 To k
@@ -129,7 +129,7 @@ Public Class posventcomb
         ' block before; ss is cleared first, so a text with no space leaves the slot empty instead
         ' of giving it the previous slot's id.
         ss = ""
-        k = Len(CType(alta_articulo.ci2.SelectedItem.ToString, String))
+        k = Len(CType(alta_articulo.ci2.SelectedItem, String))
 
         For i As Integer = 1 To k
             f = Mid(alta_articulo.ci2.SelectedItem.ToString, i, 1)
@@ -144,7 +144,7 @@ Public Class posventcomb
         ingpos2.Text = ss
 
         ss = ""
-        k = Len(CType(alta_articulo.ci3.SelectedItem.ToString, String))
+        k = Len(CType(alta_articulo.ci3.SelectedItem, String))
 
         For i As Integer = 1 To k
             f = Mid(alta_articulo.ci3.SelectedItem.ToString, i, 1)
@@ -159,7 +159,7 @@ Public Class posventcomb
         ingpos3.Text = ss
 
         ss = ""
-        k = Len(CType(alta_articulo.ci4.SelectedItem.ToString, String))
+        k = Len(CType(alta_articulo.ci4.SelectedItem, String))
 
         For i As Integer = 1 To k
             f = Mid(alta_articulo.ci4.SelectedItem.ToString, i, 1)
@@ -174,7 +174,7 @@ Public Class posventcomb
         ingpos4.Text = ss
 
         ss = ""
-        k = Len(CType(alta_articulo.ci5.SelectedItem.ToString, String))
+        k = Len(CType(alta_articulo.ci5.SelectedItem, String))
 
         For i As Integer = 1 To k
             f = Mid(alta_articulo.ci5.SelectedItem.ToString, i, 1)
@@ -189,7 +189,7 @@ Public Class posventcomb
         ingpos5.Text = ss
 
         ss = ""
-        k = Len(CType(alta_articulo.ci6.SelectedItem.ToString, String))
+        k = Len(CType(alta_articulo.ci6.SelectedItem, String))
 
         For i As Integer = 1 To k
             f = Mid(alta_articulo.ci6.SelectedItem.ToString, i, 1)
@@ -204,7 +204,7 @@ Public Class posventcomb
         ingpos6.Text = ss
 
         ss = ""
-        k = Len(CType(alta_articulo.ci7.SelectedItem.ToString, String))
+        k = Len(CType(alta_articulo.ci7.SelectedItem, String))
 
         For i As Integer = 1 To k
             f = Mid(alta_articulo.ci7.SelectedItem.ToString, i, 1)
@@ -219,7 +219,7 @@ Public Class posventcomb
         ingpos7.Text = ss
 
         ss = ""
-        k = Len(CType(alta_articulo.ci8.SelectedItem.ToString, String))
+        k = Len(CType(alta_articulo.ci8.SelectedItem, String))
 
         For i As Integer = 1 To k
             f = Mid(alta_articulo.ci8.SelectedItem.ToString, i, 1)
@@ -234,7 +234,7 @@ Public Class posventcomb
         ingpos8.Text = ss
 
         ss = ""
-        k = Len(CType(alta_articulo.ci9.SelectedItem.ToString, String))
+        k = Len(CType(alta_articulo.ci9.SelectedItem, String))
 
         For i As Integer = 1 To k
             f = Mid(alta_articulo.ci9.SelectedItem.ToString, i, 1)
@@ -249,7 +249,7 @@ Public Class posventcomb
         ingpos9.Text = ss
 
         ss = ""
-        k = Len(CType(alta_articulo.ci10.SelectedItem.ToString, String))
+        k = Len(CType(alta_articulo.ci10.SelectedItem, String))
 
         For i As Integer = 1 To k
             f = Mid(alta_articulo.ci10.SelectedItem.ToString, i, 1)
@@ -264,7 +264,7 @@ Public Class posventcomb
         ingpos10.Text = ss
 
         ss = ""
-        k = Len(CType(alta_articulo.ci11.SelectedItem.ToString, String))
+        k = Len(CType(alta_articulo.ci11.SelectedItem, String))
 
         For i As Integer = 1 To k
             f = Mid(alta_articulo.ci11.SelectedItem.ToString, i, 1)
@@ -279,7 +279,7 @@ Public Class posventcomb
         ingpos11.Text = ss
 
         ss = ""
-        k = Len(CType(alta_articulo.ci12.SelectedItem.ToString, String))
+        k = Len(CType(alta_articulo.ci12.SelectedItem, String))
 
         For i As Integer = 1 To k
             f = Mid(alta_articulo.ci12.SelectedItem.ToString, i, 1)
@@ -294,7 +294,7 @@ Public Class posventcomb
         ingpos12.Text = ss
 
         ss = ""
-        k = Len(CType(alta_articulo.ci13.SelectedItem.ToString, String))
+        k = Len(CType(alta_articulo.ci13.SelectedItem, String))
 
         For i As Integer = 1 To k
             f = Mid(alta_articulo.ci13.SelectedItem.ToString, i, 1)
@@ -309,7 +309,7 @@ Public Class posventcomb
         ingpos13.Text = ss
 
         ss = ""
-        k = Len(CType(alta_articulo.ci14.SelectedItem.ToString, String))
+        k = Len(CType(alta_articulo.ci14.SelectedItem, String))
 
         For i As Integer = 1 To k
             f = Mid(alta_articulo.ci14.SelectedItem.ToString, i, 1)
@@ -324,7 +324,7 @@ Public Class posventcomb
         ingpos14.Text = ss
 
         ss = ""
-        k = Len(CType(alta_articulo.ci15.SelectedItem.ToString, String))
+        k = Len(CType(alta_articulo.ci15.SelectedItem, String))
 
         For i As Integer = 1 To k
             f = Mid(alta_articulo.ci15.SelectedItem.ToString, i, 1)
@@ -339,7 +339,7 @@ Public Class posventcomb
         ingpos15.Text = ss
 
         ss = ""
-        k = Len(CType(alta_articulo.ci16.SelectedItem.ToString, String))
+        k = Len(CType(alta_articulo.ci16.SelectedItem, String))
 
         For i As Integer = 1 To k
             f = Mid(alta_articulo.ci16.SelectedItem.ToString, i, 1)
@@ -354,7 +354,7 @@ Public Class posventcomb
         ingpos16.Text = ss
 
         ss = ""
-        k = Len(CType(alta_articulo.ci17.SelectedItem.ToString, String))
+        k = Len(CType(alta_articulo.ci17.SelectedItem, String))
 
         For i As Integer = 1 To k
             f = Mid(alta_articulo.ci17.SelectedItem.ToString, i, 1)
@@ -369,7 +369,7 @@ Public Class posventcomb
         ingpos17.Text = ss
 
         ss = ""
-        k = Len(CType(alta_articulo.ci18.SelectedItem.ToString, String))
+        k = Len(CType(alta_articulo.ci18.SelectedItem, String))
 
         For i As Integer = 1 To k
             f = Mid(alta_articulo.ci18.SelectedItem.ToString, i, 1)
@@ -384,7 +384,7 @@ Public Class posventcomb
         ingpos18.Text = ss
 
         ss = ""
-        k = Len(CType(alta_articulo.ci19.SelectedItem.ToString, String))
+        k = Len(CType(alta_articulo.ci19.SelectedItem, String))
 
         For i As Integer = 1 To k
             f = Mid(alta_articulo.ci19.SelectedItem.ToString, i, 1)
@@ -399,7 +399,7 @@ Public Class posventcomb
         ingpos19.Text = ss
 
         ss = ""
-        k = Len(CType(alta_articulo.ci20.SelectedItem.ToString, String))
+        k = Len(CType(alta_articulo.ci20.SelectedItem, String))
 
         For i As Integer = 1 To k
             f = Mid(alta_articulo.ci20.SelectedItem.ToString, i, 1)
@@ -414,7 +414,7 @@ Public Class posventcomb
         ingpos20.Text = ss
 
         ss = ""
-        k = Len(CType(alta_articulo.ci21.SelectedItem.ToString, String))
+        k = Len(CType(alta_articulo.ci21.SelectedItem, String))
 
         For i As Integer = 1 To k
             f = Mid(alta_articulo.ci21.SelectedItem.ToString, i, 1)
@@ -429,7 +429,7 @@ Public Class posventcomb
         ingpos21.Text = ss
 
         ss = ""
-        k = Len(CType(alta_articulo.ci22.SelectedItem.ToString, String))
+        k = Len(CType(alta_articulo.ci22.SelectedItem, String))
 
         For i As Integer = 1 To k
             f = Mid(alta_articulo.ci22.SelectedItem.ToString, i, 1)
@@ -444,7 +444,7 @@ Public Class posventcomb
         ingpos22.Text = ss
 
         ss = ""
-        k = Len(CType(alta_articulo.ci23.SelectedItem.ToString, String))
+        k = Len(CType(alta_articulo.ci23.SelectedItem, String))
 
         For i As Integer = 1 To k
             f = Mid(alta_articulo.ci23.SelectedItem.ToString, i, 1)
@@ -459,7 +459,7 @@ Public Class posventcomb
         ingpos23.Text = ss
 
         ss = ""
-        k = Len(CType(alta_articulo.ci24.SelectedItem.ToString, String))
+        k = Len(CType(alta_articulo.ci24.SelectedItem, String))
 
         For i As Integer = 1 To k
             f = Mid(alta_articulo.ci24.SelectedItem.ToString, i, 1)
@@ -474,7 +474,7 @@ Public Class posventcomb
         ingpos24.Text = ss
 
         ss = ""
-        k = Len(CType(alta_articulo.ci25.SelectedItem.ToString, String))
+        k = Len(CType(alta_articulo.ci25.SelectedItem, String))
 
         For i As Integer = 1 To k
             f = Mid(alta_articulo.ci25.SelectedItem.ToString, i, 1)
@@ -489,7 +489,7 @@ Public Class posventcomb
         ingpos25.Text = ss
 
         ss = ""
-        k = Len(CType(alta_articulo.ci26.SelectedItem.ToString, String))
+        k = Len(CType(alta_articulo.ci26.SelectedItem, String))
 
         For i As Integer = 1 To k
             f = Mid(alta_articulo.ci26.SelectedItem.ToString, i, 1)
@@ -504,7 +504,7 @@ Public Class posventcomb
         ingpos26.Text = ss
 
         ss = ""
-        k = Len(CType(alta_articulo.ci27.SelectedItem.ToString, String))
+        k = Len(CType(alta_articulo.ci27.SelectedItem, String))
 
         For i As Integer = 1 To k
             f = Mid(alta_articulo.ci27.SelectedItem.ToString, i, 1)
@@ -519,7 +519,7 @@ Public Class posventcomb
         ingpos27.Text = ss
 
         ss = ""
-        k = Len(CType(alta_articulo.ci28.SelectedItem.ToString, String))
+        k = Len(CType(alta_articulo.ci28.SelectedItem, String))
 
         For i As Integer = 1 To k
             f = Mid(alta_articulo.ci28.SelectedItem.ToString, i, 1)
@@ -534,7 +534,7 @@ Public Class posventcomb
         ingpos28.Text = ss
 
         ss = ""
-        k = Len(CType(alta_articulo.ci29.SelectedItem.ToString, String))
+        k = Len(CType(alta_articulo.ci29.SelectedItem, String))
 
         For i As Integer = 1 To k
             f = Mid(alta_articulo.ci29.SelectedItem.ToString, i, 1)
@@ -549,7 +549,7 @@ Public Class posventcomb
         ingpos29.Text = ss
 
         ss = ""
-        k = Len(CType(alta_articulo.ci30.SelectedItem.ToString, String))
+        k = Len(CType(alta_articulo.ci30.SelectedItem, String))
 
         For i As Integer = 1 To k
             f = Mid(alta_articulo.ci30.SelectedItem.ToString, i, 1)

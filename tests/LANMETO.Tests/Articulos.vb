@@ -97,6 +97,34 @@ Public Class Articulos
         Assert.Contains("ARTTEST Tornillo", Ui(Function() Filas(F.ARTICULOS.DataGrid4, 1)))
     End Sub
 
+    ''' <summary>A new article's combination window opened with only its second slot chosen: it shows that ingredient.</summary>
+    <Fact>
+    Sub Alta_ventana_de_combinacion_con_huecos_sin_elegir()
+        Ejecutar("INSERT INTO INGREDIENTES (descripcion) VALUES ('ARTTEST Tonica')")
+        Dim fallo As Exception = Nothing
+        Dim boton As String = Nothing
+        Ui(Sub()
+               Menu("Artículos").PerformClick()
+               EnDialogo(Sub()
+                             Try
+                                 F.alta_articulo.ci2.SelectedItem = F.alta_articulo.ci2.Items.Cast(Of String).Last(Function(i) i.EndsWith(" - ARTTEST Tonica"))
+                                 EnDialogo(Sub()
+                                               boton = F.posventcomb.art2.Text
+                                               Clic(F.posventcomb.art34)
+                                           End Sub)
+                                 Clic(F.alta_articulo.Button5)
+                             Catch ex As Exception
+                                 fallo = ex
+                             End Try
+                             Clic(F.alta_articulo.Button4)
+                         End Sub)
+               Clic(F.ARTICULOS.ToolStripMenuItem1)
+           End Sub)
+        Esperar(500)
+        Assert.Null(fallo)
+        Assert.Equal("ARTTEST Tonica", boton)
+    End Sub
+
     ''' <summary>Selects the article's row in ARTICULOS as a click does.</summary>
     Private Shared Sub Elegir(cod As String)
         Ui(Sub()
