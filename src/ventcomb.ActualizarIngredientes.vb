@@ -73,10 +73,9 @@ Partial Public Class ventcomb
         ingpos16.Text = dat_Art_temp.ci16.SelectedIndex
         ingpos17.Text = dat_Art_temp.ci17.SelectedIndex
 
-        ' Every combo ci1..ci30 must have a selection when this runs. If SelectedItem is Nothing,
-        ' calling ToString on it throws a NullReferenceException before any database work starts.
-        ' An empty selected text has length 0, so the loop below does not run at all.
-        ingr1 = Len(dat_Art_temp.ci1.SelectedItem.ToString)
+        ' A combo with no selection, or an empty selected text, has length 0, so the loop below does
+        ' not run at all.
+        ingr1 = Len(CType(dat_Art_temp.ci1.SelectedItem, String))
         For i = 1 To ingr1
             Dim a As String
             ' Mid is 1-based, so i runs from the first character to the last. Only a plain space
@@ -99,7 +98,7 @@ Partial Public Class ventcomb
         ' Cleared before each later slot. A selection with no space then leaves this slot empty,
         ' so it does not inherit the previous slot's id.
         c = ""
-        ingr2 = Len(dat_Art_temp.ci2.SelectedItem.ToString)
+        ingr2 = Len(CType(dat_Art_temp.ci2.SelectedItem, String))
         For i = 1 To ingr2
             Dim a As String
             a = Mid(dat_Art_temp.ci2.SelectedItem.ToString, i, 1)
@@ -113,7 +112,7 @@ Partial Public Class ventcomb
         ingpos2.Text = c
 
         c = ""
-        ingr3 = Len(dat_Art_temp.ci3.SelectedItem.ToString)
+        ingr3 = Len(CType(dat_Art_temp.ci3.SelectedItem, String))
         For i = 1 To ingr3
             Dim a As String
             a = Mid(dat_Art_temp.ci3.SelectedItem.ToString, i, 1)
@@ -127,7 +126,7 @@ Partial Public Class ventcomb
         ingpos3.Text = c
 
         c = ""
-        ingr4 = Len(dat_Art_temp.ci4.SelectedItem.ToString)
+        ingr4 = Len(CType(dat_Art_temp.ci4.SelectedItem, String))
         For i = 1 To ingr4
             Dim a As String
             a = Mid(dat_Art_temp.ci4.SelectedItem.ToString, i, 1)
@@ -141,7 +140,7 @@ Partial Public Class ventcomb
         ingpos4.Text = c
 
         c = ""
-        ingr5 = Len(dat_Art_temp.ci5.SelectedItem.ToString)
+        ingr5 = Len(CType(dat_Art_temp.ci5.SelectedItem, String))
         For i = 1 To ingr5
             Dim a As String
             a = Mid(dat_Art_temp.ci5.SelectedItem.ToString, i, 1)
@@ -155,7 +154,7 @@ Partial Public Class ventcomb
         ingpos5.Text = c
 
         c = ""
-        ingr6 = Len(dat_Art_temp.ci6.SelectedItem.ToString)
+        ingr6 = Len(CType(dat_Art_temp.ci6.SelectedItem, String))
         For i = 1 To ingr6
             Dim a As String
             a = Mid(dat_Art_temp.ci6.SelectedItem.ToString, i, 1)
@@ -169,7 +168,7 @@ Partial Public Class ventcomb
         ingpos6.Text = c
 
         c = ""
-        ingr7 = Len(dat_Art_temp.ci7.SelectedItem.ToString)
+        ingr7 = Len(CType(dat_Art_temp.ci7.SelectedItem, String))
         For i = 1 To ingr7
             Dim a As String
             a = Mid(dat_Art_temp.ci7.SelectedItem.ToString, i, 1)
@@ -183,7 +182,7 @@ Partial Public Class ventcomb
         ingpos7.Text = c
 
         c = ""
-        ingr8 = Len(dat_Art_temp.ci8.SelectedItem.ToString)
+        ingr8 = Len(CType(dat_Art_temp.ci8.SelectedItem, String))
         For i = 1 To ingr8
             Dim a As String
             a = Mid(dat_Art_temp.ci8.SelectedItem.ToString, i, 1)
@@ -197,7 +196,7 @@ Partial Public Class ventcomb
         ingpos8.Text = c
 
         c = ""
-        ingr9 = Len(dat_Art_temp.ci9.SelectedItem.ToString)
+        ingr9 = Len(CType(dat_Art_temp.ci9.SelectedItem, String))
         For i = 1 To ingr9
             Dim a As String
             a = Mid(dat_Art_temp.ci9.SelectedItem.ToString, i, 1)
@@ -211,7 +210,7 @@ Partial Public Class ventcomb
         ingpos9.Text = c
 
         c = ""
-        ingr10 = Len(dat_Art_temp.ci10.SelectedItem.ToString)
+        ingr10 = Len(CType(dat_Art_temp.ci10.SelectedItem, String))
         For i = 1 To ingr10
             Dim a As String
             a = Mid(dat_Art_temp.ci10.SelectedItem.ToString, i, 1)
@@ -225,7 +224,7 @@ Partial Public Class ventcomb
         ingpos10.Text = c
 
         c = ""
-        ingr11 = Len(dat_Art_temp.ci11.SelectedItem.ToString)
+        ingr11 = Len(CType(dat_Art_temp.ci11.SelectedItem, String))
         For i = 1 To ingr11
             Dim a As String
             a = Mid(dat_Art_temp.ci11.SelectedItem.ToString, i, 1)
@@ -239,7 +238,7 @@ Partial Public Class ventcomb
         ingpos11.Text = c
 
         c = ""
-        ingr12 = Len(dat_Art_temp.ci12.SelectedItem.ToString)
+        ingr12 = Len(CType(dat_Art_temp.ci12.SelectedItem, String))
         For i = 1 To ingr12
             Dim a As String
             a = Mid(dat_Art_temp.ci12.SelectedItem.ToString, i, 1)
@@ -253,7 +252,7 @@ Partial Public Class ventcomb
         ingpos12.Text = c
 
         c = ""
-        ingr13 = Len(dat_Art_temp.ci13.SelectedItem.ToString)
+        ingr13 = Len(CType(dat_Art_temp.ci13.SelectedItem, String))
         For i = 1 To ingr13
             Dim a As String
             a = Mid(dat_Art_temp.ci13.SelectedItem.ToString, i, 1)
@@ -267,7 +266,7 @@ Partial Public Class ventcomb
         ingpos13.Text = c
 
         c = ""
-        ingr14 = Len(dat_Art_temp.ci14.SelectedItem.ToString)
+        ingr14 = Len(CType(dat_Art_temp.ci14.SelectedItem, String))
         For i = 1 To ingr14
             Dim a As String
             a = Mid(dat_Art_temp.ci14.SelectedItem.ToString, i, 1)
@@ -281,7 +280,7 @@ Partial Public Class ventcomb
         ingpos14.Text = c
 
         c = ""
-        ingr15 = Len(dat_Art_temp.ci15.SelectedItem.ToString)
+        ingr15 = Len(CType(dat_Art_temp.ci15.SelectedItem, String))
         For i = 1 To ingr15
             Dim a As String
             a = Mid(dat_Art_temp.ci15.SelectedItem.ToString, i, 1)
@@ -295,7 +294,7 @@ Partial Public Class ventcomb
         ingpos15.Text = c
 
         c = ""
-        ingr16 = Len(dat_Art_temp.ci16.SelectedItem.ToString)
+        ingr16 = Len(CType(dat_Art_temp.ci16.SelectedItem, String))
         For i = 1 To ingr16
             Dim a As String
             a = Mid(dat_Art_temp.ci16.SelectedItem.ToString, i, 1)
@@ -309,7 +308,7 @@ Partial Public Class ventcomb
         ingpos16.Text = c
 
         c = ""
-        ingr17 = Len(dat_Art_temp.ci17.SelectedItem.ToString)
+        ingr17 = Len(CType(dat_Art_temp.ci17.SelectedItem, String))
         For i = 1 To ingr17
             Dim a As String
             a = Mid(dat_Art_temp.ci17.SelectedItem.ToString, i, 1)
@@ -323,7 +322,7 @@ Partial Public Class ventcomb
         ingpos17.Text = c
 
         c = ""
-        ingr18 = Len(dat_Art_temp.ci18.SelectedItem.ToString)
+        ingr18 = Len(CType(dat_Art_temp.ci18.SelectedItem, String))
         For i = 1 To ingr18
             Dim a As String
             a = Mid(dat_Art_temp.ci18.SelectedItem.ToString, i, 1)
@@ -337,7 +336,7 @@ Partial Public Class ventcomb
         ingpos18.Text = c
 
         c = ""
-        ingr19 = Len(dat_Art_temp.ci19.SelectedItem.ToString)
+        ingr19 = Len(CType(dat_Art_temp.ci19.SelectedItem, String))
         For i = 1 To ingr19
             Dim a As String
             a = Mid(dat_Art_temp.ci19.SelectedItem.ToString, i, 1)
@@ -351,7 +350,7 @@ Partial Public Class ventcomb
         ingpos19.Text = c
 
         c = ""
-        ingr20 = Len(dat_Art_temp.ci20.SelectedItem.ToString)
+        ingr20 = Len(CType(dat_Art_temp.ci20.SelectedItem, String))
         For i = 1 To ingr20
             Dim a As String
             a = Mid(dat_Art_temp.ci20.SelectedItem.ToString, i, 1)
@@ -365,7 +364,7 @@ Partial Public Class ventcomb
         ingpos20.Text = c
 
         c = ""
-        ingr21 = Len(dat_Art_temp.ci21.SelectedItem.ToString)
+        ingr21 = Len(CType(dat_Art_temp.ci21.SelectedItem, String))
         For i = 1 To ingr21
             Dim a As String
             a = Mid(dat_Art_temp.ci21.SelectedItem.ToString, i, 1)
@@ -379,7 +378,7 @@ Partial Public Class ventcomb
         ingpos21.Text = c
 
         c = ""
-        ingr22 = Len(dat_Art_temp.ci22.SelectedItem.ToString)
+        ingr22 = Len(CType(dat_Art_temp.ci22.SelectedItem, String))
         For i = 1 To ingr22
             Dim a As String
             a = Mid(dat_Art_temp.ci22.SelectedItem.ToString, i, 1)
@@ -393,7 +392,7 @@ Partial Public Class ventcomb
         ingpos22.Text = c
 
         c = ""
-        ingr23 = Len(dat_Art_temp.ci23.SelectedItem.ToString)
+        ingr23 = Len(CType(dat_Art_temp.ci23.SelectedItem, String))
         For i = 1 To ingr23
             Dim a As String
             a = Mid(dat_Art_temp.ci23.SelectedItem.ToString, i, 1)
@@ -407,7 +406,7 @@ Partial Public Class ventcomb
         ingpos23.Text = c
 
         c = ""
-        ingr24 = Len(dat_Art_temp.ci24.SelectedItem.ToString)
+        ingr24 = Len(CType(dat_Art_temp.ci24.SelectedItem, String))
         For i = 1 To ingr24
             Dim a As String
             a = Mid(dat_Art_temp.ci24.SelectedItem.ToString, i, 1)
@@ -421,7 +420,7 @@ Partial Public Class ventcomb
         ingpos24.Text = c
 
         c = ""
-        ingr25 = Len(dat_Art_temp.ci25.SelectedItem.ToString)
+        ingr25 = Len(CType(dat_Art_temp.ci25.SelectedItem, String))
         For i = 1 To ingr25
             Dim a As String
             a = Mid(dat_Art_temp.ci25.SelectedItem.ToString, i, 1)
@@ -435,7 +434,7 @@ Partial Public Class ventcomb
         ingpos25.Text = c
 
         c = ""
-        ingr26 = Len(dat_Art_temp.ci26.SelectedItem.ToString)
+        ingr26 = Len(CType(dat_Art_temp.ci26.SelectedItem, String))
         For i = 1 To ingr26
             Dim a As String
             a = Mid(dat_Art_temp.ci26.SelectedItem.ToString, i, 1)
@@ -449,7 +448,7 @@ Partial Public Class ventcomb
         ingpos26.Text = c
 
         c = ""
-        ingr27 = Len(dat_Art_temp.ci27.SelectedItem.ToString)
+        ingr27 = Len(CType(dat_Art_temp.ci27.SelectedItem, String))
         For i = 1 To ingr27
             Dim a As String
             a = Mid(dat_Art_temp.ci27.SelectedItem.ToString, i, 1)
@@ -463,7 +462,7 @@ Partial Public Class ventcomb
         ingpos27.Text = c
 
         c = ""
-        ingr28 = Len(dat_Art_temp.ci28.SelectedItem.ToString)
+        ingr28 = Len(CType(dat_Art_temp.ci28.SelectedItem, String))
         For i = 1 To ingr28
             Dim a As String
             a = Mid(dat_Art_temp.ci28.SelectedItem.ToString, i, 1)
@@ -477,7 +476,7 @@ Partial Public Class ventcomb
         ingpos28.Text = c
 
         c = ""
-        ingr29 = Len(dat_Art_temp.ci29.SelectedItem.ToString)
+        ingr29 = Len(CType(dat_Art_temp.ci29.SelectedItem, String))
         For i = 1 To ingr29
             Dim a As String
             a = Mid(dat_Art_temp.ci29.SelectedItem.ToString, i, 1)
@@ -491,7 +490,7 @@ Partial Public Class ventcomb
         ingpos29.Text = c
 
         c = ""
-        ingr30 = Len(dat_Art_temp.ci30.SelectedItem.ToString)
+        ingr30 = Len(CType(dat_Art_temp.ci30.SelectedItem, String))
         For i = 1 To ingr30
             Dim a As String
             a = Mid(dat_Art_temp.ci30.SelectedItem.ToString, i, 1)

@@ -571,6 +571,16 @@ Public Class Venta
         Assert.Contains("ArtVT Cubata|1|7,50", Lineas())
     End Sub
 
+    ''' <summary>A drink sold only as a shot (not combinable): its window opens with no ingredient slots and sells the shot.</summary>
+    <Fact>
+    Sub Chupito_de_un_articulo_no_combinable()
+        AbrirTPV()
+        Ejecutar("INSERT INTO ARTICULOS (codigo, descripcion, iva, familia, pagina, posicion, pc1, pc2, pc3, tpc1, tpc2, tpc3, activo, combinable, chupito) VALUES ('VT2', 'ArtVT Orujo', '1', '9701', '1', '3', '5,00', '5,00', '5,00', '2,00', '2,00', '2,00', '1', '0', '1')")
+        Ui(Sub() Clic(F.TPV.fam7))
+        Modal(Sub() Clic(F.TPV.art3), Function() F.ventcomb, Sub() Clic(F.ventcomb.art30))
+        Assert.Contains("Chupito ArtVT Orujo|1|2,00", Lineas())
+    End Sub
+
     <Fact>
     Sub Chupito_tras_un_ingrediente_con_varios_por_combinado()
         Dim pos = AbrirTPVConIngredientes("IngVC Cola=1,50")
