@@ -977,12 +977,13 @@ Partial Public Class importar_art_desde_excel
                     valor_copa = ""
                 End Try
                 Try
-                    ' The first ingredient pair falls back to an empty string. Pairs 2 to 9
-                    ' further down fall back to "0" for both the ingredient and its quantity.
+                    ' The first ingredient falls back to "0" (none) and its quantity to an empty
+                    ' string. Pairs 2 to 9 further down fall back to "0" for both the ingredient
+                    ' and its quantity.
                     columna = Int(I_ID125.Text)
                     ingrediente_1 = DataGridView1.Rows(filar).Cells(columna).Value
                 Catch ex As Exception
-                    ingrediente_1 = ""
+                    ingrediente_1 = "0"
                 End Try
                 Try
                     columna = Int(I_ID126.Text)

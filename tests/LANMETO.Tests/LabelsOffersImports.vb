@@ -465,6 +465,32 @@ Public Class LabelsOffersImports
         Assert.Equal(0L, CLng(Valor("SELECT COUNT(*) FROM ARTICULOS WHERE codigo_de_barras='7003'")))
     End Sub
 
+    ''' <summary>An article imported without an ingredient column opens in the article window to be changed.</summary>
+    <Fact>
+    Sub Importar_articulos_desde_Excel_sin_ingrediente_se_abre_para_modificar()
+        Dim marca = "IMPART " & Guid.NewGuid().ToString().Substring(0, 8)
+        Dim hoja = Libro({"codigo", "descripcion"}, {"IB1", marca & " uno"})
+        ' The shop's VAT types: an import without a VAT column gives the second one.
+        Ejecutar("INSERT IGNORE INTO TIPOS_DE_IVA (ID, tipo) VALUES (1, '21'), (2, '10')")
+        Menu("Importar articulos desde Excel")
+        Assert.Empty(Cargar(Function() F.importar_art_desde_excel, hoja))
+        Ui(Sub()
+               F.importar_art_desde_excel.I_ID1.Text = "0"
+               F.importar_art_desde_excel.I_ID2.Text = "1"
+           End Sub)
+        Assert.Contains(Importar(Function() F.importar_art_desde_excel.Button2), Function(t) t.Contains("Importacion finalizada"))
+        File.Delete(hoja)
+        Dim id = Valor("SELECT ID FROM ARTICULOS WHERE descripcion=@p0", marca & " uno").ToString()
+        ' What the article window's "Modificar" fills and loads.
+        Ui(Sub()
+               F.Form1.llenar_ivas_ventanas()
+               F.Form1.llenarfamartmod()
+               F.Form1.llenarmodaltaart()
+               F.ARTICULOS.cargar_datos(id)
+           End Sub)
+        Assert.Equal("IB1", Ui(Function() F.listart.referencia.Text))
+    End Sub
+
     <Fact>
     Sub Importar_clientes_desde_Excel_da_de_alta_los_clientes_con_nombre()
         Dim marca = "IMPCLI " & Guid.NewGuid().ToString().Substring(0, 8)
