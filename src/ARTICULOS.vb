@@ -1067,10 +1067,11 @@ Public Class ARTICULOS
     End Sub
 
     ''' <summary>
-    ''' Fires on double-click over cell content. With reclamado_por still Me it opens the editor,
-    ''' and otherwise it hands the row back to the requesting window.
+    ''' Fires on double-click over cell content. CellDoubleClick is raised for the same double click
+    ''' and already opens the editor or hands the row back, so this handler leaves at once.
     ''' </summary>
     Private Sub DataGrid4_CellContentDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles DataGrid4.CellContentDoubleClick
+        Exit Sub
 
         ' Obtenemos el valor de la columna del artículo
         If e.RowIndex < 0 Then
@@ -1166,8 +1167,8 @@ Public Class ARTICULOS
     End Sub
 
     ''' <summary>
-    ''' Same two-mode handling as CellContentDoubleClick, but fired for any cell, with the price
-    ''' column chosen by ORIGEN.
+    ''' Fires on double-click over any cell, content included. With reclamado_por still Me it opens
+    ''' the editor, and otherwise it hands the row back, with the price column chosen by ORIGEN.
     ''' </summary>
     Private Sub DataGrid4_CellDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles DataGrid4.CellDoubleClick
         ' Obtenemos el valor de la columna del artículo
@@ -1189,7 +1190,7 @@ Public Class ARTICULOS
 
         Dim valor_precio_sin_iva As Object
         ' The price comes from column 3 only when ORIGEN is "CLIENTES". Every other origin reads
-        ' column 6, as CellContentDoubleClick always does.
+        ' column 6.
         If ORIGEN = "CLIENTES" Then
             valor_precio_sin_iva = DataGrid4.Rows(e.RowIndex).Cells(3).Value
         Else

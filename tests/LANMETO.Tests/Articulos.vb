@@ -529,4 +529,52 @@ Public Class Articulos
         Assert.Null(fallo)
         Assert.Equal(0L, Convert.ToInt64(Valor("SELECT COUNT(*) FROM INGREDIENTES WHERE descripcion LIKE 'ARTTEST Camiseta%'")))
     End Sub
+
+    ''' <summary>Asked for an article by a line window, a double click on a cell's text hands the article back and opens no record.</summary>
+    <Fact>
+    Sub Articulo_pedido_con_doble_clic_en_el_texto_no_abre_la_ficha()
+        Ejecutar("DELETE FROM ARTICULOS WHERE descripcion LIKE 'ARTTEST%'")
+        Dim cod = Alta("ARTTEST Arandela", "ARTT-7", "3,00")
+        Dim fichas = 0
+        Dim hecho = False
+        Dim fallo As Exception = Nothing
+        ' The record window is counted and closed as soon as it shows, before it loads.
+        Dim cierre As EventHandler = Sub()
+                                         If F.listart.Visible Then
+                                             fichas += 1
+                                             F.listart.Timer1.Enabled = False
+                                             F.listart.BeginInvoke(New Action(Sub() F.listart.Hide()))
+                                         End If
+                                     End Sub
+        Ui(Sub()
+               F.ARTICULOS.que.Text = "ARTTEST"
+               F.ARTICULOS.reclamado_por = F.linea_de_albaran_de_CLIENTES
+               Dim fila = Filas(F.ARTICULOS.DataGrid4, 0).IndexOf(cod)
+               AddHandler F.listart.VisibleChanged, cierre
+               F.Form1.BeginInvoke(New Action(Sub()
+                                                  Try
+                                                      For Each evento In {"OnCellDoubleClick", "OnCellContentDoubleClick"}
+                                                          GetType(DataGridView).GetMethod(evento, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(F.ARTICULOS.DataGrid4, {New DataGridViewCellEventArgs(5, fila)})
+                                                      Next
+                                                  Catch ex As Exception
+                                                      fallo = ex
+                                                  Finally
+                                                      hecho = True
+                                                  End Try
+                                              End Sub))
+           End Sub)
+        Try
+            While Not hecho
+                Esperar(100)
+            End While
+        Finally
+            Ui(Sub()
+                   RemoveHandler F.listart.VisibleChanged, cierre
+                   F.ARTICULOS.reclamado_por = F.ARTICULOS
+               End Sub)
+        End Try
+        Assert.Null(fallo)
+        Assert.Equal("ARTTEST Arandela", Ui(Function() F.ARTICULOS.respuesta_desc))
+        Assert.Equal(0, fichas)
+    End Sub
 End Class
