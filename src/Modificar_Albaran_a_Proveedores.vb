@@ -15,7 +15,7 @@ Public Class Modificar_Albaran_a_Proveedores
 
     ''' <summary>
     ''' Closing the window saves the note with the same checks and the same UPDATE as Guardar, but
-    ''' shows no confirmation message.
+    ''' shows no confirmation message. A failed check keeps the window open.
     ''' </summary>
     Private Sub modificar_pedido_pedido_a_PROVEEDORES_FormClosing(sender As Object, e As FormClosingEventArgs) Handles MyBase.FormClosing
 
@@ -24,12 +24,15 @@ Public Class Modificar_Albaran_a_Proveedores
             Dim comm As New MySqlCommand()
             If COD_F_PAGO.Text = "0000" Then
                 MsgBox("Por favor seleccione Forma de Pago.")
+                e.Cancel = True
             Else
                 If COD_DIV.Text = "0000" Then
                     MsgBox("Por favor seleccione Divisa.")
+                    e.Cancel = True
                 Else
                     If cod_prove.Text = "000000" Then
                         MsgBox("Por favor seleccione Proveedor.")
+                        e.Cancel = True
                     Else
                         Dim codigo_proveedor As String
                         codigo_proveedor = cod_prove.Text
@@ -173,6 +176,7 @@ Public Class Modificar_Albaran_a_Proveedores
             End If
         Else
             MsgBox("Introduzca algun articulo al Albaran")
+            e.Cancel = True
         End If
     End Sub
 

@@ -460,6 +460,29 @@ Public Class Documentos
         Assert.True(Ui(Function() F.ALBARANES_A_PROVEEDORES.DataGrid4.Rows.Cast(Of DataGridViewRow).Any(Function(x) Convert.ToString(x.Cells(0).Value) = numero AndAlso Convert.ToString(x.Cells(1).Value) = "DocProve")))
     End Sub
 
+    ''' <summary>A supplier's delivery note with no lines, closed from the title bar, stays open with its message, so its edits are not lost.</summary>
+    <Fact>
+    Sub Albaran_de_proveedor_sin_lineas_no_se_cierra_desde_la_barra()
+        Datos()
+        Ejecutar("DELETE FROM LINEAS_ALBARANES_A_PROVEEDORES WHERE codigo_albaran = '99302'")
+        Ejecutar("DELETE FROM ALBARANES_A_PROVEEDORES WHERE id = 99302")
+        Ejecutar("INSERT INTO ALBARANES_A_PROVEEDORES (id, codigo_proveedor, proveedor, codigo_divisa, codigo_forma_de_pago, codigo_local, fecha) VALUES (99302, '9301', 'DocProve', '1', '9301', '0', '2031-05-02')")
+        Menu("Albaranes de proveedores")
+        Dim abierto = False
+        Dialogo(Sub()
+                    F.ALBARANES_A_PROVEEDORES.a_modificar = "99302"
+                    F.ALBARANES_A_PROVEEDORES.Button2.PerformClick()
+                End Sub, Function() F.Modificar_Albaran_a_Proveedores.Visible,
+                Sub()
+                    Esperar(500)
+                    Ui(Sub() F.Form1.BeginInvoke(Sub() F.Modificar_Albaran_a_Proveedores.Close()))
+                    Esperar(1000)
+                    abierto = Ui(Function() F.Modificar_Albaran_a_Proveedores.Visible)
+                    Ui(Sub() F.Modificar_Albaran_a_Proveedores.Hide())
+                End Sub)
+        Assert.True(abierto, "la ventana se cerró sin guardar")
+    End Sub
+
     <Fact>
     Sub Opciones_se_guardan()
         Ui(Sub() CType(F.Form1.MenuStrip1.Items("OpcionesToolStripMenuItem"), ToolStripMenuItem).PerformClick())
