@@ -322,6 +322,8 @@ Private Sub fecha_Click(sender As Object, e As EventArgs) Handles fecha.Click
     End Sub
 
     Private Sub DataGridView1_CellContentClick(sender As Object, e As DataGridViewCellEventArgs) Handles DataGridView1.CellContentClick
+        ' CellClick is raised for the same click and already opens the line editor.
+        Exit Sub
         Dim conectado As Boolean = True
         If e.RowIndex < 0 Then
             Exit Sub

@@ -235,6 +235,50 @@ Public Class TicketsArqueos
         End Try
     End Sub
 
+    ''' <summary>One click on the text of a line's cell (CellClick, then CellContentClick) opens the line editor once.</summary>
+    <Fact>
+    Sub Modtick_un_clic_en_el_texto_abre_la_linea_una_vez()
+        Tickets()
+        Ejecutar("INSERT INTO TPV (id, n_local, descripcion) VALUES (1, '1', 'Caja uno') ON DUPLICATE KEY UPDATE n_local = '1'")
+        Listar()
+        AbrirModal(Sub() Evento(F.TICKETS_ventas_de_CLIENTES.DataGrid4, "OnCellDoubleClick", 1, 0), Function() F.Modtick)
+        Dim veces = 0
+        Dim hecho = False
+        Dim fallo As Exception = Nothing
+        Dim cierre As New Windows.Forms.Timer With {.Interval = 100}
+        AddHandler cierre.Tick, Sub()
+                                    If F.Mod_lin_2.Visible Then
+                                        veces += 1
+                                        F.Mod_lin_2.Hide()
+                                    End If
+                                End Sub
+        Ui(Sub()
+               cierre.Start()
+               F.Form1.BeginInvoke(New Action(Sub()
+                                                  Try
+                                                      Evento(F.Modtick.DataGridView1, "OnCellClick", 1, 0)
+                                                      Evento(F.Modtick.DataGridView1, "OnCellContentClick", 1, 0)
+                                                  Catch ex As Exception
+                                                      fallo = ex
+                                                  Finally
+                                                      hecho = True
+                                                  End Try
+                                              End Sub))
+           End Sub)
+        Try
+            While Not hecho
+                Esperar(100)
+            End While
+        Finally
+            Ui(Sub()
+                   cierre.Stop()
+                   F.Modtick.Button1.PerformClick()
+               End Sub)
+        End Try
+        Assert.Null(fallo)
+        Assert.Equal(1, veces)
+    End Sub
+
     ''' <summary>Runs a print step and returns the text of a new PDF holding that text (other runs print too), or "".</summary>
     Private Shared Function ImprimirPdf(paso As Action, esperado As String) As String
         Directory.CreateDirectory(PDFS)
