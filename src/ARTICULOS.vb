@@ -764,7 +764,7 @@ Public Class ARTICULOS
         Dim familia As String
         Dim bucle As Integer
         Dim mira_letra As String
-        For bucle = 1 To Len(fam1.SelectedItem.ToString)
+        For bucle = 1 To Len(Convert.ToString(fam1.SelectedItem))
 
 
             mira_letra = Mid(fam1.SelectedItem.ToString, bucle, 1)
@@ -795,7 +795,7 @@ Public Class ARTICULOS
         Dim familia As String
         Dim bucle As Integer
         Dim mira_letra As String
-        For bucle = 1 To Len(fam1.SelectedItem.ToString)
+        For bucle = 1 To Len(Convert.ToString(fam1.SelectedItem))
 
 
             mira_letra = Mid(fam1.SelectedItem.ToString, bucle, 1)

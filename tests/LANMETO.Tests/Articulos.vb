@@ -577,4 +577,28 @@ Public Class Articulos
         Assert.Equal("ARTTEST Arandela", Ui(Function() F.ARTICULOS.respuesta_desc))
         Assert.Equal(0, fichas)
     End Sub
+
+    ''' <summary>The list opened by a line window to pick an article, on a start where the menu never opened it, finds the article typed in its search box.</summary>
+    <Fact>
+    Sub Busqueda_en_la_lista_abierta_para_elegir_un_articulo()
+        Ejecutar("DELETE FROM ARTICULOS WHERE descripcion LIKE 'ARTTEST%'")
+        Ejecutar("INSERT INTO ARTICULOS (descripcion, codigo, ps1, iva) VALUES ('ARTTEST Clavo', 'ARTT-8', '1,00', '1')")
+        Dim halladas As List(Of String) = Nothing
+        Dim fallo As Exception = Nothing
+        Ui(Sub() F.ARTICULOS.Dispose())
+        AbrirModal(Sub() Clic(F.linea_de_albaran_de_CLIENTES.Button1), Function() F.ARTICULOS)
+        Ui(Sub()
+               Try
+                   F.ARTICULOS.que.Text = "ARTTEST Clavo"
+               Catch ex As Exception
+                   fallo = ex
+               End Try
+               halladas = Filas(F.ARTICULOS.DataGrid4, 5)
+               F.ARTICULOS.Hide()
+               F.ARTICULOS.reclamado_por = F.ARTICULOS
+           End Sub)
+        Esperar(300)
+        Assert.Null(fallo)
+        Assert.Contains("ARTTEST Clavo", halladas)
+    End Sub
 End Class
