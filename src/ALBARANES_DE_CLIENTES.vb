@@ -269,24 +269,25 @@ Public Class ALBARANES_DE_CLIENTES
     End Sub
 
     ''' <summary>
-    ''' Menu "Añadir": prepares and opens the new-order dialog. The order number is put in
-    ''' cod_pedido before the line loader is called, because the loader is given that text.
+    ''' Menu "Añadir": prepares and opens the new-delivery-note dialog, as Button1_Click does. The
+    ''' note number is put in cod_pedido before the line loader is called, because the loader is
+    ''' given that text.
     ''' </summary>
     Private Sub ToolStripMenuItem1_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem1.Click
-        Call Form1.llenar_CLIENTES_alta_pedido_de_cliente()
+        Call Form1.llenar_CLIENTES_alta_albaran_de_cliente()
 
-        alta_pedido_De_clientes.fechalistados1.Text = Format(Now.Date, "yyyy-MM-dd")
-        alta_pedido_De_clientes.fechalistados2.Text = Format(Now.Date, "yyyy-MM-dd")
+        alta_albaran_de_clientes.fechalistados1.Text = Format(Now.Date, "yyyy-MM-dd")
+        alta_albaran_de_clientes.fechalistados2.Text = Format(Now.Date, "yyyy-MM-dd")
 
-        Call Form1.llenar_FORMAS_DE_PAGO_Alta_pedido_cliente()
+        Call Form1.llenar_FORMAS_DE_PAGO_Alta_albaran_cliente()
 
-        alta_pedido_De_clientes.cod_pedido.Text = Form1.ultpedido_cliente()
+        alta_albaran_de_clientes.cod_pedido.Text = Form1.ult_albaran_cliente()
 
-        Call Form1.llenar_LOCALES_Alta_pedido_cliente()
-        Call Form1.llenar_DIVISAS_alta_pedido_cliente()
+        Call Form1.llenar_LOCALES_Alta_albaran_cliente()
+        Call Form1.llenar_DIVISAS_alta_albaran_cliente()
 
-        Call Form1.llenar_lineas_pedido_de_CLIENTES(alta_pedido_De_clientes.cod_pedido.Text, alta_pedido_De_clientes.serie.SelectedIndex)
-        alta_pedido_De_clientes.ShowDialog()
+        Call Form1.llenar_lineas_albaran_de_CLIENTES(alta_albaran_de_clientes.cod_pedido.Text, alta_albaran_de_clientes.serie.SelectedIndex)
+        alta_albaran_de_clientes.ShowDialog()
 
     End Sub
 

@@ -317,6 +317,27 @@ Public Class Documentos
         Assert.True(Ui(Function() F.ALBARANES_DE_CLIENTES.DataGrid4.Rows.Cast(Of DataGridViewRow).Any(Function(x) Convert.ToString(x.Cells(2).Value) = numero AndAlso Convert.ToString(x.Cells(3).Value) = "DocCli Prueba")))
     End Sub
 
+    ''' <summary>The menu Añadir of the customer delivery notes opens the new delivery note dialog with the next note number.</summary>
+    <Fact>
+    Sub Albaran_de_cliente_menu_anadir_abre_el_alta_de_albaran()
+        Menu("Albaranes de clientes")
+        Dim siguiente = Ui(Function() F.Form1.ult_albaran_cliente())
+        Ui(Sub() F.Form1.BeginInvoke(Sub() F.ALBARANES_DE_CLIENTES.ToolStripMenuItem1.PerformClick()))
+        For i = 1 To 50
+            If Ui(Function() F.alta_albaran_de_clientes.Visible OrElse F.alta_pedido_De_clientes.Visible) Then Exit For
+            Esperar(100)
+        Next
+        Dim abierto = Ui(Function() F.alta_albaran_de_clientes.Visible)
+        Dim numero = Ui(Function() F.alta_albaran_de_clientes.cod_pedido.Text)
+        Ui(Sub()
+               If F.alta_albaran_de_clientes.Visible Then F.alta_albaran_de_clientes.Hide()
+               If F.alta_pedido_De_clientes.Visible Then F.alta_pedido_De_clientes.Hide()
+           End Sub)
+        Esperar(300)
+        Assert.True(abierto, "Añadir no abrió el alta de albarán")
+        Assert.Equal(siguiente, numero)
+    End Sub
+
     ''' <summary>A line picked and Modificar open the delivery note's line window with that line; Guardar with no currency chosen stores the note with currency 1.</summary>
     <Fact>
     Sub Albaran_de_cliente_modificar_linea_y_guardar_sin_divisa()
