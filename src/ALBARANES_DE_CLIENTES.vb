@@ -385,10 +385,10 @@ Public Class ALBARANES_DE_CLIENTES
                 ' A row counts as selected when any of its cells 0 to 8 is selected. The grid
                 ' therefore needs at least nine columns, or the indexer throws.
                 If DataGrid4(1, v).Selected = True Or DataGrid4(0, v).Selected = True Or DataGrid4(2, v).Selected = True Or DataGrid4(3, v).Selected = True Or DataGrid4(4, v).Selected = True Or DataGrid4(5, v).Selected = True Or DataGrid4(6, v).Selected = True Or DataGrid4(7, v).Selected = True Or DataGrid4(8, v).Selected = True Then
-                    ' In this loop, column 1 supplies the number, column 0 the series and column 7
+                    ' In this loop, column 2 supplies the number, column 1 the series and column 7
                     ' the invoiced flag.
-                    Dim sel_num_pres As String = DataGrid4(1, v).Value
-                    Dim sel_serie As String = DataGrid4(0, v).Value
+                    Dim sel_num_pres As String = DataGrid4(2, v).Value
+                    Dim sel_serie As String = DataGrid4(1, v).Value
 
                     ' Rows already marked "Si" are only reported, so running this again does not
                     ' invoice them twice. The check uses the grid value from the last reload, not
@@ -650,8 +650,8 @@ Public Class ALBARANES_DE_CLIENTES
         If respuesta = Windows.Forms.DialogResult.Yes Then
             For v = 0 To DataGrid4.RowCount - 1
                 If DataGrid4(1, v).Selected = True Or DataGrid4(0, v).Selected = True Or DataGrid4(2, v).Selected = True Or DataGrid4(3, v).Selected = True Or DataGrid4(4, v).Selected = True Or DataGrid4(5, v).Selected = True Or DataGrid4(6, v).Selected = True Or DataGrid4(7, v).Selected = True Or DataGrid4(8, v).Selected = True Then
-                    Dim sel_num_pres As String = DataGrid4(1, v).Value
-                    Dim sel_serie As String = DataGrid4(0, v).Value
+                    Dim sel_num_pres As String = DataGrid4(2, v).Value
+                    Dim sel_serie As String = DataGrid4(1, v).Value
 
                     ' Rows already invoiced are skipped here, based on the grid value from the
                     ' last reload.

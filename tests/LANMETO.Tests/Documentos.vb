@@ -380,6 +380,31 @@ Public Class Documentos
         Assert.Equal("1", Valor("SELECT codigo_divisa FROM ALBARANES_DE_CLIENTES WHERE numero_albaran = @p0", numero))
     End Sub
 
+    ''' <summary>A customer delivery note picked in the list and Pasar a Factura: the note gets its invoice and is marked invoiced.</summary>
+    <Fact>
+    Sub Albaran_de_cliente_pasar_a_factura()
+        Ejecutar("DELETE FROM LINEAS_ALBARANES_DE_CLIENTES WHERE codigo_albaran = '99311'")
+        Ejecutar("DELETE FROM ALBARANES_DE_CLIENTES WHERE numero_albaran = '99311'")
+        Ejecutar("DELETE FROM FACTURAS_DE_CLIENTES WHERE albaran = '99311'")
+        Ejecutar("INSERT INTO ALBARANES_DE_CLIENTES (pedido, numero_albaran, serie_albaran, codigo_cliente, cliente, Fecha, fecha_Envio, Importe) VALUES ('0', '99311', '1', '9301', 'DocCli Prueba', '2031-06-01', '2031-06-01', '4,00')")
+        Ejecutar("INSERT INTO LINEAS_ALBARANES_DE_CLIENTES (serie_albaran, codigo_albaran, descripcion_articulo, cantidad, total_linea) VALUES ('1', '99311', 'DocArt factura', '2', '4,00')")
+        Menu("Albaranes de clientes")
+        ContestarSi = True
+        Try
+            Ui(Sub()
+                   Dim g = F.ALBARANES_DE_CLIENTES.DataGrid4
+                   g.ClearSelection()
+                   g(3, g.Rows.Cast(Of DataGridViewRow).First(Function(x) Convert.ToString(x.Cells(2).Value) = "99311").Index).Selected = True
+                   F.ALBARANES_DE_CLIENTES.PasarAFacturaToolStripMenuItem.PerformClick()
+               End Sub)
+            Esperar(500)
+        Finally
+            ContestarSi = False
+        End Try
+        Assert.Equal("Si", Valor("SELECT Factura FROM ALBARANES_DE_CLIENTES WHERE numero_albaran = '99311'"))
+        Assert.Equal(1L, Convert.ToInt64(Valor("SELECT COUNT(*) FROM FACTURAS_DE_CLIENTES WHERE albaran = '99311'")))
+    End Sub
+
     <Fact>
     Sub Pedido_a_proveedor_alta_y_lista()
         Datos()
