@@ -566,7 +566,7 @@ Public Class ALBARANES_DE_CLIENTES
     End Sub
 
     ''' <summary>
-    ''' Marks the selected orders and all their lines as shipped, then reloads the orders list.
+    ''' Marks the selected delivery notes and all their lines as shipped, then reloads the list.
     ''' </summary>
     Private Sub Button5_Click(sender As Object, e As EventArgs) Handles Button5.Click
         Dim comm As MySqlCommand
@@ -590,11 +590,11 @@ Public Class ALBARANES_DE_CLIENTES
 
                     Form1.dbCon.Open()
 
-                    Dim sel_num_pres As String = DataGrid4(1, v).Value
-                    Dim sel_serie As String = DataGrid4(0, v).Value
-                    ' In this loop, column 5 is the shipped flag. Rows already at "Si" are
+                    Dim sel_num_pres As String = DataGrid4(2, v).Value
+                    Dim sel_serie As String = DataGrid4(1, v).Value
+                    ' In this loop, column 6 is the shipped flag. Rows already at "Si" are
                     ' reported and left unchanged.
-                    If DataGrid4(5, v).Value = "Si" Then
+                    If DataGrid4(6, v).Value = "Si" Then
 
                         MsgBox("El Pedido Nª " & sel_num_pres & " serie " & sel_serie & " ya figuraba como enviado.")
                     Else
@@ -602,7 +602,7 @@ Public Class ALBARANES_DE_CLIENTES
                         ' comm is reused across rows and statements. Clearing prevents duplicate
                         ' parameter names.
                         comm.Parameters.Clear()
-                        comm.CommandText = "uPDAte PEDIDOS_DE_CLIENTES set fecha_envio=@fecha, enviado ='Si' where (serie_pedido = @serie) and (numero_pedido = @numero)"
+                        comm.CommandText = "uPDAte ALBARANES_DE_CLIENTES set fecha_Envio=@fecha, Enviado ='Si' where (serie_albaran = @serie) and (numero_albaran = @numero)"
                         comm.Parameters.AddWithValue("@fecha", fe)
                         comm.Parameters.AddWithValue("@serie", sel_serie)
                         comm.Parameters.AddWithValue("@numero", sel_num_pres)
@@ -620,7 +620,7 @@ Public Class ALBARANES_DE_CLIENTES
                         comm.Parameters.Clear()
                         ' Header first, then lines, as two separate statements with no transaction
                         ' between them.
-                        comm.CommandText = "uPDAte LINEAS_PEDIDOS_DE_CLIENTES set Articulo_Enviado ='Si' Where (codigo_pedido = @numero) and (serie_pedido =@serie)"
+                        comm.CommandText = "uPDAte LINEAS_ALBARANES_DE_CLIENTES set Articulo_Enviado ='Si' Where (codigo_albaran = @numero) and (serie_albaran =@serie)"
                         comm.Parameters.AddWithValue("@numero", sel_num_pres)
                         comm.Parameters.AddWithValue("@serie", sel_serie)
                         comm.CommandType = CommandType.Text
@@ -631,8 +631,7 @@ Public Class ALBARANES_DE_CLIENTES
                     End If
                 End If
             Next v
-            ' The orders list is reloaded here, not the delivery notes list.
-            Call Form1.llenar_PEDIDOS_DE_CLIENTES()
+            Call Form1.llenar_ALBARANES_DE_CLIENTES()
             MsgBox("Pedidos Actualizados.")
         Else
 

@@ -405,6 +405,29 @@ Public Class Documentos
         Assert.Equal(1L, Convert.ToInt64(Valor("SELECT COUNT(*) FROM FACTURAS_DE_CLIENTES WHERE albaran = '99311'")))
     End Sub
 
+    ''' <summary>A customer delivery note picked in the list and E (shipped): the note and its lines are marked shipped.</summary>
+    <Fact>
+    Sub Albaran_de_cliente_marcado_como_enviado()
+        Ejecutar("DELETE FROM LINEAS_ALBARANES_DE_CLIENTES WHERE codigo_albaran = '99312'")
+        Ejecutar("DELETE FROM ALBARANES_DE_CLIENTES WHERE numero_albaran = '99312'")
+        Ejecutar("INSERT INTO ALBARANES_DE_CLIENTES (pedido, numero_albaran, serie_albaran, codigo_cliente, cliente, Fecha, Importe) VALUES ('0', '99312', '1', '9301', 'DocCli Prueba', '2031-06-02', '4,00')")
+        Ejecutar("INSERT INTO LINEAS_ALBARANES_DE_CLIENTES (serie_albaran, codigo_albaran, descripcion_articulo, cantidad, total_linea) VALUES ('1', '99312', 'DocArt enviado', '2', '4,00')")
+        Menu("Albaranes de clientes")
+        ContestarSi = True
+        Try
+            Ui(Sub()
+                   Dim g = F.ALBARANES_DE_CLIENTES.DataGrid4
+                   g.ClearSelection()
+                   g(3, g.Rows.Cast(Of DataGridViewRow).First(Function(x) Convert.ToString(x.Cells(2).Value) = "99312").Index).Selected = True
+                   F.ALBARANES_DE_CLIENTES.Button5.PerformClick()
+               End Sub)
+            Esperar(500)
+        Finally
+            ContestarSi = False
+        End Try
+        Assert.Equal("Si|Si", Valor("SELECT CONCAT(a.Enviado, '|', l.Articulo_Enviado) FROM ALBARANES_DE_CLIENTES a JOIN LINEAS_ALBARANES_DE_CLIENTES l ON l.codigo_albaran = a.numero_albaran WHERE a.numero_albaran = '99312'"))
+    End Sub
+
     <Fact>
     Sub Pedido_a_proveedor_alta_y_lista()
         Datos()
