@@ -279,10 +279,12 @@ Partial Public Class alta_articulo
     ''' tpc1's own Validated, so the pair does not loop. Leaving tpc1 later recomputes tps1 from it.
     ''' </summary>
     Private Sub tps1_Validated(sender As System.Object, e As System.EventArgs) Handles tps1.Validated
+        If tps1.Text = "" Then tps1.Text = "0"
         ' Both operands are text, so VB converts them to Double and adds them; this is arithmetic,
         ' not concatenation. The rate is read as a whole percent: net 100 at rate "21" gives 100 +
         ' 1 * 21 = 121. Unlike the reverse direction, the result is not rounded. An empty net
-        ' field or an empty rate makes the text-to-number conversion throw InvalidCastException.
+        ' field is written back as 0 first; an empty rate makes the text-to-number conversion
+        ' throw InvalidCastException.
         tpc1.Text = tps1.Text + (tps1.Text / 100) * iva.Text
     End Sub
 
@@ -291,41 +293,49 @@ Partial Public Class alta_articulo
     ''' unchanged.
     ''' </summary>
     Private Sub tps2_Validated(sender As System.Object, e As System.EventArgs) Handles tps2.Validated
+        If tps2.Text = "" Then tps2.Text = "0"
 
         tpc2.Text = tps2.Text + (tps2.Text / 100) * iva.Text
     End Sub
 
     Private Sub tps3_Validated(sender As System.Object, e As System.EventArgs) Handles tps3.Validated
+        If tps3.Text = "" Then tps3.Text = "0"
 
         tpc3.Text = tps3.Text + (tps3.Text / 100) * iva.Text
     End Sub
 
     Private Sub tps4_Validated(sender As System.Object, e As System.EventArgs) Handles tps4.Validated
+        If tps4.Text = "" Then tps4.Text = "0"
 
         tpc4.Text = tps4.Text + (tps4.Text / 100) * iva.Text
     End Sub
 
     Private Sub tps5_Validated(sender As System.Object, e As System.EventArgs) Handles tps5.Validated
+        If tps5.Text = "" Then tps5.Text = "0"
 
         tpc5.Text = tps5.Text + (tps5.Text / 100) * iva.Text
     End Sub
 
     Private Sub tps6_Validated(sender As System.Object, e As System.EventArgs) Handles tps6.Validated
+        If tps6.Text = "" Then tps6.Text = "0"
 
         tpc6.Text = tps6.Text + (tps6.Text / 100) * iva.Text
     End Sub
 
     Private Sub tps7_Validated(sender As System.Object, e As System.EventArgs) Handles tps7.Validated
+        If tps7.Text = "" Then tps7.Text = "0"
 
         tpc7.Text = tps7.Text + (tps7.Text / 100) * iva.Text
     End Sub
 
     Private Sub tps8_Validated(sender As System.Object, e As System.EventArgs) Handles tps8.Validated
+        If tps8.Text = "" Then tps8.Text = "0"
 
         tpc8.Text = tps8.Text + (tps8.Text / 100) * iva.Text
     End Sub
 
     Private Sub tps9_Validated(sender As System.Object, e As System.EventArgs) Handles tps9.Validated
+        If tps9.Text = "" Then tps9.Text = "0"
 
         tpc9.Text = tps9.Text + (tps9.Text / 100) * iva.Text
     End Sub
@@ -334,46 +344,55 @@ Partial Public Class alta_articulo
     ''' The second price set uses the identical net-to-gross formula, with cpsN feeding cpcN.
     ''' </summary>
     Private Sub cps1_Validated(sender As System.Object, e As System.EventArgs) Handles cps1.Validated
+        If cps1.Text = "" Then cps1.Text = "0"
 
         cpc1.Text = cps1.Text + (cps1.Text / 100) * iva.Text
     End Sub
 
     Private Sub cps2_Validated(sender As System.Object, e As System.EventArgs) Handles cps2.Validated
+        If cps2.Text = "" Then cps2.Text = "0"
 
         cpc2.Text = cps2.Text + (cps2.Text / 100) * iva.Text
     End Sub
 
     Private Sub cps3_Validated(sender As System.Object, e As System.EventArgs) Handles cps3.Validated
+        If cps3.Text = "" Then cps3.Text = "0"
 
         cpc3.Text = cps3.Text + (cps3.Text / 100) * iva.Text
     End Sub
 
     Private Sub cps4_Validated(sender As System.Object, e As System.EventArgs) Handles cps4.Validated
+        If cps4.Text = "" Then cps4.Text = "0"
 
         cpc4.Text = cps4.Text + (cps4.Text / 100) * iva.Text
     End Sub
 
     Private Sub cps5_Validated(sender As System.Object, e As System.EventArgs) Handles cps5.Validated
+        If cps5.Text = "" Then cps5.Text = "0"
 
         cpc5.Text = cps5.Text + (cps5.Text / 100) * iva.Text
     End Sub
 
     Private Sub cps6_Validated(sender As System.Object, e As System.EventArgs) Handles cps6.Validated
+        If cps6.Text = "" Then cps6.Text = "0"
 
         cpc6.Text = cps6.Text + (cps6.Text / 100) * iva.Text
     End Sub
 
     Private Sub cps7_Validated(sender As System.Object, e As System.EventArgs) Handles cps7.Validated
+        If cps7.Text = "" Then cps7.Text = "0"
 
         cpc7.Text = cps7.Text + (cps7.Text / 100) * iva.Text
     End Sub
 
     Private Sub cps8_Validated(sender As System.Object, e As System.EventArgs) Handles cps8.Validated
+        If cps8.Text = "" Then cps8.Text = "0"
 
         cpc8.Text = cps8.Text + (cps8.Text / 100) * iva.Text
     End Sub
 
     Private Sub cps9_Validated(sender As System.Object, e As System.EventArgs) Handles cps9.Validated
+        If cps9.Text = "" Then cps9.Text = "0"
 
         cpc9.Text = cps9.Text + (cps9.Text / 100) * iva.Text
     End Sub
@@ -387,6 +406,7 @@ Partial Public Class alta_articulo
     ''' same rate.
     ''' </summary>
     Private Sub tpc1_Validated(sender As System.Object, e As System.EventArgs) Handles tpc1.Validated
+        If tpc1.Text = "" Then tpc1.Text = "0"
 
         ' A one-digit rate is padded so the divisor keeps the rate in hundredths: rate "4" gives
         ' "1,04" (1.04), where an unpadded "1,4" would mean 1.4. Only rates of one or two digits
@@ -411,6 +431,7 @@ Partial Public Class alta_articulo
     ''' pairs of both sets repeat it.
     ''' </summary>
     Private Sub tpc2_Validated(sender As System.Object, e As System.EventArgs) Handles tpc2.Validated
+        If tpc2.Text = "" Then tpc2.Text = "0"
 
         If Len(iva.Text) = 1 Then
             valor2 = "0" + iva.Text
@@ -422,6 +443,7 @@ Partial Public Class alta_articulo
     End Sub
 
     Private Sub tpc3_Validated(sender As System.Object, e As System.EventArgs) Handles tpc3.Validated
+        If tpc3.Text = "" Then tpc3.Text = "0"
         If Len(iva.Text) = 1 Then
             valor2 = "0" + iva.Text
         Else
@@ -432,6 +454,7 @@ Partial Public Class alta_articulo
     End Sub
 
     Private Sub tpc4_Validated(sender As System.Object, e As System.EventArgs) Handles tpc4.Validated
+        If tpc4.Text = "" Then tpc4.Text = "0"
 
         If Len(iva.Text) = 1 Then
             valor2 = "0" + iva.Text
@@ -443,6 +466,7 @@ Partial Public Class alta_articulo
     End Sub
 
     Private Sub tpc5_Validated(sender As System.Object, e As System.EventArgs) Handles tpc5.Validated
+        If tpc5.Text = "" Then tpc5.Text = "0"
 
         If Len(iva.Text) = 1 Then
             valor2 = "0" + iva.Text
@@ -454,6 +478,7 @@ Partial Public Class alta_articulo
     End Sub
 
     Private Sub tpc6_Validated(sender As System.Object, e As System.EventArgs) Handles tpc6.Validated
+        If tpc6.Text = "" Then tpc6.Text = "0"
 
         If Len(iva.Text) = 1 Then
             valor2 = "0" + iva.Text
@@ -465,6 +490,7 @@ Partial Public Class alta_articulo
     End Sub
 
     Private Sub tpc7_Validated(sender As System.Object, e As System.EventArgs) Handles tpc7.Validated
+        If tpc7.Text = "" Then tpc7.Text = "0"
 
         If Len(iva.Text) = 1 Then
             valor2 = "0" + iva.Text
@@ -476,6 +502,7 @@ Partial Public Class alta_articulo
     End Sub
 
     Private Sub tpc8_Validated(sender As System.Object, e As System.EventArgs) Handles tpc8.Validated
+        If tpc8.Text = "" Then tpc8.Text = "0"
 
         If Len(iva.Text) = 1 Then
             valor2 = "0" + iva.Text
@@ -487,6 +514,7 @@ Partial Public Class alta_articulo
     End Sub
 
     Private Sub tpc9_Validated(sender As System.Object, e As System.EventArgs) Handles tpc9.Validated
+        If tpc9.Text = "" Then tpc9.Text = "0"
 
         If Len(iva.Text) = 1 Then
             valor2 = "0" + iva.Text
@@ -501,6 +529,7 @@ Partial Public Class alta_articulo
     ''' The second price set derives cpsN from cpcN with the same divisor built from iva.
     ''' </summary>
     Private Sub cpc1_Validated(sender As System.Object, e As System.EventArgs) Handles cpc1.Validated
+        If cpc1.Text = "" Then cpc1.Text = "0"
 
         If Len(iva.Text) = 1 Then
             valor2 = "0" + iva.Text
@@ -512,6 +541,7 @@ Partial Public Class alta_articulo
     End Sub
 
     Private Sub cpc2_Validated(sender As System.Object, e As System.EventArgs) Handles cpc2.Validated
+        If cpc2.Text = "" Then cpc2.Text = "0"
 
         If Len(iva.Text) = 1 Then
             valor2 = "0" + iva.Text
@@ -523,6 +553,7 @@ Partial Public Class alta_articulo
     End Sub
 
     Private Sub cpc3_Validated(sender As System.Object, e As System.EventArgs) Handles cpc3.Validated
+        If cpc3.Text = "" Then cpc3.Text = "0"
 
         If Len(iva.Text) = 1 Then
             valor2 = "0" + iva.Text
@@ -534,6 +565,7 @@ Partial Public Class alta_articulo
     End Sub
 
     Private Sub cpc4_Validated(sender As System.Object, e As System.EventArgs) Handles cpc4.Validated
+        If cpc4.Text = "" Then cpc4.Text = "0"
 
         If Len(iva.Text) = 1 Then
             valor2 = "0" + iva.Text
@@ -545,6 +577,7 @@ Partial Public Class alta_articulo
     End Sub
 
     Private Sub cpc5_Validated(sender As System.Object, e As System.EventArgs) Handles cpc5.Validated
+        If cpc5.Text = "" Then cpc5.Text = "0"
 
         If Len(iva.Text) = 1 Then
             valor2 = "0" + iva.Text
@@ -556,6 +589,7 @@ Partial Public Class alta_articulo
     End Sub
 
     Private Sub cpc6_Validated(sender As System.Object, e As System.EventArgs) Handles cpc6.Validated
+        If cpc6.Text = "" Then cpc6.Text = "0"
 
         If Len(iva.Text) = 1 Then
             valor2 = "0" + iva.Text
@@ -568,6 +602,7 @@ Partial Public Class alta_articulo
 
 
     Private Sub cpc7_Validated(sender As System.Object, e As System.EventArgs) Handles cpc7.Validated
+        If cpc7.Text = "" Then cpc7.Text = "0"
 
         If Len(iva.Text) = 1 Then
             valor2 = "0" + iva.Text
@@ -580,6 +615,7 @@ Partial Public Class alta_articulo
 
 
     Private Sub cpc8_Validated(sender As System.Object, e As System.EventArgs) Handles cpc8.Validated
+        If cpc8.Text = "" Then cpc8.Text = "0"
 
         If Len(iva.Text) = 1 Then
             valor2 = "0" + iva.Text
@@ -592,6 +628,7 @@ Partial Public Class alta_articulo
 
 
     Private Sub cpc9_Validated(sender As System.Object, e As System.EventArgs) Handles cpc9.Validated
+        If cpc9.Text = "" Then cpc9.Text = "0"
 
         If Len(iva.Text) = 1 Then
             valor2 = "0" + iva.Text

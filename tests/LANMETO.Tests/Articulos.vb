@@ -502,6 +502,35 @@ Public Class Articulos
         Assert.Equal("0,00|10,00|12,10", precios)
     End Sub
 
+    ''' <summary>A new article's shot price without VAT emptied and left: it counts as 0 and the price with VAT follows.</summary>
+    <Fact>
+    Sub Alta_precio_de_chupito_vaciado_cuenta_como_cero()
+        Dim fallo As Exception = Nothing
+        Dim precios As String = ""
+        Ui(Sub()
+               Menu("Artículos").PerformClick()
+               EnDialogo(Sub()
+                             With F.alta_articulo
+                                 Dim antes = { .tps1.Text, .tpc1.Text}
+                                 Try
+                                     .iva.SelectedIndex = 1
+                                     .tps1.Text = ""
+                                     Salir(.tps1)
+                                     precios = .tps1.Text & "|" & .tpc1.Text
+                                 Catch ex As Exception
+                                     fallo = ex
+                                 End Try
+                                 .tps1.Text = antes(0) : .tpc1.Text = antes(1)
+                                 Clic(.Button4)
+                             End With
+                         End Sub)
+               Clic(F.ARTICULOS.ToolStripMenuItem1)
+           End Sub)
+        Esperar(400)
+        Assert.Null(fallo)
+        Assert.Equal("0|0", precios)
+    End Sub
+
     <Fact>
     Sub Variante_sin_talla_ni_color_no_se_crea()
         Ejecutar("DELETE FROM INGREDIENTES WHERE descripcion LIKE 'ARTTEST Camiseta%'")
