@@ -587,6 +587,13 @@ Public Class posventcomb
         Dim dbCommand As MySqlCommand = New MySqlCommand
         dbCommand.Connection = Form1.dbCon
 
+        ' Every slot's button starts hidden and without a picture, so a slot cleared, or whose id
+        ' no longer matches a row, since an earlier run shows nothing; the lookups show the rest.
+        For Each boton As Button In {art1, art2, art3, art4, art5, art6, art7, art8, art9, art10, art11, art12, art13, art14, art15, art16, art17, art18, art19, art20, art21, art22, art23, art24, art25, art26, art27, art28, art29, art30b}
+            boton.Visible = False
+            boton.Image = Nothing
+        Next
+
         ' Primera Fila
         If ingpos1.Text <> "" Then
             dbCommand.CommandText = "SELECT * FROM `INGREDIENTES` WHERE id = @id;"
@@ -598,10 +605,9 @@ Public Class posventcomb
             ' The connection allows only one open reader at a time. Each slot's reader must be
             ' closed before the next slot calls ExecuteReader on the same connection.
             Dim reader As IDataReader = dbCommand.ExecuteReader()
-            ' If no row matches, the loop body never runs. The button then keeps its designer text
-            ' and stays hidden, since the designer starts every position button with Visible set
-            ' to False. If several rows share the id, the last one read decides the text and
-            ' picture.
+            ' If no row matches, the loop body never runs and the button stays hidden, as every
+            ' position button was hidden above. If several rows share the id, the last one read
+            ' decides the text and picture.
             While reader.Read()
                 ' The description cast sits outside the inner Try. A NULL descripcion therefore
                 ' throws a conversion error out of this method, while a NULL or unreadable image
@@ -620,8 +626,7 @@ Public Class posventcomb
                 Catch ex As Exception
 
                 End Try
-                ' This method only ever sets Visible to True. A button shown by an earlier call
-                ' stays shown when the method runs again.
+                ' Only a slot whose row is found is shown again; the rest stay hidden from above.
                 art1.Visible = True
             End While
             ' Setting reader to Nothing lets the next block declare its own reader under the same

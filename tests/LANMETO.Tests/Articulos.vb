@@ -125,6 +125,37 @@ Public Class Articulos
         Assert.Equal("ARTTEST Tonica", boton)
     End Sub
 
+    ''' <summary>A new article's combination window opened again after its chosen slot was cleared: that slot's button is gone.</summary>
+    <Fact>
+    Sub Alta_ventana_de_combinacion_tras_quitar_un_hueco()
+        Ejecutar("INSERT INTO INGREDIENTES (descripcion) VALUES ('ARTTEST Limon')")
+        Dim fallo As Exception = Nothing
+        Dim vistos As New List(Of Boolean)
+        Ui(Sub()
+               Menu("Artículos").PerformClick()
+               EnDialogo(Sub()
+                             Try
+                                 F.alta_articulo.ci3.SelectedItem = F.alta_articulo.ci3.Items.Cast(Of String).Last(Function(i) i.EndsWith(" - ARTTEST Limon"))
+                                 For Each elegido In {True, False}
+                                     If Not elegido Then F.alta_articulo.ci3.SelectedIndex = -1
+                                     EnDialogo(Sub()
+                                                   vistos.Add(F.posventcomb.art3.Visible)
+                                                   Clic(F.posventcomb.art34)
+                                               End Sub)
+                                     Clic(F.alta_articulo.Button5)
+                                 Next
+                             Catch ex As Exception
+                                 fallo = ex
+                             End Try
+                             Clic(F.alta_articulo.Button4)
+                         End Sub)
+               Clic(F.ARTICULOS.ToolStripMenuItem1)
+           End Sub)
+        Esperar(500)
+        Assert.Null(fallo)
+        Assert.Equal({True, False}, vistos)
+    End Sub
+
     ''' <summary>Selects the article's row in ARTICULOS as a click does.</summary>
     Private Shared Sub Elegir(cod As String)
         Ui(Sub()
