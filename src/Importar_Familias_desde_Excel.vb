@@ -93,8 +93,8 @@ Public Class Importar_Familias_desde_Excel
 
         Select Case My.Settings.idioma
             Case Is = "1" : OpenFileDialog1.Filter = "Archivos xls|*.xls"
-            Case Is = "2" : OpenFileDialog1.Filter = "Fichiers xls | *. Xls"
-            Case Is = "3" : OpenFileDialog1.Filter = "xls Files | *. Xls"
+            Case Is = "2" : OpenFileDialog1.Filter = "Fichiers xls|*.xls"
+            Case Is = "3" : OpenFileDialog1.Filter = "xls Files|*.xls"
             Case Else : OpenFileDialog1.Filter = "Archivos xls|*.xls"
         End Select
 

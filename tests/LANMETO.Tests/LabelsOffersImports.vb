@@ -566,6 +566,31 @@ Public Class LabelsOffersImports
         Assert.Equal(0L, CLng(Valor("SELECT COUNT(*) FROM FAMILIAS WHERE codigo='IF3'")))
     End Sub
 
+    ''' <summary>With the language set to French, the families import's file chooser lists the workbooks of the folder it opens.</summary>
+    <Fact>
+    Sub Importar_familias_desde_Excel_en_frances_lista_los_libros()
+        Dim hoja = Libro({"descripcion"}, {"Uno"})
+        Dim vistos As New List(Of String)
+        Dim idioma = Ui(Function() LANMETO.My.Settings.idioma)
+        Menu("Importar familias desde Excel")
+        Try
+            Ui(Sub() LANMETO.My.Settings.idioma = "2")
+            ' The folder is typed and opened; the names the chooser then lists are read and it is left.
+            Con_caja(Function() F.Importar_Familias_desde_Excel.Button4,
+                     Sub(caja)
+                         Controles(caja).OfType(Of ComboBox).First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = Path.GetDirectoryName(hoja)
+                         Pulsar(CType(caja.AcceptButton, Button))
+                         Application.DoEvents() ' the chooser fills its list of the folder opened
+                         vistos.AddRange(Controles(caja).OfType(Of ListView).SelectMany(Function(l) l.Items.Cast(Of ListViewItem)).Select(Function(i) i.Text))
+                         Pulsar(CType(caja.CancelButton, Button))
+                     End Sub)
+        Finally
+            Ui(Sub() LANMETO.My.Settings.idioma = idioma)
+            File.Delete(hoja)
+        End Try
+        Assert.Contains(Path.GetFileName(hoja), vistos)
+    End Sub
+
     ''' <summary>
     ''' The sales import, opened from the ticket list. Its first two rows are never sent and a row
     ''' without code ends it; the rows go to the external sales service only once a certificate is
