@@ -229,7 +229,7 @@ Partial Public Class TICKETS_ventas_de_CLIENTES
         Form1.llenar_LOCALES_Alta_albaran_cliente()
         Form1.llenar_DIVISAS_alta_albaran_cliente()
 
-        Form1.llenar_lineas_albaran_de_CLIENTES(alta_pedido_De_clientes.cod_pedido.Text, alta_pedido_De_clientes.serie.SelectedIndex)
+        Form1.llenar_lineas_albaran_de_CLIENTES(alta_albaran_de_clientes.cod_pedido.Text, alta_albaran_de_clientes.serie.SelectedIndex)
 
         alta_albaran_de_clientes.ShowDialog()
     End Sub
@@ -252,7 +252,7 @@ Partial Public Class TICKETS_ventas_de_CLIENTES
         Form1.llenar_LOCALES_Alta_albaran_cliente()
         Form1.llenar_DIVISAS_alta_albaran_cliente()
 
-        Form1.llenar_lineas_albaran_de_CLIENTES(alta_pedido_De_clientes.cod_pedido.Text, alta_pedido_De_clientes.serie.SelectedIndex)
+        Form1.llenar_lineas_albaran_de_CLIENTES(alta_albaran_de_clientes.cod_pedido.Text, alta_albaran_de_clientes.serie.SelectedIndex)
 
         alta_albaran_de_clientes.ShowDialog()
     End Sub

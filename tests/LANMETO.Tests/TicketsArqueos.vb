@@ -551,4 +551,23 @@ Public Class TicketsArqueos
         Assert.DoesNotContain("97011", Ui(Function() Filas(F.ultitick.DataGrid4, "Ticket")))
         Ui(Sub() F.ultitick.Button2.PerformClick())
     End Sub
+
+    ''' <summary>From the tickets list, a new delivery note opens with no lines of another note, even after a new order was opened with that note's number.</summary>
+    <Fact>
+    Sub Albaran_nuevo_desde_la_lista_de_tickets_sin_lineas_ajenas()
+        Ejecutar("DELETE FROM LINEAS_ALBARANES_DE_CLIENTES WHERE codigo_albaran = '97021'")
+        Ejecutar("INSERT INTO LINEAS_ALBARANES_DE_CLIENTES (serie_albaran, codigo_albaran, descripcion_articulo, cantidad, total_linea) VALUES ('1', '97021', 'TkAlb ajena', '1', '2,00')")
+        Ui(Sub()
+               F.alta_pedido_De_clientes.cod_pedido.Text = "97021"
+               F.alta_pedido_De_clientes.serie.SelectedIndex = 1
+               F.alta_albaran_de_clientes.serie.SelectedIndex = 1
+               Menu("Tickets de venta").PerformClick()
+           End Sub)
+        AbrirModal(Sub() F.TICKETS_ventas_de_CLIENTES.Button1.PerformClick(), Function() F.alta_albaran_de_clientes)
+        Dim lineas = Ui(Function() Filas(F.alta_albaran_de_clientes.DataGrid4, "descripcion_articulo"))
+        Ui(Sub() F.alta_albaran_de_clientes.Hide())
+        Esperar(300)
+        Ejecutar("DELETE FROM LINEAS_ALBARANES_DE_CLIENTES WHERE codigo_albaran = '97021'")
+        Assert.DoesNotContain("TkAlb ajena", lineas)
+    End Sub
 End Class
