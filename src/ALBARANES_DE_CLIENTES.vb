@@ -75,7 +75,7 @@ Public Class ALBARANES_DE_CLIENTES
                 If enviado_pedido = "Si" Then
                     MsgBox("El Albaran Nª " & num_ped_a_modificar & " serie " & serie_a_modificar & "fue enviado, no se puede modificar.")
                 Else
-                    modificar_albaran_de_clientes.cod_pedido.Text = num_ped_a_modificar
+                    modificar_pedido_De_clientes.cod_pedido.Text = num_ped_a_modificar
                     ' The series text is read as a number and used as the combo index. For
                     ' example, series "2" selects the third entry, so a series that is not numeric
                     ' text raises a conversion error here.

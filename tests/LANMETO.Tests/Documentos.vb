@@ -428,6 +428,28 @@ Public Class Documentos
         Assert.Equal("Si|Si", Valor("SELECT CONCAT(a.Enviado, '|', l.Articulo_Enviado) FROM ALBARANES_DE_CLIENTES a JOIN LINEAS_ALBARANES_DE_CLIENTES l ON l.codigo_albaran = a.numero_albaran WHERE a.numero_albaran = '99312'"))
     End Sub
 
+    ''' <summary>A customer delivery note picked in the list and Modificar: the edit window that opens is given that note's number.</summary>
+    <Fact>
+    Sub Albaran_de_cliente_modificar_abre_con_su_numero()
+        Ejecutar("DELETE FROM LINEAS_ALBARANES_DE_CLIENTES WHERE codigo_albaran = '99313'")
+        Ejecutar("DELETE FROM ALBARANES_DE_CLIENTES WHERE numero_albaran = '99313'")
+        Ejecutar("INSERT INTO ALBARANES_DE_CLIENTES (pedido, numero_albaran, serie_albaran, codigo_cliente, cliente, Fecha, fecha_Envio, Enviado, Factura, Importe) VALUES ('0', '99313', '1', '9301', 'DocCli Prueba', '2031-06-03', '2031-06-03', 'No', 'No', '4,00')")
+        Menu("Albaranes de clientes")
+        Ui(Sub() F.modificar_pedido_De_clientes.cod_pedido.Text = "1")
+        Dim numero = ""
+        Dialogo(Sub()
+                    Dim g = F.ALBARANES_DE_CLIENTES.DataGrid4
+                    Dim fila = g.Rows.Cast(Of DataGridViewRow).First(Function(x) Convert.ToString(x.Cells(2).Value) = "99313").Index
+                    g.GetType().GetMethod("OnCellClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(g, {New DataGridViewCellEventArgs(2, fila)})
+                    F.ALBARANES_DE_CLIENTES.Button2.PerformClick()
+                End Sub, Function() F.modificar_pedido_De_clientes.Visible,
+                Sub()
+                    numero = Ui(Function() F.modificar_pedido_De_clientes.cod_pedido.Text)
+                    Ui(Sub() F.modificar_pedido_De_clientes.Hide())
+                End Sub)
+        Assert.Equal("99313", numero)
+    End Sub
+
     <Fact>
     Sub Pedido_a_proveedor_alta_y_lista()
         Datos()
