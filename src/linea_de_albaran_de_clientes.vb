@@ -171,7 +171,7 @@ Public Class linea_de_albaran_de_CLIENTES
                 ' New lines are always saved as not yet sent.
                 linea_insertar.CommandText = "INSERT INTO LINEAS_ALBARANES_DE_CLIENTES (codigo_albaran,serie_albaran,codigo_Articulo, referencia,descripcion_articulo,tipo_iva,cantidad,precio_compra_unidad,descuento_linea,total_linea,Articulo_Enviado,comentarios_Articulo) values(@codigo_pedido,@serie_pedido,@codigo_articulo,@referencia,@descripcion_articulo,@tipo_iva,@cantidad,@precio_compra_unidad,@descuento_linea,@total_linea,'No',@comentarios_articulo)"
                 linea_insertar.Parameters.AddWithValue("@codigo_pedido", n_pedido.Text)
-                linea_insertar.Parameters.AddWithValue("@serie_pedido", CStr(alta_albaran_de_clientes.serie.SelectedIndex))
+                linea_insertar.Parameters.AddWithValue("@serie_pedido", CStr(If(proviene_de = "Modificar", modificar_pedido_De_clientes.serie.SelectedIndex, alta_albaran_de_clientes.serie.SelectedIndex)))
                 linea_insertar.Parameters.AddWithValue("@codigo_articulo", id.Text)
                 linea_insertar.Parameters.AddWithValue("@referencia", referencia_articulo.Text)
                 linea_insertar.Parameters.AddWithValue("@descripcion_articulo", articulo_a_introducir)

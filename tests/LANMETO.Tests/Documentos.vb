@@ -450,6 +450,26 @@ Public Class Documentos
         Assert.Equal("99313", numero)
     End Sub
 
+    ''' <summary>A line added to a delivery note from the modify window is stored under that window's series.</summary>
+    <Fact>
+    Sub Linea_de_albaran_de_cliente_desde_modificar_con_su_serie()
+        Datos()
+        Ejecutar("DELETE FROM LINEAS_ALBARANES_DE_CLIENTES WHERE codigo_albaran = '99314'")
+        Ui(Sub()
+               F.alta_albaran_de_clientes.serie.SelectedIndex = 1
+               F.modificar_pedido_De_clientes.serie.SelectedIndex = 2
+               F.linea_de_albaran_de_CLIENTES.n_pedido.Text = "99314"
+               F.linea_de_albaran_de_CLIENTES.proviene_de = "Modificar"
+           End Sub)
+        Try
+            Dialogo(Sub() F.linea_de_albaran_de_CLIENTES.ShowDialog(), Function() F.linea_de_albaran_de_CLIENTES.Visible,
+                    Sub() Linea(Function() F.linea_de_albaran_de_CLIENTES, "DOC1", "2,00"))
+        Finally
+            Ui(Sub() F.linea_de_albaran_de_CLIENTES.proviene_de = "Alta")
+        End Try
+        Assert.Equal("2", Valor("SELECT serie_albaran FROM LINEAS_ALBARANES_DE_CLIENTES WHERE codigo_albaran = '99314'"))
+    End Sub
+
     <Fact>
     Sub Pedido_a_proveedor_alta_y_lista()
         Datos()
