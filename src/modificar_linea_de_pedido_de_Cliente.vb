@@ -1,7 +1,7 @@
 Imports MySql.Data.MySqlClient
 ''' <summary>
-''' Edits one stored order line. Only comments, quantity, unit price, discount and total are written
-''' back. The article shown is for display.
+''' Edits one stored order line. The article, its VAT type, comments, quantity, unit price, discount
+''' and total are written back; the article can only be changed with the picker (Button1).
 ''' </summary>
 Public Class modificar_linea_de_pedido_de_Cliente
     Dim cm As MySql.Data.MySqlClient.MySqlCommand
@@ -25,7 +25,7 @@ Public Class modificar_linea_de_pedido_de_Cliente
         articulo.Text = "Seleccione Articulo"
         referencia_articulo.Text = ""
 
-        ' Article fields are locked because the UPDATE in Button9_Click never writes them.
+        ' Article fields are locked against typing; another article is chosen with the picker.
         articulo_pers.Enabled = False
         articulo.Enabled = False
         referencia_articulo.Enabled = False
@@ -50,6 +50,7 @@ Public Class modificar_linea_de_pedido_de_Cliente
 
             articulo.Text = reader("descripcion_Articulo")
             referencia_articulo.Text = reader("referencia")
+            Me.id.Text = reader("codigo_articulo").ToString
             comentarios_linea.Text = reader("comentarios_articulo")
             precio_unidad.Text = reader("precio_compra_unidad")
             descuento_linea.Text = reader("descuento_linea")
@@ -260,6 +261,10 @@ Public Class modificar_linea_de_pedido_de_Cliente
 
         Dim query As String
         query = "uPDAte LINEAS_PEDIDOS_DE_CLIENTES set " +
+                "codigo_Articulo = @codigo_articulo, " +
+                "referencia = @referencia, " +
+                "descripcion_articulo = @descripcion, " +
+                "tipo_iva = @tipo_iva, " +
                 "comentarios_Articulo = @comentarios, " +
                 "cantidad = @cantidad, " +
                 "precio_compra_unidad = @precio, " +
@@ -269,6 +274,10 @@ Public Class modificar_linea_de_pedido_de_Cliente
 
         cm = New MySqlCommand
         cm.CommandText = query
+        cm.Parameters.AddWithValue("@codigo_articulo", id.Text)
+        cm.Parameters.AddWithValue("@referencia", referencia_articulo.Text)
+        cm.Parameters.AddWithValue("@descripcion", articulo_def)
+        cm.Parameters.AddWithValue("@tipo_iva", CStr(iva.SelectedIndex))
         cm.Parameters.AddWithValue("@comentarios", comentarios_linea.Text)
         cm.Parameters.AddWithValue("@cantidad", cantidad.Text)
         cm.Parameters.AddWithValue("@precio", precio_unidad.Text)
