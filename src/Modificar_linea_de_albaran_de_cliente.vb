@@ -42,6 +42,7 @@ Public Class modificar_linea_de_albaran_de_Cliente
         While dReader3.Read() = True
             articulo.Text = dReader3("descripcion_Articulo").ToString
             referencia_articulo.Text = dReader3("referencia").ToString
+            Me.id.Text = dReader3("codigo_Articulo").ToString
             comentarios_linea.Text = dReader3("comentarios_articulo").ToString
             precio_unidad.Text = dReader3("precio_compra_unidad").ToString
             descuento_linea.Text = dReader3("descuento_linea").ToString
@@ -248,11 +249,15 @@ Public Class modificar_linea_de_albaran_de_Cliente
                     des = articulo.Text
                 End If
 
-                ' Only these five columns change. The row is matched by id_linea, which the caller
-                ' sets.
-                Dim comando As String = "uPDAte LINEAS_ALBARANES_DE_CLIENTES set comentarios_Articulo =@comentarios, cantidad = @cantidad, precio_compra_unidad =@precio, descuento_linea =@descuento, total_linea =@total Where ID = @id"
+                ' The article (as chosen with the picker), its VAT type and the amounts are written.
+                ' The row is matched by id_linea, which the caller sets.
+                Dim comando As String = "uPDAte LINEAS_ALBARANES_DE_CLIENTES set codigo_Articulo = @codigo_articulo, referencia = @referencia, descripcion_articulo = @descripcion, tipo_iva = @tipo_iva, comentarios_Articulo =@comentarios, cantidad = @cantidad, precio_compra_unidad =@precio, descuento_linea =@descuento, total_linea =@total Where ID = @id"
                 cm = New MySqlCommand
                 cm.CommandText = comando
+                cm.Parameters.AddWithValue("@codigo_articulo", id.Text)
+                cm.Parameters.AddWithValue("@referencia", referencia_articulo.Text)
+                cm.Parameters.AddWithValue("@descripcion", des)
+                cm.Parameters.AddWithValue("@tipo_iva", CStr(iva.SelectedIndex))
                 cm.Parameters.AddWithValue("@comentarios", comentarios_linea.Text)
                 cm.Parameters.AddWithValue("@cantidad", cantidad.Text)
                 cm.Parameters.AddWithValue("@precio", precio_unidad.Text)

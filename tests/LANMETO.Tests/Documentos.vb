@@ -499,6 +499,35 @@ Public Class Documentos
         Assert.Equal("DocArt dos|" & otro & "|3,00", Valor("SELECT CONCAT_WS('|', descripcion_articulo, codigo_articulo, total_linea) FROM LINEAS_PEDIDOS_DE_CLIENTES WHERE codigo_pedido = '99315'"))
     End Sub
 
+    ''' <summary>In a customer delivery note line being changed, another article picked with the picker and Guardar: the line holds the new article.</summary>
+    <Fact>
+    Sub Modificar_linea_de_albaran_de_cliente_con_otro_articulo()
+        Datos()
+        Ejecutar("DELETE FROM LINEAS_ALBARANES_DE_CLIENTES WHERE codigo_albaran = '99316'")
+        Ejecutar("INSERT INTO LINEAS_ALBARANES_DE_CLIENTES (codigo_albaran, serie_albaran, codigo_Articulo, referencia, descripcion_articulo, tipo_iva, cantidad, precio_compra_unidad, descuento_linea, total_linea, Articulo_Enviado, comentarios_Articulo) VALUES ('99316', '1', '1', 'DOC1', 'DocArt uno', '1', '1,00', '2,00', '0,00', '2,00', 'No', '')")
+        Dim linea = Valor("SELECT ID FROM LINEAS_ALBARANES_DE_CLIENTES WHERE codigo_albaran = '99316'").ToString()
+        Dim otro = Valor("SELECT ID FROM ARTICULOS WHERE codigo = 'DOC2'").ToString()
+        Ui(Sub()
+               F.modificar_linea_de_albaran_de_Cliente.n_pedido.Text = "99316"
+               F.modificar_linea_de_albaran_de_Cliente.id_linea.Text = linea
+               F.modificar_linea_de_albaran_de_Cliente.Timer1.Enabled = True
+               F.modificar_linea_de_albaran_de_Cliente.proviene_de = ""
+           End Sub)
+        Dialogo(Sub() F.modificar_linea_de_albaran_de_Cliente.ShowDialog(), Function() F.modificar_linea_de_albaran_de_Cliente.Visible,
+                Sub()
+                    EsperarA(Function() Not F.modificar_linea_de_albaran_de_Cliente.Timer1.Enabled AndAlso F.modificar_linea_de_albaran_de_Cliente.articulo.Text = "DocArt uno", "la línea no se cargó")
+                    Dialogo(Sub() F.modificar_linea_de_albaran_de_Cliente.Button1.PerformClick(), Function() F.ARTICULOS.Visible,
+                            Sub() Ui(Sub()
+                                         F.Form1.llenarARTICULOS_nuevo()
+                                         Dim g = F.ARTICULOS.DataGrid4
+                                         Dim fila = g.Rows.Cast(Of DataGridViewRow).First(Function(x) Convert.ToString(x.Cells(0).Value) = otro).Index
+                                         g.GetType().GetMethod("OnCellDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(g, {New DataGridViewCellEventArgs(5, fila)})
+                                     End Sub))
+                    Ui(Sub() F.modificar_linea_de_albaran_de_Cliente.Button9.PerformClick())
+                End Sub)
+        Assert.Equal("DocArt dos|" & otro & "|3,00", Valor("SELECT CONCAT_WS('|', descripcion_articulo, codigo_Articulo, total_linea) FROM LINEAS_ALBARANES_DE_CLIENTES WHERE codigo_albaran = '99316'"))
+    End Sub
+
     <Fact>
     Sub Pedido_a_proveedor_alta_y_lista()
         Datos()
