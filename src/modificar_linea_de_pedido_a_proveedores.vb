@@ -199,14 +199,18 @@ Public Class modificar_linea_de_pedido_a_proveedores
                 desc_articulo = articulo.Text
             End If
 
-            ' Only comments, quantity, price, discount and total are written. The article fields
-            ' are locked while the line loads, so they are not saved.
-            Dim sqlinst As String = "uPDAte LINEAS_PEDIDOS_A_PROVEEDORES set comentarios_Articulo = @comentarios, cantidad = @cantidad, precio_compra_unidad = @precio, descuento_linea = @descuento, total_linea = @total Where ID = @id"
+            ' The article (as chosen with the picker), its VAT type, comments, quantity, price,
+            ' discount and total are written.
+            Dim sqlinst As String = "uPDAte LINEAS_PEDIDOS_A_PROVEEDORES set codigo_Articulo = @codigo_articulo, referencia = @referencia, referencia_proveedor = @referencia, descripcion_articulo = @descripcion, tipo_iva = @tipo_iva, comentarios_Articulo = @comentarios, cantidad = @cantidad, precio_compra_unidad = @precio, descuento_linea = @descuento, total_linea = @total Where ID = @id"
             cm = New MySqlCommand
             With cm
                 .CommandText = sqlinst
                 .CommandType = CommandType.Text
                 .Connection = Form1.dbCon
+                .Parameters.AddWithValue("@codigo_articulo", id.Text)
+                .Parameters.AddWithValue("@referencia", referencia_articulo.Text)
+                .Parameters.AddWithValue("@descripcion", desc_articulo)
+                .Parameters.AddWithValue("@tipo_iva", CStr(iva.SelectedIndex))
                 .Parameters.AddWithValue("@comentarios", comentarios_linea.Text)
                 .Parameters.AddWithValue("@cantidad", cantidad.Text)
                 .Parameters.AddWithValue("@precio", precio_unidad.Text)
@@ -264,8 +268,7 @@ Public Class modificar_linea_de_pedido_a_proveedores
         articulo.Text = "Seleccione Articulo"
         referencia_articulo.Text = ""
 
-        ' The article cannot be changed on an existing line. Only its amounts and comments can be
-        ' edited.
+        ' The article fields are locked against typing; another article is chosen with the picker.
         articulo_pers.Enabled = False
         articulo.Enabled = False
         referencia_articulo.Enabled = False
@@ -286,6 +289,7 @@ Public Class modificar_linea_de_pedido_a_proveedores
         While rdr2.Read()
             articulo.Text = rdr2("descripcion_Articulo")
             referencia_articulo.Text = rdr2("referencia")
+            Me.id.Text = rdr2("codigo_Articulo").ToString
             comentarios_linea.Text = rdr2("comentarios_articulo")
             precio_unidad.Text = rdr2("precio_compra_unidad")
             descuento_linea.Text = rdr2("descuento_linea")

@@ -528,6 +528,35 @@ Public Class Documentos
         Assert.Equal("DocArt dos|" & otro & "|3,00", Valor("SELECT CONCAT_WS('|', descripcion_articulo, codigo_Articulo, total_linea) FROM LINEAS_ALBARANES_DE_CLIENTES WHERE codigo_albaran = '99316'"))
     End Sub
 
+    ''' <summary>In a supplier order line being changed, another article picked with the picker and Guardar: the line holds the new article.</summary>
+    <Fact>
+    Sub Modificar_linea_de_pedido_a_proveedor_con_otro_articulo()
+        Datos()
+        Ejecutar("DELETE FROM LINEAS_PEDIDOS_A_PROVEEDORES WHERE codigo_pedido = '99317'")
+        Ejecutar("INSERT INTO LINEAS_PEDIDOS_A_PROVEEDORES (codigo_pedido, codigo_Articulo, referencia, referencia_proveedor, descripcion_articulo, tipo_iva, cantidad, precio_compra_unidad, descuento_linea, total_linea, Articulo_recibido, comentarios_Articulo) VALUES ('99317', '1', 'DOC1', 'DOC1', 'DocArt uno', '1', '1,00', '1,00', '0,00', '1,00', 'No', '')")
+        Dim linea = Valor("SELECT ID FROM LINEAS_PEDIDOS_A_PROVEEDORES WHERE codigo_pedido = '99317'").ToString()
+        Dim otro = Valor("SELECT ID FROM ARTICULOS WHERE codigo = 'DOC2'").ToString()
+        Ui(Sub()
+               F.modificar_linea_de_pedido_a_proveedores.n_pedido.Text = "99317"
+               F.modificar_linea_de_pedido_a_proveedores.id_linea.Text = linea
+               F.modificar_linea_de_pedido_a_proveedores.Timer1.Enabled = True
+               F.modificar_linea_de_pedido_a_proveedores.proviene_de = ""
+           End Sub)
+        Dialogo(Sub() F.modificar_linea_de_pedido_a_proveedores.ShowDialog(), Function() F.modificar_linea_de_pedido_a_proveedores.Visible,
+                Sub()
+                    EsperarA(Function() Not F.modificar_linea_de_pedido_a_proveedores.Timer1.Enabled AndAlso F.modificar_linea_de_pedido_a_proveedores.articulo.Text = "DocArt uno", "la línea no se cargó")
+                    Dialogo(Sub() F.modificar_linea_de_pedido_a_proveedores.Button1.PerformClick(), Function() F.ARTICULOS.Visible,
+                            Sub() Ui(Sub()
+                                         F.Form1.llenarARTICULOS_nuevo()
+                                         Dim g = F.ARTICULOS.DataGrid4
+                                         Dim fila = g.Rows.Cast(Of DataGridViewRow).First(Function(x) Convert.ToString(x.Cells(0).Value) = otro).Index
+                                         g.GetType().GetMethod("OnCellDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(g, {New DataGridViewCellEventArgs(5, fila)})
+                                     End Sub))
+                    Ui(Sub() F.modificar_linea_de_pedido_a_proveedores.Button9.PerformClick())
+                End Sub)
+        Assert.Equal("DocArt dos|" & otro & "|1,50", Valor("SELECT CONCAT_WS('|', descripcion_articulo, codigo_Articulo, total_linea) FROM LINEAS_PEDIDOS_A_PROVEEDORES WHERE codigo_pedido = '99317'"))
+    End Sub
+
     <Fact>
     Sub Pedido_a_proveedor_alta_y_lista()
         Datos()
