@@ -180,13 +180,17 @@ Public Class Modificar_linea_de_albaran_a_PROVEEDORES
                     articul = articulo.Text
                 End If
 
-                ' Only comments, quantity, price, discount and total are written, keyed by
-                ' id_linea. The article, reference and IVA stay as stored.
-                sql = "uPDAte LINEAS_ALBARANES_A_PROVEEDORES set comentarios_Articulo = @comentarios, cantidad = @cantidad, precio_compra_unidad = @precio, descuento_linea = @descuento, total_linea = @total Where ID = @id"
+                ' The article (as chosen with the picker), reference, IVA, comments, quantity,
+                ' price, discount and total are written, keyed by id_linea.
+                sql = "uPDAte LINEAS_ALBARANES_A_PROVEEDORES set codigo_Articulo = @codigo_articulo, referencia = @referencia, referencia_proveedor = @referencia, descripcion_articulo = @descripcion, tipo_iva = @tipo_iva, comentarios_Articulo = @comentarios, cantidad = @cantidad, precio_compra_unidad = @precio, descuento_linea = @descuento, total_linea = @total Where ID = @id"
                 cm = New MySqlCommand
                 cm.CommandText = sql
                 cm.CommandType = CommandType.Text
                 cm.Connection = Form1.dbCon
+                cm.Parameters.AddWithValue("@codigo_articulo", id.Text)
+                cm.Parameters.AddWithValue("@referencia", referencia_articulo.Text)
+                cm.Parameters.AddWithValue("@descripcion", articul)
+                cm.Parameters.AddWithValue("@tipo_iva", CStr(iva.SelectedIndex))
                 cm.Parameters.AddWithValue("@comentarios", comentarios_linea.Text)
                 cm.Parameters.AddWithValue("@cantidad", cantidad.Text)
                 cm.Parameters.AddWithValue("@precio", precio_unidad.Text)
@@ -234,8 +238,8 @@ Public Class Modificar_linea_de_albaran_a_PROVEEDORES
     End Sub
 
     ''' <summary>
-    ''' The article, reference and free-text controls are locked, so only quantity, price, discount
-    ''' and comment can change. If no row matches, the reset defaults remain.
+    ''' The article, reference and free-text controls are locked against typing; another article is
+    ''' chosen with the picker (Button1). If no row matches, the reset defaults remain.
     ''' </summary>
     Public Sub cargar_datos_art(id As String)
         Dim sSql As String
@@ -272,6 +276,7 @@ Public Class Modificar_linea_de_albaran_a_PROVEEDORES
         While objReader.Read()
             articulo.Text = objReader("descripcion_Articulo")
             referencia_articulo.Text = objReader("referencia")
+            Me.id.Text = objReader("codigo_Articulo").ToString
             comentarios_linea.Text = objReader("comentarios_articulo")
             precio_unidad.Text = objReader("precio_compra_unidad")
             descuento_linea.Text = objReader("descuento_linea")

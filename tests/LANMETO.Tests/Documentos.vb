@@ -557,6 +557,35 @@ Public Class Documentos
         Assert.Equal("DocArt dos|" & otro & "|1,50", Valor("SELECT CONCAT_WS('|', descripcion_articulo, codigo_Articulo, total_linea) FROM LINEAS_PEDIDOS_A_PROVEEDORES WHERE codigo_pedido = '99317'"))
     End Sub
 
+    ''' <summary>In a supplier delivery note line being changed, another article picked with the picker and Guardar: the line holds the new article.</summary>
+    <Fact>
+    Sub Modificar_linea_de_albaran_a_proveedor_con_otro_articulo()
+        Datos()
+        Ejecutar("DELETE FROM LINEAS_ALBARANES_A_PROVEEDORES WHERE codigo_albaran = '99318'")
+        Ejecutar("INSERT INTO LINEAS_ALBARANES_A_PROVEEDORES (codigo_albaran, codigo_Articulo, referencia, referencia_proveedor, descripcion_articulo, tipo_iva, cantidad, precio_compra_unidad, descuento_linea, total_linea, Articulo_recibido, comentarios_Articulo) VALUES ('99318', '1', 'DOC1', 'DOC1', 'DocArt uno', '1', '1,00', '1,00', '0,00', '1,00', 'No', '')")
+        Dim linea = Valor("SELECT ID FROM LINEAS_ALBARANES_A_PROVEEDORES WHERE codigo_albaran = '99318'").ToString()
+        Dim otro = Valor("SELECT ID FROM ARTICULOS WHERE codigo = 'DOC2'").ToString()
+        Ui(Sub()
+               F.Modificar_linea_de_albaran_a_PROVEEDORES.n_albaran.Text = "99318"
+               F.Modificar_linea_de_albaran_a_PROVEEDORES.id_linea.Text = linea
+               F.Modificar_linea_de_albaran_a_PROVEEDORES.Timer1.Enabled = True
+               F.Modificar_linea_de_albaran_a_PROVEEDORES.proviene_de = ""
+           End Sub)
+        Dialogo(Sub() F.Modificar_linea_de_albaran_a_PROVEEDORES.ShowDialog(), Function() F.Modificar_linea_de_albaran_a_PROVEEDORES.Visible,
+                Sub()
+                    EsperarA(Function() Not F.Modificar_linea_de_albaran_a_PROVEEDORES.Timer1.Enabled AndAlso F.Modificar_linea_de_albaran_a_PROVEEDORES.articulo.Text = "DocArt uno", "la línea no se cargó")
+                    Dialogo(Sub() F.Modificar_linea_de_albaran_a_PROVEEDORES.Button1.PerformClick(), Function() F.ARTICULOS.Visible,
+                            Sub() Ui(Sub()
+                                         F.Form1.llenarARTICULOS_nuevo()
+                                         Dim g = F.ARTICULOS.DataGrid4
+                                         Dim fila = g.Rows.Cast(Of DataGridViewRow).First(Function(x) Convert.ToString(x.Cells(0).Value) = otro).Index
+                                         g.GetType().GetMethod("OnCellDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(g, {New DataGridViewCellEventArgs(5, fila)})
+                                     End Sub))
+                    Ui(Sub() F.Modificar_linea_de_albaran_a_PROVEEDORES.Button9.PerformClick())
+                End Sub)
+        Assert.Equal("DocArt dos|" & otro & "|1,50", Valor("SELECT CONCAT_WS('|', descripcion_articulo, codigo_Articulo, total_linea) FROM LINEAS_ALBARANES_A_PROVEEDORES WHERE codigo_albaran = '99318'"))
+    End Sub
+
     <Fact>
     Sub Pedido_a_proveedor_alta_y_lista()
         Datos()
