@@ -283,7 +283,7 @@ Public Class modificar_linea_de_albaran_de_Cliente
                 ' proviene_de selects which parent window's line list is refreshed. Any other
                 ' value refreshes none.
                 If proviene_de = "Alta" Then
-                    Form1.llenar_lineas_albaran_de_CLIENTES(n_pedido.Text, alta_pedido_De_clientes.serie.SelectedIndex)
+                    Form1.llenar_lineas_albaran_de_CLIENTES(n_pedido.Text, alta_albaran_de_clientes.serie.SelectedIndex)
                 ElseIf proviene_de = "Modificar" Then
                     Form1.llenar_lineas_mod_albaran_de_CLIENTES(n_pedido.Text, modificar_pedido_De_clientes.serie.SelectedIndex)
                 End If

@@ -528,6 +528,37 @@ Public Class Documentos
         Assert.Equal("DocArt dos|" & otro & "|3,00", Valor("SELECT CONCAT_WS('|', descripcion_articulo, codigo_Articulo, total_linea) FROM LINEAS_ALBARANES_DE_CLIENTES WHERE codigo_albaran = '99316'"))
     End Sub
 
+    ''' <summary>In a new delivery note of series 3, a line added, changed with Modificar and Guardar: the note's grid still shows the line.</summary>
+    <Fact>
+    Sub Albaran_de_cliente_nuevo_con_otra_serie_modificar_linea()
+        Datos()
+        Ejecutar("DELETE FROM LINEAS_ALBARANES_DE_CLIENTES WHERE descripcion_articulo LIKE 'DocArt%'")
+        Menu("Albaranes de clientes")
+        Dim vistas = -1
+        Ui(Sub() F.alta_pedido_De_clientes.serie.SelectedIndex = 1)
+        Dialogo(Sub() F.ALBARANES_DE_CLIENTES.Button1.PerformClick(), Function() F.alta_albaran_de_clientes.Visible,
+                Sub()
+                    Ui(Sub()
+                           F.alta_albaran_de_clientes.serie.SelectedIndex = 3
+                           F.alta_albaran_de_clientes.cod_prove.Text = "9301"
+                       End Sub)
+                    Dialogo(Sub() F.alta_albaran_de_clientes.Button7.PerformClick(), Function() F.linea_de_albaran_de_CLIENTES.Visible,
+                            Sub() Linea(Function() F.linea_de_albaran_de_CLIENTES, "DOC1", "3,00"))
+                    Ui(Sub()
+                           Dim g = F.alta_albaran_de_clientes.DataGrid4
+                           g.GetType().GetMethod("OnCellClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(g, {New DataGridViewCellEventArgs(0, 0)})
+                       End Sub)
+                    Dialogo(Sub() F.alta_albaran_de_clientes.Button6.PerformClick(), Function() F.modificar_linea_de_albaran_de_Cliente.Visible,
+                            Sub()
+                                EsperarA(Function() Not F.modificar_linea_de_albaran_de_Cliente.Timer1.Enabled AndAlso F.modificar_linea_de_albaran_de_Cliente.articulo.Text = "DocArt uno", "la línea no se cargó")
+                                Ui(Sub() F.modificar_linea_de_albaran_de_Cliente.Button9.PerformClick())
+                            End Sub)
+                    vistas = Filas(Function() F.alta_albaran_de_clientes.DataGrid4)
+                    Ui(Sub() F.alta_albaran_de_clientes.Hide())
+                End Sub)
+        Assert.Equal(1, vistas)
+    End Sub
+
     ''' <summary>In a supplier order line being changed, another article picked with the picker and Guardar: the line holds the new article.</summary>
     <Fact>
     Sub Modificar_linea_de_pedido_a_proveedor_con_otro_articulo()
