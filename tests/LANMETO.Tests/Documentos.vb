@@ -486,7 +486,7 @@ Public Class Documentos
            End Sub)
         Dialogo(Sub() F.modificar_linea_de_pedido_de_Cliente.ShowDialog(), Function() F.modificar_linea_de_pedido_de_Cliente.Visible,
                 Sub()
-                    EsperarA(Function() F.modificar_linea_de_pedido_de_Cliente.articulo.Text = "DocArt uno", "la línea no se cargó")
+                    EsperarA(Function() Not F.modificar_linea_de_pedido_de_Cliente.Timer1.Enabled AndAlso F.modificar_linea_de_pedido_de_Cliente.articulo.Text = "DocArt uno", "la línea no se cargó")
                     Dialogo(Sub() F.modificar_linea_de_pedido_de_Cliente.Button1.PerformClick(), Function() F.ARTICULOS.Visible,
                             Sub() Ui(Sub()
                                          F.Form1.llenarARTICULOS_nuevo()
