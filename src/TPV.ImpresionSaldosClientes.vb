@@ -10,9 +10,12 @@ Imports System.Drawing.Printing
 Partial Public Class TPV
     Inherits System.Windows.Forms.Form
 
+    ''' <summary>Rows of the member list already printed on earlier pages of the same print.</summary>
+    Private saldos_impresos As Integer
+
     ''' <summary>
-    ''' Draws the whole member list on one page. HasMorePages is always set to False at the end, so
-    ''' rows are never continued on a further page.
+    ''' Draws one page of the member list. A row that would start below the bottom margin is left
+    ''' for a further page, which repeats the header and goes on with the rows not yet printed.
     ''' </summary>
     Private Sub prt_listado_CLIENTES(sender As Object, e As System.Drawing.Printing.PrintPageEventArgs)
         Dim y As Integer
@@ -198,10 +201,21 @@ Partial Public Class TPV
         ' ExecuteReader has no Catch here, so a query error propagates out of this print
         ' handler after the Finally below has closed the reader and the connection.
         Dim font_body As System.Drawing.Font = pageFooter_extra
+        Dim fila As Integer = 0
+        Dim mas_paginas As Boolean = False
         Try
             myData = mySqlCommand.ExecuteReader
             'Recorremos el resultado de la consulta
             While myData.Read
+                ' Rows printed on earlier pages are skipped; one that would start past the bottom
+                ' margin waits for the next page.
+                fila = fila + 1
+                If fila <= saldos_impresos Then Continue While
+                If y >= e.MarginBounds.Bottom Then
+                    saldos_impresos = fila - 1
+                    mas_paginas = True
+                    Exit While
+                End If
                 ' Column values are Objects passed where DrawString expects a String. This relies on
                 ' implicit conversion with Option Strict off.
                 e.Graphics.DrawString(myData("id"), font_body, Brushes.Black, 10, y)
@@ -212,7 +226,7 @@ Partial Public Class TPV
 
                 e.Graphics.DrawString(myData("saldo"), font_body, Brushes.Black, 170, y)
                 e.Graphics.DrawString(myData("saldo_regalo"), font_body, Brushes.Black, 200, y)
-                ' Rows are 10 apart, so with n members the last row sits at 170 + 10 × (n − 1).
+                ' Rows are 10 apart, so with n members on a page the last row sits at 170 + 10 × (n − 1).
                 y = y + 10
 
             End While
@@ -239,7 +253,8 @@ Partial Public Class TPV
         e.Graphics.DrawString(".", font_body, Brushes.Black, 10, y)
         y = y + 10
 
-        e.HasMorePages = False
+        e.HasMorePages = mas_paginas
+        If Not mas_paginas Then saldos_impresos = 0
         pageHeader.Dispose()
         pageFooter.Dispose()
         pageFooter_extra.Dispose()

@@ -500,6 +500,26 @@ Public Class TicketsArqueos
     End Sub
 
     <Fact>
+    Sub Listado_de_usuarios_y_saldos_sigue_en_otra_pagina()
+        AbrirTPV()
+        Ejecutar("DELETE FROM CLIENTES WHERE id BETWEEN 973001 AND 973120")
+        For i = 1 To 120
+            Ejecutar("INSERT INTO CLIENTES (id, nombre, apellidos, saldo, saldo_regalo) VALUES (@p0, 'SaldoTA', @p1, '1', '0')", 973000 + i, "Fila" & Format(i, "000"))
+        Next
+        ContestarSi = True
+        Dim texto As String
+        Try
+            texto = ImprimirPdf(Sub() Venta.Clic(F.TPV.Button32), "Listado de Usuarios y saldos")
+        Finally
+            ContestarSi = False
+            Ejecutar("DELETE FROM CLIENTES WHERE id BETWEEN 973001 AND 973120")
+        End Try
+        ' More members than one page holds: the rows past its foot go on the next page.
+        Assert.Contains("SaldoTA Fila001", texto)
+        Assert.Contains("SaldoTA Fila120", texto)
+    End Sub
+
+    <Fact>
     Sub Vale_por_ticket_con_un_codigo_corto()
         AbrirTPV()
         AbrirModal(Sub() F.TPV.Button30.PerformClick(), Function() F.VALES)
