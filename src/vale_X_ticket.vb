@@ -877,9 +877,9 @@ Public Class vale_X_ticket
         ElseIf My.Settings.impr_ticket_enri = verdadero Then
 
             ' Barcode payload: local padded to 2 digits, TPV to 2, session to 4, voucher number to
-            ' 4, and the amount's digits with separators removed to 5. Local 1, TPV 3, session 27,
-            ' voucher 58 and amount 12.5 give "01"+"03"+"0027"+"0058"+"00125". Padding only
-            ' lengthens, so a longer value is kept whole and shifts every field after it.
+            ' 4, and the amount's digits with two decimals and no separator to 5. Local 1, TPV 3,
+            ' session 27, voucher 58 and amount 12.5 give "01"+"03"+"0027"+"0058"+"01250". Padding
+            ' only lengthens, so a longer value is kept whole and shifts every field after it.
             Dim local1, tpv1, sesion1, ntickt1, impo_tot1 As String
 
 
@@ -888,7 +888,7 @@ Public Class vale_X_ticket
             sesion1 = TPV.Nsesion.Text
             ' Int drops leading zeros before the padding below.
             ntickt1 = Int(n_vale.Text)
-            impo_tot1 = Replace(importetot, ".", "")
+            impo_tot1 = Replace(Format(importetot, "0.00"), ".", "")
             impo_tot1 = Replace(impo_tot1, ",", "")
             While Len(local1) < 2
                 local1 = "0" + local1

@@ -500,6 +500,34 @@ Public Class TicketsArqueos
     End Sub
 
     <Fact>
+    Sub Vale_por_ticket_con_codigo_de_barras_de_su_importe_con_centimos()
+        Tickets()
+        AbrirTPV()
+        Dim n = CStr(Valor("SELECT IFNULL(MAX(CAST(n_vale AS UNSIGNED)), 0) + 1 FROM VALES"))
+        AbrirModal(Sub() F.TPV.Button30.PerformClick(), Function() F.VALES)
+        Ui(Sub() F.VALES.Button5.PerformClick())
+        Ui(Sub()
+               With F.vale_X_ticket
+                   .n_cb_ticket.Text = "101970100097001"
+                   .DataGrid4.Rows(0).Cells("Seleccion").Value = True
+               End With
+           End Sub)
+        ' The option that prints the voucher's bar code.
+        Dim barras = Ui(Function() LANMETO.My.Settings.impr_ticket_enri)
+        Dim texto As String
+        Try
+            Ui(Sub() LANMETO.My.Settings.impr_ticket_enri = True)
+            texto = ImprimirPdf(Sub() F.vale_X_ticket.Button3.PerformClick(), "12,10")
+        Finally
+            Ui(Sub() LANMETO.My.Settings.impr_ticket_enri = barras)
+        End Try
+        ' Under Mono a hidden window is left disabled by the next modal one: the next voucher gets a new window.
+        Ui(Sub() F.vale_X_ticket.Close())
+        ' The code ends in the voucher number and 12,10 as 01210, not as 00121 (a voucher of 1,21).
+        Assert.Contains(n.PadLeft(4, "0"c) & "01210", texto)
+    End Sub
+
+    <Fact>
     Sub Listado_de_usuarios_y_saldos_sigue_en_otra_pagina()
         AbrirTPV()
         Ejecutar("DELETE FROM CLIENTES WHERE id BETWEEN 973001 AND 973120")
