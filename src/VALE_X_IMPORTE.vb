@@ -508,18 +508,18 @@ Public Class Vale_x_importe
                 'codigo de barras
                 Dim L, N, S, T, P As String
                 ' Barcode text is local (2), POS (2), session (4), voucher number (4) and amount
-                ' digits (5), each left-padded with zeros. Longer values are not cut, so the code
-                ' grows. For example, local 1, POS 3, session 27, voucher 15 and amount 12.5 give
-                ' 01 03 0027 0015 00125.
+                ' digits with two decimals (5), each left-padded with zeros. Longer values are not
+                ' cut, so the code grows. For example, local 1, POS 3, session 27, voucher 15 and
+                ' amount 12.5 give 01 03 0027 0015 01250.
                 L = TPV.Nlocal.Text
                 N = TPV.Ntpv.Text
                 S = TPV.Nsesion.Text
                 ' Int drops any fraction of the voucher number. Text that is not numeric raises an
                 ' exception.
                 T = Int(Me.n_vale.Text)
-                ' Removing both separators keeps only the amount's digits. For example, 12.5
-                ' becomes 125.
-                P = Replace(importetot, ".", "")
+                ' Removing both separators keeps only the amount's digits, cents included. For
+                ' example, 12.5 becomes 1250.
+                P = Replace(Format(importetot, "0.00"), ".", "")
                 P = Replace(P, ",", "")
                 While Len(L) < 2
                     L = "0" & L

@@ -476,6 +476,32 @@ Public Class TicketsArqueos
     End Sub
 
     <Fact>
+    Sub Vale_por_importe_con_codigo_de_barras_de_su_importe_con_centimos()
+        AbrirTPV()
+        Dim n = CStr(Valor("SELECT IFNULL(MAX(CAST(n_vale AS UNSIGNED)), 0) + 1 FROM VALES"))
+        AbrirModal(Sub() F.TPV.Button30.PerformClick(), Function() F.VALES)
+        Ui(Sub() F.VALES.Button1.PerformClick())
+        ' The option that prints the voucher's bar code.
+        Dim barras = Ui(Function() LANMETO.My.Settings.impr_ticket_enri)
+        Dim texto As String
+        Try
+            Ui(Sub() LANMETO.My.Settings.impr_ticket_enri = True)
+            texto = ImprimirPdf(Sub()
+                                    With F.Vale_x_importe
+                                        .importe_vale.Text = "12,5" : .fechalistados2.Text = "2031-05-01"
+                                        .Button3.PerformClick()
+                                    End With
+                                End Sub, "12,50")
+        Finally
+            Ui(Sub() LANMETO.My.Settings.impr_ticket_enri = barras)
+        End Try
+        ' Under Mono a hidden window is left disabled by the next modal one: the next voucher gets a new window.
+        Ui(Sub() F.Vale_x_importe.Close())
+        ' The code ends in the voucher number and 12,50 as 01250, not as 00125 (a voucher of 1,25).
+        Assert.Contains(n.PadLeft(4, "0"c) & "01250", texto)
+    End Sub
+
+    <Fact>
     Sub Vale_por_ticket_con_las_lineas_elegidas()
         Tickets()
         AbrirTPV()
