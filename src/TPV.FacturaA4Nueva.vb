@@ -561,8 +561,8 @@ Partial Public Class TPV
         End While
         MR42.Close()
 
-        ' The totals block always starts at 935, no matter where the last group ended.
-        x = 920
+        ' The totals block starts at 935 at the earliest, and below the last group otherwise.
+        x = Math.Max(920, y)
 
         x = x + 15
         If dto.Text = "--" Then
