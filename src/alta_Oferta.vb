@@ -81,10 +81,10 @@ Public Class alta_Oferta
         Else
             iva1 = iva.Text
         End If
-        ' Builds the divisor as text. Rate "21" gives "1,21", and rate "4" is padded to "04" so it
-        ' gives "1,04" rather than "1,4". CDbl reads the comma as the decimal mark only under a
-        ' culture that uses it, and rates are expected to have one or two digits.
-        total = "1," & iva1
+        ' Builds the divisor as text with the current culture's decimal separator, which CDbl reads
+        ' back. Rate "21" gives "1,21", and rate "4" is padded to "04" so it gives "1,04" rather
+        ' than "1,4". Rates are expected to have one or two digits.
+        total = "1" & Globalization.CultureInfo.CurrentCulture.NumberFormat.NumberDecimalSeparator & iva1
         ' Net price from the VAT-inclusive one, e.g. 12.10 at 21 gives 12.10 / 1.21 = 10.00,
         ' rounded to 2 decimals.
         ps1.Text = Math.Round(CDbl(pc1.Text) / CDbl(total), 2)
@@ -112,7 +112,7 @@ Public Class alta_Oferta
         Else
             iva1 = iva.Text
         End If
-        total = "1," & iva1
+        total = "1" & Globalization.CultureInfo.CurrentCulture.NumberFormat.NumberDecimalSeparator & iva1
         ' Same divisor rule as pc1_Validated, applied to the offer price pair.
         pso1.Text = Math.Round(CDbl(pco1.Text) / CDbl(total), 2)
 

@@ -83,10 +83,10 @@ Public Class mod_oferta
             vat = iva.Text
         End If
         Dim mvat As String
-        ' The factor is built as text and read by CDbl in the current culture, so it relies on a
-        ' comma decimal separator; a rate of 21 gives "1,21" and a price of 121 gives 121 / 1.21 =
+        ' The factor is built as text with the current culture's decimal separator, which CDbl
+        ' reads back; a rate of 21 gives "1,21" (or "1.21") and a price of 121 gives 121 / 1.21 =
         ' 100.
-        mvat = "1," + vat
+        mvat = "1" + Globalization.CultureInfo.CurrentCulture.NumberFormat.NumberDecimalSeparator + vat
         pso1.Text = Math.Round(CDbl(pco1.Text) / CDbl(mvat), 2)
     End Sub
 

@@ -210,6 +210,23 @@ Public Class LabelsOffersImports
         Assert.Equal(0L, CLng(Valor("SELECT COUNT(*) FROM OFERTAS WHERE id=@p0", id)))
     End Sub
 
+    ''' <summary>Under a culture whose decimal mark is a period, the offer's net price is the VAT-inclusive one divided by 1.21.</summary>
+    <Fact>
+    Sub Oferta_con_punto_decimal_calcula_el_precio_sin_iva()
+        Dim cultura = Ui(Function() Threading.Thread.CurrentThread.CurrentCulture)
+        Try
+            Ui(Sub()
+                   Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("en-US")
+                   F.mod_oferta.iva.SelectedIndex = 0
+                   F.mod_oferta.pco1.Text = "121"
+                   GetType(Control).GetMethod("OnValidated", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(F.mod_oferta.pco1, {EventArgs.Empty})
+               End Sub)
+            Assert.Equal("100", Ui(Function() F.mod_oferta.pso1.Text))
+        Finally
+            Ui(Sub() Threading.Thread.CurrentThread.CurrentCulture = cultura)
+        End Try
+    End Sub
+
     Private Shared Sub Clic(g As DataGridView, fila As Integer)
         Dim m = GetType(DataGridView).GetMethod("OnCellClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
         m.Invoke(g, {New DataGridViewCellEventArgs(0, fila)})
