@@ -507,6 +507,33 @@ Public Class Venta
         ' Posted, the scanned lines' table is gone.
         Assert.Equal(0L, Valor("SELECT COUNT(*) FROM information_schema.tables WHERE table_schema = DATABASE() AND table_name = @p0", scan))
     End Sub
+
+    ''' <summary>Lots listed for an ingredient: a lot past its expiry date is red even after a lot with no expiry date.</summary>
+    <Fact>
+    Sub Lotes_tras_uno_sin_caducidad_marcan_el_caducado()
+        AbrirTPV()
+        Dim nlocal = Ui(Function() F.TPV.Nlocal.Text)
+        Ejecutar("DELETE FROM INCREMENTOS_DE_STOCK WHERE nombre_ingrediente LIKE 'IngVT%'")
+        Ejecutar("DELETE FROM INGREDIENTES WHERE descripcion LIKE 'IngVT%'")
+        Ejecutar("INSERT INTO INGREDIENTES (descripcion) VALUES ('IngVT Lotes')")
+        Dim ing = Valor("SELECT id FROM INGREDIENTES WHERE descripcion = 'IngVT Lotes'").ToString
+        Ejecutar("INSERT INTO INCREMENTOS_DE_STOCK (lote, fecha_caducidad, id_ingrediente, nombre_ingrediente, cantidad_incrementada_ingrediente, local, cantidad_vendida) VALUES " &
+                 "('VT-SIN', '', @p0, 'IngVT Lotes', '10', @p1, '0'), ('VT-CAD', '2020-01-01', @p0, 'IngVT Lotes', '10', @p1, '0')", ing, nlocal)
+        ' The lots listed as the sales screen's lote_STOCK lists them, and the window shown as it shows it.
+        Dim hecho = False
+        Posponer(Sub()
+                     F.select_lote.DataGrid4.DataSource = F.Form1.tabla_sql("SELECT ID,id_ingrediente,Nombre_Ingrediente,lote,albaran,fecha,fecha_caducidad,cantidad_incrementada_ingrediente,cantidad_vendida  FROM INCREMENTOS_DE_STOCK where (id_ingrediente =@p0) and (local =@p1) and (cantidad_incrementada_ingrediente <> cantidad_vendida);", ing, nlocal).DefaultView
+                     F.select_lote.Timer1.Enabled = True
+                     F.select_lote.ShowDialog()
+                     hecho = True
+                 End Sub)
+        EsperarA(Function() F.select_lote.Visible AndAlso Not F.select_lote.Timer1.Enabled)
+        Dim color = Ui(Function() F.select_lote.DataGrid4.Rows.Cast(Of DataGridViewRow).First(Function(r) r.Cells(3).Value.ToString = "VT-CAD").DefaultCellStyle.ForeColor)
+        Ui(Sub() Clic(F.select_lote.Button2))
+        EsperarA(Function() hecho, "la ventana de lotes no se cerró")
+        Assert.Equal(Drawing.Color.Red, color)
+    End Sub
+
     ''' <summary>The ingredients ("name=price") and the sales screen opened, which fills the article's ingredient lists; their places in those lists.</summary>
     Private Shared Function AbrirTPVConIngredientes(ParamArray ingredientes As String()) As List(Of String)
         Ejecutar("DELETE FROM INGREDIENTES WHERE descripcion LIKE 'IngVC%'")
