@@ -159,8 +159,8 @@ Public Class alta_Oferta
 
     ''' <summary>
     ''' Loads the offer whose ID is in the first cell into mod_oferta, then sets its article's VAT,
-    ''' and opens it for editing. The three handlers below repeat this for the other grid click
-    ''' events.
+    ''' and opens it for editing. The two double-click handlers below repeat this; the content click
+    ''' handler leaves at once, as this one already handles that click.
     ''' </summary>
     Private Sub DataGrid4_CellClick(sender As Object, e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DataGrid4.CellClick
         Dim codigo As Object
@@ -267,6 +267,8 @@ Public Class alta_Oferta
     End Sub
 
     Private Sub DataGrid4_CellContentClick(sender As Object, e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DataGrid4.CellContentClick
+        ' CellClick is raised for the same click and already opens the offer's edit form.
+        Exit Sub
         Dim codigo As Object
         If e.RowIndex < 0 Then Exit Sub
         codigo = DataGrid4.Rows(e.RowIndex).Cells(0).Value

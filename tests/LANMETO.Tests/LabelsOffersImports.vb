@@ -232,6 +232,49 @@ Public Class LabelsOffersImports
         m.Invoke(g, {New DataGridViewCellEventArgs(0, fila)})
     End Sub
 
+    ''' <summary>One click on the text of an offer's cell (CellClick, then CellContentClick) opens its editor once.</summary>
+    <Fact>
+    Sub Oferta_un_clic_en_el_texto_abre_su_edicion_una_vez()
+        Dim nombre = "OFER " & Guid.NewGuid().ToString().Substring(0, 8)
+        Ejecutar("INSERT INTO OFERTAS (id_Art, art, fecha_desde, fecha_hasta, precio_oferta, precio_oferta_c) VALUES ('0', @p0, '2031-01-01', '2031-01-31', '1', '1')", nombre)
+        Dim id = CLng(Valor("SELECT MAX(id) FROM OFERTAS WHERE art=@p0", nombre))
+        Menu("Articulos en oferta")
+        Dim veces = 0
+        Dim hecho = False
+        Dim fallo As Exception = Nothing
+        Dim cierre As New Windows.Forms.Timer With {.Interval = 100}
+        AddHandler cierre.Tick, Sub()
+                                    If F.mod_oferta.Visible Then
+                                        veces += 1
+                                        F.mod_oferta.Hide()
+                                    End If
+                                End Sub
+        Ui(Sub()
+               Dim g = F.alta_Oferta.DataGrid4
+               Dim fila = g.Rows.Cast(Of DataGridViewRow).First(Function(r) CLng(r.Cells(0).Value) = id).Index
+               cierre.Start()
+               F.alta_Oferta.BeginInvoke(New Action(Sub()
+                                                        Try
+                                                            Clic(g, fila)
+                                                            GetType(DataGridView).GetMethod("OnCellContentClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(g, {New DataGridViewCellEventArgs(0, fila)})
+                                                        Catch ex As Exception
+                                                            fallo = ex
+                                                        Finally
+                                                            hecho = True
+                                                        End Try
+                                                    End Sub))
+           End Sub)
+        Try
+            While Not hecho
+                Esperar(100)
+            End While
+        Finally
+            Ui(Sub() cierre.Stop())
+        End Try
+        Assert.Null(fallo)
+        Assert.Equal(1, veces)
+    End Sub
+
     <Fact>
     Sub Promociones_por_importe_se_dan_de_alta_y_se_cambian()
         Dim nombre = "PROMO " & Guid.NewGuid().ToString().Substring(0, 8)
