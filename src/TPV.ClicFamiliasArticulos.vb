@@ -364,10 +364,11 @@ Partial Public Class TPV
 
         With select_lote
             .DataGrid4.DataSource = ds.Tables(0).DefaultView
-            ' Widths of 1 keep ID and id_ingrediente in the grid, where they can still be read
-            ' from the rows, while hiding them on screen.
-            .DataGrid4.Columns(0).Width = 1
-            .DataGrid4.Columns(1).Width = 1
+            ' Widths of 5, the narrowest a column takes (its MinimumWidth; less throws), keep ID
+            ' and id_ingrediente in the grid, where they can still be read from the rows, while
+            ' hiding them on screen.
+            .DataGrid4.Columns(0).Width = 5
+            .DataGrid4.Columns(1).Width = 5
             .DataGrid4.Columns(2).Width = 220
             .DataGrid4.Columns(3).Width = 100
             .DataGrid4.Columns(4).Width = 100

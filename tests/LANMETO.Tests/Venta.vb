@@ -519,12 +519,10 @@ Public Class Venta
         Dim ing = Valor("SELECT id FROM INGREDIENTES WHERE descripcion = 'IngVT Lotes'").ToString
         Ejecutar("INSERT INTO INCREMENTOS_DE_STOCK (lote, fecha_caducidad, id_ingrediente, nombre_ingrediente, cantidad_incrementada_ingrediente, local, cantidad_vendida) VALUES " &
                  "('VT-SIN', '', @p0, 'IngVT Lotes', '10', @p1, '0'), ('VT-CAD', '2020-01-01', @p0, 'IngVT Lotes', '10', @p1, '0')", ing, nlocal)
-        ' The lots listed as the sales screen's lote_STOCK lists them, and the window shown as it shows it.
+        ' The sales screen lists the ingredient's lots and shows the lot window.
         Dim hecho = False
         Posponer(Sub()
-                     F.select_lote.DataGrid4.DataSource = F.Form1.tabla_sql("SELECT ID,id_ingrediente,Nombre_Ingrediente,lote,albaran,fecha,fecha_caducidad,cantidad_incrementada_ingrediente,cantidad_vendida  FROM INCREMENTOS_DE_STOCK where (id_ingrediente =@p0) and (local =@p1) and (cantidad_incrementada_ingrediente <> cantidad_vendida);", ing, nlocal).DefaultView
-                     F.select_lote.Timer1.Enabled = True
-                     F.select_lote.ShowDialog()
+                     F.TPV.lote_STOCK(ing)
                      hecho = True
                  End Sub)
         EsperarA(Function() F.select_lote.Visible AndAlso Not F.select_lote.Timer1.Enabled)
