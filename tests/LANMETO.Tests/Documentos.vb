@@ -54,6 +54,11 @@ Public Class Documentos
            End Sub)
     End Sub
 
+    ''' <summary>A button's click as its handler gets it, also where the window is left disabled by an earlier modal one.</summary>
+    Private Shared Sub Clic(boton As Button)
+        boton.GetType().GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(boton, {EventArgs.Empty})
+    End Sub
+
     Private Function Filas(rejilla As Func(Of DataGridView)) As Integer
         Return Ui(Function() rejilla().Rows.Cast(Of DataGridViewRow).Count(Function(x) Not x.IsNewRow))
     End Function
@@ -487,14 +492,16 @@ Public Class Documentos
         Dialogo(Sub() F.modificar_linea_de_pedido_de_Cliente.ShowDialog(), Function() F.modificar_linea_de_pedido_de_Cliente.Visible,
                 Sub()
                     EsperarA(Function() Not F.modificar_linea_de_pedido_de_Cliente.Timer1.Enabled AndAlso F.modificar_linea_de_pedido_de_Cliente.articulo.Text = "DocArt uno", "la línea no se cargó")
-                    Dialogo(Sub() F.modificar_linea_de_pedido_de_Cliente.Button1.PerformClick(), Function() F.ARTICULOS.Visible,
+                    ' The article list as on a new start: an earlier window may have left it open or disabled.
+                    Ui(Sub() F.ARTICULOS.Dispose())
+                    Dialogo(Sub() Clic(F.modificar_linea_de_pedido_de_Cliente.Button1), Function() F.ARTICULOS.Visible,
                             Sub() Ui(Sub()
                                          F.Form1.llenarARTICULOS_nuevo()
                                          Dim g = F.ARTICULOS.DataGrid4
                                          Dim fila = g.Rows.Cast(Of DataGridViewRow).First(Function(x) Convert.ToString(x.Cells(0).Value) = otro).Index
                                          g.GetType().GetMethod("OnCellDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(g, {New DataGridViewCellEventArgs(5, fila)})
                                      End Sub))
-                    Ui(Sub() F.modificar_linea_de_pedido_de_Cliente.Button9.PerformClick())
+                    Ui(Sub() Clic(F.modificar_linea_de_pedido_de_Cliente.Button9))
                 End Sub)
         Assert.Equal("DocArt dos|" & otro & "|3,00", Valor("SELECT CONCAT_WS('|', descripcion_articulo, codigo_articulo, total_linea) FROM LINEAS_PEDIDOS_DE_CLIENTES WHERE codigo_pedido = '99315'"))
     End Sub
@@ -516,14 +523,16 @@ Public Class Documentos
         Dialogo(Sub() F.modificar_linea_de_albaran_de_Cliente.ShowDialog(), Function() F.modificar_linea_de_albaran_de_Cliente.Visible,
                 Sub()
                     EsperarA(Function() Not F.modificar_linea_de_albaran_de_Cliente.Timer1.Enabled AndAlso F.modificar_linea_de_albaran_de_Cliente.articulo.Text = "DocArt uno", "la línea no se cargó")
-                    Dialogo(Sub() F.modificar_linea_de_albaran_de_Cliente.Button1.PerformClick(), Function() F.ARTICULOS.Visible,
+                    ' The article list as on a new start: an earlier window may have left it open or disabled.
+                    Ui(Sub() F.ARTICULOS.Dispose())
+                    Dialogo(Sub() Clic(F.modificar_linea_de_albaran_de_Cliente.Button1), Function() F.ARTICULOS.Visible,
                             Sub() Ui(Sub()
                                          F.Form1.llenarARTICULOS_nuevo()
                                          Dim g = F.ARTICULOS.DataGrid4
                                          Dim fila = g.Rows.Cast(Of DataGridViewRow).First(Function(x) Convert.ToString(x.Cells(0).Value) = otro).Index
                                          g.GetType().GetMethod("OnCellDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(g, {New DataGridViewCellEventArgs(5, fila)})
                                      End Sub))
-                    Ui(Sub() F.modificar_linea_de_albaran_de_Cliente.Button9.PerformClick())
+                    Ui(Sub() Clic(F.modificar_linea_de_albaran_de_Cliente.Button9))
                 End Sub)
         Assert.Equal("DocArt dos|" & otro & "|3,00", Valor("SELECT CONCAT_WS('|', descripcion_articulo, codigo_Articulo, total_linea) FROM LINEAS_ALBARANES_DE_CLIENTES WHERE codigo_albaran = '99316'"))
     End Sub
@@ -576,14 +585,16 @@ Public Class Documentos
         Dialogo(Sub() F.modificar_linea_de_pedido_a_proveedores.ShowDialog(), Function() F.modificar_linea_de_pedido_a_proveedores.Visible,
                 Sub()
                     EsperarA(Function() Not F.modificar_linea_de_pedido_a_proveedores.Timer1.Enabled AndAlso F.modificar_linea_de_pedido_a_proveedores.articulo.Text = "DocArt uno", "la línea no se cargó")
-                    Dialogo(Sub() F.modificar_linea_de_pedido_a_proveedores.Button1.PerformClick(), Function() F.ARTICULOS.Visible,
+                    ' The article list as on a new start: an earlier window may have left it open or disabled.
+                    Ui(Sub() F.ARTICULOS.Dispose())
+                    Dialogo(Sub() Clic(F.modificar_linea_de_pedido_a_proveedores.Button1), Function() F.ARTICULOS.Visible,
                             Sub() Ui(Sub()
                                          F.Form1.llenarARTICULOS_nuevo()
                                          Dim g = F.ARTICULOS.DataGrid4
                                          Dim fila = g.Rows.Cast(Of DataGridViewRow).First(Function(x) Convert.ToString(x.Cells(0).Value) = otro).Index
                                          g.GetType().GetMethod("OnCellDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(g, {New DataGridViewCellEventArgs(5, fila)})
                                      End Sub))
-                    Ui(Sub() F.modificar_linea_de_pedido_a_proveedores.Button9.PerformClick())
+                    Ui(Sub() Clic(F.modificar_linea_de_pedido_a_proveedores.Button9))
                 End Sub)
         Assert.Equal("DocArt dos|" & otro & "|1,50", Valor("SELECT CONCAT_WS('|', descripcion_articulo, codigo_Articulo, total_linea) FROM LINEAS_PEDIDOS_A_PROVEEDORES WHERE codigo_pedido = '99317'"))
     End Sub
@@ -605,14 +616,16 @@ Public Class Documentos
         Dialogo(Sub() F.Modificar_linea_de_albaran_a_PROVEEDORES.ShowDialog(), Function() F.Modificar_linea_de_albaran_a_PROVEEDORES.Visible,
                 Sub()
                     EsperarA(Function() Not F.Modificar_linea_de_albaran_a_PROVEEDORES.Timer1.Enabled AndAlso F.Modificar_linea_de_albaran_a_PROVEEDORES.articulo.Text = "DocArt uno", "la línea no se cargó")
-                    Dialogo(Sub() F.Modificar_linea_de_albaran_a_PROVEEDORES.Button1.PerformClick(), Function() F.ARTICULOS.Visible,
+                    ' The article list as on a new start: an earlier window may have left it open or disabled.
+                    Ui(Sub() F.ARTICULOS.Dispose())
+                    Dialogo(Sub() Clic(F.Modificar_linea_de_albaran_a_PROVEEDORES.Button1), Function() F.ARTICULOS.Visible,
                             Sub() Ui(Sub()
                                          F.Form1.llenarARTICULOS_nuevo()
                                          Dim g = F.ARTICULOS.DataGrid4
                                          Dim fila = g.Rows.Cast(Of DataGridViewRow).First(Function(x) Convert.ToString(x.Cells(0).Value) = otro).Index
                                          g.GetType().GetMethod("OnCellDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(g, {New DataGridViewCellEventArgs(5, fila)})
                                      End Sub))
-                    Ui(Sub() F.Modificar_linea_de_albaran_a_PROVEEDORES.Button9.PerformClick())
+                    Ui(Sub() Clic(F.Modificar_linea_de_albaran_a_PROVEEDORES.Button9))
                 End Sub)
         Assert.Equal("DocArt dos|" & otro & "|1,50", Valor("SELECT CONCAT_WS('|', descripcion_articulo, codigo_Articulo, total_linea) FROM LINEAS_ALBARANES_A_PROVEEDORES WHERE codigo_albaran = '99318'"))
     End Sub
