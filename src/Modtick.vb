@@ -429,17 +429,22 @@ Private Sub fecha_Click(sender As Object, e As EventArgs) Handles fecha.Click
     End Sub
     ''' <summary>
     ''' Deletes the ticket header from TICKETS first and then its lines from L_TICKETS, both matched
-    ''' on n_ticket alone. If the header delete throws, the error is logged and the lines are kept.
+    ''' on n_ticket and on the local and TPV codes of the combos, as llenar_ltickect loads them, so a
+    ''' ticket of the same number in another local or TPV stays. If the header delete throws, the error is logged and the lines are kept.
     ''' If the lines delete throws, the header is already gone. In both cases no message is shown
     ''' and the window stays open.
     ''' </summary>
     Public Sub eliminar_ticket(ticket As String)
         If Form1.dbCon IsNot Nothing Then Form1.dbCon.Close()
         Form1.dbCon.Open()
-        Dim comandSQL As String = "delete from TICKETS where n_ticket = @ticket;"
+        Dim CODIGO As String = Split(Me.local.SelectedItem.ToString, " ")(0)
+        Dim cod_tpv As String = Split(Me.tpv.SelectedItem.ToString, " ")(0)
+        Dim comandSQL As String = "delete from TICKETS where n_ticket = @ticket and local = @local and TPV = @tpv;"
         Dim SQLcomando As New MySqlCommand
         SQLcomando.CommandText = comandSQL
         SQLcomando.Parameters.AddWithValue("@ticket", ticket)
+        SQLcomando.Parameters.AddWithValue("@local", CODIGO)
+        SQLcomando.Parameters.AddWithValue("@tpv", cod_tpv)
         SQLcomando.CommandType = CommandType.Text
         SQLcomando.Connection = Form1.dbCon
         Try
@@ -452,10 +457,12 @@ Private Sub fecha_Click(sender As Object, e As EventArgs) Handles fecha.Click
         End Try
 
 
-        comandSQL = "delete from L_TICKETS where n_ticket = @ticket;"
+        comandSQL = "delete from L_TICKETS where n_ticket = @ticket and local = @local and TPV = @tpv;"
         SQLcomando = New MySqlCommand
         SQLcomando.CommandText = comandSQL
         SQLcomando.Parameters.AddWithValue("@ticket", ticket)
+        SQLcomando.Parameters.AddWithValue("@local", CODIGO)
+        SQLcomando.Parameters.AddWithValue("@tpv", cod_tpv)
         SQLcomando.CommandType = CommandType.Text
         SQLcomando.Connection = Form1.dbCon
         Try

@@ -235,6 +235,28 @@ Public Class TicketsArqueos
         End Try
     End Sub
 
+    <Fact>
+    Sub Modtick_borra_solo_el_ticket_de_su_TPV()
+        Ejecutar("INSERT INTO LOCALES (id, descripcion) VALUES (1, 'Local uno') ON DUPLICATE KEY UPDATE id = id")
+        Ejecutar("INSERT INTO TPV (id, n_local, descripcion) VALUES (1, '1', 'Caja uno') ON DUPLICATE KEY UPDATE n_local = '1'")
+        Ejecutar("REPLACE INTO CAMAREROS (id, nombre, fechaalta, n_tarjeta, activo, encargado) VALUES (9741, 'EncargadoTA', '2024-01-01', 'EN9741', '1', '1')")
+        MismoNumeroEnDosTPV()
+        ' The ticket of till 1 is opened, and a manager's card allows its delete.
+        AbrirModal(Sub() Evento(F.TICKETS_ventas_de_CLIENTES.DataGrid4, "OnCellDoubleClick", 1, Filas(F.TICKETS_ventas_de_CLIENTES.DataGrid4, "TPV").IndexOf("1")), Function() F.Modtick)
+        Assert.Equal({"TC1"}, Ui(Function() Filas(F.Modtick.DataGridView1, "cod_art")))
+        AbrirModal(Sub() Venta.Clic(F.Modtick.Button5), Function() F.IDentificacion_encargado)
+        Ui(Sub()
+               F.IDentificacion_encargado.TextBox1.Text = "EN9741"
+               Venta.Clic(F.IDentificacion_encargado.Button1)
+           End Sub)
+        EsperarA(Function() CLng(Valor("SELECT COUNT(*) FROM TICKETS WHERE n_ticket = '97041' AND TPV = '1'")) = 0, "no se borró")
+        Esperar(300)
+        Ejecutar("DELETE FROM CAMAREROS WHERE id = 9741")
+        ' Till 2's ticket of the same number keeps its header and its line.
+        Assert.Equal("0|1|0|1", Valor("SELECT CONCAT_WS('|', (SELECT COUNT(*) FROM L_TICKETS WHERE n_ticket = '97041' AND TPV = '1'), (SELECT COUNT(*) FROM TICKETS WHERE n_ticket = '97041' AND TPV = '2'), " &
+                                      "(SELECT COUNT(*) FROM TICKETS WHERE n_ticket = '97041' AND TPV = '1'), (SELECT COUNT(*) FROM L_TICKETS WHERE n_ticket = '97041' AND TPV = '2'))"))
+    End Sub
+
     ''' <summary>One click on the text of a line's cell (CellClick, then CellContentClick) opens the line editor once.</summary>
     <Fact>
     Sub Modtick_un_clic_en_el_texto_abre_la_linea_una_vez()
