@@ -54,8 +54,8 @@ Public Class vale_X_ticket
 
     End Sub
     ''' <summary>
-    ''' Fills the grid with the ticket's item lines. These are matched on n_ticket alone, while the
-    ''' header query also filters on TPV.
+    ''' Fills the grid with the ticket's item lines. These are matched on n_ticket and TPV, as the
+    ''' header query is, so lines of another TPV's ticket with the same number are left out.
     ''' </summary>
     Sub llenar_ltickect()
         ' Closing first keeps Open from throwing when the shared connection was left open.
@@ -72,7 +72,8 @@ Public Class vale_X_ticket
         Dim cmd As MySqlCommand
         cmd = New MySqlCommand
         cmd.Connection = Form1.dbCon
-        cmd.CommandText = "SELECT cod_Art,num_art,desc_art,total_importe FROM L_TICKETS where (n_ticket = '" & Int(n_ticket.Text) & "');"
+        cmd.CommandText = "SELECT cod_Art,num_art,desc_art,total_importe FROM L_TICKETS where (n_ticket = '" & Int(n_ticket.Text) & "') and (TPV = @tpv);"
+        cmd.Parameters.AddWithValue("@tpv", CStr(Int(ntpv.Text)))
         cmd.CommandType = CommandType.Text
         cmd.Connection = Form1.dbCon
         da = New MySqlDataAdapter(cmd)

@@ -611,6 +611,30 @@ Public Class TicketsArqueos
     End Sub
 
     <Fact>
+    Sub Vale_por_ticket_cuyo_numero_tiene_otro_TPV()
+        Ejecutar("DELETE FROM L_TICKETS WHERE n_ticket = '97051'")
+        Ejecutar("DELETE FROM TICKETS WHERE n_ticket = '97051'")
+        Ejecutar("INSERT INTO TICKETS (n_ticket, local, TPV, sesion, f_pago, fecha, hora, importe_entregado_fp1, importe_total, tipo, anulado) VALUES " &
+                 "('97051', '1', '1', '9751', 'Contado', '2031-07-12', '10:00:00', '6,05', '6,05', 'Venta', '0'), ('97051', '1', '2', '9752', 'Contado', '2031-07-12', '11:00:00', '9,68', '9,68', 'Venta', '0')")
+        Ejecutar("INSERT INTO L_TICKETS (n_ticket, local, TPV, cod_art, Desc_art, num_art, fecha, precio_SIVA, Precio_CIVA, total_importe, tipo_iva) VALUES " &
+                 "('97051', '1', '1', 'TC1', 'Cafe de uno', '1', '2031-07-12', '5,00', '6,05', '6,05', '1'), ('97051', '1', '2', 'TC2', 'Te de dos', '1', '2031-07-12', '8,00', '9,68', '9,68', '1')")
+        AbrirTPV()
+        AbrirModal(Sub() F.TPV.Button30.PerformClick(), Function() F.VALES)
+        Ui(Sub() F.VALES.Button5.PerformClick())
+        ' The bar code of till 1's ticket: the grid holds its line only.
+        Ui(Sub() F.vale_X_ticket.n_cb_ticket.Text = "101975100097051")
+        Dim lineas = Ui(Function() Filas(F.vale_X_ticket.DataGrid4, "desc_art"))
+        Dim total = Ui(Function() F.vale_X_ticket.imp_tot.Text)
+        ' Under Mono a hidden window is left disabled by the next modal one: the next voucher gets a new window.
+        Ui(Sub()
+               F.vale_X_ticket.Close()
+               F.VALES.Button4.PerformClick()
+           End Sub)
+        Assert.Equal({"Cafe de uno"}, lineas)
+        Assert.Equal("6,05", total)
+    End Sub
+
+    <Fact>
     Sub Anular_vale_con_un_codigo_corto()
         AbrirTPV()
         AbrirModal(Sub() F.TPV.Button30.PerformClick(), Function() F.VALES)
