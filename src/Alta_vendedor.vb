@@ -145,8 +145,11 @@ Public Class alta_vendedor
                     CheckBox_dtpva_m_varios.Checked = False
                     CheckBox_dtpva_m_recargar.Checked = False
                     CheckBox_dtpva_m_mod_lin.Checked = False
-                    ' CheckBox1, CheckBox2 and CheckBox3 are not reset, so the next vendor starts
-                    ' with the previous choices.
+                    ' Activo, Encargado and Gestion go back to how the form starts, so the next
+                    ' vendor gets none of the previous choices.
+                    CheckBox1.Checked = True
+                    CheckBox2.Checked = False
+                    CheckBox3.Checked = False
                     PictureBox1.Image = Nothing
 
                     ' ncod is first cleared and then refilled, so ncod_TextChanged fires twice.
@@ -196,6 +199,9 @@ Public Class alta_vendedor
                 CheckBox_dtpva_m_varios.Checked = False
                 CheckBox_dtpva_m_recargar.Checked = False
                 CheckBox_dtpva_m_mod_lin.Checked = False
+                CheckBox1.Checked = True
+                CheckBox2.Checked = False
+                CheckBox3.Checked = False
                 PictureBox1.Image = Nothing
 
                 ncod.Text = Form1.ultcam
@@ -286,7 +292,7 @@ Public Class alta_vendedor
 
     Private Sub ncod_TextChanged(sender As Object, e As EventArgs) Handles ncod.TextChanged
         ' Code 1 is the first vendor, and the help text requires the first vendor to have Acceso a
-        ' Gestion. Nothing here ever unticks the box again.
+        ' Gestion. Only a save unticks the box again, before the next code is filled in.
         If ncod.Text = "1" Then
             CheckBox3.Checked = True
         End If

@@ -510,6 +510,33 @@ Public Class TillsCash
     End Sub
 
     <Fact>
+    Sub Alta_de_vendedor_no_pasa_sus_permisos_al_siguiente()
+        Ejecutar("DELETE FROM CAMAREROS WHERE usuario IN ('altaTC1', 'altaTC2')")
+        MenuDe("menu_mas", "Vendedores")
+        ' Two sellers registered in turn: the first inactive, manager and with management access,
+        ' the second with its boxes as the window shows them.
+        For Each usuario In {"altaTC1", "altaTC2"}
+            Dialogo(Sub() F.vendedores.Button1.PerformClick(), Function() F.alta_vendedor.Visible,
+                    Sub()
+                        Ui(Sub()
+                               With F.alta_vendedor
+                                   .usuario.Text = usuario : .nombrealta.Text = usuario
+                                   .pw1.Text = "1" : .pw2.Text = "1"
+                                   If usuario = "altaTC1" Then
+                                       .CheckBox1.Checked = False : .CheckBox2.Checked = True : .CheckBox3.Checked = True
+                                   End If
+                                   Venta.Clic(.Button1)
+                               End With
+                           End Sub)
+                    End Sub)
+        Next
+        Ui(Sub() F.vendedores.Hide())
+        Dim permisos = {"altaTC1", "altaTC2"}.Select(Function(u) CStr(Valor("SELECT CONCAT_WS('|', activo, encargado, gestion) FROM CAMAREROS WHERE usuario = @p0", u))).ToList()
+        Ejecutar("DELETE FROM CAMAREROS WHERE usuario IN ('altaTC1', 'altaTC2')")
+        Assert.Equal({"0|1|1", "1|0|0"}, permisos)
+    End Sub
+
+    <Fact>
     Sub Vendedor_se_borra_con_el_idioma_ingles()
         Ejecutar("REPLACE INTO CAMAREROS (id, nombre, fechaalta, activo) VALUES (9304, 'Borrar', '2024-01-01', '1')")
         MenuDe("menu_mas", "Vendedores")
