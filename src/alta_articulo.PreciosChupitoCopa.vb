@@ -416,10 +416,9 @@ Partial Public Class alta_articulo
         Else
             valor2 = iva.Text
         End If
-        ' The divisor is built as text, so "1,21" becomes 1.21 only under a culture whose decimal
-        ' separator is a comma. Where the comma is a group separator, the same text converts to
-        ' 121 and the net price comes out 100 times too small.
-        valor = "1," + valor2
+        ' The divisor is built as text with the current culture's decimal separator, which the
+        ' division reads back: "1,21" (or "1.21") becomes 1.21.
+        valor = "1" + Globalization.CultureInfo.CurrentCulture.NumberFormat.NumberDecimalSeparator + valor2
         ' Converts the gross price back to net, rounded to two decimals. Math.Round on a Double
         ' rounds midpoints to the even digit. At rate 21: 121 / 1.21 = 100, and 10 / 1.21 =
         ' 8.2644... is shown as 8.26.
@@ -438,7 +437,7 @@ Partial Public Class alta_articulo
         Else
             valor2 = iva.Text
         End If
-        valor = "1," + valor2
+        valor = "1" + Globalization.CultureInfo.CurrentCulture.NumberFormat.NumberDecimalSeparator + valor2
         tps2.Text = Math.Round(tpc2.Text / valor, 2)
     End Sub
 
@@ -449,7 +448,7 @@ Partial Public Class alta_articulo
         Else
             valor2 = iva.Text
         End If
-        valor = "1," + valor2
+        valor = "1" + Globalization.CultureInfo.CurrentCulture.NumberFormat.NumberDecimalSeparator + valor2
         tps3.Text = Math.Round(tpc3.Text / valor, 2)
     End Sub
 
@@ -461,7 +460,7 @@ Partial Public Class alta_articulo
         Else
             valor2 = iva.Text
         End If
-        valor = "1," + valor2
+        valor = "1" + Globalization.CultureInfo.CurrentCulture.NumberFormat.NumberDecimalSeparator + valor2
         tps4.Text = Math.Round(tpc4.Text / valor, 2)
     End Sub
 
@@ -473,7 +472,7 @@ Partial Public Class alta_articulo
         Else
             valor2 = iva.Text
         End If
-        valor = "1," + valor2
+        valor = "1" + Globalization.CultureInfo.CurrentCulture.NumberFormat.NumberDecimalSeparator + valor2
         tps5.Text = Math.Round(tpc5.Text / valor, 2)
     End Sub
 
@@ -485,7 +484,7 @@ Partial Public Class alta_articulo
         Else
             valor2 = iva.Text
         End If
-        valor = "1," + valor2
+        valor = "1" + Globalization.CultureInfo.CurrentCulture.NumberFormat.NumberDecimalSeparator + valor2
         tps6.Text = Math.Round(tpc6.Text / valor, 2)
     End Sub
 
@@ -497,7 +496,7 @@ Partial Public Class alta_articulo
         Else
             valor2 = iva.Text
         End If
-        valor = "1," + valor2
+        valor = "1" + Globalization.CultureInfo.CurrentCulture.NumberFormat.NumberDecimalSeparator + valor2
         tps7.Text = Math.Round(tpc7.Text / valor, 2)
     End Sub
 
@@ -509,7 +508,7 @@ Partial Public Class alta_articulo
         Else
             valor2 = iva.Text
         End If
-        valor = "1," + valor2
+        valor = "1" + Globalization.CultureInfo.CurrentCulture.NumberFormat.NumberDecimalSeparator + valor2
         tps8.Text = Math.Round(tpc8.Text / valor, 2)
     End Sub
 
@@ -521,7 +520,7 @@ Partial Public Class alta_articulo
         Else
             valor2 = iva.Text
         End If
-        valor = "1," + valor2
+        valor = "1" + Globalization.CultureInfo.CurrentCulture.NumberFormat.NumberDecimalSeparator + valor2
         tps9.Text = Math.Round(tpc9.Text / valor, 2)
     End Sub
 
@@ -536,7 +535,7 @@ Partial Public Class alta_articulo
         Else
             valor2 = iva.Text
         End If
-        valor = "1," + valor2
+        valor = "1" + Globalization.CultureInfo.CurrentCulture.NumberFormat.NumberDecimalSeparator + valor2
         cps1.Text = Math.Round(cpc1.Text / valor, 2)
     End Sub
 
@@ -548,7 +547,7 @@ Partial Public Class alta_articulo
         Else
             valor2 = iva.Text
         End If
-        valor = "1," + valor2
+        valor = "1" + Globalization.CultureInfo.CurrentCulture.NumberFormat.NumberDecimalSeparator + valor2
         cps2.Text = Math.Round(cpc2.Text / valor, 2)
     End Sub
 
@@ -560,7 +559,7 @@ Partial Public Class alta_articulo
         Else
             valor2 = iva.Text
         End If
-        valor = "1," + valor2
+        valor = "1" + Globalization.CultureInfo.CurrentCulture.NumberFormat.NumberDecimalSeparator + valor2
         cps3.Text = Math.Round(cpc3.Text / valor, 2)
     End Sub
 
@@ -572,7 +571,7 @@ Partial Public Class alta_articulo
         Else
             valor2 = iva.Text
         End If
-        valor = "1," + valor2
+        valor = "1" + Globalization.CultureInfo.CurrentCulture.NumberFormat.NumberDecimalSeparator + valor2
         cps4.Text = Math.Round(cpc4.Text / valor, 2)
     End Sub
 
@@ -584,7 +583,7 @@ Partial Public Class alta_articulo
         Else
             valor2 = iva.Text
         End If
-        valor = "1," + valor2
+        valor = "1" + Globalization.CultureInfo.CurrentCulture.NumberFormat.NumberDecimalSeparator + valor2
         cps5.Text = Math.Round(cpc5.Text / valor, 2)
     End Sub
 
@@ -596,7 +595,7 @@ Partial Public Class alta_articulo
         Else
             valor2 = iva.Text
         End If
-        valor = "1," + valor2
+        valor = "1" + Globalization.CultureInfo.CurrentCulture.NumberFormat.NumberDecimalSeparator + valor2
         cps6.Text = Math.Round(cpc6.Text / valor, 2)
     End Sub
 
@@ -609,7 +608,7 @@ Partial Public Class alta_articulo
         Else
             valor2 = iva.Text
         End If
-        valor = "1," + valor2
+        valor = "1" + Globalization.CultureInfo.CurrentCulture.NumberFormat.NumberDecimalSeparator + valor2
         cps7.Text = Math.Round(cpc7.Text / valor, 2)
     End Sub
 
@@ -622,7 +621,7 @@ Partial Public Class alta_articulo
         Else
             valor2 = iva.Text
         End If
-        valor = "1," + valor2
+        valor = "1" + Globalization.CultureInfo.CurrentCulture.NumberFormat.NumberDecimalSeparator + valor2
         cps8.Text = Math.Round(cpc8.Text / valor, 2)
     End Sub
 
@@ -635,7 +634,7 @@ Partial Public Class alta_articulo
         Else
             valor2 = iva.Text
         End If
-        valor = "1," + valor2
+        valor = "1" + Globalization.CultureInfo.CurrentCulture.NumberFormat.NumberDecimalSeparator + valor2
         cps9.Text = Math.Round(cpc9.Text / valor, 2)
     End Sub
 

@@ -661,4 +661,37 @@ Public Class Articulos
         Assert.Null(fallo)
         Assert.Contains("ARTTEST Clavo", halladas)
     End Sub
+
+    ''' <summary>Under a culture whose decimal mark is a period, a new article's shot price with VAT of 121 at rate 21 gives 100 without VAT.</summary>
+    <Fact>
+    Sub Alta_precio_de_chupito_con_punto_decimal_calcula_el_precio_sin_iva()
+        Dim fallo As Exception = Nothing
+        Dim precio As String = ""
+        Ui(Sub()
+               Menu("Artículos").PerformClick()
+               EnDialogo(Sub()
+                             With F.alta_articulo
+                                 Dim antes = { .tps1.Text, .tpc1.Text}
+                                 Dim cultura = Threading.Thread.CurrentThread.CurrentCulture
+                                 Try
+                                     .iva.SelectedIndex = 1
+                                     Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("en-US")
+                                     .tpc1.Text = "121"
+                                     Salir(.tpc1)
+                                     precio = .tps1.Text
+                                 Catch ex As Exception
+                                     fallo = ex
+                                 Finally
+                                     Threading.Thread.CurrentThread.CurrentCulture = cultura
+                                 End Try
+                                 .tps1.Text = antes(0) : .tpc1.Text = antes(1)
+                                 Clic(.Button4)
+                             End With
+                         End Sub)
+               Clic(F.ARTICULOS.ToolStripMenuItem1)
+           End Sub)
+        Esperar(400)
+        Assert.Null(fallo)
+        Assert.Equal("100", precio)
+    End Sub
 End Class
