@@ -1018,13 +1018,13 @@ Partial Public Class importar_art_desde_excel
                 End Try
                 Try
                     columna = Int(I_ID135.Text)
-                    descripcion_alta = DataGridView1.Rows(filar).Cells(I_ID135.Text).Value
+                    descripcion_alta = DataGridView1.Rows(filar).Cells(columna).Value
                 Catch ex As Exception
                     descripcion_alta = ""
                 End Try
                 Try
                     columna = Int(I_ID136.Text)
-                    mostrar_carta_virtual = DataGridView1.Rows(filar).Cells(I_ID136.Text).Value
+                    mostrar_carta_virtual = DataGridView1.Rows(filar).Cells(columna).Value
                 Catch ex As Exception
                     mostrar_carta_virtual = "0"
                 End Try

@@ -714,4 +714,24 @@ Public Class LabelsOffersImports
         Assert.Contains(m, Function(t) t.Contains("No se encontro un libro válido") AndAlso t.Contains("Hoja9$"))
         Assert.Equal("0", Ui(Function() F.Importar_desde_Excel.n_reg.Text))
     End Sub
+
+    ''' <summary>An article imported with the long description and the virtual menu mark linked to their columns keeps both.</summary>
+    <Fact>
+    Sub Importar_articulos_desde_Excel_con_descripcion_larga_y_carta()
+        Dim marca = "IMPART " & Guid.NewGuid().ToString().Substring(0, 8)
+        Dim hoja = Libro({"codigo", "descripcion", "descripcion_larga", "carta"}, {"IC1", marca & " uno", "Tornillo de acero largo", "1"})
+        Menu("Importar articulos desde Excel")
+        Assert.Empty(Cargar(Function() F.importar_art_desde_excel, hoja))
+        Ui(Sub()
+               Dim v = F.importar_art_desde_excel
+               v.I_ID1.Text = "0" : v.I_ID2.Text = "1" : v.I_ID135.Text = "2" : v.I_ID136.Text = "3"
+           End Sub)
+        Dim m = Importar(Function() F.importar_art_desde_excel.Button2)
+        Ui(Sub()
+               F.importar_art_desde_excel.I_ID135.Text = "" : F.importar_art_desde_excel.I_ID136.Text = ""
+           End Sub)
+        File.Delete(hoja)
+        Assert.Contains(m, Function(t) t.Contains("Importacion finalizada"))
+        Assert.Equal("Tornillo de acero largo|1", Valor("SELECT CONCAT_WS('|', descripcion_alta, mostrar_en_carta_virtual) FROM ARTICULOS WHERE descripcion=@p0", marca & " uno"))
+    End Sub
 End Class
