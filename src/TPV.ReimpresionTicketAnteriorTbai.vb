@@ -24,6 +24,7 @@ Partial Public Class TPV
         Dim factura As String
         Dim n_ticket_rec As String
         Dim serie As String
+        Dim fecha_ticket_rec As Date
 
         intY = e.MarginBounds.Top
         intX = e.MarginBounds.Left
@@ -123,6 +124,7 @@ Partial Public Class TPV
             firm = result.Item("firma")
             n_ticket_rec = result.Item("N_Ticket")
             serie = result.Item("serie")
+            fecha_ticket_rec = result.Item("fecha")
             factura = result.Item("serie") & result.Item("n_ticket")
             fFont = font_0
             intHeight = fFont.GetHeight(e.Graphics)
@@ -719,8 +721,8 @@ Partial Public Class TPV
 
             Dim tbai As String
             ' dd/MM/yy with the slashes removed gives six digits, day first, taken from the
-            ' current date.
-            Dim string_qr As String = Format(DateTime.Now.Date, "dd/MM/yy")
+            ' ticket's own date, as on the original.
+            Dim string_qr As String = Format(fecha_ticket_rec, "dd/MM/yy")
             Dim fecha_ticket = string_qr.Replace("/", "")
             ' Version 0 lets the encoder pick the smallest QR version that fits the text.
             genera_qr.QRCodeVersion = 0

@@ -130,6 +130,82 @@ Public Class Servidores
                End Sub)
         End Try
     End Sub
+    ''' <summary>
+    ''' The TicketBAI duplicate (usa_Ticketbai "1") of ticket 97461 of till 1, made on 2025-02-05 with a
+    ''' line of VAT code 1 (base 5,00) and one of code 2 (base 8,00), printed in that language from
+    ''' Tickets de venta; the text of its PDF.
+    ''' </summary>
+    Private Shared Function DuplicadoTicketBAI(idioma As String) As String
+        Ejecutar("DELETE FROM L_TICKETS WHERE n_ticket = '97461'")
+        Ejecutar("DELETE FROM TICKETS WHERE n_ticket = '97461'")
+        Ejecutar("INSERT INTO TICKETS (n_ticket, local, TPV, sesion, f_pago, fecha, hora, importe_entregado_fp1, importe_total, tipo, anulado) VALUES " &
+                 "('97461', '1', '1', '9746', 'Contado', '2025-02-05', '10:00:00', '14,85', '14,85', 'Venta', '0')")
+        Ejecutar("INSERT INTO L_TICKETS (n_ticket, local, TPV, cod_art, Desc_art, num_art, fecha, precio_SIVA, Precio_CIVA, total_importe, tipo_iva) VALUES " &
+                 "('97461', '1', '1', 'TB1', 'Cafe TBAI', '1', '2025-02-05', '5,00', '6,05', '6,05', '1'), ('97461', '1', '1', 'TB2', 'Pan TBAI', '1', '2025-02-05', '8,00', '8,80', '8,80', '2')")
+        Dim lista = Function() F.TICKETS_ventas_de_CLIENTES
+        Ui(Sub() CType(F.Form1.MenuStrip1.Items("menu_tickets_cash"), ToolStripMenuItem).DropDownItems.OfType(Of ToolStripMenuItem).First(Function(m) m.Text = "Tickets de venta").PerformClick())
+        Dim fallo As Exception = Nothing
+        Ui(Sub() F.Form1.BeginInvoke(New Action(Sub()
+                                                    Try
+                                                        lista().Button5.PerformClick()
+                                                    Catch ex As Exception
+                                                        fallo = ex
+                                                    End Try
+                                                End Sub)))
+        Dim fin = Now.AddSeconds(10)
+        While Not Ui(Function() F.Filtro_busqueda_ALBARANES_TICKETS_de_CLIENTES.Visible)
+            If fallo IsNot Nothing Then Throw New Exception("opening the filter failed", fallo)
+            If Now > fin Then Throw New TimeoutException("the filter did not open")
+            Threading.Thread.Sleep(50)
+        End While
+        Ui(Sub()
+               With F.Filtro_busqueda_ALBARANES_TICKETS_de_CLIENTES
+                   .fechalistados1.Text = "2025-02-01" : .fechalistados2.Text = "2025-02-28" : .CheckBox1.Checked = True
+                   .Button1.PerformClick()
+               End With
+           End Sub)
+        Esperar(300)
+        Ui(Sub()
+               Dim fila = lista().DataGrid4.Rows.Cast(Of DataGridViewRow).First(Function(r) Convert.ToString(r.Cells("n_ticket").Value) = "97461").Index
+               GetType(DataGridView).GetMethod("OnCellClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(lista().DataGrid4, {New DataGridViewCellEventArgs(1, fila)})
+           End Sub)
+        Dim antes = Ui(Function() LANMETO.My.Settings.idioma)
+        Dim pdfs = "/var/spool/cups-pdf/out"
+        IO.Directory.CreateDirectory(pdfs)
+        Dim viejos = IO.Directory.GetFiles(pdfs).ToList()
+        Try
+            Ui(Sub()
+                   LANMETO.My.Settings.usa_Ticketbai = "1"
+                   LANMETO.My.Settings.idioma = idioma
+                   Clic(lista().Button11)
+               End Sub)
+        Finally
+            Ui(Sub()
+                   LANMETO.My.Settings.usa_Ticketbai = ""
+                   LANMETO.My.Settings.idioma = antes
+               End Sub)
+        End Try
+        fin = Now.AddSeconds(40)
+        Do
+            Threading.Thread.Sleep(500)
+            For Each nuevo In IO.Directory.GetFiles(pdfs, "*.pdf").Except(viejos).ToList()
+                Threading.Thread.Sleep(1000)
+                Dim p = Process.Start(New ProcessStartInfo("pdftotext", "-layout """ & nuevo & """ -") With {.UseShellExecute = False, .RedirectStandardOutput = True})
+                Dim texto = p.StandardOutput.ReadToEnd()
+                p.WaitForExit()
+                If texto.Contains("Cafe TBAI") Then Return texto
+                viejos.Add(nuevo)
+            Next
+        Loop While Now < fin
+        Return ""
+    End Function
+
+    <Fact>
+    Sub Duplicado_TicketBAI_de_otro_dia_lleva_la_fecha_del_ticket()
+        Dim texto = DuplicadoTicketBAI("1")
+        ' The identifier under the code: TBAI-, the NIF, the ticket's date as ddMMyy, ...
+        Assert.Contains("TBAI-" & Ui(Function() F.EMPRESA.nif.Text) & "-050225-", texto)
+    End Sub
 End Class
 
 ''' <summary>The S3 stand-in's object (url_s3 by default), Nothing when it keeps none.</summary>
