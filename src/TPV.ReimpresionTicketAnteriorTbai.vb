@@ -584,13 +584,48 @@ Partial Public Class TPV
 
                 End If
 
-                ' In French only bucket 1 is printed, unconditionally, even when its base is zero.
-                ' Buckets 2 to 6 are not shown.
+                ' In French bucket 1 is printed unconditionally, even when its base is zero. Buckets
+                ' 2 to 6 print when their base is non-zero, as in Spanish.
                 e.Graphics.DrawString("Assiette fiscale: " & base_imp_mas21 & " " & Form1.simbolo_moneda.Text, fFont, Brushes.Black, 10, intY_env)
                 intY_env = intY_env + 15
                 final_iva_21 = iva_factura_21 - base_imp_mas21
                 e.Graphics.DrawString("Impôt (" & opciones.iva.Items(1).ToString & " %): " & final_iva_21 & " " & Form1.simbolo_moneda.Text, fFont, Brushes.Black, 10, intY_env)
                 intY_env = intY_env + 15
+                If base_imp_21 <> 0 Then
+                    e.Graphics.DrawString("Assiette fiscale: " & base_imp_21 & " " & Form1.simbolo_moneda.Text, fFont, Brushes.Black, 10, intY_env)
+                    intY_env = intY_env + 15
+                    final_iva_10 = iva_factura_10 - base_imp_21
+                    e.Graphics.DrawString("Impôt (" & opciones.iva.Items(2).ToString & " %): " & final_iva_10 & " " & Form1.simbolo_moneda.Text, fFont, Brushes.Black, 10, intY_env)
+                    intY_env = intY_env + 15
+                End If
+                If base_imp_0 <> 0 Then
+                    e.Graphics.DrawString("Assiette fiscale: " & base_imp_0 & " " & Form1.simbolo_moneda.Text, fFont, Brushes.Black, 10, intY_env)
+                    intY_env = intY_env + 15
+                    final_iva_4 = iva_factura_4 - base_imp_0
+                    e.Graphics.DrawString("Impôt (" & opciones.iva.Items(3).ToString & " %): " & final_iva_4 & " " & Form1.simbolo_moneda.Text, fFont, Brushes.Black, 10, intY_env)
+                    intY_env = intY_env + 15
+                End If
+                If base_imp_mas2 <> 0 Then
+                    e.Graphics.DrawString("Assiette fiscale: " & base_imp_mas2 & " " & Form1.simbolo_moneda.Text, fFont, Brushes.Black, 10, intY_env)
+                    intY_env = intY_env + 15
+                    final_iva_2 = iva_factura_2 - base_imp_mas2
+                    e.Graphics.DrawString("Impôt (" & opciones.iva.Items(4).ToString & " %): " & final_iva_2 & " " & Form1.simbolo_moneda.Text, fFont, Brushes.Black, 10, intY_env)
+                    intY_env = intY_env + 15
+                End If
+                If final_base_imp_mas0 <> 0 Then
+                    e.Graphics.DrawString("Assiette fiscale: " & final_base_imp_mas0 & " " & Form1.simbolo_moneda.Text, fFont, Brushes.Black, 10, intY_env)
+                    intY_env = intY_env + 15
+                    final_iva_0 = iva_factura_0 - final_base_imp_mas0
+                    e.Graphics.DrawString("Impôt (" & opciones.iva.Items(5).ToString & " %): " & final_iva_0 & " " & Form1.simbolo_moneda.Text, fFont, Brushes.Black, 10, intY_env)
+                    intY_env = intY_env + 15
+                End If
+                If iva_incluido <> 0 Then
+                    e.Graphics.DrawString("Assiette fiscale: " & iva_incluido & " " & Form1.simbolo_moneda.Text, fFont, Brushes.Black, 10, intY_env)
+                    intY_env = intY_env + 15
+                    final_iva_eqv = iva_eqv - iva_incluido
+                    e.Graphics.DrawString("Impôt (" & opciones.iva.Items(6).ToString & " %): " & final_iva_eqv & " " & Form1.simbolo_moneda.Text, fFont, Brushes.Black, 10, intY_env)
+                    intY_env = intY_env + 15
+                End If
 
 
             Case "3"
@@ -603,12 +638,48 @@ Partial Public Class TPV
                 End If
 
 
-                ' In English only bucket 1 amounts are printed, unconditionally.
+                ' In English bucket 1 amounts are printed unconditionally, and buckets 2 to 6 when
+                ' their base is non-zero.
                 e.Graphics.DrawString("Taxable: " & base_imp_mas21 & " " & Form1.simbolo_moneda.Text, fFont, Brushes.Black, 10, intY_env)
                 intY_env = intY_env + 15
                 final_iva_21 = iva_factura_21 - base_imp_mas21
                 e.Graphics.DrawString("VAT (" & opciones.iva.Items(1).ToString & "%): " & final_iva_21 & " " & Form1.simbolo_moneda.Text, fFont, Brushes.Black, 10, intY_env)
                 intY_env = intY_env + 15
+                If base_imp_21 <> 0 Then
+                    e.Graphics.DrawString("Taxable: " & base_imp_21 & " " & Form1.simbolo_moneda.Text, fFont, Brushes.Black, 10, intY_env)
+                    intY_env = intY_env + 15
+                    final_iva_10 = iva_factura_10 - base_imp_21
+                    e.Graphics.DrawString("VAT (" & opciones.iva.Items(2).ToString & "%): " & final_iva_10 & " " & Form1.simbolo_moneda.Text, fFont, Brushes.Black, 10, intY_env)
+                    intY_env = intY_env + 15
+                End If
+                If base_imp_0 <> 0 Then
+                    e.Graphics.DrawString("Taxable: " & base_imp_0 & " " & Form1.simbolo_moneda.Text, fFont, Brushes.Black, 10, intY_env)
+                    intY_env = intY_env + 15
+                    final_iva_4 = iva_factura_4 - base_imp_0
+                    e.Graphics.DrawString("VAT (" & opciones.iva.Items(3).ToString & "%): " & final_iva_4 & " " & Form1.simbolo_moneda.Text, fFont, Brushes.Black, 10, intY_env)
+                    intY_env = intY_env + 15
+                End If
+                If base_imp_mas2 <> 0 Then
+                    e.Graphics.DrawString("Taxable: " & base_imp_mas2 & " " & Form1.simbolo_moneda.Text, fFont, Brushes.Black, 10, intY_env)
+                    intY_env = intY_env + 15
+                    final_iva_2 = iva_factura_2 - base_imp_mas2
+                    e.Graphics.DrawString("VAT (" & opciones.iva.Items(4).ToString & "%): " & final_iva_2 & " " & Form1.simbolo_moneda.Text, fFont, Brushes.Black, 10, intY_env)
+                    intY_env = intY_env + 15
+                End If
+                If final_base_imp_mas0 <> 0 Then
+                    e.Graphics.DrawString("Taxable: " & final_base_imp_mas0 & " " & Form1.simbolo_moneda.Text, fFont, Brushes.Black, 10, intY_env)
+                    intY_env = intY_env + 15
+                    final_iva_0 = iva_factura_0 - final_base_imp_mas0
+                    e.Graphics.DrawString("VAT (" & opciones.iva.Items(5).ToString & "%): " & final_iva_0 & " " & Form1.simbolo_moneda.Text, fFont, Brushes.Black, 10, intY_env)
+                    intY_env = intY_env + 15
+                End If
+                If iva_incluido <> 0 Then
+                    e.Graphics.DrawString("Taxable: " & iva_incluido & " " & Form1.simbolo_moneda.Text, fFont, Brushes.Black, 10, intY_env)
+                    intY_env = intY_env + 15
+                    final_iva_eqv = iva_eqv - iva_incluido
+                    e.Graphics.DrawString("VAT (" & opciones.iva.Items(6).ToString & "%): " & final_iva_eqv & " " & Form1.simbolo_moneda.Text, fFont, Brushes.Black, 10, intY_env)
+                    intY_env = intY_env + 15
+                End If
 
             Case Else
 

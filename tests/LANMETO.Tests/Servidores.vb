@@ -206,6 +206,16 @@ Public Class Servidores
         ' The identifier under the code: TBAI-, the NIF, the ticket's date as ddMMyy, ...
         Assert.Contains("TBAI-" & Ui(Function() F.EMPRESA.nif.Text) & "-050225-", texto)
     End Sub
+    <Fact>
+    Sub Duplicado_TicketBAI_en_frances_e_ingles_lleva_cada_base()
+        ' The line of VAT code 2 (base 8) has its base as the one of code 1 (base 5) has.
+        Dim frances = DuplicadoTicketBAI("2")
+        Assert.Contains("Assiette fiscale: 5 ", frances)
+        Assert.Contains("Assiette fiscale: 8 ", frances)
+        Dim ingles = DuplicadoTicketBAI("3")
+        Assert.Contains("Taxable: 5 ", ingles)
+        Assert.Contains("Taxable: 8 ", ingles)
+    End Sub
 End Class
 
 ''' <summary>The S3 stand-in's object (url_s3 by default), Nothing when it keeps none.</summary>
