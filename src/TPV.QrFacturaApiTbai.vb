@@ -29,7 +29,8 @@ Partial Public Class TPV
 
     ''' <summary>
     ''' Returns Nothing when the response reports no positive length or a WebException occurs;
-    ''' callers then concatenate it as an empty string.
+    ''' callers then concatenate it as an empty string. The WebException (no network, an error
+    ''' status) is reported through Form1.gestion_de_error, as the other service calls report theirs.
     ''' </summary>
     Public Function getrequest_24(targetURI As Uri) As String
         Try
@@ -44,6 +45,7 @@ Partial Public Class TPV
                 End If
             End Using
         Catch ex As WebException
+            Form1.gestion_de_error("TicketBAI, código del QR: " & ex.Message)
         End Try
     End Function
 
