@@ -201,6 +201,11 @@ Public Class Modificar_Albaran_a_Proveedores
         ' "000000" placeholder. Any other text resets the supplier name and disables Panel1, so
         ' lines can only be added, edited or deleted once a valid supplier code is set.
         If Len(cod_prove.Text) = 6 And cod_prove.Text <> "000000" Then
+            If Not (cod_prove.Text Like "######") Then
+                MsgBox("Introduzca un codigo de Proveedor valido")
+                cod_prove.Text = "000000"
+                Exit Sub
+            End If
             Dim codigo_proveedor As String
             codigo_proveedor = cod_prove.Text
             If Mid((codigo_proveedor), 1, 1) = 0 Then
@@ -312,6 +317,12 @@ Public Class Modificar_Albaran_a_Proveedores
 
         ' The lookup waits for all four characters, so partial typing never sends a short code.
         If Len(COD_DIV.Text) = 4 And COD_DIV.Text <> "0000" Then
+            ' A code with a letter goes back to the placeholder, which the save refuses.
+            If Not (COD_DIV.Text Like "####") Then
+                MsgBox("Introduzca un codigo de divisa valido")
+                COD_DIV.Text = "0000"
+                Exit Sub
+            End If
             Dim codigo_divisa As String
             codigo_divisa = COD_DIV.Text
             If Mid((codigo_divisa), 1, 1) = 0 Then
@@ -360,6 +371,11 @@ Public Class Modificar_Albaran_a_Proveedores
         ' Like the other code boxes, nothing happens until four characters are typed and the code
         ' is not "0000".
         If Len(COD_F_PAGO.Text) = 4 And COD_F_PAGO.Text <> "0000" Then
+            If Not (COD_F_PAGO.Text Like "####") Then
+                MsgBox("Introduzca un codigo de Forma de Pago Valido.")
+                COD_F_PAGO.Text = "0000"
+                Exit Sub
+            End If
             Dim codigo_f_pago As String
             codigo_f_pago = COD_F_PAGO.Text
             If Mid((codigo_f_pago), 1, 1) = 0 Then
@@ -414,6 +430,11 @@ Public Class Modificar_Albaran_a_Proveedores
     Private Sub cod_loc_TextChanged(sender As Object, e As EventArgs) Handles cod_loc.TextChanged
         ' The same four-character rule applies to the store code.
         If Len(cod_loc.Text) = 4 And cod_loc.Text <> "0000" Then
+            If Not (cod_loc.Text Like "####") Then
+                MsgBox("Introduzca un codigo de Local valido")
+                cod_loc.Text = "0000"
+                Exit Sub
+            End If
             Dim codigo_l_d As String
             codigo_l_d = cod_loc.Text
             If Mid((codigo_l_d), 1, 1) = 0 Then

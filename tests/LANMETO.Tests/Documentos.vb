@@ -754,6 +754,28 @@ Public Class Documentos
         Assert.True(abierto, "la ventana se cerró sin guardar")
     End Sub
 
+    ''' <summary>In a supplier delivery note being changed, codes typed with a letter get a message and go back to the placeholder.</summary>
+    <Fact>
+    Sub Albaran_de_proveedor_modificado_con_codigos_que_empiezan_por_letra()
+        SyncLock Mensajes
+            Mensajes.Clear()
+        End SyncLock
+        Dim codigos = Ui(Function()
+                             Using v As New LANMETO.Modificar_Albaran_a_Proveedores
+                                 v.cod_prove.Text = "P00001"
+                                 v.COD_DIV.Text = "E001"
+                                 v.COD_F_PAGO.Text = "E001"
+                                 v.cod_loc.Text = "E001"
+                                 Return String.Join("|", v.cod_prove.Text, v.COD_DIV.Text, v.COD_F_PAGO.Text, v.cod_loc.Text)
+                             End Using
+                         End Function)
+        Assert.Equal("000000|0000|0000|0000", codigos)
+        SyncLock Mensajes
+            Assert.Contains(Mensajes, Function(m) m.Contains("codigo de divisa valido"))
+            Assert.Contains(Mensajes, Function(m) m.Contains("codigo de Forma de Pago Valido"))
+        End SyncLock
+    End Sub
+
     <Fact>
     Sub Opciones_se_guardan()
         Ui(Sub() CType(F.Form1.MenuStrip1.Items("OpcionesToolStripMenuItem"), ToolStripMenuItem).PerformClick())
