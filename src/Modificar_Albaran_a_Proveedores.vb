@@ -8,7 +8,8 @@ Public Class Modificar_Albaran_a_Proveedores
     Public respuesta_id As String
     ''' <summary>
     ''' a_modificar = "" means no line is selected. The grid click handlers set it to the line id
-    ''' from column 0, and Button5 and Button6 refuse to act while it is empty.
+    ''' from column 0, and Button5 and Button6 refuse to act while it is empty. Deleting the line or
+    ''' putting another note in the window empties it again.
     ''' </summary>
     Public a_modificar As String = ""
     Public desc_a_modificar As String
@@ -575,6 +576,7 @@ Public Class Modificar_Albaran_a_Proveedores
             MsgBox("Datos Borrados.")
 
             Form1.dbCon.Close()
+            a_modificar = ""
             ' The grid is reloaded for the current note so the deleted line disappears from it.
             Form1.llenar_lineas_albaran_A_Proveedores(cod_albaran.Text)
         Else
@@ -812,8 +814,11 @@ Public Class Modificar_Albaran_a_Proveedores
         e.KeyChar = Chr(0)
     End Sub
 
+    ''' <summary>
+    ''' Another note in the window leaves no line of the previous one selected.
+    ''' </summary>
     Private Sub cod_albaran_TextChanged(sender As Object, e As EventArgs) Handles cod_albaran.TextChanged
-
+        a_modificar = ""
     End Sub
 
     ''' <summary>

@@ -754,6 +754,59 @@ Public Class Documentos
         Assert.True(abierto, "la ventana se cerró sin guardar")
     End Sub
 
+    ''' <summary>A supplier delivery note opened from the list with Modificar; manejar drives it, then Cerrar.</summary>
+    Private Sub AbrirAlbaranDeProveedor(numero As String, manejar As Action)
+        Dialogo(Sub()
+                    F.ALBARANES_A_PROVEEDORES.a_modificar = numero
+                    Clic(F.ALBARANES_A_PROVEEDORES.Button2)
+                End Sub, Function() F.Modificar_Albaran_a_Proveedores.Visible,
+                Sub()
+                    EsperarA(Function() Not F.Modificar_Albaran_a_Proveedores.Timer1.Enabled AndAlso F.Modificar_Albaran_a_Proveedores.cod_prove.Text = "009301", "el albarán no se cargó")
+                    manejar()
+                    Ui(Sub() Clic(F.Modificar_Albaran_a_Proveedores.Button8))
+                End Sub)
+    End Sub
+
+    ''' <summary>A line of one supplier delivery note picked, then another note opened: Eliminar asks for a line and deletes nothing; after a line is deleted, so does a second Eliminar.</summary>
+    <Fact>
+    Sub Albaran_de_proveedor_eliminar_sin_elegir_linea()
+        Datos()
+        For Each n In {"99319", "99320"}
+            Ejecutar("DELETE FROM LINEAS_ALBARANES_A_PROVEEDORES WHERE codigo_albaran = @p0", n)
+            Ejecutar("DELETE FROM ALBARANES_A_PROVEEDORES WHERE id = @p0", n)
+            Ejecutar("INSERT INTO ALBARANES_A_PROVEEDORES (id, codigo_proveedor, proveedor, codigo_divisa, codigo_forma_de_pago, codigo_local, fecha) VALUES (@p0, '9301', 'DocProve', '1', '9301', '0', '2031-05-03')", n)
+            Ejecutar("INSERT INTO LINEAS_ALBARANES_A_PROVEEDORES (codigo_albaran, referencia, descripcion_articulo, tipo_iva, cantidad, precio_compra_unidad, descuento_linea, total_linea) VALUES (@p0, 'DOC1', 'DocArt uno', '1', '1,00', '1,00', '0,00', '1,00')", n)
+        Next
+        Menu("Albaranes de proveedores")
+        Dim elegir = Sub()
+                         Dim g = F.Modificar_Albaran_a_Proveedores.DataGrid4
+                         g.GetType().GetMethod("OnCellClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(g, {New DataGridViewCellEventArgs(1, 0)})
+                     End Sub
+        Dim eliminar = Sub() Clic(F.Modificar_Albaran_a_Proveedores.Button5)
+        Dim ultimo = ""
+        ContestarSi = True
+        Try
+            AbrirAlbaranDeProveedor("99319", Sub() Ui(elegir))
+            AbrirAlbaranDeProveedor("99320", Sub()
+                                                 Ui(eliminar)
+                                                 Ui(elegir)
+                                                 Ui(eliminar)
+                                                 SyncLock Mensajes
+                                                     Mensajes.Clear()
+                                                 End SyncLock
+                                                 Ui(eliminar)
+                                                 SyncLock Mensajes
+                                                     ultimo = String.Join(" / ", Mensajes)
+                                                 End SyncLock
+                                             End Sub)
+        Finally
+            ContestarSi = False
+        End Try
+        Assert.Equal(1L, Convert.ToInt64(Valor("SELECT COUNT(*) FROM LINEAS_ALBARANES_A_PROVEEDORES WHERE codigo_albaran = '99319'")))
+        Assert.Equal(0L, Convert.ToInt64(Valor("SELECT COUNT(*) FROM LINEAS_ALBARANES_A_PROVEEDORES WHERE codigo_albaran = '99320'")))
+        Assert.Contains("Seleccione el Linea a Eliminar", ultimo)
+    End Sub
+
     ''' <summary>In a supplier delivery note being changed, codes typed with a letter get a message and go back to the placeholder.</summary>
     <Fact>
     Sub Albaran_de_proveedor_modificado_con_codigos_que_empiezan_por_letra()
