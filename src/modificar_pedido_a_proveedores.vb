@@ -34,9 +34,10 @@ Public Class modificar_pedido_a_proveedores
         Return Convert.ToString(valor).PadLeft(cifras, "0"c)
     End Function
 
-    ''' <summary>Loads the header of the order in cod_pedido once, then switches itself off.</summary>
+    ''' <summary>Loads the header of the order in cod_pedido once, with no line of an earlier order left picked, then switches itself off.</summary>
     Private Sub Timer1_Tick(sender As Object, e As EventArgs) Handles Timer1.Tick
         Timer1.Enabled = False
+        a_modificar = ""
         Using con As New MySqlConnection(Form1.constr), cmd As New MySqlCommand("SELECT * FROM PEDIDOS_A_PROVEEDORES WHERE id=@id", con)
             cmd.Parameters.AddWithValue("@id", cod_pedido.Text)
             con.Open()

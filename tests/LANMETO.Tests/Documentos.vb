@@ -807,6 +807,41 @@ Public Class Documentos
         Assert.Contains("Seleccione el Linea a Eliminar", ultimo)
     End Sub
 
+    ''' <summary>A line of one supplier order picked, then another order opened with Modificar: Eliminar asks for a line and deletes nothing of the first order.</summary>
+    <Fact>
+    Sub Pedido_a_proveedor_eliminar_sin_elegir_linea_en_otro_pedido()
+        Datos()
+        For Each n In {"99321", "99322"}
+            Ejecutar("DELETE FROM LINEAS_PEDIDOS_A_PROVEEDORES WHERE codigo_pedido = @p0", n)
+            Ejecutar("DELETE FROM PEDIDOS_A_PROVEEDORES WHERE id = @p0", n)
+            Ejecutar("INSERT INTO PEDIDOS_A_PROVEEDORES (id, codigo_proveedor, proveedor, codigo_divisa, codigo_forma_de_pago, codigo_local, Fecha, Fecha_recepcion) VALUES (@p0, '9301', 'DocProve', '1', '9301', '0', '2031-05-04', '2031-05-04')", n)
+            Ejecutar("INSERT INTO LINEAS_PEDIDOS_A_PROVEEDORES (codigo_pedido, referencia, descripcion_articulo, tipo_iva, cantidad, precio_compra_unidad, descuento_linea, total_linea) VALUES (@p0, 'DOC1', 'DocArt uno', '1', '1,00', '1,00', '0,00', '1,00')", n)
+        Next
+        Menu("Pedidos a proveedores")
+        Dim abrir = Sub(numero As String, manejar As Action)
+                        Dialogo(Sub()
+                                    F.PEDIDOS_A_PROVEEDORES.a_modificar = numero
+                                    Clic(F.PEDIDOS_A_PROVEEDORES.Button2)
+                                End Sub, Function() F.modificar_pedido_a_proveedores.Visible,
+                                Sub()
+                                    EsperarA(Function() Not F.modificar_pedido_a_proveedores.Timer1.Enabled AndAlso F.modificar_pedido_a_proveedores.cod_prove.Text = "009301", "el pedido no se cargó")
+                                    Ui(manejar)
+                                    Ui(Sub() F.modificar_pedido_a_proveedores.Hide())
+                                End Sub)
+                    End Sub
+        ContestarSi = True
+        Try
+            abrir("99321", Sub()
+                               Dim g = F.modificar_pedido_a_proveedores.DataGrid4
+                               g.GetType().GetMethod("OnCellClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(g, {New DataGridViewCellEventArgs(1, 0)})
+                           End Sub)
+            abrir("99322", Sub() Clic(F.modificar_pedido_a_proveedores.Button5))
+        Finally
+            ContestarSi = False
+        End Try
+        Assert.Equal(1L, Convert.ToInt64(Valor("SELECT COUNT(*) FROM LINEAS_PEDIDOS_A_PROVEEDORES WHERE codigo_pedido = '99321'")))
+    End Sub
+
     ''' <summary>In a supplier delivery note being changed, codes typed with a letter get a message and go back to the placeholder.</summary>
     <Fact>
     Sub Albaran_de_proveedor_modificado_con_codigos_que_empiezan_por_letra()
