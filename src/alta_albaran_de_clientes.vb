@@ -137,6 +137,7 @@ Public Class alta_albaran_de_clientes
         If Len(COD_DIV.Text) = 4 And COD_DIV.Text <> "0000" Then
             If Not (COD_DIV.Text Like "####") Then
                 MsgBox("Introduzca un codigo de divisa valido")
+                COD_DIV.Text = "0000"
                 Exit Sub
             End If
             Dim cod_div_con_cero_a_la_izda As String = COD_DIV.Text
@@ -184,6 +185,11 @@ Public Class alta_albaran_de_clientes
     End Sub
     Private Sub COD_F_PAGO_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles COD_F_PAGO.TextChanged
         If Len(COD_F_PAGO.Text) = 4 And COD_F_PAGO.Text <> "0000" Then
+            If Not (COD_F_PAGO.Text Like "####") Then
+                MsgBox("Introduzca un codigo de Forma de Pago Valido.")
+                COD_F_PAGO.Text = "0000"
+                Exit Sub
+            End If
             Dim cod_f_con_cero_a_la_izda As String = COD_F_PAGO.Text
             If Mid(cod_f_con_cero_a_la_izda, 1, 1) = 0 Then
                 cod_f_con_cero_a_la_izda = Mid(cod_f_con_cero_a_la_izda, 2, 3)
@@ -263,6 +269,11 @@ Public Class alta_albaran_de_clientes
 
     Private Sub cod_loc_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cod_loc.TextChanged
         If Len(cod_loc.Text) = 4 And cod_loc.Text <> "0000" Then
+            If Not (cod_loc.Text Like "####") Then
+                MsgBox("Introduzca un codigo de Local valido")
+                cod_loc.Text = "0000"
+                Exit Sub
+            End If
             Dim cod_l_con_cero_a_la_izda As String = cod_loc.Text
             If Mid(cod_l_con_cero_a_la_izda, 1, 1) = 0 Then
                 cod_l_con_cero_a_la_izda = Mid(cod_l_con_cero_a_la_izda, 2, 3)

@@ -864,6 +864,24 @@ Public Class Documentos
         End SyncLock
     End Sub
 
+    ''' <summary>Each code typed with a letter into a new window of that kind; gives what the boxes then hold.</summary>
+    Private Function CodigosConLetra(ventana As Func(Of Form), ParamArray cajas() As String) As String
+        Return Ui(Function()
+                      Using v = ventana()
+                          For Each c In cajas
+                              v.Controls.Find(c, True)(0).Text = If(c = "cod_prove", "P00001", "E001")
+                          Next
+                          Return String.Join("|", cajas.Select(Function(c) v.Controls.Find(c, True)(0).Text))
+                      End Using
+                  End Function)
+    End Function
+
+    ''' <summary>In a new customer delivery note, currency, payment and shop codes typed with a letter get a message and go back to the placeholder.</summary>
+    <Fact>
+    Sub Albaran_de_cliente_nuevo_con_codigos_que_empiezan_por_letra()
+        Assert.Equal("0000|0000|0000", CodigosConLetra(Function() New LANMETO.alta_albaran_de_clientes, "COD_DIV", "COD_F_PAGO", "cod_loc"))
+    End Sub
+
     <Fact>
     Sub Opciones_se_guardan()
         Ui(Sub() CType(F.Form1.MenuStrip1.Items("OpcionesToolStripMenuItem"), ToolStripMenuItem).PerformClick())
