@@ -124,6 +124,7 @@ Public Class alta_pedido_De_clientes
         If Len(COD_DIV.Text) = 4 And COD_DIV.Text <> "0000" Then
             If Not (COD_DIV.Text Like "####") Then
                 MsgBox("Introduzca un codigo de divisa valido")
+                COD_DIV.Text = "0000"
                 Exit Sub
             End If
             Dim depuracion As String = COD_DIV.Text
@@ -180,6 +181,11 @@ Public Class alta_pedido_De_clientes
     Private Sub COD_F_PAGO_TextChanged(sender As System.Object, e As System.EventArgs) Handles COD_F_PAGO.TextChanged
 
         If Len(COD_F_PAGO.Text) = 4 And COD_F_PAGO.Text <> "0000" Then
+            If Not (COD_F_PAGO.Text Like "####") Then
+                MsgBox("Introduzca un codigo de Forma de Pago Valido.")
+                COD_F_PAGO.Text = "0000"
+                Exit Sub
+            End If
             Dim depuracion As String = COD_F_PAGO.Text
             If Mid(depuracion, 1, 1) = 0 Then
 
@@ -261,6 +267,11 @@ Public Class alta_pedido_De_clientes
     Private Sub cod_loc_TextChanged(sender As System.Object, e As System.EventArgs) Handles cod_loc.TextChanged
 
         If Len(cod_loc.Text) = 4 And cod_loc.Text <> "0000" Then
+            If Not (cod_loc.Text Like "####") Then
+                MsgBox("Introduzca un codigo de Local valido")
+                cod_loc.Text = "0000"
+                Exit Sub
+            End If
             Dim depuracion As String = cod_loc.Text
 
             If Mid(depuracion, 1, 1) = 0 Then
