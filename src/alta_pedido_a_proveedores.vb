@@ -54,6 +54,11 @@ Public Class alta_pedido_a_proveedores
         ' stripped one at a time, e.g. "000120" becomes "120" and "000005" becomes "5". Each
         ' character examined must be a digit, because CDbl throws on anything else.
         If Len(cod_prove.Text) = 6 And Not cod_prove.Text = "000000" Then
+            If Not (cod_prove.Text Like "######") Then
+                MsgBox("Introduzca un codigo de Proveedor valido")
+                cod_prove.Text = "000000"
+                Exit Sub
+            End If
             Dim Xcod_prove As String = cod_prove.Text
             If CDbl(Mid(Xcod_prove, 1, 1)) = 0 Then
                 Xcod_prove = Mid(Xcod_prove, 2, 5)
@@ -222,6 +227,7 @@ Public Class alta_pedido_a_proveedores
         If Len(COD_DIV.Text) = 4 And Not COD_DIV.Text = "0000" Then
             If Not (COD_DIV.Text Like "####") Then
                 MsgBox("Introduzca un codigo de divisa valido")
+                COD_DIV.Text = "0000"
                 Exit Sub
             End If
             Dim xrefe As String = COD_DIV.Text
@@ -301,6 +307,11 @@ Public Class alta_pedido_a_proveedores
     ''' </summary>
     Private Sub COD_F_PAGO_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles COD_F_PAGO.TextChanged
         If Len(COD_F_PAGO.Text) = 4 And Not COD_F_PAGO.Text = "0000" Then
+            If Not (COD_F_PAGO.Text Like "####") Then
+                MsgBox("Introduzca un codigo de Forma de Pago Valido.")
+                COD_F_PAGO.Text = "0000"
+                Exit Sub
+            End If
             Dim xrefe As String = COD_F_PAGO.Text
             If CDbl(Mid(xrefe, 1, 1)) = 0 Then
                 xrefe = Mid(xrefe, 2, 3)
@@ -450,6 +461,11 @@ Public Class alta_pedido_a_proveedores
     ''' </summary>
     Private Sub cod_loc_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cod_loc.TextChanged
         If Len(cod_loc.Text) = 4 And Not cod_loc.Text = "0000" Then
+            If Not (cod_loc.Text Like "####") Then
+                MsgBox("Introduzca un codigo de Local valido")
+                cod_loc.Text = "0000"
+                Exit Sub
+            End If
             Dim xrefe As String = cod_loc.Text
             If CDbl(Mid(xrefe, 1, 1)) = 0 Then
                 xrefe = Mid(xrefe, 2, 3)

@@ -888,6 +888,12 @@ Public Class Documentos
         Assert.Equal("0000|0000|0000", CodigosConLetra(Function() New LANMETO.alta_pedido_de_clientes, "COD_DIV", "COD_F_PAGO", "cod_loc"))
     End Sub
 
+    ''' <summary>In a new supplier order, supplier, currency, payment and shop codes typed with a letter get a message and go back to the placeholder.</summary>
+    <Fact>
+    Sub Pedido_a_proveedor_nuevo_con_codigos_que_empiezan_por_letra()
+        Assert.Equal("000000|0000|0000|0000", CodigosConLetra(Function() New LANMETO.alta_pedido_a_proveedores, "cod_prove", "COD_DIV", "COD_F_PAGO", "cod_loc"))
+    End Sub
+
     <Fact>
     Sub Opciones_se_guardan()
         Ui(Sub() CType(F.Form1.MenuStrip1.Items("OpcionesToolStripMenuItem"), ToolStripMenuItem).PerformClick())
