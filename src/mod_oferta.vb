@@ -53,9 +53,9 @@ Public Class mod_oferta
 
     Private Sub pso1_Validated(sender As Object, e As EventArgs) Handles pso1.Validated
         'Al dar fuera del textbox precio_sin_iva en incluido se calcula el precio con iva
-        If pso1.Text = "" Then
-            ' CDbl cannot convert an empty string, so a cleared box is treated as 0 before the
-            ' conversion.
+        If Not IsNumeric(pso1.Text) Then
+            ' CDbl cannot convert an empty string or text that is no number, so such a box is
+            ' treated as 0 before the conversion.
             pso1.Text = "0"
         End If
         ' The net price plus its rate percentage, rounded to 2 decimals; 100 at 21 gives 100 + 1 ×
@@ -70,7 +70,7 @@ Public Class mod_oferta
 
     Private Sub pco1_Validated(sender As Object, e As EventArgs) Handles pco1.Validated
         'Al dar fuera del textbox precio_iva_incluido en sin iva se calcula el precio sin iva
-        If pco1.Text = "" Then
+        If Not IsNumeric(pco1.Text) Then
             pco1.Text = "0"
         End If
         Dim vat As String

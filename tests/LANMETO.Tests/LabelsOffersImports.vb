@@ -734,4 +734,22 @@ Public Class LabelsOffersImports
         Assert.Contains(m, Function(t) t.Contains("Importacion finalizada"))
         Assert.Equal("Tornillo de acero largo|1", Valor("SELECT CONCAT_WS('|', descripcion_alta, mostrar_en_carta_virtual) FROM ARTICULOS WHERE descripcion=@p0", marca & " uno"))
     End Sub
+    ''' <summary>Text that is no number typed in either offer price box of the offer editor counts as 0 on leaving it, like an empty box.</summary>
+    <Fact>
+    Sub Modificar_oferta_con_texto_en_el_precio_lo_toma_como_cero()
+        Dim validar = GetType(Control).GetMethod("OnValidated", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+        Ui(Sub()
+               Using f As New LANMETO.mod_oferta
+                   f.iva.SelectedIndex = 0
+                   f.pso1.Text = "abc"
+                   validar.Invoke(f.pso1, {EventArgs.Empty})
+                   Assert.Equal("0", f.pso1.Text)
+                   Assert.Equal("0", f.pco1.Text)
+                   f.pco1.Text = "abc"
+                   validar.Invoke(f.pco1, {EventArgs.Empty})
+                   Assert.Equal("0", f.pco1.Text)
+                   Assert.Equal("0", f.pso1.Text)
+               End Using
+           End Sub)
+    End Sub
 End Class
