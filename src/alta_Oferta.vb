@@ -94,7 +94,7 @@ Public Class alta_Oferta
         Exit Sub
     End Sub
     Private Sub pso1_Validated(sender As Object, e As EventArgs) Handles pso1.Validated
-        If pso1.Text = "" Then pso1.Text = "0"
+        If Not IsNumeric(pso1.Text) Then pso1.Text = "0"
         ' Same rule as ps1_Validated, applied to the offer price pair.
         pco1.Text = Math.Round(CDbl(pso1.Text) + ((CDbl(pso1.Text)) / 100 * CDbl(iva.Text)), 2)
     End Sub
@@ -104,7 +104,7 @@ Public Class alta_Oferta
     End Sub
 
     Private Sub pco1_Validated(sender As Object, e As EventArgs) Handles pco1.Validated
-        If pco1.Text = "" Then pco1.Text = "0"
+        If Not IsNumeric(pco1.Text) Then pco1.Text = "0"
         Dim iva1 As String
         Dim total As String
         If Len(iva.Text) = 1 Then

@@ -752,4 +752,23 @@ Public Class LabelsOffersImports
                End Using
            End Sub)
     End Sub
+
+    ''' <summary>Text that is no number typed in either offer price box of a new offer counts as 0 on leaving it, like an empty box.</summary>
+    <Fact>
+    Sub Alta_oferta_con_texto_en_el_precio_lo_toma_como_cero()
+        Dim validar = GetType(Control).GetMethod("OnValidated", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+        Ui(Sub()
+               Using f As New LANMETO.alta_Oferta
+                   f.iva.SelectedIndex = 0
+                   f.pso1.Text = "abc"
+                   validar.Invoke(f.pso1, {EventArgs.Empty})
+                   Assert.Equal("0", f.pso1.Text)
+                   Assert.Equal("0", f.pco1.Text)
+                   f.pco1.Text = "abc"
+                   validar.Invoke(f.pco1, {EventArgs.Empty})
+                   Assert.Equal("0", f.pco1.Text)
+                   Assert.Equal("0", f.pso1.Text)
+               End Using
+           End Sub)
+    End Sub
 End Class
