@@ -102,13 +102,12 @@ Public Class mod_oferta
                         Form1.dbCon.Close()
                     End If
                     ' Abrimos la conexion a la base de datos
-                    Form1.dbCon.Open()
-
                     Try
-
+                        Form1.dbCon.Open()
                     Catch myerror As MySql.Data.MySqlClient.MySqlException
                         MsgBox(myerror.Message.ToString)
                         Form1.gestion_de_error(myerror.Message.ToString)
+                        Exit Sub
                     End Try
                     'Preparamos la query
                     Dim mimandoq As String
@@ -148,13 +147,12 @@ Public Class mod_oferta
                         Form1.dbCon.Close()
                     End If
                     ' Abrimos la conexion a la base de datos
-                    Form1.dbCon.Open()
-
                     Try
-
+                        Form1.dbCon.Open()
                     Catch myerror As MySql.Data.MySqlClient.MySqlException
                         MsgBox(myerror.Message.ToString)
                         Form1.gestion_de_error(myerror.Message.ToString)
+                        Exit Sub
                     End Try
                     'Preparamos la query
                     Dim mimandoq As String
@@ -188,13 +186,12 @@ Public Class mod_oferta
                         Form1.dbCon.Close()
                     End If
                     ' Abrimos la conexion a la base de datos
-                    Form1.dbCon.Open()
-
                     Try
-
+                        Form1.dbCon.Open()
                     Catch myerror As MySql.Data.MySqlClient.MySqlException
                         MsgBox(myerror.Message.ToString)
                         Form1.gestion_de_error(myerror.Message.ToString)
+                        Exit Sub
                     End Try
                     'Preparamos la query
                     Dim mimandoq As String
@@ -228,13 +225,12 @@ Public Class mod_oferta
                         Form1.dbCon.Close()
                     End If
                     ' Abrimos la conexion a la base de datos
-                    Form1.dbCon.Open()
-
                     Try
-
+                        Form1.dbCon.Open()
                     Catch myerror As MySql.Data.MySqlClient.MySqlException
                         MsgBox(myerror.Message.ToString)
                         Form1.gestion_de_error(myerror.Message.ToString)
+                        Exit Sub
                     End Try
                     'Preparamos la query
                     Dim mimandoq As String

@@ -771,4 +771,31 @@ Public Class LabelsOffersImports
                End Using
            End Sub)
     End Sub
+
+    ''' <summary>Deleting an offer while the server does not answer shows the error and deletes nothing, instead of crashing.</summary>
+    <Fact>
+    Sub Oferta_borrada_sin_servidor_avisa()
+        Dim nombre = "OFER " & Guid.NewGuid().ToString().Substring(0, 8)
+        Ejecutar("INSERT INTO OFERTAS (id_Art, art, fecha_desde, fecha_hasta, precio_oferta, precio_oferta_c) VALUES ('0', @p0, '2031-01-01', '2031-01-31', '1', '1')", nombre)
+        Dim id = Valor("SELECT MAX(id) FROM OFERTAS WHERE art=@p0", nombre)
+        Dim mensajes_antes = Mensajes.Count
+        ' The shared connection points at a port where no server listens.
+        Dim conexion = Ui(Function() F.Form1.dbCon)
+        ContestarSi = True
+        Try
+            Ui(Sub()
+                   F.Form1.dbCon = New MySqlConnection(New MySqlConnectionStringBuilder(F.Form1.constr) With {.Port = 1}.ConnectionString)
+                   Using f As New LANMETO.mod_oferta
+                       f.id_o.Text = id
+                       f.nom_art.Text = nombre
+                       GetType(Button).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f.Button2, {EventArgs.Empty})
+                   End Using
+               End Sub)
+        Finally
+            ContestarSi = False
+            Ui(Sub() F.Form1.dbCon = conexion)
+        End Try
+        Assert.True(Mensajes.Count > mensajes_antes + 1)
+        Assert.Equal(1L, CLng(Valor("SELECT COUNT(*) FROM OFERTAS WHERE id=@p0", id)))
+    End Sub
 End Class
