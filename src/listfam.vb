@@ -192,11 +192,11 @@ Public Class listfam
             iva.SelectedIndex = sqlReader.Item("iva")
             '0= no;1= si
             Try
-                ' If any read in this block fails, the steps after it are skipped and the checkbox
-                ' keeps its previous state.
-                cobro_unic = sqlReader.Item("cobro_unico")
-                TextBox1.Text = sqlReader.Item("precio_c_iva")
-                TextBox2.Text = sqlReader.Item("precio_s_iva")
+                ' An empty (NULL) column reads as empty text, so this family's own values replace
+                ' the previous family's: no charge and empty prices, which Button2 saves as 0.
+                cobro_unic = sqlReader.Item("cobro_unico") & ""
+                TextBox1.Text = sqlReader.Item("precio_c_iva") & ""
+                TextBox2.Text = sqlReader.Item("precio_s_iva") & ""
                 If cobro_unic = "1" Then
                     cobro_unico.Checked = True
                 Else
@@ -240,7 +240,7 @@ Public Class listfam
 
 
             Try
-                Cod_Barr_especial.Text = sqlReader.Item("Cod_Barr_especial")
+                Cod_Barr_especial.Text = sqlReader.Item("Cod_Barr_especial") & ""
 
 
             Catch ex As Exception

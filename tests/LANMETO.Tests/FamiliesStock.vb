@@ -188,6 +188,37 @@ Public Class FamiliesStock
         Ui(Sub() F.FAMILIAS.Button4.PerformClick())
     End Sub
 
+    ''' <summary>Opens a family of the FAMILIAS list in listfam, as its change button does.</summary>
+    Private Shared Sub AbrirFamilia(descripcion As String)
+        Ejecutar("INSERT IGNORE INTO TIPOS_DE_IVA (ID, tipo) VALUES (1,'21'), (2,'10'), (3,'4'), (4,'21'), (5,'22'), (6,'0'), (7,'5')")
+        Dim fila = Ui(Function() Filas(F.FAMILIAS.DataGrid4, "descripcion").IndexOf(descripcion))
+        Assert.True(fila >= 0)
+        Ui(Sub() ClickFila(F.FAMILIAS.DataGrid4, fila))
+        AbrirModal(Sub() Clic(F.FAMILIAS.Button2), Function() F.listfam)
+        Esperar(500)
+        Assert.Equal(descripcion, Ui(Function() F.listfam.desc.Text))
+    End Sub
+
+    <Fact>
+    Sub Familia_sin_precios_guardada_tras_otra_no_toma_sus_precios()
+        Ejecutar("DELETE FROM FAMILIAS WHERE descripcion LIKE 'FSNULL%'")
+        Ejecutar("INSERT INTO FAMILIAS (descripcion, iva, cobro_unico, precio_c_iva, precio_s_iva, Cod_Barr_especial) VALUES " &
+                 "('FSNULL Con precio', '0', '1', '12,1', '10', '000042'), ('FSNULL Sin precio', '0', NULL, NULL, NULL, NULL)")
+        Dim id = Valor("SELECT id FROM FAMILIAS WHERE descripcion='FSNULL Sin precio'").ToString
+        Ui(Sub() Menu("Familias").PerformClick())
+        ' The family with a fixed price is looked at and left; then the one with none is saved.
+        AbrirFamilia("FSNULL Con precio")
+        Assert.True(Ui(Function() F.listfam.cobro_unico.Checked))
+        Ui(Sub() Clic(F.listfam.Button4))
+        AbrirFamilia("FSNULL Sin precio")
+        Assert.False(Ui(Function() F.listfam.cobro_unico.Checked))
+        Ui(Sub() Clic(F.listfam.Button2))
+        Esperar(300)
+        Assert.Equal("0|0|0|000000", Valor("SELECT CONCAT_WS('|',cobro_unico,precio_c_iva,precio_s_iva,Cod_Barr_especial) FROM FAMILIAS WHERE id=@p0", id))
+        Ejecutar("DELETE FROM FAMILIAS WHERE descripcion LIKE 'FSNULL%'")
+        Ui(Sub() F.FAMILIAS.Button4.PerformClick())
+    End Sub
+
     <Fact>
     Sub Subfamilias_alta_modificacion_y_posicion()
         Ejecutar("DELETE FROM SUBFAMILIAS WHERE descripcion LIKE 'FSTEST%'")
