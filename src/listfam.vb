@@ -228,6 +228,11 @@ Public Class listfam
             pos.Text = sqlReader.Item("posicion")
             pag.Text = sqlReader.Item("pagina")
 
+            ' Cleared first, so a family with no filename or picture (NULL) shows none, and a
+            ' picture picked for the previous family is not saved onto this one.
+            Label8.Text = ""
+            Label1.Text = "---"
+            PictureBox1.Image = Nothing
             Try
                 'imagen
                 Label8.Text = sqlReader.Item("filename")

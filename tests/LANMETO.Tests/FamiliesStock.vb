@@ -220,6 +220,36 @@ Public Class FamiliesStock
     End Sub
 
     <Fact>
+    Sub Familia_sin_imagen_guardada_tras_otra_con_imagen_no_toma_su_imagen()
+        Ejecutar("DELETE FROM FAMILIAS WHERE descripcion LIKE 'FSFOTO%'")
+        Dim foto = Path.Combine(Path.GetTempPath(), "fsfoto-familia.jpg")
+        Using bmp As New Drawing.Bitmap(8, 8)
+            bmp.Save(foto, Drawing.Imaging.ImageFormat.Jpeg)
+        End Using
+        Ejecutar("INSERT INTO FAMILIAS (descripcion, iva, filename, imagen) VALUES ('FSFOTO Con imagen', '0', 'fsfoto.jpg', @p0), ('FSFOTO Sin imagen', '0', NULL, NULL)", File.ReadAllBytes(foto))
+        Ui(Sub() Menu("Familias").PerformClick())
+        ' The first is given a new picture (the path Button1 leaves in Label1) and saved; then the
+        ' second, which has none, is opened and saved as it is.
+        AbrirFamilia("FSFOTO Con imagen")
+        Assert.Equal("fsfoto.jpg", Ui(Function() F.listfam.Label8.Text))
+        Assert.NotNull(Ui(Function() F.listfam.PictureBox1.Image))
+        Ui(Sub()
+               F.listfam.Label1.Text = foto
+               Clic(F.listfam.Button2)
+           End Sub)
+        Esperar(300)
+        AbrirFamilia("FSFOTO Sin imagen")
+        Assert.Equal("", Ui(Function() F.listfam.Label8.Text))
+        Assert.Null(Ui(Function() F.listfam.PictureBox1.Image))
+        Ui(Sub() Clic(F.listfam.Button2))
+        Esperar(300)
+        Assert.Equal({1L, 0L}, {CLng(Valor("SELECT COUNT(*) FROM FAMILIAS WHERE descripcion='FSFOTO Con imagen' AND imagen IS NOT NULL")),
+                                CLng(Valor("SELECT COUNT(*) FROM FAMILIAS WHERE descripcion='FSFOTO Sin imagen' AND (imagen IS NOT NULL OR filename IS NOT NULL)"))})
+        Ejecutar("DELETE FROM FAMILIAS WHERE descripcion LIKE 'FSFOTO%'")
+        Ui(Sub() F.FAMILIAS.Button4.PerformClick())
+    End Sub
+
+    <Fact>
     Sub Subfamilias_alta_modificacion_y_posicion()
         Ejecutar("DELETE FROM SUBFAMILIAS WHERE descripcion LIKE 'FSTEST%'")
         Ejecutar("DELETE FROM FAMILIAS WHERE descripcion = 'FSTEST FAM Sub'")
