@@ -422,9 +422,9 @@ Partial Public Class opciones
 
     Private Sub ComboBox3_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ComboBox3.SelectedIndexChanged
         ' SelectedIndex (the position in the list) is stored, not the port name, so the saved
-        ' value only maps back while the list order stays the same. Picking COM1 leaves the
-        ' previous value saved.
-        If ComboBox3.SelectedItem <> "COM1" Then
+        ' value only maps back while the list order stays the same. Any port picked, COM1 too,
+        ' is saved; a cleared list (no item) leaves the previous value saved.
+        If ComboBox3.SelectedItem <> "" Then
             My.Settings.Puerto_visor = ComboBox3.SelectedIndex
             My.Settings.Save()
         Else

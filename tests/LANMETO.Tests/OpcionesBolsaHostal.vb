@@ -154,6 +154,31 @@ Public Class OpcionesBolsaHostal
     End Sub
 
     <Fact>
+    Sub Visor_de_cliente_en_el_primer_puerto_se_guarda()
+        Ui(Sub() CType(F.Form1.MenuStrip1.Items("OpcionesToolStripMenuItem"), ToolStripMenuItem).PerformClick())
+        Dim antes = Ui(Function() LANMETO.My.Settings.Puerto_visor)
+        Try
+            ' The display's port list, COM2 picked and then COM1; then the display's test lines.
+            Ui(Sub()
+                   F.opciones.ComboBox3 = New ComboBox
+                   F.opciones.ComboBox3.Items.AddRange({"COM1", "COM2", "COM3"})
+                   F.opciones.ComboBox3.SelectedIndex = 1
+                   F.opciones.ComboBox3.SelectedIndex = 0
+                   F.Form1.escribir_lineas_texto("Test 1", "Test 2")
+               End Sub)
+            Assert.Equal(0, Ui(Function() LANMETO.My.Settings.Puerto_visor))
+            Assert.Equal(0, Ui(Function() LANMETO.VisorCliente.Puerto))
+        Finally
+            Ui(Sub()
+                   F.opciones.ComboBox3 = Nothing
+                   LANMETO.My.Settings.Puerto_visor = antes
+                   LANMETO.My.Settings.Save()
+                   F.opciones.Hide()
+               End Sub)
+        End Try
+    End Sub
+
+    <Fact>
     Sub Hostal_antes_del_TPV_registra_la_entrada_en_una_habitacion()
         Ejecutar("DELETE FROM CLIENTES WHERE dni = '99887766H'")
         Ejecutar("REPLACE INTO CAMAREROS (id, nombre, n_tarjeta, activo) VALUES (9815, 'OBH Recepcion', '981555', '1')")
