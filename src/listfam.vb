@@ -33,7 +33,7 @@ Public Class listfam
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         OpenFileDialog1.Filter = "Archivos Jpg|*.jpg"
 
-        OpenFileDialog1.ShowDialog()
+        If OpenFileDialog1.ShowDialog() <> DialogResult.OK Then Exit Sub
         Try
             PictureBox1.Load(OpenFileDialog1.FileName)
             PictureBox1.Width = 45

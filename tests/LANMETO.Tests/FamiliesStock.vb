@@ -250,6 +250,36 @@ Public Class FamiliesStock
     End Sub
 
     <Fact>
+    Sub Familia_con_la_eleccion_de_imagen_cancelada_no_toma_la_imagen_elegida_antes()
+        Ejecutar("DELETE FROM FAMILIAS WHERE descripcion = 'FSCANCEL Familia'")
+        Ejecutar("INSERT INTO FAMILIAS (descripcion, iva) VALUES ('FSCANCEL Familia', '0')")
+        Dim foto = Path.Combine(Path.GetTempPath(), "fscancel-familia.jpg")
+        Using bmp As New Drawing.Bitmap(8, 8)
+            bmp.Save(foto, Drawing.Imaging.ImageFormat.Jpeg)
+        End Using
+        Ui(Sub() Menu("Familias").PerformClick())
+        AbrirFamilia("FSCANCEL Familia")
+        ' The picture dialog still holds the file picked for another family; this time it is
+        ' cancelled, then the family is saved.
+        Ui(Sub()
+               F.listfam.OpenFileDialog1.FileName = foto
+               EnDialogo(Sub()
+                             ' The file dialog's own window (a form of the forms library itself).
+                             For Each v In Application.OpenForms.Cast(Of Form).Where(Function(f) f.GetType().Assembly Is GetType(Form).Assembly AndAlso Not f.GetType().Name.Contains("MessageBox")).ToList()
+                                 v.Close()
+                             Next
+                         End Sub)
+               Clic(F.listfam.Button1)
+           End Sub)
+        Assert.NotEqual(foto, Ui(Function() F.listfam.Label1.Text))
+        Ui(Sub() Clic(F.listfam.Button2))
+        Esperar(300)
+        Assert.Equal(0L, CLng(Valor("SELECT COUNT(*) FROM FAMILIAS WHERE descripcion='FSCANCEL Familia' AND imagen IS NOT NULL")))
+        Ejecutar("DELETE FROM FAMILIAS WHERE descripcion = 'FSCANCEL Familia'")
+        Ui(Sub() F.FAMILIAS.Button4.PerformClick())
+    End Sub
+
+    <Fact>
     Sub Subfamilias_alta_modificacion_y_posicion()
         Ejecutar("DELETE FROM SUBFAMILIAS WHERE descripcion LIKE 'FSTEST%'")
         Ejecutar("DELETE FROM FAMILIAS WHERE descripcion = 'FSTEST FAM Sub'")
