@@ -129,12 +129,12 @@ Public Class listfam
         Else
             valor2 = iva.Text
         End If
-        ' Builds the divisor as text with a comma decimal, so a 21% rate gives "1,21" and a 4%
-        ' rate gives "1,04" because of the padding above.
-        valor = "1," + valor2
+        ' Builds the divisor as text with the current culture's decimal separator, so a 21% rate
+        ' gives "1,21" (or "1.21") and a 4% rate gives "1,04" because of the padding above.
+        valor = "1" + Globalization.CultureInfo.CurrentCulture.NumberFormat.NumberDecimalSeparator + valor2
 
-        ' The divisor is text, so it is read with the current culture and needs a comma decimal
-        ' separator. With 121 entered at 21%: 121 / 1,21 = 100.
+        ' The divisor is text, so it is read back with the current culture. With 121 entered at
+        ' 21%: 121 / 1,21 = 100.
         TextBox2.Text = Math.Round(TextBox1.Text / valor, 2)
 
 

@@ -280,6 +280,31 @@ Public Class FamiliesStock
     End Sub
 
     <Fact>
+    Sub Familia_precio_sin_IVA_desde_el_precio_con_IVA_con_punto_decimal()
+        Ejecutar("DELETE FROM FAMILIAS WHERE descripcion = 'FSPUNTO Familia'")
+        Ejecutar("INSERT INTO FAMILIAS (descripcion, iva) VALUES ('FSPUNTO Familia', '0')")
+        Ui(Sub() Menu("Familias").PerformClick())
+        AbrirFamilia("FSPUNTO Familia")
+        ' Under a culture with a decimal point: 121 with VAT at 21% is 100 without.
+        Dim neto = Ui(Function()
+                          Dim antes = Threading.Thread.CurrentThread.CurrentCulture
+                          Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("en-US")
+                          Try
+                              F.listfam.iva.SelectedIndex = 0
+                              F.listfam.TextBox1.Text = "121"
+                              GetType(Control).GetMethod("OnValidated", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(F.listfam.TextBox1, {EventArgs.Empty})
+                              Return F.listfam.TextBox2.Text
+                          Finally
+                              Threading.Thread.CurrentThread.CurrentCulture = antes
+                              Clic(F.listfam.Button4)
+                          End Try
+                      End Function)
+        Assert.Equal("100", neto)
+        Ejecutar("DELETE FROM FAMILIAS WHERE descripcion = 'FSPUNTO Familia'")
+        Ui(Sub() F.FAMILIAS.Button4.PerformClick())
+    End Sub
+
+    <Fact>
     Sub Subfamilias_alta_modificacion_y_posicion()
         Ejecutar("DELETE FROM SUBFAMILIAS WHERE descripcion LIKE 'FSTEST%'")
         Ejecutar("DELETE FROM FAMILIAS WHERE descripcion = 'FSTEST FAM Sub'")
