@@ -563,9 +563,9 @@ sigo4:
                 pasador = total + 20
             End While
             sqldr.Close()
-            ' The totals block always starts at 735, however far the item rows went. Rows drawn
-            ' below that point share space with it, and the output is never split across pages.
-            total = 720
+            ' The totals block starts at 735 at the earliest, and below the last subtotal otherwise.
+            ' The output is never split across pages.
+            total = Math.Max(720, total)
             total += 15
             ' When ndto is non-zero and smaller than dto, ndto is overwritten on the form with
             ' dto. The printed rate is then the larger one, and the change stays on the form after
