@@ -653,7 +653,8 @@ Partial Public Class TPV
             miReaderGrupos.Close()
             Form1.dbCon.Close()
             'FIN COLUMNAS
-            v = 620
+            ' The totals start at 635 at the earliest, and below the last subtotal otherwise.
+            v = Math.Max(620, v)
             v = v + 15
             If dto.Text = "--" Then
                 dto.Text = "0"

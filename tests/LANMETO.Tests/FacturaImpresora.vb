@@ -91,6 +91,33 @@ Public Class FacturaImpresora
     End Sub
 
     <Fact>
+    Sub Factura_A5_de_diseno_propio_con_muchos_grupos_pone_los_totales_debajo_de_las_lineas()
+        ' Every group prints its block: twelve in all pass the totals' usual place and leave the totals room on the page.
+        Ejecutar("DELETE FROM GRUPO WHERE id BETWEEN 9722 AND 9733")
+        Dim otros = CInt(Valor("SELECT COUNT(*) FROM GRUPO WHERE id <> 9721"))
+        For g = 9722 To 9732 - otros
+            Ejecutar("INSERT INTO GRUPO (id, descripcion) VALUES (@p0, @p1)", g, "GrupoFI" & g)
+        Next
+        Dim diseno = ""
+        Try
+            FacturaAbierta("Factura A5")
+            diseno = Ui(Function() F.Form1.dise_per.Text)
+            Dim antes = Directory.GetFiles(PDFS)
+            Ui(Sub()
+                   F.Form1.dise_per.Text = "1"
+                   Clic(F.alta_FACTURAS_A_CLIENTES_TPV.Button10)
+                   Clic(F.alta_FACTURAS_A_CLIENTES_TPV.Button8)
+               End Sub)
+            Dim texto = PdfNuevo(antes, "ArtFI Zumo")
+            Assert.Contains("Base Imponible: 5,50", texto)
+            Assert.True(texto.LastIndexOf("Sub Total") < texto.IndexOf("Base Imponible: 5,50"), texto)
+        Finally
+            Ui(Sub() F.Form1.dise_per.Text = diseno)
+            Ejecutar("DELETE FROM GRUPO WHERE id BETWEEN 9722 AND 9733")
+        End Try
+    End Sub
+
+    <Fact>
     Sub Factura_en_impresora_ticket_con_precio_unitario_de_dos_decimales()
         ' The toast of FacturaAbierta, in its family whose group the invoice lists.
         Ejecutar("DELETE FROM FAMILIAS WHERE id = 9721")
