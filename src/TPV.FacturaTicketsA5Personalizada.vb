@@ -1016,9 +1016,9 @@ Partial Public Class TPV
 
         Form1.dbCon.Close()
 
-        ' The totals block always starts at 735, whatever height the ticket lines took. Its
-        ' position does not depend on the y reached in the loop above.
-        y = 720
+        ' The totals block starts at 735 at the earliest, and below the last ticket total
+        ' otherwise.
+        y = Math.Max(720, y)
         y = y + 15
 
 

@@ -118,6 +118,37 @@ Public Class FacturaImpresora
     End Sub
 
     <Fact>
+    Sub Factura_A5_de_tickets_con_muchos_tickets_pone_los_totales_debajo_de_los_tickets()
+        FacturaAbierta("Factura A5")
+        ' Nine tickets of two lines each, already linked to the invoice, pass the totals' usual place.
+        Dim factura = Ui(Function() {F.alta_FACTURAS_A_CLIENTES_TPV.serie_f.Text, F.alta_FACTURAS_A_CLIENTES_TPV.n_fact.Text})
+        Ejecutar("DELETE FROM TICKETS WHERE n_ticket LIKE '9721_'")
+        Ejecutar("DELETE FROM L_TICKETS WHERE n_ticket LIKE '9721_'")
+        For t = 97211 To 97219
+            Ejecutar("INSERT INTO TICKETS (n_ticket, fecha, importe_total, serie_factura, numero_factura) VALUES (@p0, CURDATE(), '6,66', @p1, @p2)", t, factura(0), factura(1))
+            Ejecutar("INSERT INTO L_TICKETS (n_ticket, Desc_art, num_art, total_importe) VALUES (@p0, 'ArtFI Tostada', '1', '1,82'), (@p0, 'ArtFI Zumo', '1', '4,84')", t)
+        Next
+        Dim diseno = Ui(Function() F.Form1.dise_per.Text)
+        Try
+            Dim antes = Directory.GetFiles(PDFS)
+            ' A "-" where the invoice comes from prints it ticket by ticket.
+            Ui(Sub()
+                   F.Form1.dise_per.Text = "1"
+                   F.alta_FACTURAS_A_CLIENTES_TPV.proviene_De.Text = "-"
+                   Clic(F.alta_FACTURAS_A_CLIENTES_TPV.Button10)
+                   Clic(F.alta_FACTURAS_A_CLIENTES_TPV.Button8)
+               End Sub)
+            Dim texto = PdfNuevo(antes, "97219")
+            Assert.Contains("Base Imponible: 5,50", texto)
+            Assert.True(texto.LastIndexOf("Total Ticket") < texto.IndexOf("Base Imponible: 5,50"), texto)
+        Finally
+            Ui(Sub() F.Form1.dise_per.Text = diseno)
+            Ejecutar("DELETE FROM TICKETS WHERE n_ticket LIKE '9721_'")
+            Ejecutar("DELETE FROM L_TICKETS WHERE n_ticket LIKE '9721_'")
+        End Try
+    End Sub
+
+    <Fact>
     Sub Factura_en_impresora_ticket_con_precio_unitario_de_dos_decimales()
         ' The toast of FacturaAbierta, in its family whose group the invoice lists.
         Ejecutar("DELETE FROM FAMILIAS WHERE id = 9721")
