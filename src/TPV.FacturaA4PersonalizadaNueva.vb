@@ -843,10 +843,10 @@ Partial Public Class TPV
                 Form1.dbCon2.Close()
                 dr1 = Nothing
                 Dim tot_sum As String
-                ' The Double sum is turned into text with the current culture. It is then
-                ' padded with the same comma rule as the line amounts, so 15.5 becomes "15,5"
-                ' and then "15,50".
-                tot_sum = total
+                ' The Double sum is rounded to two decimals and turned into text with the current
+                ' culture. It is then padded with the same comma rule as the line amounts, so 15.5
+                ' becomes "15,5" and then "15,50".
+                tot_sum = Math.Round(total, 2)
                 Dim j_c As Integer
                 Dim k_c As String
                 Dim longitud_c As Integer

@@ -149,6 +149,29 @@ Public Class FacturaImpresora
     End Sub
 
     <Fact>
+    Sub Factura_A4_de_diseno_propio_con_subtotal_de_dos_decimales()
+        FacturaAbierta("Factura A4")
+        ' Ten more lines of the group on the ticket: 1,82 + 4,84 + 163,03 + 537,47 + 8 × 19,94 = 866,68.
+        Dim lineas = Ui(Function() "temp_linea_" & F.TPV.Ntpv.Text & "_" & F.TPV.Nsesion.Text & "_" & F.TPV.Nticket.Text)
+        For Each importe In {"163,03", "537,47", "19,94", "19,94", "19,94", "19,94", "19,94", "19,94", "19,94", "19,94"}
+            Ejecutar("INSERT INTO `" & lineas & "` (articulo, cant, importe, GRUPO) VALUES ('ArtFI Otro', '1', @p0, '9721')", importe)
+        Next
+        Dim antes = Directory.GetFiles(PDFS)
+        Dim diseno = Ui(Function() F.Form1.dise_per.Text)
+        Try
+            Ui(Sub()
+                   F.Form1.dise_per.Text = "1"
+                   Clic(F.alta_FACTURAS_A_CLIENTES_TPV.Button10)
+               End Sub)
+        Finally
+            Ui(Sub() F.Form1.dise_per.Text = diseno)
+        End Try
+        Dim texto = PdfNuevo(antes, "ArtFI Zumo")
+        Ui(Sub() Clic(F.alta_FACTURAS_A_CLIENTES_TPV.Button8))
+        Assert.Contains("Sub Total GrupoFI = 866,68 €", texto)
+    End Sub
+
+    <Fact>
     Sub Factura_en_impresora_ticket_con_precio_unitario_de_dos_decimales()
         ' The toast of FacturaAbierta, in its family whose group the invoice lists.
         Ejecutar("DELETE FROM FAMILIAS WHERE id = 9721")
