@@ -614,10 +614,10 @@ Partial Public Class TPV
                 miReader.Close()
                 miReader = Nothing
                 Form1.dbCon2.Close()
-                ' The Double subtotal becomes text in the current culture, so the comma scan below
-                ' pads it only where that culture writes ','. With a comma culture, 12.5 prints as
-                ' 12,50, and a group with no rows prints as 0,00.
-                Dim cadena As String = total
+                ' The Double subtotal, rounded to two decimals, becomes text in the current culture,
+                ' so the comma scan below pads it only where that culture writes ','. With a comma
+                ' culture, 12.5 prints as 12,50, and a group with no rows prints as 0,00.
+                Dim cadena As String = Math.Round(total, 2)
                 Dim i_cad As Integer
                 Dim valor_f_cad As String = ""
                 Dim tama_ent_cad As Integer = 0

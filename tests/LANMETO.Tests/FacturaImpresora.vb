@@ -148,14 +148,42 @@ Public Class FacturaImpresora
         End Try
     End Sub
 
-    <Fact>
-    Sub Factura_A4_de_diseno_propio_con_subtotal_de_dos_decimales()
-        FacturaAbierta("Factura A4")
-        ' Ten more lines of the group on the ticket: 1,82 + 4,84 + 163,03 + 537,47 + 8 × 19,94 = 866,68.
+    ''' <summary>Ten more lines of the group on the open ticket: 1,82 + 4,84 + 163,03 + 537,47 + 8 × 19,94 = 866,68.</summary>
+    Private Sub DiezLineasMas()
         Dim lineas = Ui(Function() "temp_linea_" & F.TPV.Ntpv.Text & "_" & F.TPV.Nsesion.Text & "_" & F.TPV.Nticket.Text)
         For Each importe In {"163,03", "537,47", "19,94", "19,94", "19,94", "19,94", "19,94", "19,94", "19,94", "19,94"}
             Ejecutar("INSERT INTO `" & lineas & "` (articulo, cant, importe, GRUPO) VALUES ('ArtFI Otro', '1', @p0, '9721')", importe)
         Next
+    End Sub
+
+    ''' <summary>The invoice of the open ticket with ten more lines, printed with the printer type and design given.</summary>
+    Private Function SubtotalDeDoceLineas(tipo As String, diseno As String) As String
+        FacturaAbierta(tipo)
+        DiezLineasMas()
+        Dim antes = Directory.GetFiles(PDFS)
+        Dim dise = Ui(Function() F.Form1.dise_per.Text)
+        Try
+            Ui(Sub()
+                   F.Form1.dise_per.Text = diseno
+                   Clic(F.alta_FACTURAS_A_CLIENTES_TPV.Button10)
+               End Sub)
+        Finally
+            Ui(Sub() F.Form1.dise_per.Text = dise)
+        End Try
+        Dim texto = PdfNuevo(antes, "ArtFI Zumo")
+        Ui(Sub() Clic(F.alta_FACTURAS_A_CLIENTES_TPV.Button8))
+        Return texto
+    End Function
+
+    <Fact>
+    Sub Factura_A5_de_diseno_propio_con_subtotal_de_dos_decimales()
+        Assert.Contains("Sub Total GrupoFI = 866,68 €", SubtotalDeDoceLineas("Factura A5", "1"))
+    End Sub
+
+    <Fact>
+    Sub Factura_A4_de_diseno_propio_con_subtotal_de_dos_decimales()
+        FacturaAbierta("Factura A4")
+        DiezLineasMas()
         Dim antes = Directory.GetFiles(PDFS)
         Dim diseno = Ui(Function() F.Form1.dise_per.Text)
         Try
