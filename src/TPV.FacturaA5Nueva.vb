@@ -548,9 +548,9 @@ Partial Public Class TPV
             ' dbCon2 fails while this reader is still open.
             reader2.Close()
             reader2 = Nothing
-            ' The subtotal text comes from CStr of a Double, so its decimal separator follows the
-            ' current culture. The padding scan only recognizes a comma.
-            Dim texto_grupo As String = CStr(Importe_Grupo)
+            ' The subtotal text comes from CStr of a Double rounded to two decimals, so its decimal
+            ' separator follows the current culture. The padding scan only recognizes a comma.
+            Dim texto_grupo As String = CStr(Math.Round(Importe_Grupo, 2))
             Dim XDP5, long_dec5 As String
             Dim XDEC5 As Boolean
             Dim long_enter5, to_dec5 As Integer
