@@ -520,9 +520,9 @@ Partial Public Class TPV
             Dim CUENTADECIMALES2 As Boolean = False
             Dim DECIMAL3 As String = ""
 
-            ' The Double subtotal becomes a string in the current culture's number format. The
-            ' comma checks below depend on that format.
-            ALPRO = Impor
+            ' The Double subtotal, rounded to two decimals, becomes a string in the current
+            ' culture's number format. The comma checks below depend on that format.
+            ALPRO = Math.Round(Impor, 2)
 
 
 

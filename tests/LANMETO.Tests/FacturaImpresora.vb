@@ -186,6 +186,11 @@ Public Class FacturaImpresora
     End Sub
 
     <Fact>
+    Sub Factura_A4_con_subtotal_de_dos_decimales()
+        Assert.Contains("Sub Total GrupoFI = 866,68 €", SubtotalDeDoceLineas("Factura A4", "0"))
+    End Sub
+
+    <Fact>
     Sub Factura_A4_de_diseno_propio_con_subtotal_de_dos_decimales()
         FacturaAbierta("Factura A4")
         DiezLineasMas()
