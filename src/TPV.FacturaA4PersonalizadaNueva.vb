@@ -904,11 +904,11 @@ Partial Public Class TPV
             reader.Close()
             Form1.dbCon.Close()
 
-            ' Unless Impri_total_Abajo is "1", the footer starts at a fixed 1045 (1020 + 25)
-            ' near the bottom of the page, whatever the length of the table. With "1" it
-            ' starts 25 units below the last subtotal.
+            ' Unless Impri_total_Abajo is "1", the footer starts at 1045 (1020 + 25) near the
+            ' bottom of the page at the earliest, and below the last subtotal when the table
+            ' passes it. With "1" it starts 25 units below the last subtotal.
             If My.Settings.Impri_total_Abajo <> "1" Then
-                rowfin = 1020
+                rowfin = Math.Max(1020, rowfin)
             End If
             rowfin += 25
 
