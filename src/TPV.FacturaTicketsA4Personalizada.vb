@@ -854,9 +854,10 @@ Partial Public Class TPV
             Form1.dbCon.Close()
 
             ' With Impri_total_Abajo other than "1", the totals block is pinned low on the
-            ' page at 970 + 25. With "1", it follows directly after the last article line.
+            ' page at 970 + 25, or follows the last ticket when the tickets pass it. With "1",
+            ' it follows directly after the last article line.
             If My.Settings.Impri_total_Abajo <> "1" Then
-                ent_y = 970
+                ent_y = Math.Max(970, ent_y)
             End If
 
             ' Imprimir TOTALes
