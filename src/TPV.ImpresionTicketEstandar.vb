@@ -378,15 +378,20 @@ Partial Public Class TPV
                     cmd3.Connection = Form1.dbCon
                 End If
             Catch
-                ' If Open fails, Form1.Conexion() runs instead and cmd3 gets no connection from
-                ' this block.
+                ' If Open fails, Form1.Conexion() makes the connections anew and cmd3 opens the
+                ' one the test above picks; if that fails too, the Catch below shows the error and
+                ' the print is cancelled.
                 Form1.Conexion()
+                cmd3.Connection = If(Form1.server.Text <> "Localhost" And Form1.server.Text <> "localhost" And Form1.server.Text <> "LOCALHOST" And My.Settings.op_line = "1" And Form1.server2.Text <> "", Form1.dbCon6, Form1.dbCon)
+                cmd3.Connection.Open()
             End Try
 
         Catch ex As MySqlException
             MsgBox(ex.Message.ToString())
             Form1.insertar_notificacion(" Error " + ex.Message.ToString)
             Form1.gestion_de_error(ex.Message.ToString())
+            e.Cancel = True
+            Exit Sub
         End Try
 
         ' Each POS, session and ticket has its own temporary line table. Backticks are doubled so

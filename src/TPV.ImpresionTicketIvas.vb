@@ -534,19 +534,23 @@ Partial Public Class TPV
                 MCommand.Connection = Form1.dbCon
             End If
         Catch
-            ' A failure to close or open is not rethrown. Form1.Conexion() is called and
-            ' printing carries on to the query.
+            ' A failure to close or open is not rethrown. Form1.Conexion() makes the connections
+            ' anew and the command opens the one the test above picks in the Try below; if that
+            ' fails too, the error is shown and the print is cancelled.
             Form1.Conexion()
+            MCommand.Connection = If(Form1.server.Text <> "Localhost" And Form1.server.Text <> "localhost" And Form1.server.Text <> "LOCALHOST" And My.Settings.op_line = "1" And Form1.server2.Text <> "", Form1.dbCon6, Form1.dbCon)
         End Try
 
 
         Try
-
+            If MCommand.Connection.State <> ConnectionState.Open Then MCommand.Connection.Open()
         Catch myerror As MySqlException
             MsgBox(myerror.Message.ToString)
             Form1.insertar_notificacion(" Error " & myerror.Message.ToString)
             Form1.gestion_de_error(myerror.Message.ToString)
             ins_bd = False
+            e.Cancel = True
+            Exit Sub
         End Try
 
         ' Each ticket's lines live in their own table, named from TPV, session and ticket.

@@ -631,4 +631,41 @@ Public Class Venta
         End Try
         Assert.Contains("Chupito ArtVT Cubata|1|2,00", Lineas())
     End Sub
+
+    <Fact>
+    Sub Ticket_impreso_con_la_conexion_rota_se_imprime_o_avisa()
+        AbrirTPV()
+        VenderArticulo()
+        Dim puerto = Ui(Function() F.Form1.port.Text)
+        Dim ivas_antes = Ui(Function() LANMETO.My.Settings.ticket_ivas)
+        Try
+            ' The ticket alone and the ticket with its VAT breakdown.
+            For Each ivas In {False, True}
+                Dim antes = Directory.GetFiles(PDFS)
+                ' The shared connection points at a port where no server listens: it is made anew.
+                Ui(Sub()
+                       LANMETO.My.Settings.ticket_ivas = ivas
+                       F.Form1.dbCon = New MySqlConnection(New MySqlConnectionStringBuilder(F.Form1.constr) With {.Port = 1}.ConnectionString)
+                       Clic(F.TPV.Button4)
+                   End Sub)
+                Assert.Contains("ArtVT Cafe", PdfNuevo(antes, "ArtVT Cafe"))
+                SyncLock Mensajes : Mensajes.Clear() : End SyncLock
+                ' With no server at all, the error is shown and the print is cancelled.
+                Ui(Sub()
+                       F.Form1.port.Text = "1"
+                       F.Form1.dbCon = New MySqlConnection(New MySqlConnectionStringBuilder(F.Form1.constr) With {.Port = 1}.ConnectionString)
+                       Clic(F.TPV.Button4)
+                       F.Form1.port.Text = puerto
+                       F.Form1.Conexion()
+                   End Sub)
+                Assert.NotEmpty(Mensajes)
+            Next
+        Finally
+            Ui(Sub()
+                   LANMETO.My.Settings.ticket_ivas = ivas_antes
+                   F.Form1.port.Text = puerto
+                   F.Form1.Conexion()
+               End Sub)
+        End Try
+    End Sub
 End Class
